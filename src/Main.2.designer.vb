@@ -1,0 +1,75 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents Button5 As System.Windows.Forms.Button
+    Private WithEvents TextBox28 As System.Windows.Forms.TextBox
+    Private WithEvents TextBox29 As System.Windows.Forms.TextBox
+    Private WithEvents Label55 As System.Windows.Forms.Label
+    Private WithEvents Label56 As System.Windows.Forms.Label
+    Private WithEvents TextBox30 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Private WithEvents Labelpause As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Private WithEvents Label59 As System.Windows.Forms.Label
+    Private WithEvents txtWIDEFS As System.Windows.Forms.TextBox
+    Friend WithEvents Labelwidefs As System.Windows.Forms.Label
+    Friend WithEvents gbxPMSYSTEMSa320 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkSU As System.Windows.Forms.CheckBox
+    Friend WithEvents chkENG As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAPU As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBAT As System.Windows.Forms.CheckBox
+    Private WithEvents lblSystems As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Private WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents NETWORK As System.Windows.Forms.TabPage
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Private WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents chkgear As System.Windows.Forms.CheckBox
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents chkfcuAP1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkfcufd1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents pboff As System.Windows.Forms.Label
+    Friend WithEvents pbstraight As System.Windows.Forms.Label
+    Friend WithEvents pbright As System.Windows.Forms.Label
+    Friend WithEvents pbleft As System.Windows.Forms.Label
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Private WithEvents Label82 As System.Windows.Forms.Label
+    Private WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents cbxDECIMAL As System.Windows.Forms.ComboBox
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents cbxDIST As System.Windows.Forms.ComboBox
+    Friend WithEvents pbA320 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+
+
+End Class
