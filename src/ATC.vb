@@ -1,5 +1,6 @@
 Imports System.Speech.Synthesis
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ATC
     Inherits System.Windows.Forms.Form
 
@@ -37,14 +38,71 @@ Partial Public Class ATC
    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
    Friend WithEvents Button24 As System.Windows.Forms.Button
    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+   Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+   Friend WithEvents Label2 As System.Windows.Forms.Label
+   Friend WithEvents Label1 As System.Windows.Forms.Label
+   Friend WithEvents btnEnd As System.Windows.Forms.Button
+   Friend WithEvents btnStart As System.Windows.Forms.Button
+   Friend WithEvents Button2 As System.Windows.Forms.Button
+   Friend WithEvents Label12 As System.Windows.Forms.Label
+   Friend WithEvents Label11 As System.Windows.Forms.Label
+   Friend WithEvents Label10 As System.Windows.Forms.Label
+   Friend WithEvents Label9 As System.Windows.Forms.Label
+   Friend WithEvents Label8 As System.Windows.Forms.Label
+   Friend WithEvents Label7 As System.Windows.Forms.Label
+   Friend WithEvents Label6 As System.Windows.Forms.Label
+   Friend WithEvents Button3 As System.Windows.Forms.Button
+   Friend WithEvents Button1 As System.Windows.Forms.Button
+   Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+   Friend WithEvents Label13 As System.Windows.Forms.Label
+   Friend WithEvents Button4 As System.Windows.Forms.Button
+   Friend WithEvents Button9 As System.Windows.Forms.Button
+   Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+   Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+   Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+   Friend WithEvents Button11 As System.Windows.Forms.Button
+   Friend WithEvents Button10 As System.Windows.Forms.Button
+   Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+   Friend WithEvents Button16 As System.Windows.Forms.Button
+   Friend WithEvents Button15 As System.Windows.Forms.Button
+   Friend WithEvents Button14 As System.Windows.Forms.Button
+   Friend WithEvents Button13 As System.Windows.Forms.Button
+   Friend WithEvents Button12 As System.Windows.Forms.Button
+   Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+   Friend WithEvents Button7 As System.Windows.Forms.Button
+   Friend WithEvents Button5 As System.Windows.Forms.Button
+   Friend WithEvents Button8 As System.Windows.Forms.Button
+   Friend WithEvents Button6 As System.Windows.Forms.Button
+   Friend WithEvents Label3 As System.Windows.Forms.Label
+   Friend WithEvents Label14 As System.Windows.Forms.Label
+   Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
 
-    Private p_objSynth As SpeechSynthesizer
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Private p_objSynth As New SpeechSynthesizer
 
     ''' <summary>
     ''' Needs at least one installed voice for the current culture; with none, reading the first
     ''' voice throws.
     ''' </summary>
-    Private Sub ATC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ATC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Get available voices

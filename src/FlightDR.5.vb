@@ -491,7 +491,7 @@ Partial Public Class FlightDR
                         ' and -y overwrites the output. The input is always the .mp3 with the same
                         ' base name as audiofile.
                         Dim arguments As String = " -i """ & GetShortPathName(Path.GetDirectoryName(audiofile), DirectoryPathLength.WindowsXP) & "\" & Path.GetFileName(audiofile).Substring(0, Path.GetFileName(audiofile).Length - 3) & "mp3"" -acodec copy -t " & Fix((pend - pstart) * 400 / 1000) & " -ss " & Fix(pstart * 400 / 1000) & " -y """ & GetShortPathName(Path.GetDirectoryName(audiofile), DirectoryPathLength.WindowsXP) & "\" & Path.GetFileName(audiofile).Substring(0, Path.GetFileName(audiofile).Length - 4) & "_001.mp3"""
-                        Process.Start(filePath, arguments)
+                        System.Diagnostics.Process.Start(filePath, arguments)
                         ' From here on, audiofile points to the cut file, and the main player
                         ' loads that file.
                         audiofile = audiofile.Substring(0, audiofile.Length - 4) + "_001.mp3"

@@ -26,6 +26,8 @@ Partial Public Class FlightDR
 
 #Region "FDR Playback"
 
+    Dim x As Integer
+
     Private Sub Button146_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button146.Click
 
         ' The status is left alone when no data exists, so playback stays blocked.

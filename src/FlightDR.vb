@@ -76,7 +76,7 @@ Partial Public Class FlightDR
     ''' Sets up playback and map state once the form loads. It has no Handles clause, so it runs
     ''' only if attached to the Load event with AddHandler.
     ''' </summary>
-    Private Sub FlightDR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FlightDR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The player's built-in controls are hidden so that playback is driven only by this form's
         ' own play, pause and slider controls, keeping audio and position in step.
         AxWindowsMediaPlayer1.uiMode = "none"

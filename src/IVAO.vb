@@ -73,4 +73,14 @@ Public Class IVAO
         Main.txtwindow.Value = txtENTRY.Text & "0"
         Main.acars.Value = 1
     End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Main.txtwindow.Value = txtENTRY.Text & "0"
+        Main.acars.Value = 2
+    End Sub
+
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        Main.txtwindow.Value = txtENTRY.Text & "0"
+        Main.acars.Value = 3
+    End Sub
 End Class

@@ -4,8 +4,6 @@ Imports System.IO
 Imports System.Diagnostics
 Imports System.Data.OleDb
 Imports InTheHand.Net
-Imports System.Runtime.InteropServices.UCOMIEnumConnectionPoints
-Imports System.Runtime.InteropServices.UCOMIEnumConnections
 Imports InTheHand.Net.Sockets
 Imports System.Math
 Imports MADRE_

@@ -220,7 +220,7 @@ Partial Public Class Main
         Return a + b + Sign(30.6001 * (m + 1)) * Int(Abs(30.6001 * (m + 1))) + d + (h / 24)
 
     End Function
-    Sub quad(ByVal ym, ByVal y0, ByVal yp, ByVal xe, ByVal ye, ByVal z1, ByVal z2, ByVal nz)
+    Sub quad(ByVal ym, ByVal y0, ByVal yp, ByRef xe, ByRef ye, ByRef z1, ByRef z2, ByRef nz)
         Dim a, b, c, dis, dxe As Object
         nz = 0
         a = 0.5 * (ym + yp) - y0
@@ -239,4 +239,56 @@ Partial Public Class Main
             If z1 < -1 Then z1 = z2
         End If
     End Sub
+
+    ''' <summary>
+    ''' Sine of the altitude of the Moon (iobj 0) or the Sun at the given hour of the modified Julian
+    ''' date mjd0, for a longitude counted positive to the west.
+    ''' </summary>
+    Function sinalt(ByVal iobj As Integer, ByVal mjd0 As Double, ByVal hour As Double, ByVal glong As Double, ByVal cglat As Double, ByVal sglat As Double) As Double
+        Dim mjd As Double = mjd0 + hour / 24
+        Dim t As Double = (mjd - 51544.5) / 36525
+        Dim ra, dec As Double
+        If iobj = 0 Then
+            Dim l0 As Double = frac(0.606433 + 1336.855225 * t)
+            Dim l As Double = 2 * PI * frac(0.374897 + 1325.55241 * t)
+            Dim ls As Double = 2 * PI * frac(0.993133 + 99.997361 * t)
+            Dim d As Double = 2 * PI * frac(0.827361 + 1236.853086 * t)
+            Dim f As Double = 2 * PI * frac(0.259086 + 1342.227825 * t)
+            Dim dl As Double = 22640 * Sin(l) - 4586 * Sin(l - 2 * d) + 2370 * Sin(2 * d) + 769 * Sin(2 * l) - 668 * Sin(ls) - 412 * Sin(2 * f) - 212 * Sin(2 * l - 2 * d) - 206 * Sin(l + ls - 2 * d) + 192 * Sin(l + 2 * d) - 165 * Sin(ls - 2 * d) - 125 * Sin(d) - 110 * Sin(l + ls) + 148 * Sin(l - ls) - 55 * Sin(2 * f - 2 * d)
+            Dim s As Double = f + (dl + 412 * Sin(2 * f) + 541 * Sin(ls)) / 206264.8062
+            Dim h As Double = f - 2 * d
+            Dim n As Double = -526 * Sin(h) + 44 * Sin(l + h) - 31 * Sin(-l + h) - 23 * Sin(ls + h) + 11 * Sin(-ls + h) - 25 * Sin(-2 * l + f) + 21 * Sin(-l + f)
+            EclipticToEquatorial(2 * PI * frac(l0 + dl / 1296000), (18520 * Sin(s) + n) / 206264.8062, ra, dec)
+        Else
+            Dim m As Double = 2 * PI * frac(0.993133 + 99.997361 * t)
+            Dim dl As Double = 6893 * Sin(m) + 72 * Sin(2 * m)
+            EclipticToEquatorial(2 * PI * frac(0.7859453 + m / (2 * PI) + (6191.2 * t + dl) / 1296000), 0, ra, dec)
+        End If
+        Dim gmst As Double = (280.46061837 + 360.98564736629 * (mjd - 51544.5)) / 15
+        Dim tau As Double = 15 * (gmst - glong / 15 - ra)
+        Return sglat * Sin(dec * PI / 180) + cglat * Cos(dec * PI / 180) * Cos(tau * PI / 180)
+    End Function
+
+    Private Function frac(ByVal x As Double) As Double
+        Return x - Floor(x)
+    End Function
+
+    ' Right ascension in hours and declination in degrees from ecliptic longitude and latitude in radians.
+    Private Sub EclipticToEquatorial(ByVal lon As Double, ByVal lat As Double, ByRef ra As Double, ByRef dec As Double)
+        Dim cb As Double = Cos(lat)
+        Dim x As Double = cb * Cos(lon), v As Double = cb * Sin(lon), w As Double = Sin(lat)
+        Dim y As Double = 0.91748 * v - 0.39778 * w, z As Double = 0.39778 * v + 0.91748 * w
+        Dim rho As Double = Sqrt(1 - z * z)
+        dec = Atan(z / rho) * 180 / PI
+        ra = Atan(y / (x + rho)) * 24 / PI
+        If ra < 0 Then ra += 24
+    End Sub
+
+    ''' <summary>
+    ''' Hours as an "hh:mm" text, e.g. 6.5 gives "06:30".
+    ''' </summary>
+    Function hm(ByVal hours As Double) As String
+        Dim minutes As Integer = CInt(Fix(hours * 60)) Mod 1440
+        Return (minutes \ 60).ToString("00") & ":" & (minutes Mod 60).ToString("00")
+    End Function
 End Class

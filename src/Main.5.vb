@@ -55,11 +55,4 @@ Partial Public Class Main
     Friend WithEvents Label435 As System.Windows.Forms.Label
     Friend WithEvents Button223 As System.Windows.Forms.Button
 
-    ''' <summary>
-    ''' Because this field is WithEvents, any Handles clause naming it attaches to whatever engine
-    ''' is assigned here and detaches from the previous one. Assigning Nothing silences those
-    ''' handlers without disposing the engine.
-    ''' </summary>
-    Public WithEvents recognizer As System.Speech.Recognition.SpeechRecognitionEngine
-
 End Class

@@ -43,6 +43,15 @@ Partial Public Class Main
     ''' given, so every element is Object and starts as Nothing.
     ''' </summary>
     Public pclist(20, 4)
+    Dim keycount, landed, departed, avgint, avgint2, autoappr, firstgeneralSU, startfail, demotime, TCASstart As Integer
+    Dim avgALT, ALTprev, phasetime, phaseCtime, phaseDtime, freqread, freqread2, totalmiles As Double
+    Dim timermin, timersec, tothours, totminutes, totseconds, addhours, addminutes, addseconds As Integer
+    Public month, year As Integer
+    Dim DateTimeNow, licensemaxdate As Date
+    Dim server, servertime, cmd As String
+    Dim actualposition As FsLatLonPoint
+    Dim GLOIP As System.Net.IPAddress
+    Dim GLOINTPORT As Integer
 
 
     ''' <summary>
@@ -58,12 +67,12 @@ Partial Public Class Main
     ''' The engine is created with the form. The grammar below is built separately and has no effect
     ''' until it is loaded into an engine.
     ''' </summary>
-    Dim recognizer As New SpeechRecognitionEngine()
+    Public WithEvents recognizer As New SpeechRecognitionEngine()
     ''' <summary>
     ''' CodeBase is a URI, not a plain path. The grammar path below relies on its "file:" prefix.
     ''' </summary>
     Dim pathstring As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
-    Dim gram = New Grammar(pathstring.Remove(0, 6) + "\iStationvoice.xml")
+    Dim gram = New Grammar(pathstring.Remove(0, 5) + "\iStationvoice.xml")
     ''' <summary>
     ''' This is a separate instance from p_objSynth, so voice, rate or volume set on one does not
     ''' carry over to the other.
@@ -107,8 +116,8 @@ Partial Public Class Main
     ''' <summary>
     ''' Holds up to 128 characters of screen message text.
     ''' </summary>
-    Dim msg As New FSUIPC.Offset(Of String)(&H3380, 128)   'screen message
-    Dim dispmsg As New FSUIPC.Offset(Of Integer)(&H32FA)
+    Friend msg As New FSUIPC.Offset(Of String)(&H3380, 128)   'screen message
+    Friend dispmsg As New FSUIPC.Offset(Of Integer)(&H32FA)
 
     '==================== versioninfo ====================
     Dim fsuipcver As New FSUIPC.Offset(Of Short)(&H3306)
@@ -190,8 +199,8 @@ Partial Public Class Main
     Dim longitude As New FSUIPC.Offset(Of Long)(&H568)   'MCDU G 672
 
     '===============================================
-    Dim alti As New FSUIPC.Offset(Of Integer)(&H574)       'MCDU F 670
-    Dim galti As New FSUIPC.Offset(Of Integer)(&H20)
+    Friend alti As New FSUIPC.Offset(Of Integer)(&H574)       'MCDU F 670
+    Friend galti As New FSUIPC.Offset(Of Integer)(&H20)
 
     '==================== sim control ====================
     Dim pause As New FSUIPC.Offset(Of Short)(&H262, True)
@@ -199,7 +208,7 @@ Partial Public Class Main
     ''' pause at &amp;H262 is declared write-only and is never refreshed from the sim, so the pause
     ''' state is read from this offset.
     ''' </summary>
-    Dim pauseind As New FSUIPC.Offset(Of Short)(&H264)
+    Friend pauseind As New FSUIPC.Offset(Of Short)(&H264)
 
     '---------------------------------ATTITUDE INDICATOR    -------------------------------
     ' BUG 111   CG SHIFT HAPPENS FOR PITCH BANK
@@ -214,7 +223,7 @@ Partial Public Class Main
     '------------------------------------PCS-----------------
 
     Dim pcsoff As New FSUIPC.Offset(Of Integer)(&H3320)
-    Dim qnhcapt As New FSUIPC.Offset(Of Short)(&H330)
+    Friend qnhcapt As New FSUIPC.Offset(Of Short)(&H330)
 
     '----------------------------------------------------
 
@@ -225,9 +234,9 @@ Partial Public Class Main
     '---------------gears--------------------------- 
 
     Dim gear As New FSUIPC.Offset(Of Integer)(&HBE8)
-    Dim gearnose As New FSUIPC.Offset(Of Integer)(&HBEC)
-    Dim gearright As New FSUIPC.Offset(Of Integer)(&HBF0)
-    Dim gearleft As New FSUIPC.Offset(Of Integer)(&HBF4)
+    Friend gearnose As New FSUIPC.Offset(Of Integer)(&HBEC)
+    Friend gearright As New FSUIPC.Offset(Of Integer)(&HBF0)
+    Friend gearleft As New FSUIPC.Offset(Of Integer)(&HBF4)
 
     '----------------------------------------------------
     Dim cg As New FSUIPC.Offset(Of Double)(&H2EF8)
@@ -258,7 +267,7 @@ Partial Public Class Main
     Dim sideslip As New FSUIPC.Offset(Of Double)(&H2ED8)
     Dim touchdownVS As New FSUIPC.Offset(Of Integer)(&H30C)
 
-    Dim aog As New FSUIPC.Offset(Of Short)(&H366)
+    Friend aog As New FSUIPC.Offset(Of Short)(&H366)
     Dim TAT As New FSUIPC.Offset(Of Short)(&H11D0)
     '==================== winds          ====================
 
@@ -320,16 +329,16 @@ Partial Public Class Main
     Dim apFD As New FSUIPC.Offset(Of Integer)(&H2EE0)
     Dim apVS As New FSUIPC.Offset(Of Integer)(&H7F2)
     Dim flapscontrol As New FSUIPC.Offset(Of Integer)(&HBDC)
-    Dim flapsleft As New FSUIPC.Offset(Of Integer)(&HBE0)
-    Dim spoilersleft As New FSUIPC.Offset(Of Integer)(&HBD4)
+    Friend flapsleft As New FSUIPC.Offset(Of Integer)(&HBE0)
+    Friend spoilersleft As New FSUIPC.Offset(Of Integer)(&HBD4)
     Dim spoilerscontrol As New FSUIPC.Offset(Of Integer)(&HBD0)
     Dim spoilersarm As New FSUIPC.Offset(Of Integer)(&HBCC)
-    Dim parkingbrake As New FSUIPC.Offset(Of Short)(&HBC8)
+    Friend parkingbrake As New FSUIPC.Offset(Of Short)(&HBC8)
 
-    Dim eng1rev As New FSUIPC.Offset(Of Double)(&H207C)
-    Dim eng2rev As New FSUIPC.Offset(Of Double)(&H217C)
-    Dim eng3rev As New FSUIPC.Offset(Of Double)(&H227C)
-    Dim eng4rev As New FSUIPC.Offset(Of Double)(&H237C)
+    Friend eng1rev As New FSUIPC.Offset(Of Double)(&H207C)
+    Friend eng2rev As New FSUIPC.Offset(Of Double)(&H217C)
+    Friend eng3rev As New FSUIPC.Offset(Of Double)(&H227C)
+    Friend eng4rev As New FSUIPC.Offset(Of Double)(&H237C)
 
     ' --------------------FSX SEASON-----------------------------------
     Dim fsxSpeed As New FSUIPC.Offset(Of Integer)("init", &H558)
@@ -339,12 +348,12 @@ Partial Public Class Main
     ''' </summary>
     Dim dayofyearN As New FSUIPC.Offset(Of Short)(&H23E)
     Dim slewind As New FSUIPC.Offset(Of Short)(&H5DC)
-    Dim gforce As New FSUIPC.Offset(Of Short)(&H11BA)
+    Friend gforce As New FSUIPC.Offset(Of Short)(&H11BA)
     Dim cleanstall As New FSUIPC.Offset(Of Double)(&H540)
     Dim FFstall As New FSUIPC.Offset(Of Double)(&H538)
-    Dim stall As New FSUIPC.Offset(Of Short)(&H36C)
-    Dim ovspd As New FSUIPC.Offset(Of Short)(&H36D)
-    Dim qnh As New FSUIPC.Offset(Of Integer)(&HEC6)
+    Friend stall As New FSUIPC.Offset(Of Short)(&H36C)
+    Friend ovspd As New FSUIPC.Offset(Of Short)(&H36D)
+    Friend qnh As New FSUIPC.Offset(Of Integer)(&HEC6)
     Dim fltfreeze As New FSUIPC.Offset(Of Short)(&H3541)
 
     '--------------------------------------------------NAV FLTLIGHTS--------------------------------
@@ -378,30 +387,30 @@ Partial Public Class Main
     Dim lateralmove As New FSUIPC.Offset(Of Double)(&H3098)
 
     Dim engine1 As New FSUIPC.Offset(Of Double)(&H2400)
-    Dim engine1max As New FSUIPC.Offset(Of Double)(&H2408)
+    Friend engine1max As New FSUIPC.Offset(Of Double)(&H2408)
     Dim engine2 As New FSUIPC.Offset(Of Double)(&H2500)
-    Dim engine2max As New FSUIPC.Offset(Of Double)(&H2508)
+    Friend engine2max As New FSUIPC.Offset(Of Double)(&H2508)
     Dim engine3 As New FSUIPC.Offset(Of Double)(&H2600)
-    Dim engine3max As New FSUIPC.Offset(Of Double)(&H2608)
+    Friend engine3max As New FSUIPC.Offset(Of Double)(&H2608)
     Dim engine4 As New FSUIPC.Offset(Of Double)(&H2700)
-    Dim engine4max As New FSUIPC.Offset(Of Double)(&H2708)
+    Friend engine4max As New FSUIPC.Offset(Of Double)(&H2708)
 
     Dim engine1man As New FSUIPC.Offset(Of Short)(&H8C0)
     Dim engine2man As New FSUIPC.Offset(Of Short)(&H958)
 
-    Dim nav1GS As New FSUIPC.Offset(Of Short)(&HC4C)
-    Dim nav1GSneedle As New FSUIPC.Offset(Of Byte)(&HC49)
-    Dim nav1alive As New FSUIPC.Offset(Of Short)(&HC4B)
+    Friend nav1GS As New FSUIPC.Offset(Of Short)(&HC4C)
+    Friend nav1GSneedle As New FSUIPC.Offset(Of Byte)(&HC49)
+    Friend nav1alive As New FSUIPC.Offset(Of Short)(&HC4B)
 
-    Dim nav1dme As New FSUIPC.Offset(Of Short)(&H300)
-    Dim nav1obs As New FSUIPC.Offset(Of Short)(&HC4E)
-    Dim enginetype As New FSUIPC.Offset(Of Short)(&H609)
+    Friend nav1dme As New FSUIPC.Offset(Of Short)(&H300)
+    Friend nav1obs As New FSUIPC.Offset(Of Short)(&HC4E)
+    Friend enginetype As New FSUIPC.Offset(Of Short)(&H609)
 
     '==================== gear stuff     ====================
-    Dim retractGear As New FSUIPC.Offset(Of Integer)(&H60C)
+    Friend retractGear As New FSUIPC.Offset(Of Integer)(&H60C)
 
     '==================== VOR names      ====================
-    Dim VOR1name As New FSUIPC.Offset(Of String)(&H3000, 6)
+    Friend VOR1name As New FSUIPC.Offset(Of String)(&H3000, 6)
     '--------------New  PCS STUFF 410 - 4BC ----------------------
 
     Dim ploadcount As New FSUIPC.Offset(Of Integer)(&H13FC)
@@ -410,8 +419,8 @@ Partial Public Class Main
     ''' value is read, or a NullReferenceException follows.
     ''' </summary>
     Dim ploadstns(20) As FSUIPC.Offset(Of Byte())
-    Dim slipskid As New FSUIPC.Offset(Of SByte)(&H36E)
-    Dim turnrate As New FSUIPC.Offset(Of Short)(&H37C)
+    Friend slipskid As New FSUIPC.Offset(Of SByte)(&H36E)
+    Friend turnrate As New FSUIPC.Offset(Of Short)(&H37C)
 
     '-------------------------!  Wheels on ground B0 !------------------------
     'BUG67 WHEN DETECTED THAT PARKINGBRAKE IS ON A TIMER IS STARTED TO TEST WHEELS ON GROUND
@@ -449,19 +458,19 @@ Partial Public Class Main
     ''' These offsets are ungrouped, so each plain Process call refreshes them along with the rest
     ''' of the ungrouped offsets.
     ''' </summary>
-    Dim ivaprun As New FSUIPC.Offset(Of Short)(&H7B80)
-    Dim ivapconn As New FSUIPC.Offset(Of Short)(&H7B81)
-    Dim transpmode As New FSUIPC.Offset(Of Short)(&H7B91)
+    Friend ivaprun As New FSUIPC.Offset(Of Short)(&H7B80)
+    Friend ivapconn As New FSUIPC.Offset(Of Short)(&H7B81)
+    Friend transpmode As New FSUIPC.Offset(Of Short)(&H7B91)
     Dim ident As New FSUIPC.Offset(Of Short)(&H7B93)
-    Dim com1atc As New FSUIPC.Offset(Of Short)(&H7B94)
-    Dim com2atc As New FSUIPC.Offset(Of Short)(&H7B9D)
+    Friend com1atc As New FSUIPC.Offset(Of Short)(&H7B94)
+    Friend com2atc As New FSUIPC.Offset(Of Short)(&H7B9D)
     Dim reloadFP As New FSUIPC.Offset(Of Short)(&H6640)
-    Dim acars As New FSUIPC.Offset(Of Short)(&H6641)
+    Friend acars As New FSUIPC.Offset(Of Short)(&H6641)
     ''' <summary>
     ''' Fixed-length string of 32 characters. activeCOM below holds 16.
     ''' </summary>
-    Dim txtwindow As New FSUIPC.Offset(Of String)(&H6650, 32)
-    Dim activeCOM As New FSUIPC.Offset(Of String)(&H6670, 16)
+    Friend txtwindow As New FSUIPC.Offset(Of String)(&H6650, 32)
+    Friend activeCOM As New FSUIPC.Offset(Of String)(&H6670, 16)
 
     '------------------------------INSTRUMES------------
 
@@ -495,7 +504,7 @@ Partial Public Class Main
     ''' The NAV1 fields are packed close together: &amp;HC48, &amp;HC49, &amp;HC4B, &amp;HC4C and
     ''' &amp;HC4E.
     ''' </summary>
-    Dim nav1loc As New FSUIPC.Offset(Of Byte)(&HC48)
+    Friend nav1loc As New FSUIPC.Offset(Of Byte)(&HC48)
 
     '=================================toliss A319 MSFS 737 XP variables==============================
 

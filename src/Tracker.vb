@@ -2,7 +2,9 @@ Imports System.Math
 Partial Public Class Tracker
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private visib, visibb As Integer
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         mySec = (Convert.ToDouble(Main.lblwxrhdg.Text) * 15) / 90
         lblacftmhdg.Text = Main.lblwxrhdg.Text

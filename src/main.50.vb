@@ -206,6 +206,7 @@ Partial Public Class Main
     Public Enum dcShiftDirection As Integer
         LeftShift = -1
         RightShift = 0
+        dcShiftUp = LeftShift
     End Enum
     ''' <summary>
     ''' Every field is Shared, so there is one starting position for the whole program. Any instance

@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# The README's start command: builds the program if needed, starts the time and METAR stand-in
+# servers on loopback and starts INSTRUCTOR STATION under Mono, as a user would.
+set -u
+cd "$(dirname "$0")"
+exe=src/bin/Release/net48/INSTRUCTORSTATION.exe
+[ -f "$exe" ] || dotnet build src/INSTRUCTORSTATION.vbproj -c Release -nologo -v q || exit 1
+[ -f stubs/daytime/bin/Release/net48/daytime.exe ] || dotnet build stubs/daytime/daytime.vbproj -c Release -nologo -v q
+[ -f stubs/metar/bin/Release/net48/metar.exe ] || dotnet build stubs/metar/metar.vbproj -c Release -nologo -v q
+mono stubs/daytime/bin/Release/net48/daytime.exe 13013 & day=$!
+mono stubs/metar/bin/Release/net48/metar.exe 18080 & met=$!
+trap 'kill $day $met 2>/dev/null' EXIT
+MONO_IOMAP=all mono "$exe" "$@"

@@ -1,0 +1,107 @@
+' Test harness: starts INSTRUCTOR STATION through its own entry point on a UI thread, as a user
+' starts it, enters demo mode with the licence window's Cancel, runs test actions on the UI thread
+' and answers message boxes as a user would, keeping their texts.
+Imports System.Reflection
+Imports System.Threading
+
+Public Module App
+    Public Exe As Assembly
+    Public MainForm As Form
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>How the user answers the message boxes that come up.</summary>
+    Public Answer As DialogResult = DialogResult.OK
+    Private watcher As System.Threading.Timer
+    Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
+
+    Public Login As Form
+
+    ''' <summary>Starts the program once per process, as a user does, up to the licence window.</summary>
+    Public Sub Launch()
+        If MainForm IsNot Nothing Then Return
+        Exe = Assembly.Load("INSTRUCTORSTATION")
+        Dim thread As New Thread(Sub() Exe.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
+        MainForm = WaitFor(Function() OpenForm("Main"))
+        watcher = New System.Threading.Timer(Sub(state) MainForm.BeginInvoke(New Action(AddressOf AnswerBoxes)), Nothing, 100, 100)
+        Login = WaitFor(Function() Ui(Function() OpenForm("LoginForm1")))
+    End Sub
+
+    ''' <summary>Starts the program and enters demo mode with the licence window's Cancel.</summary>
+    Public Sub Start()
+        Launch()
+        If Ui(Function() MainForm.Enabled) Then Return
+        Ui(Sub() Member(Login, "Cancel").PerformClick())
+        WaitFor(Function() Ui(Function() MainForm.Enabled))
+    End Sub
+
+    Private Sub AnswerBoxes()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                SyncLock Messages
+                    Messages.Add(CStr(f.GetType().GetField("msgbox_text", Flags).GetValue(f)))
+                End SyncLock
+                f.DialogResult = Answer
+            End If
+        Next
+    End Sub
+
+    Public Function OpenForm(name As String) As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = name)
+    End Function
+
+    ''' <summary>Waits up to 20 s for a value that is not Nothing or False.</summary>
+    Public Function WaitFor(Of T)(f As Func(Of T), Optional seconds As Integer = 20) As T
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do
+            Dim v As T
+            Try
+                v = f()
+            Catch ex As Exception
+            End Try
+            If v IsNot Nothing AndAlso Not (TypeOf v Is Boolean AndAlso Not CBool(CObj(v))) Then Return v
+            If Date.Now > until Then Throw New TimeoutException("waited in vain")
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    Public Function Ui(Of T)(f As Func(Of T)) As T
+        Return CType(MainForm.Invoke(f), T)
+    End Function
+
+    Public Sub Ui(a As Action)
+        MainForm.Invoke(a)
+    End Sub
+
+    ''' <summary>A control or field of a form or object by name, whatever its access.</summary>
+    Public Function Member(owner As Object, name As String) As Object
+        Dim t = If(TypeOf owner Is Type, DirectCast(owner, Type), owner.GetType())
+        Dim target = If(TypeOf owner Is Type, Nothing, owner)
+        Dim p = t.GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(target)
+        Return t.GetField(name, Flags).GetValue(target)
+    End Function
+
+    Public Sub SetMember(owner As Object, name As String, value As Object)
+        Dim t = If(TypeOf owner Is Type, DirectCast(owner, Type), owner.GetType())
+        Dim target = If(TypeOf owner Is Type, Nothing, owner)
+        Dim p = t.GetProperty(name, Flags)
+        If p IsNot Nothing Then p.SetValue(target, value) Else t.GetField(name, Flags).SetValue(target, value)
+    End Sub
+
+    ''' <summary>A control of Main.</summary>
+    Public Function C(name As String) As Object
+        Return Member(MainForm, name)
+    End Function
+
+    ''' <summary>Clicks a control of Main on the UI thread.</summary>
+    Public Sub Click(name As String)
+        Ui(Sub() C(name).PerformClick())
+    End Sub
+
+    ''' <summary>A module of the program, such as Module1, for its shared tables.</summary>
+    Public Function Program(typeName As String) As Type
+        Return Exe.GetType("INSTRUCTOR_STATION." & typeName)
+    End Function
+End Module
