@@ -8,6 +8,6 @@ exe=src/bin/Release/net48/INSTRUCTORSTATION.exe
 [ -f stubs/daytime/bin/Release/net48/daytime.exe ] || dotnet build stubs/daytime/daytime.vbproj -c Release -nologo -v q
 [ -f stubs/metar/bin/Release/net48/metar.exe ] || dotnet build stubs/metar/metar.vbproj -c Release -nologo -v q
 mono stubs/daytime/bin/Release/net48/daytime.exe 13013 & day=$!
-mono stubs/metar/bin/Release/net48/metar.exe 18080 & met=$!
+mono stubs/metar/bin/Release/net48/metar.exe 13080 & met=$!
 trap 'kill $day $met 2>/dev/null' EXIT
-MONO_IOMAP=all mono "$exe" "$@"
+cd "$(dirname "$exe")" && MONO_IOMAP=all http_proxy=http://127.0.0.1:13080 mono INSTRUCTORSTATION.exe "$@"

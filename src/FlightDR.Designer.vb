@@ -112,22 +112,22 @@ Partial Class FlightDR
         Me.GroupBox1.Controls.Add(Me.Button29)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(400, 250)
+        Me.GroupBox1.Size = New System.Drawing.Size(380, 250)
         Me.GroupBox1.Text = "FLIGHT DATA"
         '
         'Button29
         '
         Me.Button29.Location = New System.Drawing.Point(12, 22)
         Me.Button29.Name = "Button29"
-        Me.Button29.Size = New System.Drawing.Size(180, 40)
+        Me.Button29.Size = New System.Drawing.Size(170, 40)
         Me.Button29.Text = "LOAD FDR FILE (.csv)"
         Me.Button29.UseVisualStyleBackColor = True
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(208, 22)
+        Me.Button1.Location = New System.Drawing.Point(190, 22)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(180, 40)
+        Me.Button1.Size = New System.Drawing.Size(178, 40)
         Me.Button1.Text = "RESET AND CLOSE"
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -145,7 +145,7 @@ Partial Class FlightDR
         Me.lblSTATUS.ForeColor = System.Drawing.Color.Black
         Me.lblSTATUS.Location = New System.Drawing.Point(88, 72)
         Me.lblSTATUS.Name = "lblSTATUS"
-        Me.lblSTATUS.Size = New System.Drawing.Size(300, 26)
+        Me.lblSTATUS.Size = New System.Drawing.Size(280, 26)
         Me.lblSTATUS.Text = "No data available."
         Me.lblSTATUS.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -160,7 +160,7 @@ Partial Class FlightDR
         '
         Me.txtDATANAME.Location = New System.Drawing.Point(88, 104)
         Me.txtDATANAME.Name = "txtDATANAME"
-        Me.txtDATANAME.Size = New System.Drawing.Size(300, 22)
+        Me.txtDATANAME.Size = New System.Drawing.Size(280, 22)
         '
         'Label107
         '
@@ -173,7 +173,7 @@ Partial Class FlightDR
         '
         Me.txtDATE.Location = New System.Drawing.Point(88, 136)
         Me.txtDATE.Name = "txtDATE"
-        Me.txtDATE.Size = New System.Drawing.Size(300, 22)
+        Me.txtDATE.Size = New System.Drawing.Size(280, 22)
         '
         'Label8
         '
@@ -186,21 +186,21 @@ Partial Class FlightDR
         '
         Me.lbllogtime.Location = New System.Drawing.Point(88, 172)
         Me.lbllogtime.Name = "lbllogtime"
-        Me.lbllogtime.Size = New System.Drawing.Size(140, 20)
+        Me.lbllogtime.Size = New System.Drawing.Size(120, 20)
         Me.lbllogtime.Text = "--- seconds"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(232, 172)
+        Me.Label7.Location = New System.Drawing.Point(212, 172)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(76, 20)
+        Me.Label7.Size = New System.Drawing.Size(72, 20)
         Me.Label7.Text = "DISTANCE:"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(312, 172)
+        Me.Label6.Location = New System.Drawing.Point(288, 172)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(76, 20)
+        Me.Label6.Size = New System.Drawing.Size(80, 20)
         Me.Label6.Text = "--- NM"
         '
         'TextBox1
@@ -209,7 +209,7 @@ Partial Class FlightDR
         Me.TextBox1.Multiline = True
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.ReadOnly = True
-        Me.TextBox1.Size = New System.Drawing.Size(376, 40)
+        Me.TextBox1.Size = New System.Drawing.Size(356, 40)
         Me.TextBox1.Text = "File name: <name>_HHMM_SS.csv (start time, UTC); audio: the same name with .caf"
         '
         'playback
@@ -231,14 +231,14 @@ Partial Class FlightDR
         Me.playback.Enabled = False
         Me.playback.Location = New System.Drawing.Point(8, 264)
         Me.playback.Name = "playback"
-        Me.playback.Size = New System.Drawing.Size(400, 200)
+        Me.playback.Size = New System.Drawing.Size(380, 200)
         Me.playback.Text = "PLAYBACK"
         '
         'playbtn
         '
         Me.playbtn.Location = New System.Drawing.Point(12, 22)
         Me.playbtn.Name = "playbtn"
-        Me.playbtn.Size = New System.Drawing.Size(88, 36)
+        Me.playbtn.Size = New System.Drawing.Size(80, 36)
         Me.playbtn.Text = "PLAY"
         Me.playbtn.UseVisualStyleBackColor = True
         '
@@ -246,32 +246,32 @@ Partial Class FlightDR
         '
         Me.pausebtn.Location = New System.Drawing.Point(12, 22)
         Me.pausebtn.Name = "pausebtn"
-        Me.pausebtn.Size = New System.Drawing.Size(88, 36)
+        Me.pausebtn.Size = New System.Drawing.Size(80, 36)
         Me.pausebtn.Text = "PAUSE"
         Me.pausebtn.UseVisualStyleBackColor = True
         Me.pausebtn.Visible = False
         '
         'Button146
         '
-        Me.Button146.Location = New System.Drawing.Point(108, 22)
+        Me.Button146.Location = New System.Drawing.Point(102, 22)
         Me.Button146.Name = "Button146"
-        Me.Button146.Size = New System.Drawing.Size(88, 36)
+        Me.Button146.Size = New System.Drawing.Size(80, 36)
         Me.Button146.Text = "STOP"
         Me.Button146.UseVisualStyleBackColor = True
         '
         'Button144
         '
-        Me.Button144.Location = New System.Drawing.Point(204, 22)
+        Me.Button144.Location = New System.Drawing.Point(192, 22)
         Me.Button144.Name = "Button144"
-        Me.Button144.Size = New System.Drawing.Size(88, 36)
+        Me.Button144.Size = New System.Drawing.Size(80, 36)
         Me.Button144.Text = "MARK START"
         Me.Button144.UseVisualStyleBackColor = True
         '
         'Button143
         '
-        Me.Button143.Location = New System.Drawing.Point(300, 22)
+        Me.Button143.Location = New System.Drawing.Point(282, 22)
         Me.Button143.Name = "Button143"
-        Me.Button143.Size = New System.Drawing.Size(88, 36)
+        Me.Button143.Size = New System.Drawing.Size(80, 36)
         Me.Button143.Text = "MARK END"
         Me.Button143.UseVisualStyleBackColor = True
         '
@@ -279,28 +279,28 @@ Partial Class FlightDR
         '
         Me.playbackSlide.Location = New System.Drawing.Point(12, 64)
         Me.playbackSlide.Name = "playbackSlide"
-        Me.playbackSlide.Size = New System.Drawing.Size(376, 45)
+        Me.playbackSlide.Size = New System.Drawing.Size(356, 45)
         Me.playbackSlide.TickStyle = System.Windows.Forms.TickStyle.None
         '
         'playbackTime
         '
         Me.playbackTime.Location = New System.Drawing.Point(12, 112)
         Me.playbackTime.Name = "playbackTime"
-        Me.playbackTime.Size = New System.Drawing.Size(180, 20)
+        Me.playbackTime.Size = New System.Drawing.Size(170, 20)
         Me.playbackTime.Text = "0 seconds"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(200, 112)
+        Me.Label17.Location = New System.Drawing.Point(190, 112)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(84, 20)
         Me.Label17.Text = "CLOCK (Z):"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(288, 112)
+        Me.Label18.Location = New System.Drawing.Point(278, 112)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(100, 20)
+        Me.Label18.Size = New System.Drawing.Size(90, 20)
         Me.Label18.Text = "HH:mm:ss"
         '
         'Label4
@@ -319,23 +319,23 @@ Partial Class FlightDR
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(200, 140)
+        Me.Label5.Location = New System.Drawing.Point(190, 140)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(84, 20)
         Me.Label5.Text = "END:"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(288, 140)
+        Me.Label3.Location = New System.Drawing.Point(278, 140)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(100, 20)
+        Me.Label3.Size = New System.Drawing.Size(90, 20)
         Me.Label3.Text = "HH:mm:ss"
         '
         'Button2
         '
         Me.Button2.Location = New System.Drawing.Point(12, 164)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(376, 30)
+        Me.Button2.Size = New System.Drawing.Size(356, 30)
         Me.Button2.Text = "RE-PLOT MARKED SEGMENT ON THE GLOBE"
         Me.Button2.UseVisualStyleBackColor = True
         '
@@ -363,14 +363,14 @@ Partial Class FlightDR
         Me.GroupBox2.Controls.Add(Me.CheckBox2)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 470)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(400, 310)
+        Me.GroupBox2.Size = New System.Drawing.Size(380, 310)
         Me.GroupBox2.Text = "IMPORT TO DATA RECORDER"
         '
         'CheckBox2
         '
         Me.CheckBox2.Location = New System.Drawing.Point(12, 20)
         Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.Size = New System.Drawing.Size(376, 22)
+        Me.CheckBox2.Size = New System.Drawing.Size(356, 22)
         Me.CheckBox2.Text = "Import only the marked segment"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
@@ -378,7 +378,7 @@ Partial Class FlightDR
         '
         Me.chkCourse.Location = New System.Drawing.Point(12, 44)
         Me.chkCourse.Name = "chkCourse"
-        Me.chkCourse.Size = New System.Drawing.Size(376, 22)
+        Me.chkCourse.Size = New System.Drawing.Size(356, 22)
         Me.chkCourse.Text = "Heading from the corrected course"
         Me.chkCourse.UseVisualStyleBackColor = True
         '
@@ -386,7 +386,7 @@ Partial Class FlightDR
         '
         Me.chkGS.Location = New System.Drawing.Point(12, 68)
         Me.chkGS.Name = "chkGS"
-        Me.chkGS.Size = New System.Drawing.Size(376, 22)
+        Me.chkGS.Size = New System.Drawing.Size(356, 22)
         Me.chkGS.Text = "IAS from the GPS ground speed"
         Me.chkGS.UseVisualStyleBackColor = True
         '
@@ -394,14 +394,14 @@ Partial Class FlightDR
         '
         Me.Label15.Location = New System.Drawing.Point(12, 94)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(120, 20)
+        Me.Label15.Size = New System.Drawing.Size(110, 20)
         Me.Label15.Text = "iPad recordings:"
         '
         'CheckBox7
         '
-        Me.CheckBox7.Location = New System.Drawing.Point(136, 92)
+        Me.CheckBox7.Location = New System.Drawing.Point(126, 92)
         Me.CheckBox7.Name = "CheckBox7"
-        Me.CheckBox7.Size = New System.Drawing.Size(252, 22)
+        Me.CheckBox7.Size = New System.Drawing.Size(242, 22)
         Me.CheckBox7.Text = "fill short gaps of zero pitch"
         Me.CheckBox7.UseVisualStyleBackColor = True
         '
@@ -409,13 +409,13 @@ Partial Class FlightDR
         '
         Me.CheckBox1.Location = New System.Drawing.Point(12, 118)
         Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(180, 22)
+        Me.CheckBox1.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox1.Text = "Set clean stall speed"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(196, 120)
+        Me.Label9.Location = New System.Drawing.Point(186, 120)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(100, 20)
         Me.Label9.Text = "Vs clean (kt):"
@@ -423,22 +423,22 @@ Partial Class FlightDR
         '
         'cleanStall
         '
-        Me.cleanStall.Location = New System.Drawing.Point(300, 118)
+        Me.cleanStall.Location = New System.Drawing.Point(290, 118)
         Me.cleanStall.Name = "cleanStall"
-        Me.cleanStall.Size = New System.Drawing.Size(88, 22)
+        Me.cleanStall.Size = New System.Drawing.Size(78, 22)
         Me.cleanStall.Visible = False
         '
         'CheckBox3
         '
         Me.CheckBox3.Location = New System.Drawing.Point(12, 144)
         Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.Size = New System.Drawing.Size(180, 22)
+        Me.CheckBox3.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox3.Text = "Set dirty stall speed"
         Me.CheckBox3.UseVisualStyleBackColor = True
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(196, 146)
+        Me.Label10.Location = New System.Drawing.Point(186, 146)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(100, 20)
         Me.Label10.Text = "Vs dirty (kt):"
@@ -446,22 +446,22 @@ Partial Class FlightDR
         '
         'dirtyStall
         '
-        Me.dirtyStall.Location = New System.Drawing.Point(300, 144)
+        Me.dirtyStall.Location = New System.Drawing.Point(290, 144)
         Me.dirtyStall.Name = "dirtyStall"
-        Me.dirtyStall.Size = New System.Drawing.Size(88, 22)
+        Me.dirtyStall.Size = New System.Drawing.Size(78, 22)
         Me.dirtyStall.Visible = False
         '
         'CheckBox4
         '
         Me.CheckBox4.Location = New System.Drawing.Point(12, 170)
         Me.CheckBox4.Name = "CheckBox4"
-        Me.CheckBox4.Size = New System.Drawing.Size(180, 22)
+        Me.CheckBox4.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox4.Text = "Altitude from dep. elevation"
         Me.CheckBox4.UseVisualStyleBackColor = True
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(196, 172)
+        Me.Label12.Location = New System.Drawing.Point(186, 172)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(100, 20)
         Me.Label12.Text = "Dep. elev. (ft):"
@@ -469,22 +469,22 @@ Partial Class FlightDR
         '
         'depElev
         '
-        Me.depElev.Location = New System.Drawing.Point(300, 170)
+        Me.depElev.Location = New System.Drawing.Point(290, 170)
         Me.depElev.Name = "depElev"
-        Me.depElev.Size = New System.Drawing.Size(88, 22)
+        Me.depElev.Size = New System.Drawing.Size(78, 22)
         Me.depElev.Visible = False
         '
         'CheckBox5
         '
         Me.CheckBox5.Location = New System.Drawing.Point(12, 196)
         Me.CheckBox5.Name = "CheckBox5"
-        Me.CheckBox5.Size = New System.Drawing.Size(180, 22)
+        Me.CheckBox5.Size = New System.Drawing.Size(170, 22)
         Me.CheckBox5.Text = "Height from field elevation"
         Me.CheckBox5.UseVisualStyleBackColor = True
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(196, 198)
+        Me.Label13.Location = New System.Drawing.Point(186, 198)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(100, 20)
         Me.Label13.Text = "Field elev. (ft):"
@@ -492,23 +492,23 @@ Partial Class FlightDR
         '
         'depElev2
         '
-        Me.depElev2.Location = New System.Drawing.Point(300, 196)
+        Me.depElev2.Location = New System.Drawing.Point(290, 196)
         Me.depElev2.Name = "depElev2"
-        Me.depElev2.Size = New System.Drawing.Size(88, 22)
+        Me.depElev2.Size = New System.Drawing.Size(78, 22)
         Me.depElev2.Visible = False
         '
         'Label11
         '
         Me.Label11.Location = New System.Drawing.Point(12, 222)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(376, 20)
+        Me.Label11.Size = New System.Drawing.Size(356, 20)
         Me.Label11.Text = "(unchecked: height above the globe terrain)"
         '
         'CheckBox6
         '
         Me.CheckBox6.Location = New System.Drawing.Point(12, 244)
         Me.CheckBox6.Name = "CheckBox6"
-        Me.CheckBox6.Size = New System.Drawing.Size(376, 22)
+        Me.CheckBox6.Size = New System.Drawing.Size(356, 22)
         Me.CheckBox6.Text = "Raise altitude below the terrain to the terrain"
         Me.CheckBox6.UseVisualStyleBackColor = True
         '
@@ -516,26 +516,26 @@ Partial Class FlightDR
         '
         Me.Button3.Location = New System.Drawing.Point(12, 270)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(376, 32)
+        Me.Button3.Size = New System.Drawing.Size(356, 32)
         Me.Button3.Text = "IMPORT INTO THE DATA RECORDER"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'GeWebBrowser1
         '
-        Me.GeWebBrowser1.Location = New System.Drawing.Point(416, 8)
+        Me.GeWebBrowser1.Location = New System.Drawing.Point(396, 8)
         Me.GeWebBrowser1.Name = "GeWebBrowser1"
-        Me.GeWebBrowser1.Size = New System.Drawing.Size(848, 560)
+        Me.GeWebBrowser1.Size = New System.Drawing.Size(656, 470)
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(416, 574)
+        Me.ProgressBar1.Location = New System.Drawing.Point(396, 484)
         Me.ProgressBar1.Name = "ProgressBar1"
-        Me.ProgressBar1.Size = New System.Drawing.Size(790, 18)
+        Me.ProgressBar1.Size = New System.Drawing.Size(596, 18)
         Me.ProgressBar1.Visible = False
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(1212, 574)
+        Me.Label16.Location = New System.Drawing.Point(1000, 484)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(52, 18)
         Me.Label16.Text = "0%"
@@ -544,9 +544,9 @@ Partial Class FlightDR
         'lbWARNINGS
         '
         Me.lbWARNINGS.HorizontalScrollbar = True
-        Me.lbWARNINGS.Location = New System.Drawing.Point(416, 598)
+        Me.lbWARNINGS.Location = New System.Drawing.Point(396, 508)
         Me.lbWARNINGS.Name = "lbWARNINGS"
-        Me.lbWARNINGS.Size = New System.Drawing.Size(560, 184)
+        Me.lbWARNINGS.Size = New System.Drawing.Size(370, 272)
         '
         'GroupBox3
         '
@@ -554,9 +554,9 @@ Partial Class FlightDR
         Me.GroupBox3.Controls.Add(Me.Label14)
         Me.GroupBox3.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.GroupBox3.Controls.Add(Me.lblAUDIO)
-        Me.GroupBox3.Location = New System.Drawing.Point(984, 592)
+        Me.GroupBox3.Location = New System.Drawing.Point(774, 502)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(280, 190)
+        Me.GroupBox3.Size = New System.Drawing.Size(278, 278)
         Me.GroupBox3.Text = "AUDIO"
         '
         'lblAUDIO
@@ -566,7 +566,7 @@ Partial Class FlightDR
         Me.lblAUDIO.ForeColor = System.Drawing.Color.Black
         Me.lblAUDIO.Location = New System.Drawing.Point(12, 22)
         Me.lblAUDIO.Name = "lblAUDIO"
-        Me.lblAUDIO.Size = New System.Drawing.Size(256, 24)
+        Me.lblAUDIO.Size = New System.Drawing.Size(254, 24)
         Me.lblAUDIO.Text = "No AUDIO available"
         Me.lblAUDIO.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -574,18 +574,18 @@ Partial Class FlightDR
         '
         Me.AxWindowsMediaPlayer1.Location = New System.Drawing.Point(12, 52)
         Me.AxWindowsMediaPlayer1.Name = "AxWindowsMediaPlayer1"
-        Me.AxWindowsMediaPlayer1.Size = New System.Drawing.Size(256, 46)
+        Me.AxWindowsMediaPlayer1.Size = New System.Drawing.Size(254, 46)
         '
         'Label14
         '
         Me.Label14.Location = New System.Drawing.Point(12, 104)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(216, 40)
+        Me.Label14.Size = New System.Drawing.Size(254, 40)
         Me.Label14.Text = "No audio: no .caf file beside the CSV file"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(236, 108)
+        Me.PictureBox1.Location = New System.Drawing.Point(12, 150)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(32, 32)
         '
@@ -602,7 +602,7 @@ Partial Class FlightDR
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1272, 812)
+        Me.ClientSize = New System.Drawing.Size(1060, 812)
         Me.Controls.Add(Me.GeStatusStrip1)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.lbWARNINGS)

@@ -68,16 +68,16 @@ Partial Public Class Main
         My.Settings.acfttype = "B737"
     End Sub
 
-    Private Sub chkBat737_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkBat737_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBat737.CheckedChanged
         batts.Value(0) = IIf(chkBat737.Checked, 1, 0)
     End Sub
 
-    Private Sub ChkAPU737_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ChkAPU737_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkAPU737.CheckedChanged
         ' Checked sends 2 and unchecked sends 0, not 1 and 0 as for the other switches.
         apustart.Value = IIf(ChkAPU737.Checked, 2, 0)
     End Sub
 
-    Private Sub ChkSU737_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ChkSU737_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkSU737.CheckedChanged
         'ENG
         apugen.Value = IIf(ChkSU737.Checked, 2, 0)
         apugen2.Value = IIf(ChkSU737.Checked, 2, 0)
@@ -113,7 +113,7 @@ Partial Public Class Main
         manengstart2.Value = IIf(ChkSU737.Checked, 1, 1)
     End Sub
 
-    Private Sub ChkENG737_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ChkENG737_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkENG737.CheckedChanged
         ' Both branches give 1 here, and both give 0 for the two engstart lines.
         engstartsel.Value = IIf(ChkENG737.Checked, 1, 1)
         engstart.Value(0) = IIf(ChkSU737.Checked, 0, 0)
@@ -124,11 +124,11 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub Button53_Click_1(sender As System.Object, e As System.EventArgs)
+    Private Sub Button53_Click_1(sender As System.Object, e As System.EventArgs) Handles Button53.Click
         autostart = 1
     End Sub
 
-    Private Sub Button81_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button81_Click(sender As System.Object, e As System.EventArgs) Handles Button81.Click
 
         Dim head As Double
         Dim magv As Short
@@ -202,7 +202,7 @@ Partial Public Class Main
     ''' <summary>
     ''' Checked sends 37 and unchecked sends 38. Button81 also sends 37 unconditionally.
     ''' </summary>
-    Private Sub CheckBox68_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox68_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox68.CheckedChanged
         If CheckBox68.Checked = True Then
             fcuinterface.Value = 37
         Else
@@ -211,7 +211,7 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub CheckBox69_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox69_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox69.CheckedChanged
 
         ' The FD flag is set from the box and then cleared in the same call if it reads back as 1.
         fcubuttons.Value(0) = IIf(CheckBox69.Checked, 1, 0) 'FD
@@ -225,7 +225,7 @@ Partial Public Class Main
     ''' <summary>
     ''' Checked sends 19 and unchecked sends 20. Button81 also sends 19 whenever a speed is entered.
     ''' </summary>
-    Private Sub CheckBox70_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox70_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox70.CheckedChanged
         If CheckBox70.Checked = True Then
             fcuinterface.Value = 19
         Else
@@ -233,24 +233,24 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub CheckBox116_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox116_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox116.CheckedChanged
         ' Yellow on black marks an armed failure, and DimGray with cyan text marks a clear one.
         ' The sibling failure boxes use the same pair.
         CheckBox116.BackColor = IIf(CheckBox116.Checked, Color.Yellow, Color.DimGray)
         CheckBox116.ForeColor = IIf(CheckBox116.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox115_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox115_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox115.CheckedChanged
         CheckBox115.BackColor = IIf(CheckBox115.Checked, Color.Yellow, Color.DimGray)
         CheckBox115.ForeColor = IIf(CheckBox115.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox112_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox112_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox112.CheckedChanged
         CheckBox112.BackColor = IIf(CheckBox112.Checked, Color.Yellow, Color.DimGray)
         CheckBox112.ForeColor = IIf(CheckBox112.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox114_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox114_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox114.CheckedChanged
         CheckBox114.BackColor = IIf(CheckBox114.Checked, Color.Yellow, Color.DimGray)
         CheckBox114.ForeColor = IIf(CheckBox114.Checked, Color.Black, Color.Cyan)
     End Sub
@@ -259,44 +259,44 @@ Partial Public Class Main
     ''' Unchecking each box raises its CheckedChanged handler, which restores the clear colours.
     ''' Boxes already clear raise no event.
     ''' </summary>
-    Private Sub Button89_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button89_Click(sender As System.Object, e As System.EventArgs) Handles Button89.Click
         CheckBox116.Checked = False
         CheckBox115.Checked = False
         CheckBox112.Checked = False
         CheckBox114.Checked = False
     End Sub
 
-    Private Sub CheckBox97_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox97_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox97.CheckedChanged
         CheckBox97.BackColor = IIf(CheckBox97.Checked, Color.Yellow, Color.DimGray)
         CheckBox97.ForeColor = IIf(CheckBox97.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox99_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox99_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox99.CheckedChanged
         CheckBox99.BackColor = IIf(CheckBox99.Checked, Color.Yellow, Color.DimGray)
         CheckBox99.ForeColor = IIf(CheckBox99.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox101_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox101_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox101.CheckedChanged
         CheckBox101.BackColor = IIf(CheckBox101.Checked, Color.Yellow, Color.DimGray)
         CheckBox101.ForeColor = IIf(CheckBox101.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox102_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox102_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox102.CheckedChanged
         CheckBox102.BackColor = IIf(CheckBox102.Checked, Color.Yellow, Color.DimGray)
         CheckBox102.ForeColor = IIf(CheckBox102.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox103_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox103_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox103.CheckedChanged
         CheckBox103.BackColor = IIf(CheckBox103.Checked, Color.Yellow, Color.DimGray)
         CheckBox103.ForeColor = IIf(CheckBox103.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox104_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox104_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox104.CheckedChanged
         CheckBox104.BackColor = IIf(CheckBox104.Checked, Color.Yellow, Color.DimGray)
         CheckBox104.ForeColor = IIf(CheckBox104.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox100_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox100_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox100.CheckedChanged
         CheckBox100.BackColor = IIf(CheckBox100.Checked, Color.Yellow, Color.DimGray)
         CheckBox100.ForeColor = IIf(CheckBox100.Checked, Color.Black, Color.Cyan)
         ' The timer is reset to 300 on both arming and clearing, so a re-armed leak starts from
@@ -304,19 +304,19 @@ Partial Public Class Main
         fuelleaktime = 300
     End Sub
 
-    Private Sub CheckBox96_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox96_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox96.CheckedChanged
         CheckBox96.BackColor = IIf(CheckBox96.Checked, Color.Yellow, Color.DimGray)
         CheckBox96.ForeColor = IIf(CheckBox96.Checked, Color.Black, Color.Cyan)
         fuelleaktime = 300
     End Sub
 
-    Private Sub CheckBox98_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox98_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox98.CheckedChanged
         CheckBox98.BackColor = IIf(CheckBox98.Checked, Color.Yellow, Color.DimGray)
         CheckBox98.ForeColor = IIf(CheckBox98.Checked, Color.Black, Color.Cyan)
         fuelleaktime = 300
     End Sub
 
-    Private Sub Button87_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button87_Click(sender As System.Object, e As System.EventArgs) Handles Button87.Click
         CheckBox97.Checked = False
         CheckBox99.Checked = False
         CheckBox101.Checked = False
@@ -329,37 +329,37 @@ Partial Public Class Main
         CheckBox98.Checked = False
     End Sub
 
-    Private Sub CheckBox95_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox95_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox95.CheckedChanged
         CheckBox95.BackColor = IIf(CheckBox95.Checked, Color.Yellow, Color.DimGray)
         CheckBox95.ForeColor = IIf(CheckBox95.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox94_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox94_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox94.CheckedChanged
         CheckBox94.BackColor = IIf(CheckBox94.Checked, Color.Yellow, Color.DimGray)
         CheckBox94.ForeColor = IIf(CheckBox94.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub Button86_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button86_Click(sender As System.Object, e As System.EventArgs) Handles Button86.Click
         CheckBox95.Checked = False
         CheckBox94.Checked = False
     End Sub
 
-    Private Sub CheckBox108_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox108_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox108.CheckedChanged
         CheckBox108.BackColor = IIf(CheckBox108.Checked, Color.Yellow, Color.DimGray)
         CheckBox108.ForeColor = IIf(CheckBox108.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox106_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox106_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox106.CheckedChanged
         CheckBox106.BackColor = IIf(CheckBox106.Checked, Color.Yellow, Color.DimGray)
         CheckBox106.ForeColor = IIf(CheckBox106.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub CheckBox105_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox105_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox105.CheckedChanged
         CheckBox105.BackColor = IIf(CheckBox105.Checked, Color.Yellow, Color.DimGray)
         CheckBox105.ForeColor = IIf(CheckBox105.Checked, Color.Black, Color.Cyan)
     End Sub
 
-    Private Sub Button88_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button88_Click(sender As System.Object, e As System.EventArgs) Handles Button88.Click
         CheckBox108.Checked = False
         CheckBox106.Checked = False
         CheckBox105.Checked = False

@@ -18,7 +18,7 @@ Partial Public Class Main
     ''' fixed: still-air trip fuel, then the wind step, then trip fuel again for the corrected
     ''' distance, then alternate, holding, taxi and extra fuel, then weights and limit flags.
     ''' </summary>
-    Private Sub Button91_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button91_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button91.Click
         ' Both totals are cleared once per click, not at the start of each variant block below.
         ' Everything after this point adds onto totalfuel, so a step whose fields are empty
         ' contributes nothing instead of keeping an old figure.

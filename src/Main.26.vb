@@ -16,7 +16,7 @@ Partial Public Class Main
     ''' written. Example in kg: total 10000, inner caps 3000 each and outer caps 1000 each give
     ''' inner 2999, outer 999 and centre 2006.
     ''' </summary>
-    Private Sub Button92_Click(sender As Object, e As EventArgs)
+    Private Sub Button92_Click(sender As Object, e As EventArgs) Handles Button92.Click
         'TANK MAX FILL BUTTON EVENT
         If Label186.Text <> "--,---" And totalfuel <> 0 Then
             If RadioButton14.Checked = True Then
@@ -312,42 +312,42 @@ Partial Public Class Main
     ''' Each command button writes a control number to key1. Setting Value queues the write, and it
     ''' reaches the simulator on the next FSUIPCConnection.Process call.
     ''' </summary>
-    Private Sub Button102_Click(sender As Object, e As EventArgs)
+    Private Sub Button102_Click(sender As Object, e As EventArgs) Handles Button102.Click
         'JDS BUTTON EVETN
         key1.Value = 65557
     End Sub
 
-    Private Sub Button97_Click(sender As Object, e As EventArgs)
+    Private Sub Button97_Click(sender As Object, e As EventArgs) Handles Button97.Click
         'BRAKES BUTTON EVENT
         key1.Value = 65739
     End Sub
 
-    Private Sub Button98_Click(sender As Object, e As EventArgs)
+    Private Sub Button98_Click(sender As Object, e As EventArgs) Handles Button98.Click
         'F/CTL BUTTON EVENT
         key1.Value = 65745
     End Sub
 
-    Private Sub Button95_Click(sender As Object, e As EventArgs)
+    Private Sub Button95_Click(sender As Object, e As EventArgs) Handles Button95.Click
         'L/G BUTTON EVENT
         key1.Value = 65741
     End Sub
 
-    Private Sub Button96_Click(sender As Object, e As EventArgs)
+    Private Sub Button96_Click(sender As Object, e As EventArgs) Handles Button96.Click
         'ENG 1 BUTTON EVENT
         key1.Value = 65743
     End Sub
 
-    Private Sub Button94_Click(sender As Object, e As EventArgs)
+    Private Sub Button94_Click(sender As Object, e As EventArgs) Handles Button94.Click
         'ENG 2 BUTTON EVENT
         key1.Value = 65744
     End Sub
 
-    Private Sub Button99_Click(sender As Object, e As EventArgs)
+    Private Sub Button99_Click(sender As Object, e As EventArgs) Handles Button99.Click
         'BLEED BUTTON EVENT
         key1.Value = 65746
     End Sub
 
-    Private Sub PictureBox32_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox32_Click(sender As Object, e As EventArgs) Handles PictureBox32.Click
         'FUEL BUTTON EVENT
         key1.Value = 65742
     End Sub

@@ -329,7 +329,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         cbWARNSOUND.Checked = IIf(cbWARNSOUND.Checked = True, False, True)
     End Sub
 

@@ -44,7 +44,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub cbxCAT_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbxCAT_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbxCAT.SelectedIndexChanged
         ' Each category sets the visibility slider and its label together, along with cloud cover
         ' and cloud type. VFR leaves the cloud base unchanged.
         Select Case cbxCAT.SelectedItem

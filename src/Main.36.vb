@@ -292,7 +292,7 @@ Partial Public Class Main
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub chkBeacon_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkBeacon_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBeacon.CheckedChanged
         ' Bit 1 of the lights field is the beacon.
         lights.Value(1) = chkBeacon.Checked
         ' Orange marks a light as on and silver marks it as off. The same scheme is used for every
@@ -301,30 +301,30 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub chkLanding_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkLanding_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLanding.CheckedChanged
         ' Bit 2 is the landing light.
         lights.Value(2) = chkLanding.Checked
         chkLanding.BackColor = IIf(chkLanding.Checked, Color.Orange, Color.Silver)
     End Sub
 
-    Private Sub chkTaxi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkTaxi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTaxi.CheckedChanged
         ' Bit 3 is the taxi light.
         lights.Value(3) = chkTaxi.Checked
         chkTaxi.BackColor = IIf(chkTaxi.Checked, Color.Orange, Color.Silver)
     End Sub
 
-    Private Sub chkNavigation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkNavigation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNavigation.CheckedChanged
         ' Bit 0 is the navigation light.
         lights.Value(0) = chkNavigation.Checked
         chkNavigation.BackColor = IIf(chkNavigation.Checked, Color.Orange, Color.Silver)
     End Sub
 
-    Private Sub chkStrobes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkStrobes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkStrobes.CheckedChanged
         ' Bit 4 is the strobes.
         lights.Value(4) = chkStrobes.Checked
         chkStrobes.BackColor = IIf(chkStrobes.Checked, Color.Orange, Color.Silver)
     End Sub
-    Private Sub VoiceControlONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VoiceControlONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoiceControlONToolStripMenuItem.Click
         ' The box is shown even when the check below exits early.
         voiceBOX.Visible = True
         ' Speech or Silence means the recogniser is already running. Calling RecognizeAsync again
@@ -341,7 +341,7 @@ Partial Public Class Main
         VoiceControlOFFToolStripMenuItem.Enabled = True
         OFFToolStripMenuItem.Enabled = True
     End Sub
-    Private Sub VoiceControlOFFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VoiceControlOFFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoiceControlOFFToolStripMenuItem.Click
         voiceBOX.Visible = False
         voiceBOX.BackColor = Color.LightCoral
         ' Cancel ends recognition at once, without waiting for input in progress.

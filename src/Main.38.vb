@@ -35,7 +35,7 @@ Partial Public Class Main
     Friend WithEvents Timer10 As System.Windows.Forms.Timer
     Friend WithEvents Timer12 As System.Windows.Forms.Timer
 
-    Private Sub ONToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ONToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ONToolStripMenuItem.Click
         voiceBOX.Visible = True
         ' A state of Speech or Silence means recognition is already running, and a second
         ' RecognizeAsync call would throw.
@@ -47,7 +47,7 @@ Partial Public Class Main
         VoiceControlOFFToolStripMenuItem.Enabled = True
         OFFToolStripMenuItem.Enabled = True
     End Sub
-    Private Sub OFFToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OFFToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OFFToolStripMenuItem.Click
         voiceBOX.Visible = False
         voiceBOX.BackColor = Color.LightCoral
         recognizer.RecognizeAsyncCancel()
@@ -71,10 +71,10 @@ Partial Public Class Main
 
 #Region "@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@ GOOGLE EARTH @@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@"
 
-    Private Sub CheckBox107_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox107_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox107.CheckedChanged
         Timer10.Enabled = CheckBox107.Checked
     End Sub
-    Private Sub Timer10_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer10_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer10.Tick
         Try
             ' Port 11000 is bound anew each tick and Receive blocks the UI thread until a datagram
             ' arrives; closing frees the port for the next tick.
@@ -95,11 +95,11 @@ Partial Public Class Main
 #End Region
 
 #Region "@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@ UTILITIES TAB @@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@"
-    Private Sub Button171_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button171_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button171.Click
         FlightDR.Show()
     End Sub
 
-    Private Sub CheckBox129_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox129_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox129.CheckedChanged
         If CheckBox129.Checked = True Then
             If lblAUDIO.Text = "AUDIO available." Then
                 ' The position in seconds is p times loginterval over 1000, truncated: p = 250 and
@@ -115,7 +115,7 @@ Partial Public Class Main
         If CheckBox129.Checked = False Then AxWindowsMediaPlayer1.Ctlcontrols.stop()
     End Sub
 
-    Private Sub Button172_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button172_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button172.Click
         ' A code is added only when it differs from the previous row, so duplicates are removed
         ' only if the runways are grouped by airport.
         For i = 0 To irunways - 1
@@ -128,11 +128,11 @@ Partial Public Class Main
         rwyref.Show()
     End Sub
 
-    Private Sub FLIGHTDATARECORDERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FLIGHTDATARECORDERToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FLIGHTDATARECORDERToolStripMenuItem.Click
         FlightDR.Show()
     End Sub
 
-    Private Sub FLIGHTDATARECORDERToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FLIGHTDATARECORDERToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FLIGHTDATARECORDERToolStripMenuItem1.Click
         FlightDR.Show()
     End Sub
 
@@ -148,7 +148,7 @@ Partial Public Class Main
         System.Diagnostics.Process.Start("http://appstore.com/flightdatarecordermobile")
     End Sub
 
-    Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer11.Tick
         keycount2 = keycount2 + 1
         keycount3 = keycount3 + 1
         ' Every 600 ticks BackgroundWorker3 starts again with server1 cleared; RunWorkerAsync
@@ -195,7 +195,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub Timer12_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer12_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer12.Tick
         ' Waits until simBusy reads 0, then writes pause once and stops polling.
         If simBusy.Value = 0 Then
             pause.Value = 1

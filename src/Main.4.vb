@@ -101,4 +101,18 @@ Partial Public Class Main
     ''' ArgumentOutOfRangeException rather than clamping.
     ''' </summary>
     Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+
+    ' The About page's links: the web page (as its menu item) and the support address.
+    Private Sub Label372_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label372.Click
+        System.Diagnostics.Process.Start("http://www.instructorstation.example/")
+    End Sub
+    Private Sub Label373_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label373.Click
+        System.Diagnostics.Process.Start("mailto:support@instructorstation.example")
+    End Sub
+    ' Scrolls the About text a line per tick, back to the top after the last line.
+    Private Sub Timer13_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer13.Tick
+        Dim i As Integer = TextBoxDescription.GetFirstCharIndexFromLine(TextBoxDescription.GetLineFromCharIndex(TextBoxDescription.SelectionStart) + 1)
+        TextBoxDescription.SelectionStart = Math.Max(i, 0)
+        TextBoxDescription.ScrollToCaret()
+    End Sub
 End Class

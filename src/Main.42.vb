@@ -298,7 +298,7 @@ Partial Public Class Main
     End Sub
 
     'TAB SPECIAL DRAWING
-    Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
+    Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
         Dim g As Graphics = e.Graphics
         Dim br As SolidBrush
         Dim textX As Integer
@@ -382,6 +382,11 @@ Partial Public Class Main
             g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
+    End Sub
+
+    ' Redraws the headers so the gold text follows the selected page.
+    Private Sub TabControl12_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl12.SelectedIndexChanged
+        TabControl12.Invalidate()
     End Sub
 
     'TAB SPECIAL DRAWING
@@ -543,6 +548,14 @@ Partial Public Class Main
             g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
+    End Sub
+
+    'TAB SPECIAL DRAWING
+    Private Sub TabControl16_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl16.DrawItem
+        Dim tabtext As String = TabControl16.TabPages(e.Index).Text
+        Dim ts As SizeF = e.Graphics.MeasureString(tabtext, TabControl16.Font)
+        e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
+        e.Graphics.DrawString(tabtext, TabControl16.Font, If(TabControl16.SelectedIndex = e.Index, Brushes.Gold, Brushes.White), e.Bounds.Left + 1, e.Bounds.Top + ((e.Bounds.Height - ts.Height) / 2))
     End Sub
 
 #End Region

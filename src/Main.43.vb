@@ -330,6 +330,13 @@ Partial Public Class Main
             Next
         End If
     End Sub
+    Private Sub GATE_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GATE.SelectedIndexChanged
+        If GATE.Text <> "" Then RadioButton19.Checked = True
+    End Sub
+    Private Sub RadioButton19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton19.CheckedChanged, RadioButton20.CheckedChanged
+        ' The runway list stays on for a gate start: OK takes the gate's heading from the runway.
+        GATE.Enabled = Not RadioButton20.Checked
+    End Sub
 
     ''' <summary>
     ''' Exactly one picture box keeps a Fixed3D border, which marks the selected start position. A
@@ -405,5 +412,19 @@ Partial Public Class Main
         ' Cruise starts 10000 above runway elevation.
         If RWY.Text <> "" Then Label362.Text = lblRWYALT.Text + 10000 'leave alt. stuff here to relieve clutter
         chkGND.Checked = False
+    End Sub
+    ''' <summary>
+    ''' The other presets: finals on a 3° path (about 300 ft per nm), the take-off and hold points
+    ''' on the ground at runway level, the downwind entries at 1500 ft above it.
+    ''' </summary>
+    Sub PictureBox30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox30.Click, PictureBox35.Click, PictureBox36.Click, PictureBox39.Click, PictureBox40.Click, PictureBox42.Click, PictureBox43.Click, PictureBox44.Click
+        Dim boxes() As PictureBox = {PictureBox30, PictureBox35, PictureBox36, PictureBox39, PictureBox40, PictureBox42, PictureBox43, PictureBox44, PictureBox37, PictureBox38, PictureBox41, PictureBox45}
+        For Each box In boxes
+            box.BorderStyle = IIf(box Is sender, BorderStyle.Fixed3D, BorderStyle.None)
+        Next
+        Dim i As Integer = Array.IndexOf(boxes, sender)
+        lblPOS.Text = New String() {"10nm OUT", "7nm", "4nm", "Take Off", "HOLD Left", "HOLD Right", "Left Downwind 45º", "Right Downwind 45º"}(i)
+        If RWY.Text <> "" Then Label362.Text = lblRWYALT.Text + New Integer() {3000, 2100, 1200, 6, 6, 6, 1500, 1500}(i)
+        chkGND.Checked = (i >= 3 And i <= 5)
     End Sub
 End Class

@@ -244,6 +244,30 @@ Partial Public Class Main
 
     End Sub
 
+    ' 51, 52 and 53 are the 0, 180 and 90 directions of CheckBox133_CheckedChanged.
+    Private Sub PictureBox51_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox51.Click
+        TargetBox(PictureBox51, 0)
+    End Sub
+
+    Private Sub PictureBox52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox52.Click
+        TargetBox(PictureBox52, 180)
+    End Sub
+
+    Private Sub PictureBox53_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox53.Click
+        TargetBox(PictureBox53, 90)
+    End Sub
+
+    Private Sub TargetBox(ByVal chosen As PictureBox, ByVal offset As Double)
+        For Each box In New PictureBox() {PictureBox51, PictureBox52, PictureBox53, PictureBox54, PictureBox55, PictureBox56, PictureBox57, PictureBox58, PictureBox59, PictureBox60, PictureBox61, PictureBox62}
+            box.BackColor = IIf(box Is chosen, Yellow, Transparent)
+        Next
+        If CDbl(txtHDG.Text) + offset > 360 Then
+            TextBox84.Text = CDbl(txtHDG.Text) + offset - 360
+        Else
+            TextBox84.Text = CDbl(txtHDG.Text) + offset
+        End If
+    End Sub
+
     ''' <summary>
     ''' The slider moves in half-mile steps, so a value of 7 gives 3.5 nm.
     ''' </summary>

@@ -138,7 +138,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         If TabControl1.SelectedTab Is ENVIRONMENT Then
             NumericUpDown1.Value = fszuluhour.Value
             NumericUpDown2.Value = fszuluminute.Value

@@ -70,13 +70,13 @@ Partial Public Class Main
     Private Sub chkCabin_CheckedChanged(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub chkAvionics_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub chkAvionics_CheckedChanged_1(sender As Object, e As EventArgs) Handles chkAvionics.CheckedChanged
         ' The switch offsets take 1 for on and 0 for off.
         avionics.Value = IIf(chkAvionics.Checked, 1, 0)
         chkAvionics.Text = IIf(chkAvionics.Checked, "AVIONICS ON", "AVIONICS OFF")
     End Sub
 
-    Private Sub chkMaster_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkMaster_CheckedChanged(sender As Object, e As EventArgs) Handles chkMaster.CheckedChanged
         masterswitch.Value = IIf(chkMaster.Checked, 1, 0)
         chkMaster.Text = IIf(chkMaster.Checked, "MASTER ON", "MASTER OFF")
     End Sub

@@ -46,7 +46,7 @@ Partial Public Class Main
     Dim keycount, landed, departed, avgint, avgint2, autoappr, firstgeneralSU, startfail, demotime, TCASstart As Integer
     Dim avgALT, ALTprev, phasetime, phaseCtime, phaseDtime, freqread, freqread2, totalmiles As Double
     Dim timermin, timersec, tothours, totminutes, totseconds, addhours, addminutes, addseconds As Integer
-    Public month, year As Integer
+    Public month, year As String
     Dim DateTimeNow, licensemaxdate As Date
     Dim server, servertime, cmd As String
     Dim actualposition As FsLatLonPoint

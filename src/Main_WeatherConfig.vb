@@ -30,7 +30,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Panel1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Panel1_Click(sender As System.Object, e As System.EventArgs) Handles Panel1.Click
         windrose.Show()
         windrose.Timer1.Enabled = True
 

@@ -4,12 +4,12 @@
 # anew, inside the demo's three minutes) and ends with the line "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all
+export MONO_IOMAP=all http_proxy=http://127.0.0.1:13080
 if ! dotnet build tests/INSTRUCTORSTATION.Tests.vbproj -c Release -nologo -v q; then echo "0 passed, 1 failed"; exit 1; fi
 out=tests/bin/Release/net48
 cp -f ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/"
 mono stubs/daytime/bin/Release/net48/daytime.exe 13013 & day=$!
-mono stubs/metar/bin/Release/net48/metar.exe 18080 & met=$!
+mono stubs/metar/bin/Release/net48/metar.exe 13080 & met=$!
 trap 'kill $day $met 2>/dev/null' EXIT
 sleep 1
 rm -rf "$out/results"; mkdir -p "$out/results"
