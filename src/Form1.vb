@@ -1,9 +1,11 @@
 ''' <summary>
 ''' The recording, one pane per variable ticked in clbVARS, against time or, when distanceplot is
-''' 1 while the window loads (Button6), against the distance to the runway threshold.
+''' 1 (Button6), against the distance to the runway threshold. Show plots before showing, so bad
+''' data throws to the caller, and Close alone plots nothing.
 ''' </summary>
 Public Class Form1
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Public Shadows Sub Show()
         PlotRecording(ZedGraphControl1, Main.txtDATANAME.Text, CheckedColumns(), distanceplot = 1, False)
+        MyBase.Show()
     End Sub
 End Class

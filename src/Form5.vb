@@ -3,8 +3,9 @@
 ''' against time, redrawn each second as p grows.
 ''' </summary>
 Public Class Form5
-    Private Sub Form5_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Public Shadows Sub Show()
         PlotRecording(ZedGraphControl1, Text, CheckedColumns(), False, False)
+        MyBase.Show()
         Timer1.Enabled = True
     End Sub
 

@@ -4,16 +4,17 @@
 ''' (Button115), as distanceplot says at each redraw.
 ''' </summary>
 Public Class Form6
+    Public Shadows Sub Show()
+        Plot()
+        MyBase.Show()
+        Timer1.Enabled = True
+    End Sub
+
     Private Sub Plot()
         Dim cols As List(Of Integer) = CheckedColumns()
         cols.Remove(5)
         cols.Insert(0, 5)
         PlotRecording(ZedGraphControl1, Text, cols, distanceplot = 1, True)
-    End Sub
-
-    Private Sub Form6_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Plot()
-        Timer1.Enabled = True
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick

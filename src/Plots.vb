@@ -45,6 +45,7 @@ Module Plots
                 pane = New GraphPane(New RectangleF(0, 0, zg.Width, zg.Height), IIf(onePane, "", name), xtitle, name)
                 pane.XAxis.Scale.IsReverse = vsDistance
                 pane.Legend.IsVisible = onePane
+                pane.IsFontsScaled = onePane
                 master.Add(pane)
             Else
                 axis = pane.YAxisList.Add(name)

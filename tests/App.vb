@@ -100,6 +100,22 @@ Public Module App
         Ui(Sub() C(name).PerformClick())
     End Sub
 
+    ''' <summary>Reads the simulator stand-in's memory at an offset, as the program's next Process sees it.</summary>
+    Public Function Sim(Of T)(address As Integer, Optional length As Integer = 0) As T
+        Dim o = If(length = 0, New FSUIPC.Offset(Of T)("test", address), New FSUIPC.Offset(Of T)("test", address, length))
+        FSUIPC.FSUIPCConnection.Process("test")
+        o.Disconnect()
+        Return o.Value
+    End Function
+
+    ''' <summary>Writes the simulator stand-in's memory, as the simulator itself would.</summary>
+    Public Sub SetSim(Of T)(address As Integer, value As T, Optional length As Integer = 0)
+        Dim o = If(length = 0, New FSUIPC.Offset(Of T)("test", address), New FSUIPC.Offset(Of T)("test", address, length))
+        o.Value = value
+        FSUIPC.FSUIPCConnection.Process("test")
+        o.Disconnect()
+    End Sub
+
     ''' <summary>A module of the program, such as Module1, for its shared tables.</summary>
     Public Function Program(typeName As String) As Type
         Return Exe.GetType("INSTRUCTOR_STATION." & typeName)

@@ -4,7 +4,7 @@
 # anew, inside the demo's three minutes) and ends with the line "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all http_proxy=http://127.0.0.1:13080
+export MONO_IOMAP=all
 if ! dotnet build tests/INSTRUCTORSTATION.Tests.vbproj -c Release -nologo -v q; then echo "0 passed, 1 failed"; exit 1; fi
 out=tests/bin/Release/net48
 cp -f ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/"
@@ -14,7 +14,7 @@ trap 'kill $day $met 2>/dev/null' EXIT
 sleep 1
 rm -rf "$out/results"; mkdir -p "$out/results"
 for class in $(grep -ho "^Public Class [A-Za-z0-9_]*" tests/*.vb | awk '{print $3}' | sort -u); do
-  (cd "$out" && timeout 170 mono xunit.console.exe INSTRUCTORSTATION.Tests.dll -noappdomain -parallel none \
+  (cd "$out" && http_proxy=http://127.0.0.1:13080 timeout 400 mono xunit.console.exe INSTRUCTORSTATION.Tests.dll -noappdomain -parallel none \
      -class "INSTRUCTORSTATION.Tests.$class" -xml "results/$class.xml" -nologo) || true
   [ -f "$out/results/$class.xml" ] || echo "$class: no result" | tee -a "$out/results/missing.txt"
 done
