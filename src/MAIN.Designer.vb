@@ -1975,12 +1975,12 @@ Partial Class Main
         'LoadSettingsToolStripMenuItem1
         '
         Me.LoadSettingsToolStripMenuItem1.Name = "LoadSettingsToolStripMenuItem1"
-        Me.LoadSettingsToolStripMenuItem1.Text = "Load Settings Tool Strip Menu Item 1"
+        Me.LoadSettingsToolStripMenuItem1.Text = "Load settings"
         '
         'SaveSettingsToolStripMenuItem1
         '
         Me.SaveSettingsToolStripMenuItem1.Name = "SaveSettingsToolStripMenuItem1"
-        Me.SaveSettingsToolStripMenuItem1.Text = "Save Settings Tool Strip Menu Item 1"
+        Me.SaveSettingsToolStripMenuItem1.Text = "Save settings"
         '
         'ToolStripSeparator5
         '
@@ -1989,53 +1989,53 @@ Partial Class Main
         'FLIGHTDATARECORDERToolStripMenuItem1
         '
         Me.FLIGHTDATARECORDERToolStripMenuItem1.Name = "FLIGHTDATARECORDERToolStripMenuItem1"
-        Me.FLIGHTDATARECORDERToolStripMenuItem1.Text = "FLIGHTDATARECORDERTool Strip Menu Item 1"
+        Me.FLIGHTDATARECORDERToolStripMenuItem1.Text = "Flight Data Recorder..."
         '
         'ExitToolStripMenuItem
         '
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
-        Me.ExitToolStripMenuItem.Text = "Exit Tool Strip Menu Item"
+        Me.ExitToolStripMenuItem.Text = "Exit"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "Tool Strip Menu Item 2"
+        Me.ToolStripMenuItem2.Text = "Exit (close all windows)"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadSettingsToolStripMenuItem1, Me.SaveSettingsToolStripMenuItem1, Me.ToolStripSeparator5, Me.FLIGHTDATARECORDERToolStripMenuItem1, Me.ExitToolStripMenuItem, Me.ToolStripMenuItem2})
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "Tool Strip Menu Item 3"
+        Me.ToolStripMenuItem3.Text = "File"
         '
         'ConnectToolStripMenuItem1
         '
         Me.ConnectToolStripMenuItem1.Name = "ConnectToolStripMenuItem1"
-        Me.ConnectToolStripMenuItem1.Text = "Connect Tool Strip Menu Item 1"
+        Me.ConnectToolStripMenuItem1.Text = "Connect"
         '
         'DisconnectToolStripMenuItem1
         '
         Me.DisconnectToolStripMenuItem1.Name = "DisconnectToolStripMenuItem1"
-        Me.DisconnectToolStripMenuItem1.Text = "Disconnect Tool Strip Menu Item 1"
+        Me.DisconnectToolStripMenuItem1.Text = "Disconnect"
         '
         'ConnectToolStripMenuItem
         '
         Me.ConnectToolStripMenuItem.Name = "ConnectToolStripMenuItem"
-        Me.ConnectToolStripMenuItem.Text = "Connect Tool Strip Menu Item"
+        Me.ConnectToolStripMenuItem.Text = "Open FSUIPC link"
         '
         'DisconnectToolStripMenuItem
         '
         Me.DisconnectToolStripMenuItem.Name = "DisconnectToolStripMenuItem"
-        Me.DisconnectToolStripMenuItem.Text = "Disconnect Tool Strip Menu Item"
+        Me.DisconnectToolStripMenuItem.Text = "Close FSUIPC link"
         '
         'Connect
         '
         Me.Connect.Name = "Connect"
-        Me.Connect.Text = "Connect"
+        Me.Connect.Text = "Connect and check key"
         '
         'Disconnect
         '
         Me.Disconnect.Name = "Disconnect"
-        Me.Disconnect.Text = "Disconnect"
+        Me.Disconnect.Text = "Disconnect and lock panels"
         '
         'ToolStripSeparator6
         '
@@ -2044,28 +2044,28 @@ Partial Class Main
         'FSUIPCWebsiteToolStripMenuItem1
         '
         Me.FSUIPCWebsiteToolStripMenuItem1.Name = "FSUIPCWebsiteToolStripMenuItem1"
-        Me.FSUIPCWebsiteToolStripMenuItem1.Text = "FSUIPCWebsite Tool Strip Menu Item 1"
+        Me.FSUIPCWebsiteToolStripMenuItem1.Text = "FSUIPC website"
         '
         'FSUIPCWebsiteToolStripMenuItem
         '
         Me.FSUIPCWebsiteToolStripMenuItem.Name = "FSUIPCWebsiteToolStripMenuItem"
-        Me.FSUIPCWebsiteToolStripMenuItem.Text = "FSUIPCWebsite Tool Strip Menu Item"
+        Me.FSUIPCWebsiteToolStripMenuItem.Text = "FSUIPC web page"
         '
         'FSUIPCToolStripMenuItem1
         '
         Me.FSUIPCToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConnectToolStripMenuItem1, Me.DisconnectToolStripMenuItem1, Me.ConnectToolStripMenuItem, Me.DisconnectToolStripMenuItem, Me.Connect, Me.Disconnect, Me.ToolStripSeparator6, Me.FSUIPCWebsiteToolStripMenuItem1, Me.FSUIPCWebsiteToolStripMenuItem})
         Me.FSUIPCToolStripMenuItem1.Name = "FSUIPCToolStripMenuItem1"
-        Me.FSUIPCToolStripMenuItem1.Text = "FSUIPCTool Strip Menu Item 1"
+        Me.FSUIPCToolStripMenuItem1.Text = "FSUIPC"
         '
         'LoadSettingsToolStripMenuItem
         '
         Me.LoadSettingsToolStripMenuItem.Name = "LoadSettingsToolStripMenuItem"
-        Me.LoadSettingsToolStripMenuItem.Text = "Load Settings Tool Strip Menu Item"
+        Me.LoadSettingsToolStripMenuItem.Text = "Load options (is.cfg)"
         '
         'SaveSettingsToolStripMenuItem
         '
         Me.SaveSettingsToolStripMenuItem.Name = "SaveSettingsToolStripMenuItem"
-        Me.SaveSettingsToolStripMenuItem.Text = "Save Settings Tool Strip Menu Item"
+        Me.SaveSettingsToolStripMenuItem.Text = "Save options (is.cfg)"
         '
         'ToolStripSeparator4
         '
@@ -2074,28 +2074,28 @@ Partial Class Main
         'AboutToolStripMenuItem
         '
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
-        Me.AboutToolStripMenuItem.Text = "About Tool Strip Menu Item"
+        Me.AboutToolStripMenuItem.Text = "Exit"
         '
         'FileToolStripMenuItem
         '
         Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadSettingsToolStripMenuItem, Me.SaveSettingsToolStripMenuItem, Me.ToolStripSeparator4, Me.AboutToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
-        Me.FileToolStripMenuItem.Text = "File Tool Strip Menu Item"
+        Me.FileToolStripMenuItem.Text = "Options"
         '
         'FLIGHTDATARECORDERToolStripMenuItem
         '
         Me.FLIGHTDATARECORDERToolStripMenuItem.Name = "FLIGHTDATARECORDERToolStripMenuItem"
-        Me.FLIGHTDATARECORDERToolStripMenuItem.Text = "FLIGHTDATARECORDERTool Strip Menu Item"
+        Me.FLIGHTDATARECORDERToolStripMenuItem.Text = "Flight Data Recorder"
         '
         'VoiceControlONToolStripMenuItem
         '
         Me.VoiceControlONToolStripMenuItem.Name = "VoiceControlONToolStripMenuItem"
-        Me.VoiceControlONToolStripMenuItem.Text = "Voice Control ONTool Strip Menu Item"
+        Me.VoiceControlONToolStripMenuItem.Text = "Voice control ON"
         '
         'VoiceControlOFFToolStripMenuItem
         '
         Me.VoiceControlOFFToolStripMenuItem.Name = "VoiceControlOFFToolStripMenuItem"
-        Me.VoiceControlOFFToolStripMenuItem.Text = "Voice Control OFFTool Strip Menu Item"
+        Me.VoiceControlOFFToolStripMenuItem.Text = "Voice control OFF"
         '
         'ToolStripSeparator1
         '
@@ -2104,86 +2104,86 @@ Partial Class Main
         'GoogleEarthToolStripMenuItem
         '
         Me.GoogleEarthToolStripMenuItem.Name = "GoogleEarthToolStripMenuItem"
-        Me.GoogleEarthToolStripMenuItem.Text = "Google Earth Tool Strip Menu Item"
+        Me.GoogleEarthToolStripMenuItem.Text = "Google Earth"
         '
         'GoogleEarthToolStripMenuItem1
         '
         Me.GoogleEarthToolStripMenuItem1.Name = "GoogleEarthToolStripMenuItem1"
-        Me.GoogleEarthToolStripMenuItem1.Text = "Google Earth Tool Strip Menu Item 1"
+        Me.GoogleEarthToolStripMenuItem1.Text = "Google Earth website"
         '
         'NavigationDataToolStripMenuItem
         '
         Me.NavigationDataToolStripMenuItem.Name = "NavigationDataToolStripMenuItem"
-        Me.NavigationDataToolStripMenuItem.Text = "Navigation Data Tool Strip Menu Item"
+        Me.NavigationDataToolStripMenuItem.Text = "Navigation data"
         '
         'NavigationDataToolStripMenuItem1
         '
         Me.NavigationDataToolStripMenuItem1.Name = "NavigationDataToolStripMenuItem1"
-        Me.NavigationDataToolStripMenuItem1.Text = "Navigation Data Tool Strip Menu Item 1"
+        Me.NavigationDataToolStripMenuItem1.Text = "Navigation data website"
         '
         'USSectionalChartsToolStripMenuItem
         '
         Me.USSectionalChartsToolStripMenuItem.Name = "USSectionalChartsToolStripMenuItem"
-        Me.USSectionalChartsToolStripMenuItem.Text = "USSectional Charts Tool Strip Menu Item"
+        Me.USSectionalChartsToolStripMenuItem.Text = "US sectional charts"
         '
         'USLowEnrouteChartsToolStripMenuItem
         '
         Me.USLowEnrouteChartsToolStripMenuItem.Name = "USLowEnrouteChartsToolStripMenuItem"
-        Me.USLowEnrouteChartsToolStripMenuItem.Text = "USLow Enroute Charts Tool Strip Menu Item"
+        Me.USLowEnrouteChartsToolStripMenuItem.Text = "US low enroute charts"
         '
         'USAeronauticalChartOverlaysToolStripMenuItem
         '
         Me.USAeronauticalChartOverlaysToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.USSectionalChartsToolStripMenuItem, Me.USLowEnrouteChartsToolStripMenuItem})
         Me.USAeronauticalChartOverlaysToolStripMenuItem.Name = "USAeronauticalChartOverlaysToolStripMenuItem"
-        Me.USAeronauticalChartOverlaysToolStripMenuItem.Text = "USAeronautical Chart Overlays Tool Strip Menu Item"
+        Me.USAeronauticalChartOverlaysToolStripMenuItem.Text = "US aeronautical chart overlays"
         '
         'WindowsOSKToolStripMenuItem
         '
         Me.WindowsOSKToolStripMenuItem.Name = "WindowsOSKToolStripMenuItem"
-        Me.WindowsOSKToolStripMenuItem.Text = "Windows OSKTool Strip Menu Item"
+        Me.WindowsOSKToolStripMenuItem.Text = "Windows on-screen keyboard"
         '
         'FreeVirtualKeyboardToolStripMenuItem
         '
         Me.FreeVirtualKeyboardToolStripMenuItem.Name = "FreeVirtualKeyboardToolStripMenuItem"
-        Me.FreeVirtualKeyboardToolStripMenuItem.Text = "Free Virtual Keyboard Tool Strip Menu Item"
+        Me.FreeVirtualKeyboardToolStripMenuItem.Text = "Free Virtual Keyboard"
         '
         'FreeVirtualKeyboardToolStripMenuItem1
         '
         Me.FreeVirtualKeyboardToolStripMenuItem1.Name = "FreeVirtualKeyboardToolStripMenuItem1"
-        Me.FreeVirtualKeyboardToolStripMenuItem1.Text = "Free Virtual Keyboard Tool Strip Menu Item 1"
+        Me.FreeVirtualKeyboardToolStripMenuItem1.Text = "Free Virtual Keyboard website"
         '
         'KEYBOARDToolStripMenuItem
         '
         Me.KEYBOARDToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WindowsOSKToolStripMenuItem, Me.FreeVirtualKeyboardToolStripMenuItem, Me.FreeVirtualKeyboardToolStripMenuItem1})
         Me.KEYBOARDToolStripMenuItem.Name = "KEYBOARDToolStripMenuItem"
-        Me.KEYBOARDToolStripMenuItem.Text = "KEYBOARDTool Strip Menu Item"
+        Me.KEYBOARDToolStripMenuItem.Text = "Keyboard"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FLIGHTDATARECORDERToolStripMenuItem, Me.VoiceControlONToolStripMenuItem, Me.VoiceControlOFFToolStripMenuItem, Me.ToolStripSeparator1, Me.GoogleEarthToolStripMenuItem, Me.GoogleEarthToolStripMenuItem1, Me.NavigationDataToolStripMenuItem, Me.NavigationDataToolStripMenuItem1, Me.USAeronauticalChartOverlaysToolStripMenuItem, Me.KEYBOARDToolStripMenuItem})
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "Tool Strip Menu Item 4"
+        Me.ToolStripMenuItem4.Text = "Tools"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "Tool Strip Menu Item 5"
+        Me.ToolStripMenuItem5.Text = "IVAO / IVAP window"
         '
         'IVAOToolStripMenuItem
         '
         Me.IVAOToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem5})
         Me.IVAOToolStripMenuItem.Name = "IVAOToolStripMenuItem"
-        Me.IVAOToolStripMenuItem.Text = "IVAOTool Strip Menu Item"
+        Me.IVAOToolStripMenuItem.Text = "IVAO"
         '
         'PAUSEToolStripMenuItem
         '
         Me.PAUSEToolStripMenuItem.Name = "PAUSEToolStripMenuItem"
-        Me.PAUSEToolStripMenuItem.Text = "PAUSETool Strip Menu Item"
+        Me.PAUSEToolStripMenuItem.Text = "PAUSE"
         '
         'FREEZEToolStripMenuItem
         '
         Me.FREEZEToolStripMenuItem.Name = "FREEZEToolStripMenuItem"
-        Me.FREEZEToolStripMenuItem.Text = "FREEZETool Strip Menu Item"
+        Me.FREEZEToolStripMenuItem.Text = "FREEZE"
         '
         'ToolStripSeparator8
         '
@@ -2192,12 +2192,12 @@ Partial Class Main
         'ONToolStripMenuItem
         '
         Me.ONToolStripMenuItem.Name = "ONToolStripMenuItem"
-        Me.ONToolStripMenuItem.Text = "ONTool Strip Menu Item"
+        Me.ONToolStripMenuItem.Text = "Voice ON"
         '
         'OFFToolStripMenuItem
         '
         Me.OFFToolStripMenuItem.Name = "OFFToolStripMenuItem"
-        Me.OFFToolStripMenuItem.Text = "OFFTool Strip Menu Item"
+        Me.OFFToolStripMenuItem.Text = "Voice OFF"
         '
         'voiceBOX
         '
@@ -2208,58 +2208,58 @@ Partial Class Main
         'PurchaseLicenseToolStripMenuItem
         '
         Me.PurchaseLicenseToolStripMenuItem.Name = "PurchaseLicenseToolStripMenuItem"
-        Me.PurchaseLicenseToolStripMenuItem.Text = "Purchase License Tool Strip Menu Item"
+        Me.PurchaseLicenseToolStripMenuItem.Text = "Purchase licence"
         '
         'PurchaseLicenseToolStripMenuItem1
         '
         Me.PurchaseLicenseToolStripMenuItem1.Name = "PurchaseLicenseToolStripMenuItem1"
-        Me.PurchaseLicenseToolStripMenuItem1.Text = "Purchase License Tool Strip Menu Item 1"
+        Me.PurchaseLicenseToolStripMenuItem1.Text = "Purchase licence (web shop)"
         '
         'PurchaseLicenseToolStripMenuItem2
         '
         Me.PurchaseLicenseToolStripMenuItem2.Name = "PurchaseLicenseToolStripMenuItem2"
-        Me.PurchaseLicenseToolStripMenuItem2.Text = "Purchase License Tool Strip Menu Item 2"
+        Me.PurchaseLicenseToolStripMenuItem2.Text = "Purchase licence online"
         '
         'HelpToolStripMenuItem
         '
         Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PurchaseLicenseToolStripMenuItem, Me.PurchaseLicenseToolStripMenuItem1, Me.PurchaseLicenseToolStripMenuItem2})
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
-        Me.HelpToolStripMenuItem.Text = "Help Tool Strip Menu Item"
+        Me.HelpToolStripMenuItem.Text = "Licence"
         '
         'InstructorStationWebsiteToolStripMenuItem
         '
         Me.InstructorStationWebsiteToolStripMenuItem.Name = "InstructorStationWebsiteToolStripMenuItem"
-        Me.InstructorStationWebsiteToolStripMenuItem.Text = "Instructor Station Website Tool Strip Menu Item"
+        Me.InstructorStationWebsiteToolStripMenuItem.Text = "Instructor Station website"
         '
         'WebPageToolStripMenuItem
         '
         Me.WebPageToolStripMenuItem.Name = "WebPageToolStripMenuItem"
-        Me.WebPageToolStripMenuItem.Text = "Web Page Tool Strip Menu Item"
+        Me.WebPageToolStripMenuItem.Text = "Web page"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "Tool Strip Menu Item 1"
+        Me.ToolStripMenuItem1.Text = "Instructor Station on SimTools"
         '
         'ProjectMagentaWebsiteToolStripMenuItem
         '
         Me.ProjectMagentaWebsiteToolStripMenuItem.Name = "ProjectMagentaWebsiteToolStripMenuItem"
-        Me.ProjectMagentaWebsiteToolStripMenuItem.Text = "Project Magenta Website Tool Strip Menu Item"
+        Me.ProjectMagentaWebsiteToolStripMenuItem.Text = "Project Magenta website"
         '
         'FlightDataRecorderWebsiteToolStripMenuItem
         '
         Me.FlightDataRecorderWebsiteToolStripMenuItem.Name = "FlightDataRecorderWebsiteToolStripMenuItem"
-        Me.FlightDataRecorderWebsiteToolStripMenuItem.Text = "Flight Data Recorder Website Tool Strip Menu Item"
+        Me.FlightDataRecorderWebsiteToolStripMenuItem.Text = "Flight Data Recorder website"
         '
         'FlightDataRecorderWebsiteToolStripMenuItem1
         '
         Me.FlightDataRecorderWebsiteToolStripMenuItem1.Name = "FlightDataRecorderWebsiteToolStripMenuItem1"
-        Me.FlightDataRecorderWebsiteToolStripMenuItem1.Text = "Flight Data Recorder Website Tool Strip Menu Item 1"
+        Me.FlightDataRecorderWebsiteToolStripMenuItem1.Text = "FDR web page"
         '
         'ViewFDRInITunesToolStripMenuItem
         '
         Me.ViewFDRInITunesToolStripMenuItem.Name = "ViewFDRInITunesToolStripMenuItem"
-        Me.ViewFDRInITunesToolStripMenuItem.Text = "View FDRIn ITunes Tool Strip Menu Item"
+        Me.ViewFDRInITunesToolStripMenuItem.Text = "View FDR in iTunes"
         '
         'ToolStripSeparator7
         '
@@ -2273,18 +2273,18 @@ Partial Class Main
         'AboutToolStripMenuItem1
         '
         Me.AboutToolStripMenuItem1.Name = "AboutToolStripMenuItem1"
-        Me.AboutToolStripMenuItem1.Text = "About Tool Strip Menu Item 1"
+        Me.AboutToolStripMenuItem1.Text = "About INSTRUCTOR STATION"
         '
         'AboutToolStripMenuItem2
         '
         Me.AboutToolStripMenuItem2.Name = "AboutToolStripMenuItem2"
-        Me.AboutToolStripMenuItem2.Text = "About Tool Strip Menu Item 2"
+        Me.AboutToolStripMenuItem2.Text = "About box"
         '
         'HelpToolStripMenuItem1
         '
         Me.HelpToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InstructorStationWebsiteToolStripMenuItem, Me.WebPageToolStripMenuItem, Me.ToolStripMenuItem1, Me.ProjectMagentaWebsiteToolStripMenuItem, Me.FlightDataRecorderWebsiteToolStripMenuItem, Me.FlightDataRecorderWebsiteToolStripMenuItem1, Me.ViewFDRInITunesToolStripMenuItem, Me.ToolStripSeparator7, Me.About, Me.AboutToolStripMenuItem1, Me.AboutToolStripMenuItem2})
         Me.HelpToolStripMenuItem1.Name = "HelpToolStripMenuItem1"
-        Me.HelpToolStripMenuItem1.Text = "Help Tool Strip Menu Item 1"
+        Me.HelpToolStripMenuItem1.Text = "Help"
         '
         'MenuStrip1
         '
@@ -2295,17 +2295,17 @@ Partial Class Main
         'ToolStripStatusLabel1
         '
         Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
-        Me.ToolStripStatusLabel1.Text = "Tool Strip Status Label 1"
+        Me.ToolStripStatusLabel1.Text = "Ready"
         '
         'ToolStripStatusLabel2
         '
         Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Text = "Tool Strip Status Label 2"
+        Me.ToolStripStatusLabel2.Text = ""
         '
         'ToolStripStatusLabel3
         '
         Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
-        Me.ToolStripStatusLabel3.Text = "Tool Strip Status Label 3"
+        Me.ToolStripStatusLabel3.Text = ""
         '
         'StatusStrip1
         '
@@ -2328,7 +2328,7 @@ Partial Class Main
         Me.btnStart.Name = "btnStart"
         Me.btnStart.Size = New System.Drawing.Size(150, 26)
         Me.btnStart.TabIndex = 1
-        Me.btnStart.Text = "Start"
+        Me.btnStart.Text = "CONNECT"
         '
         'Button1
         '
@@ -2336,7 +2336,7 @@ Partial Class Main
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(150, 26)
         Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button 1"
+        Me.Button1.Text = "EXIT"
         '
         'txtFSDateTime
         '
@@ -2395,7 +2395,7 @@ Partial Class Main
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton7.TabIndex = 0
-        Me.RadioButton7.Text = "Radio Button 7"
+        Me.RadioButton7.Text = "GENERAL"
         '
         'RadioButton1
         '
@@ -2403,7 +2403,7 @@ Partial Class Main
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton1.TabIndex = 1
-        Me.RadioButton1.Text = "Radio Button 1"
+        Me.RadioButton1.Text = "A320"
         '
         'RadioButton2
         '
@@ -2411,7 +2411,7 @@ Partial Class Main
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton2.TabIndex = 2
-        Me.RadioButton2.Text = "Radio Button 2"
+        Me.RadioButton2.Text = "B737"
         '
         'RadioButton3
         '
@@ -2419,7 +2419,7 @@ Partial Class Main
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton3.TabIndex = 3
-        Me.RadioButton3.Text = "Radio Button 3"
+        Me.RadioButton3.Text = "AST"
         '
         'RadioButton4
         '
@@ -2427,7 +2427,7 @@ Partial Class Main
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton4.TabIndex = 4
-        Me.RadioButton4.Text = "Radio Button 4"
+        Me.RadioButton4.Text = "A340"
         '
         'txtAircraftType
         '
@@ -2570,7 +2570,7 @@ Partial Class Main
         Me.GroupBox17.Name = "GroupBox17"
         Me.GroupBox17.Size = New System.Drawing.Size(602, 246)
         Me.GroupBox17.TabIndex = 10
-        Me.GroupBox17.Text = "Group Box 17"
+        Me.GroupBox17.Text = "AIRCRAFT TYPE"
         '
         'ButtonGeneralSU
         '
@@ -2578,7 +2578,7 @@ Partial Class Main
         Me.ButtonGeneralSU.Name = "ButtonGeneralSU"
         Me.ButtonGeneralSU.Size = New System.Drawing.Size(150, 26)
         Me.ButtonGeneralSU.TabIndex = 0
-        Me.ButtonGeneralSU.Text = "Button General SU"
+        Me.ButtonGeneralSU.Text = "START-UP"
         '
         'gbxGENERALSU
         '
@@ -2588,7 +2588,7 @@ Partial Class Main
         Me.gbxGENERALSU.Name = "gbxGENERALSU"
         Me.gbxGENERALSU.Size = New System.Drawing.Size(166, 54)
         Me.gbxGENERALSU.TabIndex = 11
-        Me.gbxGENERALSU.Text = "gbx GENERALSU"
+        Me.gbxGENERALSU.Text = "GENERAL START-UP"
         '
         'lblSystems
         '
@@ -2642,7 +2642,7 @@ Partial Class Main
         Me.gbxPMSYSTEMSa320.Name = "gbxPMSYSTEMSa320"
         Me.gbxPMSYSTEMSa320.Size = New System.Drawing.Size(206, 152)
         Me.gbxPMSYSTEMSa320.TabIndex = 12
-        Me.gbxPMSYSTEMSa320.Text = "gbx PMSYSTEMSa 320"
+        Me.gbxPMSYSTEMSa320.Text = "A320 START-UP"
         '
         'lblpmSystems737
         '
@@ -2658,7 +2658,7 @@ Partial Class Main
         Me.chkBat737.Name = "chkBat737"
         Me.chkBat737.Size = New System.Drawing.Size(190, 20)
         Me.chkBat737.TabIndex = 1
-        Me.chkBat737.Text = "Bat 737"
+        Me.chkBat737.Text = "BAT"
         '
         'ChkAPU737
         '
@@ -2666,7 +2666,7 @@ Partial Class Main
         Me.ChkAPU737.Name = "ChkAPU737"
         Me.ChkAPU737.Size = New System.Drawing.Size(190, 20)
         Me.ChkAPU737.TabIndex = 2
-        Me.ChkAPU737.Text = "Chk APU737"
+        Me.ChkAPU737.Text = "APU"
         '
         'ChkSU737
         '
@@ -2674,7 +2674,7 @@ Partial Class Main
         Me.ChkSU737.Name = "ChkSU737"
         Me.ChkSU737.Size = New System.Drawing.Size(190, 20)
         Me.ChkSU737.TabIndex = 3
-        Me.ChkSU737.Text = "Chk SU737"
+        Me.ChkSU737.Text = "SU"
         '
         'ChkENG737
         '
@@ -2682,7 +2682,7 @@ Partial Class Main
         Me.ChkENG737.Name = "ChkENG737"
         Me.ChkENG737.Size = New System.Drawing.Size(190, 20)
         Me.ChkENG737.TabIndex = 4
-        Me.ChkENG737.Text = "Chk ENG737"
+        Me.ChkENG737.Text = "ENG"
         '
         'PictureBox12
         '
@@ -2711,7 +2711,7 @@ Partial Class Main
         Me.start737.Name = "start737"
         Me.start737.Size = New System.Drawing.Size(404, 128)
         Me.start737.TabIndex = 13
-        Me.start737.Text = "start 737"
+        Me.start737.Text = "B737 START-UP"
         '
         'lblAST
         '
@@ -2727,7 +2727,7 @@ Partial Class Main
         Me.chkBATast.Name = "chkBATast"
         Me.chkBATast.Size = New System.Drawing.Size(190, 20)
         Me.chkBATast.TabIndex = 1
-        Me.chkBATast.Text = "BATast"
+        Me.chkBATast.Text = "BAT"
         '
         'chkAPUast
         '
@@ -2735,7 +2735,7 @@ Partial Class Main
         Me.chkAPUast.Name = "chkAPUast"
         Me.chkAPUast.Size = New System.Drawing.Size(190, 20)
         Me.chkAPUast.TabIndex = 2
-        Me.chkAPUast.Text = "APUast"
+        Me.chkAPUast.Text = "APU"
         '
         'chkSUast
         '
@@ -2743,7 +2743,7 @@ Partial Class Main
         Me.chkSUast.Name = "chkSUast"
         Me.chkSUast.Size = New System.Drawing.Size(190, 20)
         Me.chkSUast.TabIndex = 3
-        Me.chkSUast.Text = "SUast"
+        Me.chkSUast.Text = "SU"
         '
         'chkENGast
         '
@@ -2751,7 +2751,7 @@ Partial Class Main
         Me.chkENGast.Name = "chkENGast"
         Me.chkENGast.Size = New System.Drawing.Size(190, 20)
         Me.chkENGast.TabIndex = 4
-        Me.chkENGast.Text = "ENGast"
+        Me.chkENGast.Text = "ENG"
         '
         'Button120
         '
@@ -2759,7 +2759,7 @@ Partial Class Main
         Me.Button120.Name = "Button120"
         Me.Button120.Size = New System.Drawing.Size(150, 26)
         Me.Button120.TabIndex = 5
-        Me.Button120.Text = "Button 120"
+        Me.Button120.Text = "AUTO START AST"
         '
         'startAST
         '
@@ -2773,7 +2773,7 @@ Partial Class Main
         Me.startAST.Name = "startAST"
         Me.startAST.Size = New System.Drawing.Size(206, 184)
         Me.startAST.TabIndex = 14
-        Me.startAST.Text = "start AST"
+        Me.startAST.Text = "AST START-UP"
         '
         'Button55
         '
@@ -2781,7 +2781,7 @@ Partial Class Main
         Me.Button55.Name = "Button55"
         Me.Button55.Size = New System.Drawing.Size(150, 26)
         Me.Button55.TabIndex = 0
-        Me.Button55.Text = "Button 55"
+        Me.Button55.Text = "SET AP FOR APP"
         '
         'PictureBox2
         '
@@ -2799,7 +2799,7 @@ Partial Class Main
         Me.gbxAP.Name = "gbxAP"
         Me.gbxAP.Size = New System.Drawing.Size(166, 108)
         Me.gbxAP.TabIndex = 15
-        Me.gbxAP.Text = "gbx AP"
+        Me.gbxAP.Text = "AUTOPILOT (GENERAL)"
         '
         'Button14
         '
@@ -2807,7 +2807,7 @@ Partial Class Main
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(150, 26)
         Me.Button14.TabIndex = 0
-        Me.Button14.Text = "Button 14"
+        Me.Button14.Text = "SET FCU FOR APP"
         '
         'chkfcuAP1
         '
@@ -2815,7 +2815,7 @@ Partial Class Main
         Me.chkfcuAP1.Name = "chkfcuAP1"
         Me.chkfcuAP1.Size = New System.Drawing.Size(190, 20)
         Me.chkfcuAP1.TabIndex = 1
-        Me.chkfcuAP1.Text = "fcu AP1"
+        Me.chkfcuAP1.Text = "AP1"
         '
         'chkfcufd1
         '
@@ -2823,7 +2823,7 @@ Partial Class Main
         Me.chkfcufd1.Name = "chkfcufd1"
         Me.chkfcufd1.Size = New System.Drawing.Size(190, 20)
         Me.chkfcufd1.TabIndex = 2
-        Me.chkfcufd1.Text = "fcufd 1"
+        Me.chkfcufd1.Text = "FD1"
         '
         'gbxMCP
         '
@@ -2834,7 +2834,7 @@ Partial Class Main
         Me.gbxMCP.Name = "gbxMCP"
         Me.gbxMCP.Size = New System.Drawing.Size(206, 106)
         Me.gbxMCP.TabIndex = 16
-        Me.gbxMCP.Text = "gbx MCP"
+        Me.gbxMCP.Text = "MCP"
         '
         'Button122
         '
@@ -2842,7 +2842,7 @@ Partial Class Main
         Me.Button122.Name = "Button122"
         Me.Button122.Size = New System.Drawing.Size(150, 26)
         Me.Button122.TabIndex = 0
-        Me.Button122.Text = "Button 122"
+        Me.Button122.Text = "SET AST FCU"
         '
         'CheckBox109
         '
@@ -2850,7 +2850,7 @@ Partial Class Main
         Me.CheckBox109.Name = "CheckBox109"
         Me.CheckBox109.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox109.TabIndex = 1
-        Me.CheckBox109.Text = "Check Box 109"
+        Me.CheckBox109.Text = "AST START"
         '
         'CheckBox110
         '
@@ -2858,7 +2858,7 @@ Partial Class Main
         Me.CheckBox110.Name = "CheckBox110"
         Me.CheckBox110.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox110.TabIndex = 2
-        Me.CheckBox110.Text = "Check Box 110"
+        Me.CheckBox110.Text = "AST ENGINE"
         '
         'Label206
         '
@@ -2878,7 +2878,7 @@ Partial Class Main
         Me.gbxFCUast.Name = "gbxFCUast"
         Me.gbxFCUast.Size = New System.Drawing.Size(206, 132)
         Me.gbxFCUast.TabIndex = 17
-        Me.gbxFCUast.Text = "gbx FCUast"
+        Me.gbxFCUast.Text = "AST FCU"
         '
         'Label64
         '
@@ -2894,7 +2894,7 @@ Partial Class Main
         Me.Button81.Name = "Button81"
         Me.Button81.Size = New System.Drawing.Size(150, 26)
         Me.Button81.TabIndex = 1
-        Me.Button81.Text = "Button 81"
+        Me.Button81.Text = "SET FCU FOR APP"
         '
         'CheckBox68
         '
@@ -2902,7 +2902,7 @@ Partial Class Main
         Me.CheckBox68.Name = "CheckBox68"
         Me.CheckBox68.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox68.TabIndex = 2
-        Me.CheckBox68.Text = "Check Box 68"
+        Me.CheckBox68.Text = "LOC"
         '
         'CheckBox69
         '
@@ -2910,7 +2910,7 @@ Partial Class Main
         Me.CheckBox69.Name = "CheckBox69"
         Me.CheckBox69.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox69.TabIndex = 3
-        Me.CheckBox69.Text = "Check Box 69"
+        Me.CheckBox69.Text = "FD"
         '
         'CheckBox70
         '
@@ -2918,7 +2918,7 @@ Partial Class Main
         Me.CheckBox70.Name = "CheckBox70"
         Me.CheckBox70.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox70.TabIndex = 4
-        Me.CheckBox70.Text = "Check Box 70"
+        Me.CheckBox70.Text = "APPR"
         '
         'GroupBox6
         '
@@ -2932,7 +2932,7 @@ Partial Class Main
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(206, 158)
         Me.GroupBox6.TabIndex = 18
-        Me.GroupBox6.Text = "Group Box 6"
+        Me.GroupBox6.Text = "A320 FCU"
         '
         'Labelpause
         '
@@ -2948,7 +2948,7 @@ Partial Class Main
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(150, 26)
         Me.Button8.TabIndex = 1
-        Me.Button8.Text = "Button 8"
+        Me.Button8.Text = "PAUSE"
         '
         'Button125
         '
@@ -2956,7 +2956,7 @@ Partial Class Main
         Me.Button125.Name = "Button125"
         Me.Button125.Size = New System.Drawing.Size(150, 26)
         Me.Button125.TabIndex = 2
-        Me.Button125.Text = "Button 125"
+        Me.Button125.Text = "FREEZE"
         '
         'Label224
         '
@@ -2977,7 +2977,7 @@ Partial Class Main
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(166, 138)
         Me.GroupBox1.TabIndex = 19
-        Me.GroupBox1.Text = "Group Box 1"
+        Me.GroupBox1.Text = "PAUSE / FREEZE"
         '
         'Button20
         '
@@ -2985,7 +2985,7 @@ Partial Class Main
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(150, 26)
         Me.Button20.TabIndex = 0
-        Me.Button20.Text = "Button 20"
+        Me.Button20.Text = "AUTO SITUATION"
         '
         'Button10
         '
@@ -2993,7 +2993,7 @@ Partial Class Main
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(150, 26)
         Me.Button10.TabIndex = 1
-        Me.Button10.Text = "Button 10"
+        Me.Button10.Text = "AUTO START"
         '
         'btnCANCEL
         '
@@ -3051,7 +3051,7 @@ Partial Class Main
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(324, 138)
         Me.GroupBox14.TabIndex = 20
-        Me.GroupBox14.Text = "Group Box 14"
+        Me.GroupBox14.Text = "AUTO SITUATION"
         '
         'pboff
         '
@@ -3091,7 +3091,7 @@ Partial Class Main
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(150, 26)
         Me.Button15.TabIndex = 4
-        Me.Button15.Text = "Button 15"
+        Me.Button15.Text = "PUSH STRAIGHT"
         '
         'Button16
         '
@@ -3099,7 +3099,7 @@ Partial Class Main
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(150, 26)
         Me.Button16.TabIndex = 5
-        Me.Button16.Text = "Button 16"
+        Me.Button16.Text = "PUSH LEFT"
         '
         'Button17
         '
@@ -3107,7 +3107,7 @@ Partial Class Main
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(150, 26)
         Me.Button17.TabIndex = 6
-        Me.Button17.Text = "Button 17"
+        Me.Button17.Text = "PUSH RIGHT"
         '
         'Button18
         '
@@ -3115,7 +3115,7 @@ Partial Class Main
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(150, 26)
         Me.Button18.TabIndex = 7
-        Me.Button18.Text = "Button 18"
+        Me.Button18.Text = "STOP PUSHBACK"
         '
         'Panel2
         '
@@ -3144,7 +3144,7 @@ Partial Class Main
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(150, 26)
         Me.Button19.TabIndex = 11
-        Me.Button19.Text = "Button 19"
+        Me.Button19.Text = "SYNC TIME (PC UTC)"
         '
         'Label74
         '
@@ -3201,7 +3201,7 @@ Partial Class Main
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(324, 242)
         Me.GroupBox11.TabIndex = 21
-        Me.GroupBox11.Text = "Group Box 11"
+        Me.GroupBox11.Text = "PUSHBACK"
         '
         'lblWINDDIR
         '
@@ -3711,7 +3711,7 @@ Partial Class Main
         Me.TabPage8.Name = "TabPage8"
         Me.TabPage8.Size = New System.Drawing.Size(1208, 148)
         Me.TabPage8.TabIndex = 0
-        Me.TabPage8.Text = "Tab Page 8"
+        Me.TabPage8.Text = "FLIGHT"
         '
         'txtENG1N1
         '
@@ -3850,7 +3850,7 @@ Partial Class Main
         Me.TabPage9.Name = "TabPage9"
         Me.TabPage9.Size = New System.Drawing.Size(1208, 148)
         Me.TabPage9.TabIndex = 1
-        Me.TabPage9.Text = "Tab Page 9"
+        Me.TabPage9.Text = "ENGINES"
         '
         'TabControl4
         '
@@ -3893,7 +3893,7 @@ Partial Class Main
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 100)
         Me.GroupBox2.TabIndex = 0
-        Me.GroupBox2.Text = "Group Box 2"
+        Me.GroupBox2.Text = "WIDEFS"
         '
         'txtFSUIPC
         '
@@ -4774,7 +4774,7 @@ Partial Class Main
         Me.TabPage34.Name = "TabPage34"
         Me.TabPage34.Size = New System.Drawing.Size(1208, 468)
         Me.TabPage34.TabIndex = 0
-        Me.TabPage34.Text = "Tab Page 34"
+        Me.TabPage34.Text = "SIM LINK"
         '
         'txtPMSYSver
         '
@@ -4867,7 +4867,7 @@ Partial Class Main
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(324, 152)
         Me.GroupBox5.TabIndex = 0
-        Me.GroupBox5.Text = "Group Box 5"
+        Me.GroupBox5.Text = "PM VERSIONS"
         '
         'TabPage41
         '
@@ -4877,7 +4877,7 @@ Partial Class Main
         Me.TabPage41.Name = "TabPage41"
         Me.TabPage41.Size = New System.Drawing.Size(1208, 468)
         Me.TabPage41.TabIndex = 1
-        Me.TabPage41.Text = "Tab Page 41"
+        Me.TabPage41.Text = "VERSIONS"
         '
         'CheckBox127
         '
@@ -4885,39 +4885,158 @@ Partial Class Main
         Me.CheckBox127.Name = "CheckBox127"
         Me.CheckBox127.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox127.TabIndex = 0
-        Me.CheckBox127.Text = "Check Box 127"
+        Me.CheckBox127.Text = "GA LOOK"
         '
         'CheckBox15
         '
-        Me.CheckBox15.Location = New System.Drawing.Point(8, 46)
+        Me.CheckBox15.Location = New System.Drawing.Point(206, 20)
         Me.CheckBox15.Name = "CheckBox15"
         Me.CheckBox15.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox15.TabIndex = 1
-        Me.CheckBox15.Text = "Check Box 15"
+        Me.CheckBox15.Text = "AUTO LOG"
         '
         'CheckBox16
         '
-        Me.CheckBox16.Location = New System.Drawing.Point(8, 72)
+        Me.CheckBox16.Location = New System.Drawing.Point(404, 20)
         Me.CheckBox16.Name = "CheckBox16"
         Me.CheckBox16.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox16.TabIndex = 2
-        Me.CheckBox16.Text = "Check Box 16"
+        Me.CheckBox16.Text = "AIRBUS FLAPS"
         '
         'CheckBox17
         '
-        Me.CheckBox17.Location = New System.Drawing.Point(8, 98)
+        Me.CheckBox17.Location = New System.Drawing.Point(8, 46)
         Me.CheckBox17.Name = "CheckBox17"
         Me.CheckBox17.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox17.TabIndex = 3
-        Me.CheckBox17.Text = "Check Box 17"
+        Me.CheckBox17.Text = "TRIM TO ZERO"
         '
         'chkFOqnh
         '
-        Me.chkFOqnh.Location = New System.Drawing.Point(8, 124)
+        Me.chkFOqnh.Location = New System.Drawing.Point(206, 46)
         Me.chkFOqnh.Name = "chkFOqnh"
         Me.chkFOqnh.Size = New System.Drawing.Size(190, 20)
         Me.chkFOqnh.TabIndex = 4
-        Me.chkFOqnh.Text = "FOqnh"
+        Me.chkFOqnh.Text = "FO QNH"
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Location = New System.Drawing.Point(404, 46)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox1.TabIndex = 5
+        '
+        'PictureBox5
+        '
+        Me.PictureBox5.Location = New System.Drawing.Point(460, 46)
+        Me.PictureBox5.Name = "PictureBox5"
+        Me.PictureBox5.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox5.TabIndex = 6
+        '
+        'PictureBox8
+        '
+        Me.PictureBox8.Location = New System.Drawing.Point(516, 46)
+        Me.PictureBox8.Name = "PictureBox8"
+        Me.PictureBox8.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox8.TabIndex = 7
+        '
+        'PictureBox15
+        '
+        Me.PictureBox15.Location = New System.Drawing.Point(8, 100)
+        Me.PictureBox15.Name = "PictureBox15"
+        Me.PictureBox15.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox15.TabIndex = 8
+        '
+        'mom14
+        '
+        Me.mom14.Location = New System.Drawing.Point(64, 100)
+        Me.mom14.Name = "mom14"
+        Me.mom14.Size = New System.Drawing.Size(110, 20)
+        Me.mom14.TabIndex = 9
+        '
+        'mom13
+        '
+        Me.mom13.Location = New System.Drawing.Point(182, 100)
+        Me.mom13.Name = "mom13"
+        Me.mom13.Size = New System.Drawing.Size(110, 20)
+        Me.mom13.TabIndex = 10
+        '
+        'mom12
+        '
+        Me.mom12.Location = New System.Drawing.Point(300, 100)
+        Me.mom12.Name = "mom12"
+        Me.mom12.Size = New System.Drawing.Size(110, 20)
+        Me.mom12.TabIndex = 11
+        '
+        'mom11
+        '
+        Me.mom11.Location = New System.Drawing.Point(418, 100)
+        Me.mom11.Name = "mom11"
+        Me.mom11.Size = New System.Drawing.Size(110, 20)
+        Me.mom11.TabIndex = 12
+        '
+        'mom10
+        '
+        Me.mom10.Location = New System.Drawing.Point(8, 154)
+        Me.mom10.Name = "mom10"
+        Me.mom10.Size = New System.Drawing.Size(110, 20)
+        Me.mom10.TabIndex = 13
+        '
+        'mom9
+        '
+        Me.mom9.Location = New System.Drawing.Point(126, 154)
+        Me.mom9.Name = "mom9"
+        Me.mom9.Size = New System.Drawing.Size(110, 20)
+        Me.mom9.TabIndex = 14
+        '
+        'mom8
+        '
+        Me.mom8.Location = New System.Drawing.Point(244, 154)
+        Me.mom8.Name = "mom8"
+        Me.mom8.Size = New System.Drawing.Size(110, 20)
+        Me.mom8.TabIndex = 15
+        '
+        'mom7
+        '
+        Me.mom7.Location = New System.Drawing.Point(362, 154)
+        Me.mom7.Name = "mom7"
+        Me.mom7.Size = New System.Drawing.Size(110, 20)
+        Me.mom7.TabIndex = 16
+        '
+        'mom6
+        '
+        Me.mom6.Location = New System.Drawing.Point(480, 154)
+        Me.mom6.Name = "mom6"
+        Me.mom6.Size = New System.Drawing.Size(110, 20)
+        Me.mom6.TabIndex = 17
+        '
+        'mom5
+        '
+        Me.mom5.Location = New System.Drawing.Point(8, 180)
+        Me.mom5.Name = "mom5"
+        Me.mom5.Size = New System.Drawing.Size(110, 20)
+        Me.mom5.TabIndex = 18
+        '
+        'mom4
+        '
+        Me.mom4.Location = New System.Drawing.Point(126, 180)
+        Me.mom4.Name = "mom4"
+        Me.mom4.Size = New System.Drawing.Size(110, 20)
+        Me.mom4.TabIndex = 19
+        '
+        'mom3
+        '
+        Me.mom3.Location = New System.Drawing.Point(244, 180)
+        Me.mom3.Name = "mom3"
+        Me.mom3.Size = New System.Drawing.Size(110, 20)
+        Me.mom3.TabIndex = 20
+        '
+        'mom2
+        '
+        Me.mom2.Location = New System.Drawing.Point(362, 180)
+        Me.mom2.Name = "mom2"
+        Me.mom2.Size = New System.Drawing.Size(110, 20)
+        Me.mom2.TabIndex = 21
         '
         'GroupBox15
         '
@@ -4926,11 +5045,28 @@ Partial Class Main
         Me.GroupBox15.Controls.Add(Me.CheckBox16)
         Me.GroupBox15.Controls.Add(Me.CheckBox17)
         Me.GroupBox15.Controls.Add(Me.chkFOqnh)
+        Me.GroupBox15.Controls.Add(Me.PictureBox1)
+        Me.GroupBox15.Controls.Add(Me.PictureBox5)
+        Me.GroupBox15.Controls.Add(Me.PictureBox8)
+        Me.GroupBox15.Controls.Add(Me.PictureBox15)
+        Me.GroupBox15.Controls.Add(Me.mom14)
+        Me.GroupBox15.Controls.Add(Me.mom13)
+        Me.GroupBox15.Controls.Add(Me.mom12)
+        Me.GroupBox15.Controls.Add(Me.mom11)
+        Me.GroupBox15.Controls.Add(Me.mom10)
+        Me.GroupBox15.Controls.Add(Me.mom9)
+        Me.GroupBox15.Controls.Add(Me.mom8)
+        Me.GroupBox15.Controls.Add(Me.mom7)
+        Me.GroupBox15.Controls.Add(Me.mom6)
+        Me.GroupBox15.Controls.Add(Me.mom5)
+        Me.GroupBox15.Controls.Add(Me.mom4)
+        Me.GroupBox15.Controls.Add(Me.mom3)
+        Me.GroupBox15.Controls.Add(Me.mom2)
         Me.GroupBox15.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox15.Name = "GroupBox15"
-        Me.GroupBox15.Size = New System.Drawing.Size(206, 152)
+        Me.GroupBox15.Size = New System.Drawing.Size(602, 208)
         Me.GroupBox15.TabIndex = 0
-        Me.GroupBox15.Text = "Group Box 15"
+        Me.GroupBox15.Text = "OPTIONS"
         '
         'wxron
         '
@@ -4938,7 +5074,7 @@ Partial Class Main
         Me.wxron.Name = "wxron"
         Me.wxron.Size = New System.Drawing.Size(190, 20)
         Me.wxron.TabIndex = 0
-        Me.wxron.Text = "wxron"
+        Me.wxron.Text = "WEATHER ON"
         '
         'navon
         '
@@ -4946,7 +5082,7 @@ Partial Class Main
         Me.navon.Name = "navon"
         Me.navon.Size = New System.Drawing.Size(190, 20)
         Me.navon.TabIndex = 1
-        Me.navon.Text = "navon"
+        Me.navon.Text = "NAV DB ON"
         '
         'trafficon
         '
@@ -4954,7 +5090,7 @@ Partial Class Main
         Me.trafficon.Name = "trafficon"
         Me.trafficon.Size = New System.Drawing.Size(190, 20)
         Me.trafficon.TabIndex = 2
-        Me.trafficon.Text = "trafficon"
+        Me.trafficon.Text = "TRAFFIC ON"
         '
         'failureon
         '
@@ -4962,7 +5098,7 @@ Partial Class Main
         Me.failureon.Name = "failureon"
         Me.failureon.Size = New System.Drawing.Size(190, 20)
         Me.failureon.TabIndex = 3
-        Me.failureon.Text = "failureon"
+        Me.failureon.Text = "FAILURES ON"
         '
         'foreflighton
         '
@@ -4970,7 +5106,7 @@ Partial Class Main
         Me.foreflighton.Name = "foreflighton"
         Me.foreflighton.Size = New System.Drawing.Size(190, 20)
         Me.foreflighton.TabIndex = 4
-        Me.foreflighton.Text = "foreflighton"
+        Me.foreflighton.Text = "FOREFLIGHT ON"
         '
         'CheckBox145
         '
@@ -4978,7 +5114,7 @@ Partial Class Main
         Me.CheckBox145.Name = "CheckBox145"
         Me.CheckBox145.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox145.TabIndex = 5
-        Me.CheckBox145.Text = "Check Box 145"
+        Me.CheckBox145.Text = "AUTO RECORD"
         '
         'CheckBox146
         '
@@ -4986,7 +5122,7 @@ Partial Class Main
         Me.CheckBox146.Name = "CheckBox146"
         Me.CheckBox146.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox146.TabIndex = 6
-        Me.CheckBox146.Text = "Check Box 146"
+        Me.CheckBox146.Text = "NO ASK ON RECORD"
         '
         'Button209
         '
@@ -4994,7 +5130,7 @@ Partial Class Main
         Me.Button209.Name = "Button209"
         Me.Button209.Size = New System.Drawing.Size(150, 26)
         Me.Button209.TabIndex = 7
-        Me.Button209.Text = "Button 209"
+        Me.Button209.Text = "RESET DEFAULTS"
         '
         'Label330
         '
@@ -5015,15 +5151,15 @@ Partial Class Main
         Me.GroupBox53.Controls.Add(Me.CheckBox146)
         Me.GroupBox53.Controls.Add(Me.Button209)
         Me.GroupBox53.Controls.Add(Me.Label330)
-        Me.GroupBox53.Location = New System.Drawing.Point(220, 6)
+        Me.GroupBox53.Location = New System.Drawing.Point(616, 6)
         Me.GroupBox53.Name = "GroupBox53"
         Me.GroupBox53.Size = New System.Drawing.Size(404, 158)
         Me.GroupBox53.TabIndex = 1
-        Me.GroupBox53.Text = "Group Box 53"
+        Me.GroupBox53.Text = "DEFAULTS"
         '
         'Label333
         '
-        Me.Label333.Location = New System.Drawing.Point(632, 6)
+        Me.Label333.Location = New System.Drawing.Point(1028, 6)
         Me.Label333.Name = "Label333"
         Me.Label333.Size = New System.Drawing.Size(150, 20)
         Me.Label333.TabIndex = 2
@@ -5039,7 +5175,7 @@ Partial Class Main
         Me.TabPage42.Name = "TabPage42"
         Me.TabPage42.Size = New System.Drawing.Size(1208, 468)
         Me.TabPage42.TabIndex = 2
-        Me.TabPage42.Text = "Tab Page 42"
+        Me.TabPage42.Text = "OPTIONS"
         '
         'Button60
         '
@@ -5047,7 +5183,7 @@ Partial Class Main
         Me.Button60.Name = "Button60"
         Me.Button60.Size = New System.Drawing.Size(150, 26)
         Me.Button60.TabIndex = 0
-        Me.Button60.Text = "Button 60"
+        Me.Button60.Text = "LOAD IS.CFG"
         '
         'Button61
         '
@@ -5055,7 +5191,7 @@ Partial Class Main
         Me.Button61.Name = "Button61"
         Me.Button61.Size = New System.Drawing.Size(150, 26)
         Me.Button61.TabIndex = 1
-        Me.Button61.Text = "Button 61"
+        Me.Button61.Text = "SAVE IS.CFG"
         '
         'GroupBox9
         '
@@ -5065,7 +5201,7 @@ Partial Class Main
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(166, 86)
         Me.GroupBox9.TabIndex = 0
-        Me.GroupBox9.Text = "Group Box 9"
+        Me.GroupBox9.Text = "SETTINGS FILE"
         '
         'TabPage43
         '
@@ -5075,7 +5211,7 @@ Partial Class Main
         Me.TabPage43.Name = "TabPage43"
         Me.TabPage43.Size = New System.Drawing.Size(1208, 468)
         Me.TabPage43.TabIndex = 3
-        Me.TabPage43.Text = "Tab Page 43"
+        Me.TabPage43.Text = "IS.CFG"
         '
         'chkMaster
         '
@@ -5083,7 +5219,7 @@ Partial Class Main
         Me.chkMaster.Name = "chkMaster"
         Me.chkMaster.Size = New System.Drawing.Size(190, 20)
         Me.chkMaster.TabIndex = 0
-        Me.chkMaster.Text = "Master"
+        Me.chkMaster.Text = "MASTER OFF"
         '
         'chkAvionics
         '
@@ -5091,7 +5227,7 @@ Partial Class Main
         Me.chkAvionics.Name = "chkAvionics"
         Me.chkAvionics.Size = New System.Drawing.Size(190, 20)
         Me.chkAvionics.TabIndex = 1
-        Me.chkAvionics.Text = "Avionics"
+        Me.chkAvionics.Text = "AVIONICS OFF"
         '
         'chkBeacon
         '
@@ -5099,7 +5235,7 @@ Partial Class Main
         Me.chkBeacon.Name = "chkBeacon"
         Me.chkBeacon.Size = New System.Drawing.Size(190, 20)
         Me.chkBeacon.TabIndex = 2
-        Me.chkBeacon.Text = "Beacon"
+        Me.chkBeacon.Text = "BEACON"
         '
         'chkLanding
         '
@@ -5107,7 +5243,7 @@ Partial Class Main
         Me.chkLanding.Name = "chkLanding"
         Me.chkLanding.Size = New System.Drawing.Size(190, 20)
         Me.chkLanding.TabIndex = 3
-        Me.chkLanding.Text = "Landing"
+        Me.chkLanding.Text = "LANDING"
         '
         'chkTaxi
         '
@@ -5115,7 +5251,7 @@ Partial Class Main
         Me.chkTaxi.Name = "chkTaxi"
         Me.chkTaxi.Size = New System.Drawing.Size(190, 20)
         Me.chkTaxi.TabIndex = 4
-        Me.chkTaxi.Text = "Taxi"
+        Me.chkTaxi.Text = "TAXI"
         '
         'chkStrobes
         '
@@ -5123,7 +5259,7 @@ Partial Class Main
         Me.chkStrobes.Name = "chkStrobes"
         Me.chkStrobes.Size = New System.Drawing.Size(190, 20)
         Me.chkStrobes.TabIndex = 5
-        Me.chkStrobes.Text = "Strobes"
+        Me.chkStrobes.Text = "STROBES"
         '
         'chkNavigation
         '
@@ -5131,7 +5267,7 @@ Partial Class Main
         Me.chkNavigation.Name = "chkNavigation"
         Me.chkNavigation.Size = New System.Drawing.Size(190, 20)
         Me.chkNavigation.TabIndex = 6
-        Me.chkNavigation.Text = "Navigation"
+        Me.chkNavigation.Text = "NAV"
         '
         'TabPage44
         '
@@ -5147,7 +5283,7 @@ Partial Class Main
         Me.TabPage44.Name = "TabPage44"
         Me.TabPage44.Size = New System.Drawing.Size(1208, 468)
         Me.TabPage44.TabIndex = 4
-        Me.TabPage44.Text = "Tab Page 44"
+        Me.TabPage44.Text = "SWITCHES"
         '
         'TabControl12
         '
@@ -5252,7 +5388,7 @@ Partial Class Main
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(150, 26)
         Me.Button12.TabIndex = 2
-        Me.Button12.Text = "Button 12"
+        Me.Button12.Text = "WAKE SELECTED PC"
         '
         'Button13
         '
@@ -5260,7 +5396,7 @@ Partial Class Main
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(150, 26)
         Me.Button13.TabIndex = 3
-        Me.Button13.Text = "Button 13"
+        Me.Button13.Text = "WAKE ALL PCs"
         '
         'Label65
         '
@@ -5281,7 +5417,7 @@ Partial Class Main
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(324, 242)
         Me.GroupBox7.TabIndex = 0
-        Me.GroupBox7.Text = "Group Box 7"
+        Me.GroupBox7.Text = "WAKE ON LAN"
         '
         'Button7
         '
@@ -5289,7 +5425,7 @@ Partial Class Main
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(150, 26)
         Me.Button7.TabIndex = 0
-        Me.Button7.Text = "Button 7"
+        Me.Button7.Text = "TURN PCs OFF"
         '
         'Button9
         '
@@ -5297,7 +5433,7 @@ Partial Class Main
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(150, 26)
         Me.Button9.TabIndex = 1
-        Me.Button9.Text = "Button 9"
+        Me.Button9.Text = "RESTART WIDECLIENT"
         '
         'GroupBox12
         '
@@ -5307,7 +5443,7 @@ Partial Class Main
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(166, 86)
         Me.GroupBox12.TabIndex = 1
-        Me.GroupBox12.Text = "Group Box 12"
+        Me.GroupBox12.Text = "WIDECLIENT"
         '
         'Button11
         '
@@ -5315,7 +5451,7 @@ Partial Class Main
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(150, 26)
         Me.Button11.TabIndex = 0
-        Me.Button11.Text = "Button 11"
+        Me.Button11.Text = "START SIM + WAKE PCs"
         '
         'Button23
         '
@@ -5323,7 +5459,7 @@ Partial Class Main
         Me.Button23.Name = "Button23"
         Me.Button23.Size = New System.Drawing.Size(150, 26)
         Me.Button23.TabIndex = 1
-        Me.Button23.Text = "Button 23"
+        Me.Button23.Text = "START SIMULATOR"
         '
         'Button22
         '
@@ -5331,7 +5467,7 @@ Partial Class Main
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(150, 26)
         Me.Button22.TabIndex = 2
-        Me.Button22.Text = "Button 22"
+        Me.Button22.Text = "STOP SIMULATOR"
         '
         'GroupBox13
         '
@@ -5342,7 +5478,7 @@ Partial Class Main
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(166, 118)
         Me.GroupBox13.TabIndex = 2
-        Me.GroupBox13.Text = "Group Box 13"
+        Me.GroupBox13.Text = "SIMULATOR PCs"
         '
         'lbxNETWORK
         '
@@ -5357,7 +5493,7 @@ Partial Class Main
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(150, 26)
         Me.Button32.TabIndex = 4
-        Me.Button32.Text = "Button 32"
+        Me.Button32.Text = "SAVE LOG"
         '
         'Button33
         '
@@ -5365,7 +5501,7 @@ Partial Class Main
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(150, 26)
         Me.Button33.TabIndex = 5
-        Me.Button33.Text = "Button 33"
+        Me.Button33.Text = "CLEAR LOG"
         '
         'CheckBox128
         '
@@ -5373,7 +5509,7 @@ Partial Class Main
         Me.CheckBox128.Name = "CheckBox128"
         Me.CheckBox128.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox128.TabIndex = 0
-        Me.CheckBox128.Text = "Check Box 128"
+        Me.CheckBox128.Text = "FOREFLIGHT GPS"
         '
         'RadioButton17
         '
@@ -5381,7 +5517,7 @@ Partial Class Main
         Me.RadioButton17.Name = "RadioButton17"
         Me.RadioButton17.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton17.TabIndex = 1
-        Me.RadioButton17.Text = "Radio Button 17"
+        Me.RadioButton17.Text = "BROADCAST"
         '
         'RadioButton18
         '
@@ -5389,7 +5525,7 @@ Partial Class Main
         Me.RadioButton18.Name = "RadioButton18"
         Me.RadioButton18.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton18.TabIndex = 2
-        Me.RadioButton18.Text = "Radio Button 18"
+        Me.RadioButton18.Text = "IP"
         '
         'txtIP
         '
@@ -5426,7 +5562,7 @@ Partial Class Main
         Me.GroupBox40.Name = "GroupBox40"
         Me.GroupBox40.Size = New System.Drawing.Size(206, 178)
         Me.GroupBox40.TabIndex = 6
-        Me.GroupBox40.Text = "Group Box 40"
+        Me.GroupBox40.Text = "FOREFLIGHT GPS"
         '
         'TextBox85
         '
@@ -5449,7 +5585,7 @@ Partial Class Main
         Me.CheckBox107.Name = "CheckBox107"
         Me.CheckBox107.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox107.TabIndex = 9
-        Me.CheckBox107.Text = "Check Box 107"
+        Me.CheckBox107.Text = "UDP RECEIVE"
         '
         'Label90
         '
@@ -5563,7 +5699,7 @@ Partial Class Main
         Me.RadioButton20.Name = "RadioButton20"
         Me.RadioButton20.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton20.TabIndex = 7
-        Me.RadioButton20.Text = "Radio Button 20"
+        Me.RadioButton20.Text = "RUNWAY"
         '
         'RadioButton19
         '
@@ -5571,7 +5707,7 @@ Partial Class Main
         Me.RadioButton19.Name = "RadioButton19"
         Me.RadioButton19.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton19.TabIndex = 8
-        Me.RadioButton19.Text = "Radio Button 19"
+        Me.RadioButton19.Text = "GATE"
         '
         'CheckBox132
         '
@@ -5579,7 +5715,7 @@ Partial Class Main
         Me.CheckBox132.Name = "CheckBox132"
         Me.CheckBox132.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox132.TabIndex = 9
-        Me.CheckBox132.Text = "Check Box 132"
+        Me.CheckBox132.Text = "TUNE ILS"
         '
         'Label358
         '
@@ -5736,7 +5872,7 @@ Partial Class Main
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(150, 26)
         Me.OK_Button.TabIndex = 2
-        Me.OK_Button.Text = "OK_Button"
+        Me.OK_Button.Text = "OK"
         '
         'Button93
         '
@@ -5744,7 +5880,7 @@ Partial Class Main
         Me.Button93.Name = "Button93"
         Me.Button93.Size = New System.Drawing.Size(150, 26)
         Me.Button93.TabIndex = 3
-        Me.Button93.Text = "Button 93"
+        Me.Button93.Text = "LIST RUNWAYS"
         '
         'Button188
         '
@@ -5752,7 +5888,7 @@ Partial Class Main
         Me.Button188.Name = "Button188"
         Me.Button188.Size = New System.Drawing.Size(150, 26)
         Me.Button188.TabIndex = 4
-        Me.Button188.Text = "Button 188"
+        Me.Button188.Text = "SKYVECTOR"
         '
         'Button189
         '
@@ -5760,7 +5896,7 @@ Partial Class Main
         Me.Button189.Name = "Button189"
         Me.Button189.Size = New System.Drawing.Size(150, 26)
         Me.Button189.TabIndex = 5
-        Me.Button189.Text = "Button 189"
+        Me.Button189.Text = "AIRNAV"
         '
         'PictureBox47
         '
@@ -5801,7 +5937,7 @@ Partial Class Main
         Me.TabPage23.Name = "TabPage23"
         Me.TabPage23.Size = New System.Drawing.Size(1180, 296)
         Me.TabPage23.TabIndex = 0
-        Me.TabPage23.Text = "Tab Page 23"
+        Me.TabPage23.Text = "RUNWAY / GATE"
         '
         'PictureBox30
         '
@@ -6093,7 +6229,7 @@ Partial Class Main
         Me.TabPage30.Name = "TabPage30"
         Me.TabPage30.Size = New System.Drawing.Size(1180, 296)
         Me.TabPage30.TabIndex = 1
-        Me.TabPage30.Text = "Tab Page 30"
+        Me.TabPage30.Text = "PRESETS"
         '
         'TabPage31
         '
@@ -6102,7 +6238,7 @@ Partial Class Main
         Me.TabPage31.Name = "TabPage31"
         Me.TabPage31.Size = New System.Drawing.Size(1180, 296)
         Me.TabPage31.TabIndex = 2
-        Me.TabPage31.Text = "Tab Page 31"
+        Me.TabPage31.Text = "MORE"
         '
         'TabPage32
         '
@@ -6111,7 +6247,7 @@ Partial Class Main
         Me.TabPage32.Name = "TabPage32"
         Me.TabPage32.Size = New System.Drawing.Size(1180, 296)
         Me.TabPage32.TabIndex = 3
-        Me.TabPage32.Text = "Tab Page 32"
+        Me.TabPage32.Text = "OTHER"
         '
         'TabControl10
         '
@@ -6133,7 +6269,7 @@ Partial Class Main
         Me.TabPage49.Name = "TabPage49"
         Me.TabPage49.Size = New System.Drawing.Size(1208, 383)
         Me.TabPage49.TabIndex = 0
-        Me.TabPage49.Text = "Tab Page 49"
+        Me.TabPage49.Text = "AIRPORT"
         '
         'ComboBox4
         '
@@ -6243,7 +6379,7 @@ Partial Class Main
         Me.chkGND.Name = "chkGND"
         Me.chkGND.Size = New System.Drawing.Size(190, 20)
         Me.chkGND.TabIndex = 14
-        Me.chkGND.Text = "GND"
+        Me.chkGND.Text = "ON GROUND"
         '
         'chkgear
         '
@@ -6251,7 +6387,7 @@ Partial Class Main
         Me.chkgear.Name = "chkgear"
         Me.chkgear.Size = New System.Drawing.Size(190, 20)
         Me.chkgear.TabIndex = 15
-        Me.chkgear.Text = "gear"
+        Me.chkgear.Text = "GEAR DOWN"
         '
         'Button2
         '
@@ -6259,7 +6395,7 @@ Partial Class Main
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(150, 26)
         Me.Button2.TabIndex = 16
-        Me.Button2.Text = "Button 2"
+        Me.Button2.Text = "SET POSITION"
         '
         'Button21
         '
@@ -6267,7 +6403,7 @@ Partial Class Main
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(150, 26)
         Me.Button21.TabIndex = 17
-        Me.Button21.Text = "Button 21"
+        Me.Button21.Text = "COPY CURRENT POSITION"
         '
         'lblKXXX
         '
@@ -6501,7 +6637,7 @@ Partial Class Main
         Me.TabPage50.Name = "TabPage50"
         Me.TabPage50.Size = New System.Drawing.Size(1208, 383)
         Me.TabPage50.TabIndex = 1
-        Me.TabPage50.Text = "Tab Page 50"
+        Me.TabPage50.Text = "MANUAL POSITION"
         '
         'PictureBox28
         '
@@ -6523,7 +6659,7 @@ Partial Class Main
         Me.RadioButton26.Name = "RadioButton26"
         Me.RadioButton26.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton26.TabIndex = 0
-        Me.RadioButton26.Text = "Radio Button 26"
+        Me.RadioButton26.Text = "LOAD WEATHER"
         '
         'RadioButton27
         '
@@ -6531,7 +6667,7 @@ Partial Class Main
         Me.RadioButton27.Name = "RadioButton27"
         Me.RadioButton27.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton27.TabIndex = 1
-        Me.RadioButton27.Text = "Radio Button 27"
+        Me.RadioButton27.Text = "LOAD POSITION ONLY"
         '
         'CheckBox144
         '
@@ -6539,7 +6675,7 @@ Partial Class Main
         Me.CheckBox144.Name = "CheckBox144"
         Me.CheckBox144.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox144.TabIndex = 2
-        Me.CheckBox144.Text = "Check Box 144"
+        Me.CheckBox144.Text = "AUTO SITUATION"
         '
         'GroupBox48
         '
@@ -6551,7 +6687,7 @@ Partial Class Main
         Me.GroupBox48.Name = "GroupBox48"
         Me.GroupBox48.Size = New System.Drawing.Size(206, 100)
         Me.GroupBox48.TabIndex = 2
-        Me.GroupBox48.Text = "Group Box 48"
+        Me.GroupBox48.Text = "LOAD OPTIONS"
         '
         'TextBox114
         '
@@ -6601,7 +6737,7 @@ Partial Class Main
         Me.Button204.Name = "Button204"
         Me.Button204.Size = New System.Drawing.Size(150, 26)
         Me.Button204.TabIndex = 9
-        Me.Button204.Text = "Button 204"
+        Me.Button204.Text = "OPEN .SIT"
         '
         'Button205
         '
@@ -6609,7 +6745,7 @@ Partial Class Main
         Me.Button205.Name = "Button205"
         Me.Button205.Size = New System.Drawing.Size(150, 26)
         Me.Button205.TabIndex = 10
-        Me.Button205.Text = "Button 205"
+        Me.Button205.Text = "SAVE .SIT"
         '
         'Button206
         '
@@ -6617,7 +6753,7 @@ Partial Class Main
         Me.Button206.Name = "Button206"
         Me.Button206.Size = New System.Drawing.Size(150, 26)
         Me.Button206.TabIndex = 11
-        Me.Button206.Text = "Button 206"
+        Me.Button206.Text = "LOAD .SIT"
         '
         'Label409
         '
@@ -6701,7 +6837,7 @@ Partial Class Main
         Me.TabPage51.Name = "TabPage51"
         Me.TabPage51.Size = New System.Drawing.Size(1208, 383)
         Me.TabPage51.TabIndex = 2
-        Me.TabPage51.Text = "Tab Page 51"
+        Me.TabPage51.Text = "SITUATION"
         '
         'TextBox120
         '
@@ -6774,7 +6910,7 @@ Partial Class Main
         Me.Button207.Name = "Button207"
         Me.Button207.Size = New System.Drawing.Size(150, 26)
         Me.Button207.TabIndex = 9
-        Me.Button207.Text = "Button 207"
+        Me.Button207.Text = "HOLD ENTRY"
         '
         'TextBox128
         '
@@ -6796,7 +6932,7 @@ Partial Class Main
         Me.Button208.Name = "Button208"
         Me.Button208.Size = New System.Drawing.Size(150, 26)
         Me.Button208.TabIndex = 12
-        Me.Button208.Text = "Button 208"
+        Me.Button208.Text = "HOLD KML"
         '
         'PictureBox66
         '
@@ -6950,7 +7086,7 @@ Partial Class Main
         Me.GroupBox24.Name = "GroupBox24"
         Me.GroupBox24.Size = New System.Drawing.Size(798, 365)
         Me.GroupBox24.TabIndex = 0
-        Me.GroupBox24.Text = "Group Box 24"
+        Me.GroupBox24.Text = "HOLDING ENTRY"
         '
         'Label427
         '
@@ -6969,7 +7105,7 @@ Partial Class Main
         Me.TabPage52.Name = "TabPage52"
         Me.TabPage52.Size = New System.Drawing.Size(1208, 383)
         Me.TabPage52.TabIndex = 3
-        Me.TabPage52.Text = "Tab Page 52"
+        Me.TabPage52.Text = "HOLDING"
         '
         'Label196
         '
@@ -6993,7 +7129,7 @@ Partial Class Main
         Me.Button100.Name = "Button100"
         Me.Button100.Size = New System.Drawing.Size(150, 26)
         Me.Button100.TabIndex = 2
-        Me.Button100.Text = "Button 100"
+        Me.Button100.Text = "CONTROL 65632"
         '
         'Button101
         '
@@ -7001,7 +7137,7 @@ Partial Class Main
         Me.Button101.Name = "Button101"
         Me.Button101.Size = New System.Drawing.Size(150, 26)
         Me.Button101.TabIndex = 3
-        Me.Button101.Text = "Button 101"
+        Me.Button101.Text = "CONTROL 65633"
         '
         'Button103
         '
@@ -7009,7 +7145,7 @@ Partial Class Main
         Me.Button103.Name = "Button103"
         Me.Button103.Size = New System.Drawing.Size(150, 26)
         Me.Button103.TabIndex = 4
-        Me.Button103.Text = "Button 103"
+        Me.Button103.Text = "CONTROL 65621"
         '
         'Button104
         '
@@ -7017,7 +7153,7 @@ Partial Class Main
         Me.Button104.Name = "Button104"
         Me.Button104.Size = New System.Drawing.Size(150, 26)
         Me.Button104.TabIndex = 5
-        Me.Button104.Text = "Button 104"
+        Me.Button104.Text = "CONTROL 65623"
         '
         'Button105
         '
@@ -7025,7 +7161,7 @@ Partial Class Main
         Me.Button105.Name = "Button105"
         Me.Button105.Size = New System.Drawing.Size(150, 26)
         Me.Button105.TabIndex = 6
-        Me.Button105.Text = "Button 105"
+        Me.Button105.Text = "CONTROL 65740"
         '
         'Button106
         '
@@ -7033,7 +7169,7 @@ Partial Class Main
         Me.Button106.Name = "Button106"
         Me.Button106.Size = New System.Drawing.Size(150, 26)
         Me.Button106.TabIndex = 7
-        Me.Button106.Text = "Button 106"
+        Me.Button106.Text = "CONTROL 65738"
         '
         'Button107
         '
@@ -7041,7 +7177,7 @@ Partial Class Main
         Me.Button107.Name = "Button107"
         Me.Button107.Size = New System.Drawing.Size(150, 26)
         Me.Button107.TabIndex = 8
-        Me.Button107.Text = "Button 107"
+        Me.Button107.Text = "CONTROL 65620"
         '
         'Button108
         '
@@ -7049,7 +7185,7 @@ Partial Class Main
         Me.Button108.Name = "Button108"
         Me.Button108.Size = New System.Drawing.Size(150, 26)
         Me.Button108.TabIndex = 9
-        Me.Button108.Text = "Button 108"
+        Me.Button108.Text = "CONTROL 65624"
         '
         'Button109
         '
@@ -7057,7 +7193,7 @@ Partial Class Main
         Me.Button109.Name = "Button109"
         Me.Button109.Size = New System.Drawing.Size(150, 26)
         Me.Button109.TabIndex = 10
-        Me.Button109.Text = "Button 109"
+        Me.Button109.Text = "CONTROL 65796"
         '
         'Button110
         '
@@ -7065,7 +7201,7 @@ Partial Class Main
         Me.Button110.Name = "Button110"
         Me.Button110.Size = New System.Drawing.Size(150, 26)
         Me.Button110.TabIndex = 11
-        Me.Button110.Text = "Button 110"
+        Me.Button110.Text = "CONTROL 65752"
         '
         'Button111
         '
@@ -7073,7 +7209,7 @@ Partial Class Main
         Me.Button111.Name = "Button111"
         Me.Button111.Size = New System.Drawing.Size(150, 26)
         Me.Button111.TabIndex = 12
-        Me.Button111.Text = "Button 111"
+        Me.Button111.Text = "CONTROL 65570"
         '
         'PictureBox31
         '
@@ -7120,7 +7256,7 @@ Partial Class Main
         Me.TabPage53.Name = "TabPage53"
         Me.TabPage53.Size = New System.Drawing.Size(1208, 383)
         Me.TabPage53.TabIndex = 4
-        Me.TabPage53.Text = "Tab Page 53"
+        Me.TabPage53.Text = "SLEW"
         '
         'TabControl14
         '
@@ -7151,7 +7287,7 @@ Partial Class Main
         Me.CheckBox18.Name = "CheckBox18"
         Me.CheckBox18.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox18.TabIndex = 0
-        Me.CheckBox18.Text = "Check Box 18"
+        Me.CheckBox18.Text = "WEATHER ENGINE"
         '
         'Label291
         '
@@ -7175,7 +7311,7 @@ Partial Class Main
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton5.TabIndex = 3
-        Me.RadioButton5.Text = "Radio Button 5"
+        Me.RadioButton5.Text = "GLOBAL"
         '
         'RadioButton6
         '
@@ -7183,7 +7319,7 @@ Partial Class Main
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton6.TabIndex = 4
-        Me.RadioButton6.Text = "Radio Button 6"
+        Me.RadioButton6.Text = "STATION"
         '
         'txtICAO
         '
@@ -7198,7 +7334,7 @@ Partial Class Main
         Me.Button37.Name = "Button37"
         Me.Button37.Size = New System.Drawing.Size(150, 26)
         Me.Button37.TabIndex = 6
-        Me.Button37.Text = "Button 37"
+        Me.Button37.Text = "SET WEATHER"
         '
         'Button38
         '
@@ -7206,7 +7342,7 @@ Partial Class Main
         Me.Button38.Name = "Button38"
         Me.Button38.Size = New System.Drawing.Size(150, 26)
         Me.Button38.TabIndex = 7
-        Me.Button38.Text = "Button 38"
+        Me.Button38.Text = "CLEAR WEATHER"
         '
         'Button36
         '
@@ -7214,7 +7350,7 @@ Partial Class Main
         Me.Button36.Name = "Button36"
         Me.Button36.Size = New System.Drawing.Size(150, 26)
         Me.Button36.TabIndex = 8
-        Me.Button36.Text = "Button 36"
+        Me.Button36.Text = "SET DYNAMICS"
         '
         'Button39
         '
@@ -7222,7 +7358,7 @@ Partial Class Main
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(150, 26)
         Me.Button39.TabIndex = 9
-        Me.Button39.Text = "Button 39"
+        Me.Button39.Text = "CROSSWIND"
         '
         'Button180
         '
@@ -7230,7 +7366,7 @@ Partial Class Main
         Me.Button180.Name = "Button180"
         Me.Button180.Size = New System.Drawing.Size(150, 26)
         Me.Button180.TabIndex = 10
-        Me.Button180.Text = "Button 180"
+        Me.Button180.Text = "METAR FROM SIM"
         '
         'sandclock
         '
@@ -7262,7 +7398,7 @@ Partial Class Main
         Me.RadioButton25.Name = "RadioButton25"
         Me.RadioButton25.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton25.TabIndex = 2
-        Me.RadioButton25.Text = "Radio Button 25"
+        Me.RadioButton25.Text = "UTC"
         '
         'RadioButton24
         '
@@ -7270,7 +7406,7 @@ Partial Class Main
         Me.RadioButton24.Name = "RadioButton24"
         Me.RadioButton24.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton24.TabIndex = 3
-        Me.RadioButton24.Text = "Radio Button 24"
+        Me.RadioButton24.Text = "LOCAL"
         '
         'Button185
         '
@@ -7278,7 +7414,7 @@ Partial Class Main
         Me.Button185.Name = "Button185"
         Me.Button185.Size = New System.Drawing.Size(150, 26)
         Me.Button185.TabIndex = 4
-        Me.Button185.Text = "Button 185"
+        Me.Button185.Text = "SET TIME"
         '
         'DateTimePicker1
         '
@@ -7293,7 +7429,7 @@ Partial Class Main
         Me.Button187.Name = "Button187"
         Me.Button187.Size = New System.Drawing.Size(150, 26)
         Me.Button187.TabIndex = 6
-        Me.Button187.Text = "Button 187"
+        Me.Button187.Text = "SET DATE"
         '
         'Button186
         '
@@ -7301,7 +7437,7 @@ Partial Class Main
         Me.Button186.Name = "Button186"
         Me.Button186.Size = New System.Drawing.Size(150, 26)
         Me.Button186.TabIndex = 7
-        Me.Button186.Text = "Button 186"
+        Me.Button186.Text = "SYNC UTC TIME (internet)"
         '
         'ProgressBar3
         '
@@ -7340,7 +7476,7 @@ Partial Class Main
         Me.Button54.Name = "Button54"
         Me.Button54.Size = New System.Drawing.Size(150, 26)
         Me.Button54.TabIndex = 1
-        Me.Button54.Text = "Button 54"
+        Me.Button54.Text = "SET TIME OF DAY"
         '
         'Button200
         '
@@ -7348,7 +7484,7 @@ Partial Class Main
         Me.Button200.Name = "Button200"
         Me.Button200.Size = New System.Drawing.Size(150, 26)
         Me.Button200.TabIndex = 2
-        Me.Button200.Text = "Button 200"
+        Me.Button200.Text = "SUNRISE +1H"
         '
         'Button201
         '
@@ -7356,7 +7492,7 @@ Partial Class Main
         Me.Button201.Name = "Button201"
         Me.Button201.Size = New System.Drawing.Size(150, 26)
         Me.Button201.TabIndex = 3
-        Me.Button201.Text = "Button 201"
+        Me.Button201.Text = "SUNRISE"
         '
         'Button202
         '
@@ -7364,7 +7500,7 @@ Partial Class Main
         Me.Button202.Name = "Button202"
         Me.Button202.Size = New System.Drawing.Size(150, 26)
         Me.Button202.TabIndex = 4
-        Me.Button202.Text = "Button 202"
+        Me.Button202.Text = "SUNSET"
         '
         'Button203
         '
@@ -7372,7 +7508,7 @@ Partial Class Main
         Me.Button203.Name = "Button203"
         Me.Button203.Size = New System.Drawing.Size(150, 26)
         Me.Button203.TabIndex = 5
-        Me.Button203.Text = "Button 203"
+        Me.Button203.Text = "SUNSET +1H"
         '
         'gbx5
         '
@@ -7386,7 +7522,7 @@ Partial Class Main
         Me.gbx5.Name = "gbx5"
         Me.gbx5.Size = New System.Drawing.Size(166, 209)
         Me.gbx5.TabIndex = 11
-        Me.gbx5.Text = "gbx 5"
+        Me.gbx5.Text = "TIME OF DAY"
         '
         'ComboBox11
         '
@@ -7402,7 +7538,7 @@ Partial Class Main
         Me.Button183.Name = "Button183"
         Me.Button183.Size = New System.Drawing.Size(150, 26)
         Me.Button183.TabIndex = 1
-        Me.Button183.Text = "Button 183"
+        Me.Button183.Text = "MOON (PC DATE)"
         '
         'Button184
         '
@@ -7410,7 +7546,7 @@ Partial Class Main
         Me.Button184.Name = "Button184"
         Me.Button184.Size = New System.Drawing.Size(150, 26)
         Me.Button184.TabIndex = 2
-        Me.Button184.Text = "Button 184"
+        Me.Button184.Text = "MOON (SIM DATE)"
         '
         'TextBox106
         '
@@ -7453,7 +7589,7 @@ Partial Class Main
         Me.GroupBox16.Name = "GroupBox16"
         Me.GroupBox16.Size = New System.Drawing.Size(314, 138)
         Me.GroupBox16.TabIndex = 12
-        Me.GroupBox16.Text = "Group Box 16"
+        Me.GroupBox16.Text = "MOON PHASE"
         '
         'Label383
         '
@@ -7502,7 +7638,7 @@ Partial Class Main
         Me.TabPage54.Name = "TabPage54"
         Me.TabPage54.Size = New System.Drawing.Size(1208, 741)
         Me.TabPage54.TabIndex = 0
-        Me.TabPage54.Text = "Tab Page 54"
+        Me.TabPage54.Text = "TIME & DATE"
         '
         'txtW1UPALT
         '
@@ -7694,7 +7830,7 @@ Partial Class Main
         Me.gbx1.Name = "gbx1"
         Me.gbx1.Size = New System.Drawing.Size(362, 230)
         Me.gbx1.TabIndex = 0
-        Me.gbx1.Text = "gbx 1"
+        Me.gbx1.Text = "CURRENT WEATHER"
         '
         'TabPage45
         '
@@ -7704,7 +7840,7 @@ Partial Class Main
         Me.TabPage45.Name = "TabPage45"
         Me.TabPage45.Size = New System.Drawing.Size(1180, 297)
         Me.TabPage45.TabIndex = 0
-        Me.TabPage45.Text = "Tab Page 45"
+        Me.TabPage45.Text = "CURRENT"
         '
         'txtW2ALT
         '
@@ -7822,7 +7958,7 @@ Partial Class Main
         Me.gbx2.Name = "gbx2"
         Me.gbx2.Size = New System.Drawing.Size(324, 279)
         Me.gbx2.TabIndex = 0
-        Me.gbx2.Text = "gbx 2"
+        Me.gbx2.Text = "WIND / TEMP / QNH"
         '
         'TrackBar3
         '
@@ -7864,7 +8000,7 @@ Partial Class Main
         Me.gbx3.Name = "gbx3"
         Me.gbx3.Size = New System.Drawing.Size(166, 151)
         Me.gbx3.TabIndex = 1
-        Me.gbx3.Text = "gbx 3"
+        Me.gbx3.Text = "VISIBILITY"
         '
         'cbxC2COV
         '
@@ -8115,7 +8251,7 @@ Partial Class Main
         Me.gbx4.Name = "gbx4"
         Me.gbx4.Size = New System.Drawing.Size(600, 235)
         Me.gbx4.TabIndex = 2
-        Me.gbx4.Text = "gbx 4"
+        Me.gbx4.Text = "CLOUD LAYERS"
         '
         'TabPage46
         '
@@ -8127,7 +8263,7 @@ Partial Class Main
         Me.TabPage46.Name = "TabPage46"
         Me.TabPage46.Size = New System.Drawing.Size(1180, 297)
         Me.TabPage46.TabIndex = 1
-        Me.TabPage46.Text = "Tab Page 46"
+        Me.TabPage46.Text = "SET LAYERS"
         '
         'Button56
         '
@@ -8135,7 +8271,7 @@ Partial Class Main
         Me.Button56.Name = "Button56"
         Me.Button56.Size = New System.Drawing.Size(150, 26)
         Me.Button56.TabIndex = 0
-        Me.Button56.Text = "Button 56"
+        Me.Button56.Text = "THUNDERSTORM"
         '
         'Button57
         '
@@ -8143,7 +8279,7 @@ Partial Class Main
         Me.Button57.Name = "Button57"
         Me.Button57.Size = New System.Drawing.Size(150, 26)
         Me.Button57.TabIndex = 1
-        Me.Button57.Text = "Button 57"
+        Me.Button57.Text = "SNOW"
         '
         'Button58
         '
@@ -8151,7 +8287,7 @@ Partial Class Main
         Me.Button58.Name = "Button58"
         Me.Button58.Size = New System.Drawing.Size(150, 26)
         Me.Button58.TabIndex = 2
-        Me.Button58.Text = "Button 58"
+        Me.Button58.Text = "RAIN"
         '
         'Button59
         '
@@ -8159,7 +8295,7 @@ Partial Class Main
         Me.Button59.Name = "Button59"
         Me.Button59.Size = New System.Drawing.Size(150, 26)
         Me.Button59.TabIndex = 3
-        Me.Button59.Text = "Button 59"
+        Me.Button59.Text = "1/2 SM VIS"
         '
         'gbx6
         '
@@ -8171,7 +8307,7 @@ Partial Class Main
         Me.gbx6.Name = "gbx6"
         Me.gbx6.Size = New System.Drawing.Size(166, 150)
         Me.gbx6.TabIndex = 0
-        Me.gbx6.Text = "gbx 6"
+        Me.gbx6.Text = "PRESETS"
         '
         'cbxCAT
         '
@@ -8187,7 +8323,7 @@ Partial Class Main
         Me.Button126.Name = "Button126"
         Me.Button126.Size = New System.Drawing.Size(150, 26)
         Me.Button126.TabIndex = 2
-        Me.Button126.Text = "Button 126"
+        Me.Button126.Text = "RESET ENTRIES"
         '
         'Panel11
         '
@@ -8252,7 +8388,7 @@ Partial Class Main
         Me.TabPage47.Name = "TabPage47"
         Me.TabPage47.Size = New System.Drawing.Size(1180, 297)
         Me.TabPage47.TabIndex = 2
-        Me.TabPage47.Text = "Tab Page 47"
+        Me.TabPage47.Text = "PRESETS"
         '
         'ComboBox2
         '
@@ -8268,7 +8404,7 @@ Partial Class Main
         Me.Button124.Name = "Button124"
         Me.Button124.Size = New System.Drawing.Size(150, 26)
         Me.Button124.TabIndex = 1
-        Me.Button124.Text = "Button 124"
+        Me.Button124.Text = "SET RWY STATE"
         '
         'TabPage48
         '
@@ -8279,7 +8415,7 @@ Partial Class Main
         Me.TabPage48.Name = "TabPage48"
         Me.TabPage48.Size = New System.Drawing.Size(1180, 297)
         Me.TabPage48.TabIndex = 3
-        Me.TabPage48.Text = "Tab Page 48"
+        Me.TabPage48.Text = "RUNWAY STATE"
         '
         'TabControl13
         '
@@ -8301,7 +8437,7 @@ Partial Class Main
         Me.TabPage55.Name = "TabPage55"
         Me.TabPage55.Size = New System.Drawing.Size(1208, 741)
         Me.TabPage55.TabIndex = 1
-        Me.TabPage55.Text = "Tab Page 55"
+        Me.TabPage55.Text = "WEATHER"
         '
         'TextBox88
         '
@@ -8316,7 +8452,7 @@ Partial Class Main
         Me.Button173.Name = "Button173"
         Me.Button173.Size = New System.Drawing.Size(150, 26)
         Me.Button173.TabIndex = 1
-        Me.Button173.Text = "Button 173"
+        Me.Button173.Text = "GET"
         '
         'ComboBox14
         '
@@ -8332,7 +8468,7 @@ Partial Class Main
         Me.Button179.Name = "Button179"
         Me.Button179.Size = New System.Drawing.Size(150, 26)
         Me.Button179.TabIndex = 3
-        Me.Button179.Text = "Button 179"
+        Me.Button179.Text = "GET NEARBY"
         '
         'ProgressBar2
         '
@@ -8415,7 +8551,7 @@ Partial Class Main
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(1088, 380)
         Me.GroupBox3.TabIndex = 0
-        Me.GroupBox3.Text = "Group Box 3"
+        Me.GroupBox3.Text = "METAR DOWNLOAD"
         '
         'lblMETAR
         '
@@ -8461,7 +8597,7 @@ Partial Class Main
         Me.Button177.Name = "Button177"
         Me.Button177.Size = New System.Drawing.Size(150, 26)
         Me.Button177.TabIndex = 5
-        Me.Button177.Text = "Button 177"
+        Me.Button177.Text = "USE METAR"
         '
         'TextBox91
         '
@@ -8518,7 +8654,7 @@ Partial Class Main
         Me.GroupBox31.Name = "GroupBox31"
         Me.GroupBox31.Size = New System.Drawing.Size(1110, 146)
         Me.GroupBox31.TabIndex = 1
-        Me.GroupBox31.Text = "Group Box 31"
+        Me.GroupBox31.Text = "SELECTED METAR"
         '
         'TextBox90
         '
@@ -8533,7 +8669,7 @@ Partial Class Main
         Me.CheckBox130.Name = "CheckBox130"
         Me.CheckBox130.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox130.TabIndex = 1
-        Me.CheckBox130.Text = "Check Box 130"
+        Me.CheckBox130.Text = "SEND TO SIM"
         '
         'CheckBox131
         '
@@ -8541,7 +8677,7 @@ Partial Class Main
         Me.CheckBox131.Name = "CheckBox131"
         Me.CheckBox131.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox131.TabIndex = 2
-        Me.CheckBox131.Text = "Check Box 131"
+        Me.CheckBox131.Text = "SPEAK"
         '
         'Button178
         '
@@ -8549,7 +8685,7 @@ Partial Class Main
         Me.Button178.Name = "Button178"
         Me.Button178.Size = New System.Drawing.Size(150, 26)
         Me.Button178.TabIndex = 3
-        Me.Button178.Text = "Button 178"
+        Me.Button178.Text = "BRIEFING"
         '
         'cmbInstalled
         '
@@ -8582,7 +8718,7 @@ Partial Class Main
         Me.btnEnd.Name = "btnEnd"
         Me.btnEnd.Size = New System.Drawing.Size(150, 26)
         Me.btnEnd.TabIndex = 7
-        Me.btnEnd.Text = "End"
+        Me.btnEnd.Text = "STOP SPEECH"
         '
         'txtVoiceText2
         '
@@ -8653,7 +8789,7 @@ Partial Class Main
         Me.GroupBox18.Name = "GroupBox18"
         Me.GroupBox18.Size = New System.Drawing.Size(990, 185)
         Me.GroupBox18.TabIndex = 2
-        Me.GroupBox18.Text = "Group Box 18"
+        Me.GroupBox18.Text = "ATIS VOICE"
         '
         'TabPage56
         '
@@ -8665,7 +8801,7 @@ Partial Class Main
         Me.TabPage56.Name = "TabPage56"
         Me.TabPage56.Size = New System.Drawing.Size(1208, 741)
         Me.TabPage56.TabIndex = 2
-        Me.TabPage56.Text = "Tab Page 56"
+        Me.TabPage56.Text = "METAR / ATIS"
         '
         'TabControl15
         '
@@ -8705,7 +8841,7 @@ Partial Class Main
         Me.RadioButton14.Name = "RadioButton14"
         Me.RadioButton14.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton14.TabIndex = 0
-        Me.RadioButton14.Text = "Radio Button 14"
+        Me.RadioButton14.Text = "KG"
         '
         'RadioButton15
         '
@@ -8713,7 +8849,7 @@ Partial Class Main
         Me.RadioButton15.Name = "RadioButton15"
         Me.RadioButton15.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton15.TabIndex = 1
-        Me.RadioButton15.Text = "Radio Button 15"
+        Me.RadioButton15.Text = "LBS"
         '
         'RadioButton16
         '
@@ -8721,7 +8857,7 @@ Partial Class Main
         Me.RadioButton16.Name = "RadioButton16"
         Me.RadioButton16.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton16.TabIndex = 2
-        Me.RadioButton16.Text = "Radio Button 16"
+        Me.RadioButton16.Text = "GAL"
         '
         'TextBox55
         '
@@ -8877,7 +9013,7 @@ Partial Class Main
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(150, 26)
         Me.Button40.TabIndex = 20
-        Me.Button40.Text = "Button 40"
+        Me.Button40.Text = "LOAD FUEL"
         '
         'Button42
         '
@@ -8885,7 +9021,7 @@ Partial Class Main
         Me.Button42.Name = "Button42"
         Me.Button42.Size = New System.Drawing.Size(150, 26)
         Me.Button42.TabIndex = 21
-        Me.Button42.Text = "Button 42"
+        Me.Button42.Text = "SPLIT TOTAL"
         '
         'Button121
         '
@@ -8893,7 +9029,7 @@ Partial Class Main
         Me.Button121.Name = "Button121"
         Me.Button121.Size = New System.Drawing.Size(150, 26)
         Me.Button121.TabIndex = 22
-        Me.Button121.Text = "Button 121"
+        Me.Button121.Text = "LOAD TOTAL"
         '
         'Button148
         '
@@ -8901,7 +9037,7 @@ Partial Class Main
         Me.Button148.Name = "Button148"
         Me.Button148.Size = New System.Drawing.Size(150, 26)
         Me.Button148.TabIndex = 23
-        Me.Button148.Text = "Button 148"
+        Me.Button148.Text = "LOAD PLANNED"
         '
         'Button43
         '
@@ -8909,7 +9045,7 @@ Partial Class Main
         Me.Button43.Name = "Button43"
         Me.Button43.Size = New System.Drawing.Size(150, 26)
         Me.Button43.TabIndex = 24
-        Me.Button43.Text = "Button 43"
+        Me.Button43.Text = "FULL TANKS"
         '
         'Button44
         '
@@ -8917,7 +9053,7 @@ Partial Class Main
         Me.Button44.Name = "Button44"
         Me.Button44.Size = New System.Drawing.Size(150, 26)
         Me.Button44.TabIndex = 25
-        Me.Button44.Text = "Button 44"
+        Me.Button44.Text = "EMPTY TANKS"
         '
         'Button197
         '
@@ -8925,7 +9061,7 @@ Partial Class Main
         Me.Button197.Name = "Button197"
         Me.Button197.Size = New System.Drawing.Size(150, 26)
         Me.Button197.TabIndex = 26
-        Me.Button197.Text = "Button 197"
+        Me.Button197.Text = "FUEL 75%"
         '
         'Button198
         '
@@ -8933,7 +9069,7 @@ Partial Class Main
         Me.Button198.Name = "Button198"
         Me.Button198.Size = New System.Drawing.Size(150, 26)
         Me.Button198.TabIndex = 27
-        Me.Button198.Text = "Button 198"
+        Me.Button198.Text = "FUEL 25%"
         '
         'Button199
         '
@@ -8941,7 +9077,7 @@ Partial Class Main
         Me.Button199.Name = "Button199"
         Me.Button199.Size = New System.Drawing.Size(150, 26)
         Me.Button199.TabIndex = 28
-        Me.Button199.Text = "Button 199"
+        Me.Button199.Text = "FUEL 50%"
         '
         'Label100
         '
@@ -9220,7 +9356,7 @@ Partial Class Main
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(1208, 372)
         Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = "Tab Page 1"
+        Me.TabPage1.Text = "TANKS"
         '
         'radFUEL319
         '
@@ -9228,7 +9364,7 @@ Partial Class Main
         Me.radFUEL319.Name = "radFUEL319"
         Me.radFUEL319.Size = New System.Drawing.Size(190, 20)
         Me.radFUEL319.TabIndex = 0
-        Me.radFUEL319.Text = "FUEL319"
+        Me.radFUEL319.Text = "A319"
         '
         'radFUEL320
         '
@@ -9236,7 +9372,7 @@ Partial Class Main
         Me.radFUEL320.Name = "radFUEL320"
         Me.radFUEL320.Size = New System.Drawing.Size(190, 20)
         Me.radFUEL320.TabIndex = 1
-        Me.radFUEL320.Text = "FUEL320"
+        Me.radFUEL320.Text = "A320"
         '
         'radFUEL321
         '
@@ -9244,7 +9380,7 @@ Partial Class Main
         Me.radFUEL321.Name = "radFUEL321"
         Me.radFUEL321.Size = New System.Drawing.Size(190, 20)
         Me.radFUEL321.TabIndex = 2
-        Me.radFUEL321.Text = "FUEL321"
+        Me.radFUEL321.Text = "A321"
         '
         'cbxFUEL
         '
@@ -9506,7 +9642,7 @@ Partial Class Main
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(798, 205)
         Me.GroupBox10.TabIndex = 0
-        Me.GroupBox10.Text = "Group Box 10"
+        Me.GroupBox10.Text = "A32X FUEL"
         '
         'cbxFUELMACH
         '
@@ -9599,7 +9735,7 @@ Partial Class Main
         Me.Button41.Name = "Button41"
         Me.Button41.Size = New System.Drawing.Size(150, 26)
         Me.Button41.TabIndex = 12
-        Me.Button41.Text = "Button 41"
+        Me.Button41.Text = "CALCULATE"
         '
         'GroupBox19
         '
@@ -9621,7 +9757,7 @@ Partial Class Main
         Me.GroupBox19.Name = "GroupBox19"
         Me.GroupBox19.Size = New System.Drawing.Size(274, 211)
         Me.GroupBox19.TabIndex = 1
-        Me.GroupBox19.Text = "Group Box 19"
+        Me.GroupBox19.Text = "A32X WEIGHTS"
         '
         'Label155
         '
@@ -9641,7 +9777,7 @@ Partial Class Main
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Size = New System.Drawing.Size(1208, 372)
         Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = "Tab Page 2"
+        Me.TabPage2.Text = "A32X PLANNER"
         '
         'ComboBox9
         '
@@ -9784,7 +9920,7 @@ Partial Class Main
         Me.Button147.Name = "Button147"
         Me.Button147.Size = New System.Drawing.Size(150, 26)
         Me.Button147.TabIndex = 19
-        Me.Button147.Text = "Button 147"
+        Me.Button147.Text = "PLAN"
         '
         'Label262
         '
@@ -9886,7 +10022,7 @@ Partial Class Main
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(166, 126)
         Me.GroupBox8.TabIndex = 27
-        Me.GroupBox8.Text = "Group Box 8"
+        Me.GroupBox8.Text = "ZFW / CG"
         '
         'rd600
         '
@@ -9894,7 +10030,7 @@ Partial Class Main
         Me.rd600.Name = "rd600"
         Me.rd600.Size = New System.Drawing.Size(190, 20)
         Me.rd600.TabIndex = 0
-        Me.rd600.Text = "600"
+        Me.rd600.Text = "ATR 600"
         '
         'rd700
         '
@@ -9902,7 +10038,7 @@ Partial Class Main
         Me.rd700.Name = "rd700"
         Me.rd700.Size = New System.Drawing.Size(190, 20)
         Me.rd700.TabIndex = 1
-        Me.rd700.Text = "700"
+        Me.rd700.Text = "ATR 700"
         '
         'rd800
         '
@@ -9910,7 +10046,7 @@ Partial Class Main
         Me.rd800.Name = "rd800"
         Me.rd800.Size = New System.Drawing.Size(190, 20)
         Me.rd800.TabIndex = 2
-        Me.rd800.Text = "800"
+        Me.rd800.Text = "ATR 800"
         '
         'rd900
         '
@@ -9918,7 +10054,7 @@ Partial Class Main
         Me.rd900.Name = "rd900"
         Me.rd900.Size = New System.Drawing.Size(190, 20)
         Me.rd900.TabIndex = 3
-        Me.rd900.Text = "900"
+        Me.rd900.Text = "ATR 900"
         '
         'ComboBox3
         '
@@ -10033,7 +10169,7 @@ Partial Class Main
         Me.Button91.Name = "Button91"
         Me.Button91.Size = New System.Drawing.Size(150, 26)
         Me.Button91.TabIndex = 19
-        Me.Button91.Text = "Button 91"
+        Me.Button91.Text = "PLAN FUEL"
         '
         'Label186
         '
@@ -10049,7 +10185,7 @@ Partial Class Main
         Me.Button92.Name = "Button92"
         Me.Button92.Size = New System.Drawing.Size(150, 26)
         Me.Button92.TabIndex = 21
-        Me.Button92.Text = "Button 92"
+        Me.Button92.Text = "LOAD PLANNED FUEL"
         '
         'GroupBox30
         '
@@ -10080,7 +10216,7 @@ Partial Class Main
         Me.GroupBox30.Name = "GroupBox30"
         Me.GroupBox30.Size = New System.Drawing.Size(602, 191)
         Me.GroupBox30.TabIndex = 28
-        Me.GroupBox30.Text = "Group Box 30"
+        Me.GroupBox30.Text = "TURBOPROP PLANNER"
         '
         'Label178
         '
@@ -10298,7 +10434,7 @@ Partial Class Main
         Me.TabPage10.Name = "TabPage10"
         Me.TabPage10.Size = New System.Drawing.Size(1208, 372)
         Me.TabPage10.TabIndex = 2
-        Me.TabPage10.Text = "Tab Page 10"
+        Me.TabPage10.Text = "FUEL PLAN"
         '
         'txtPLstations
         '
@@ -10359,7 +10495,7 @@ Partial Class Main
         Me.Button169.Name = "Button169"
         Me.Button169.Size = New System.Drawing.Size(150, 26)
         Me.Button169.TabIndex = 7
-        Me.Button169.Text = "Button 169"
+        Me.Button169.Text = "SET PAYLOAD"
         '
         'Button170
         '
@@ -10367,7 +10503,7 @@ Partial Class Main
         Me.Button170.Name = "Button170"
         Me.Button170.Size = New System.Drawing.Size(150, 26)
         Me.Button170.TabIndex = 8
-        Me.Button170.Text = "Button 170"
+        Me.Button170.Text = "CALC CG"
         '
         'emptyWT
         '
@@ -10856,7 +10992,7 @@ Partial Class Main
         Me.TabPage15.Name = "TabPage15"
         Me.TabPage15.Size = New System.Drawing.Size(1208, 372)
         Me.TabPage15.TabIndex = 3
-        Me.TabPage15.Text = "Tab Page 15"
+        Me.TabPage15.Text = "PAYLOAD / W&B"
         '
         'TabControl2
         '
@@ -10908,7 +11044,7 @@ Partial Class Main
         Me.FUELLOAD.Location = New System.Drawing.Point(4, 22)
         Me.FUELLOAD.Name = "FUELLOAD"
         Me.FUELLOAD.TabIndex = 4
-        Me.FUELLOAD.Text = "FUELLOAD"
+        Me.FUELLOAD.Text = "FUEL & LOAD"
         '
         'lblDATA
         '
@@ -10947,7 +11083,7 @@ Partial Class Main
         Me.Button26.Name = "Button26"
         Me.Button26.Size = New System.Drawing.Size(150, 26)
         Me.Button26.TabIndex = 4
-        Me.Button26.Text = "Button 26"
+        Me.Button26.Text = "START LOG"
         '
         'Button25
         '
@@ -10956,7 +11092,7 @@ Partial Class Main
         Me.Button25.Name = "Button25"
         Me.Button25.Size = New System.Drawing.Size(150, 26)
         Me.Button25.TabIndex = 5
-        Me.Button25.Text = "Button 25"
+        Me.Button25.Text = "STOP LOG"
         '
         'Button29
         '
@@ -10964,7 +11100,7 @@ Partial Class Main
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New System.Drawing.Size(150, 26)
         Me.Button29.TabIndex = 6
-        Me.Button29.Text = "Button 29"
+        Me.Button29.Text = "LOAD DATA"
         '
         'Button28
         '
@@ -10972,7 +11108,7 @@ Partial Class Main
         Me.Button28.Name = "Button28"
         Me.Button28.Size = New System.Drawing.Size(150, 26)
         Me.Button28.TabIndex = 7
-        Me.Button28.Text = "Button 28"
+        Me.Button28.Text = "SAVE DATA"
         '
         'Button27
         '
@@ -10980,7 +11116,7 @@ Partial Class Main
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(150, 26)
         Me.Button27.TabIndex = 8
-        Me.Button27.Text = "Button 27"
+        Me.Button27.Text = "PLOT (TIME)"
         '
         'Button6
         '
@@ -10988,7 +11124,7 @@ Partial Class Main
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(150, 26)
         Me.Button6.TabIndex = 9
-        Me.Button6.Text = "Button 6"
+        Me.Button6.Text = "REPLAY ON/OFF"
         '
         'Button30
         '
@@ -10996,7 +11132,7 @@ Partial Class Main
         Me.Button30.Name = "Button30"
         Me.Button30.Size = New System.Drawing.Size(150, 26)
         Me.Button30.TabIndex = 10
-        Me.Button30.Text = "Button 30"
+        Me.Button30.Text = "PLOT 2"
         '
         'Button113
         '
@@ -11004,7 +11140,7 @@ Partial Class Main
         Me.Button113.Name = "Button113"
         Me.Button113.Size = New System.Drawing.Size(150, 26)
         Me.Button113.TabIndex = 11
-        Me.Button113.Text = "Button 113"
+        Me.Button113.Text = "PLOT (FORM 5)"
         '
         'Button114
         '
@@ -11012,7 +11148,7 @@ Partial Class Main
         Me.Button114.Name = "Button114"
         Me.Button114.Size = New System.Drawing.Size(150, 26)
         Me.Button114.TabIndex = 12
-        Me.Button114.Text = "Button 114"
+        Me.Button114.Text = "PLOT VS TIME"
         '
         'Button115
         '
@@ -11020,7 +11156,7 @@ Partial Class Main
         Me.Button115.Name = "Button115"
         Me.Button115.Size = New System.Drawing.Size(150, 26)
         Me.Button115.TabIndex = 13
-        Me.Button115.Text = "Button 115"
+        Me.Button115.Text = "PLOT VS DISTANCE"
         '
         'Button117
         '
@@ -11028,7 +11164,7 @@ Partial Class Main
         Me.Button117.Name = "Button117"
         Me.Button117.Size = New System.Drawing.Size(150, 26)
         Me.Button117.TabIndex = 14
-        Me.Button117.Text = "Button 117"
+        Me.Button117.Text = "EXPORT KML"
         '
         'PictureBox34
         '
@@ -11043,7 +11179,7 @@ Partial Class Main
         Me.Button171.Name = "Button171"
         Me.Button171.Size = New System.Drawing.Size(150, 26)
         Me.Button171.TabIndex = 16
-        Me.Button171.Text = "Button 171"
+        Me.Button171.Text = "FLIGHT DATA RECORDER"
         '
         'Button172
         '
@@ -11051,7 +11187,7 @@ Partial Class Main
         Me.Button172.Name = "Button172"
         Me.Button172.Size = New System.Drawing.Size(150, 26)
         Me.Button172.TabIndex = 17
-        Me.Button172.Text = "Button 172"
+        Me.Button172.Text = "RWY REFERENCE"
         '
         'PictureBox9
         '
@@ -11073,7 +11209,7 @@ Partial Class Main
         Me.cbWARNSOUND.Name = "cbWARNSOUND"
         Me.cbWARNSOUND.Size = New System.Drawing.Size(190, 20)
         Me.cbWARNSOUND.TabIndex = 20
-        Me.cbWARNSOUND.Text = "cb WARNSOUND"
+        Me.cbWARNSOUND.Text = "WARNING SOUND"
         '
         'clbVARS
         '
@@ -11090,7 +11226,7 @@ Partial Class Main
         Me.Button34.Name = "Button34"
         Me.Button34.Size = New System.Drawing.Size(150, 26)
         Me.Button34.TabIndex = 22
-        Me.Button34.Text = "Button 34"
+        Me.Button34.Text = "ALL / NONE"
         '
         'lbWARNINGS
         '
@@ -11106,7 +11242,7 @@ Partial Class Main
         Me.playbtn.Name = "playbtn"
         Me.playbtn.Size = New System.Drawing.Size(150, 26)
         Me.playbtn.TabIndex = 0
-        Me.playbtn.Text = "playbtn"
+        Me.playbtn.Text = "PLAY"
         '
         'pausebtn
         '
@@ -11115,7 +11251,7 @@ Partial Class Main
         Me.pausebtn.Name = "pausebtn"
         Me.pausebtn.Size = New System.Drawing.Size(150, 26)
         Me.pausebtn.TabIndex = 1
-        Me.pausebtn.Text = "pausebtn"
+        Me.pausebtn.Text = "PAUSE"
         '
         'Button146
         '
@@ -11124,7 +11260,7 @@ Partial Class Main
         Me.Button146.Name = "Button146"
         Me.Button146.Size = New System.Drawing.Size(150, 26)
         Me.Button146.TabIndex = 2
-        Me.Button146.Text = "Button 146"
+        Me.Button146.Text = "STOP"
         '
         'playbackSlide
         '
@@ -11156,7 +11292,7 @@ Partial Class Main
         Me.Button144.Name = "Button144"
         Me.Button144.Size = New System.Drawing.Size(150, 26)
         Me.Button144.TabIndex = 6
-        Me.Button144.Text = "Button 144"
+        Me.Button144.Text = "A (START)"
         '
         'Button143
         '
@@ -11165,7 +11301,7 @@ Partial Class Main
         Me.Button143.Name = "Button143"
         Me.Button143.Size = New System.Drawing.Size(150, 26)
         Me.Button143.TabIndex = 7
-        Me.Button143.Text = "Button 143"
+        Me.Button143.Text = "B (END)"
         '
         'Button145
         '
@@ -11174,7 +11310,7 @@ Partial Class Main
         Me.Button145.Name = "Button145"
         Me.Button145.Size = New System.Drawing.Size(150, 26)
         Me.Button145.TabIndex = 8
-        Me.Button145.Text = "Button 145"
+        Me.Button145.Text = "POSITION HERE"
         '
         'lblAUDIO
         '
@@ -11198,7 +11334,7 @@ Partial Class Main
         Me.CheckBox129.Name = "CheckBox129"
         Me.CheckBox129.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox129.TabIndex = 11
-        Me.CheckBox129.Text = "Check Box 129"
+        Me.CheckBox129.Text = "AUDIO WITH PLAYBACK"
         '
         'Label258
         '
@@ -11227,7 +11363,7 @@ Partial Class Main
         Me.playback.Name = "playback"
         Me.playback.Size = New System.Drawing.Size(732, 188)
         Me.playback.TabIndex = 24
-        Me.playback.Text = "playback"
+        Me.playback.Text = "PLAYBACK"
         '
         'Button123
         '
@@ -11235,7 +11371,7 @@ Partial Class Main
         Me.Button123.Name = "Button123"
         Me.Button123.Size = New System.Drawing.Size(150, 26)
         Me.Button123.TabIndex = 0
-        Me.Button123.Text = "Button 123"
+        Me.Button123.Text = "OPEN REALTIME KML"
         '
         'CheckBox111
         '
@@ -11243,7 +11379,7 @@ Partial Class Main
         Me.CheckBox111.Name = "CheckBox111"
         Me.CheckBox111.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox111.TabIndex = 1
-        Me.CheckBox111.Text = "Check Box 111"
+        Me.CheckBox111.Text = "REALTIME GOOGLE EARTH"
         '
         'Button31
         '
@@ -11251,7 +11387,7 @@ Partial Class Main
         Me.Button31.Name = "Button31"
         Me.Button31.Size = New System.Drawing.Size(150, 26)
         Me.Button31.TabIndex = 2
-        Me.Button31.Text = "Button 31"
+        Me.Button31.Text = "MAC LIST"
         '
         'GroupBox32
         '
@@ -11262,7 +11398,7 @@ Partial Class Main
         Me.GroupBox32.Name = "GroupBox32"
         Me.GroupBox32.Size = New System.Drawing.Size(206, 112)
         Me.GroupBox32.TabIndex = 25
-        Me.GroupBox32.Text = "Group Box 32"
+        Me.GroupBox32.Text = "PLOTS / GOOGLE EARTH"
         '
         'TextBox93
         '
@@ -11277,7 +11413,7 @@ Partial Class Main
         Me.Button181.Name = "Button181"
         Me.Button181.Size = New System.Drawing.Size(150, 26)
         Me.Button181.TabIndex = 1
-        Me.Button181.Text = "Button 181"
+        Me.Button181.Text = "FIND PHASES"
         '
         'Button182
         '
@@ -11285,7 +11421,7 @@ Partial Class Main
         Me.Button182.Name = "Button182"
         Me.Button182.Size = New System.Drawing.Size(150, 26)
         Me.Button182.TabIndex = 2
-        Me.Button182.Text = "Button 182"
+        Me.Button182.Text = "ALL / NONE"
         '
         'CheckedListBox1
         '
@@ -11369,7 +11505,7 @@ Partial Class Main
         Me.TabPage35.Name = "TabPage35"
         Me.TabPage35.Size = New System.Drawing.Size(1208, 204)
         Me.TabPage35.TabIndex = 0
-        Me.TabPage35.Text = "Tab Page 35"
+        Me.TabPage35.Text = "TAXI"
         '
         'TextBox95
         '
@@ -11395,7 +11531,7 @@ Partial Class Main
         Me.TabPage36.Name = "TabPage36"
         Me.TabPage36.Size = New System.Drawing.Size(1208, 204)
         Me.TabPage36.TabIndex = 1
-        Me.TabPage36.Text = "Tab Page 36"
+        Me.TabPage36.Text = "CLIMB"
         '
         'TextBox97
         '
@@ -11421,7 +11557,7 @@ Partial Class Main
         Me.TabPage37.Name = "TabPage37"
         Me.TabPage37.Size = New System.Drawing.Size(1208, 204)
         Me.TabPage37.TabIndex = 2
-        Me.TabPage37.Text = "Tab Page 37"
+        Me.TabPage37.Text = "CRUISE"
         '
         'TextBox100
         '
@@ -11456,7 +11592,7 @@ Partial Class Main
         Me.TabPage38.Name = "TabPage38"
         Me.TabPage38.Size = New System.Drawing.Size(1208, 204)
         Me.TabPage38.TabIndex = 3
-        Me.TabPage38.Text = "Tab Page 38"
+        Me.TabPage38.Text = "DESCENT"
         '
         'TabControl11
         '
@@ -11627,7 +11763,7 @@ Partial Class Main
         Me.DATA_RECORDER.Location = New System.Drawing.Point(4, 22)
         Me.DATA_RECORDER.Name = "DATA_RECORDER"
         Me.DATA_RECORDER.TabIndex = 5
-        Me.DATA_RECORDER.Text = "DATA_RECORDER"
+        Me.DATA_RECORDER.Text = "DATA RECORDER"
         '
         'chkFAIL
         '
@@ -11636,7 +11772,7 @@ Partial Class Main
         Me.chkFAIL.Name = "chkFAIL"
         Me.chkFAIL.Size = New System.Drawing.Size(190, 20)
         Me.chkFAIL.TabIndex = 0
-        Me.chkFAIL.Text = "FAIL"
+        Me.chkFAIL.Text = "FAILURES ARMED"
         '
         'chkRECOV
         '
@@ -11644,7 +11780,7 @@ Partial Class Main
         Me.chkRECOV.Name = "chkRECOV"
         Me.chkRECOV.Size = New System.Drawing.Size(190, 20)
         Me.chkRECOV.TabIndex = 1
-        Me.chkRECOV.Text = "RECOV"
+        Me.chkRECOV.Text = "NOT RECOVERABLE"
         '
         'Label293
         '
@@ -11660,7 +11796,7 @@ Partial Class Main
         Me.Button48.Name = "Button48"
         Me.Button48.Size = New System.Drawing.Size(150, 26)
         Me.Button48.TabIndex = 3
-        Me.Button48.Text = "Button 48"
+        Me.Button48.Text = "CLEAR ALL FAILURES"
         '
         'RadioButton8
         '
@@ -11668,20 +11804,20 @@ Partial Class Main
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "Radio Button 8"
+        Me.RadioButton8.Text = "NO TIMER"
         '
         'RadioButton9
         '
-        Me.RadioButton9.Location = New System.Drawing.Point(206, 20)
+        Me.RadioButton9.Location = New System.Drawing.Point(8, 46)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton9.TabIndex = 1
-        Me.RadioButton9.Text = "Radio Button 9"
+        Me.RadioButton9.Text = "TIMER"
         '
         'cbxTIMER
         '
         Me.cbxTIMER.Items.AddRange(New Object() {"30", "60", "120", "180", "300", "600", "900"})
-        Me.cbxTIMER.Location = New System.Drawing.Point(8, 46)
+        Me.cbxTIMER.Location = New System.Drawing.Point(8, 72)
         Me.cbxTIMER.Name = "cbxTIMER"
         Me.cbxTIMER.Size = New System.Drawing.Size(140, 21)
         Me.cbxTIMER.TabIndex = 2
@@ -11689,7 +11825,7 @@ Partial Class Main
         '
         'txtTIMER
         '
-        Me.txtTIMER.Location = New System.Drawing.Point(156, 46)
+        Me.txtTIMER.Location = New System.Drawing.Point(8, 99)
         Me.txtTIMER.Name = "txtTIMER"
         Me.txtTIMER.Size = New System.Drawing.Size(110, 20)
         Me.txtTIMER.TabIndex = 3
@@ -11697,27 +11833,19 @@ Partial Class Main
         '
         'btnSTARTTIMER
         '
-        Me.btnSTARTTIMER.Location = New System.Drawing.Point(8, 73)
+        Me.btnSTARTTIMER.Location = New System.Drawing.Point(8, 125)
         Me.btnSTARTTIMER.Name = "btnSTARTTIMER"
         Me.btnSTARTTIMER.Size = New System.Drawing.Size(150, 26)
         Me.btnSTARTTIMER.TabIndex = 4
-        Me.btnSTARTTIMER.Text = "STARTTIMER"
+        Me.btnSTARTTIMER.Text = "START TIMER"
         '
         'Button46
         '
-        Me.Button46.Location = New System.Drawing.Point(166, 73)
+        Me.Button46.Location = New System.Drawing.Point(8, 157)
         Me.Button46.Name = "Button46"
         Me.Button46.Size = New System.Drawing.Size(150, 26)
         Me.Button46.TabIndex = 5
-        Me.Button46.Text = "Button 46"
-        '
-        'Label180
-        '
-        Me.Label180.Location = New System.Drawing.Point(8, 105)
-        Me.Label180.Name = "Label180"
-        Me.Label180.Size = New System.Drawing.Size(150, 20)
-        Me.Label180.TabIndex = 6
-        Me.Label180.Text = "---"
+        Me.Button46.Text = "STOP TIMER"
         '
         'GroupBox25
         '
@@ -11727,12 +11855,11 @@ Partial Class Main
         Me.GroupBox25.Controls.Add(Me.txtTIMER)
         Me.GroupBox25.Controls.Add(Me.btnSTARTTIMER)
         Me.GroupBox25.Controls.Add(Me.Button46)
-        Me.GroupBox25.Controls.Add(Me.Label180)
-        Me.GroupBox25.Location = New System.Drawing.Point(6, 38)
+        Me.GroupBox25.Location = New System.Drawing.Point(868, 6)
         Me.GroupBox25.Name = "GroupBox25"
-        Me.GroupBox25.Size = New System.Drawing.Size(404, 133)
+        Me.GroupBox25.Size = New System.Drawing.Size(206, 191)
         Me.GroupBox25.TabIndex = 4
-        Me.GroupBox25.Text = "Group Box 25"
+        Me.GroupBox25.Text = "TIMED FAILURE"
         '
         'RadioButton10
         '
@@ -11740,7 +11867,7 @@ Partial Class Main
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton10.TabIndex = 0
-        Me.RadioButton10.Text = "Radio Button 10"
+        Me.RadioButton10.Text = "FT MSL"
         '
         'RadioButton11
         '
@@ -11748,7 +11875,7 @@ Partial Class Main
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton11.TabIndex = 1
-        Me.RadioButton11.Text = "Radio Button 11"
+        Me.RadioButton11.Text = "KTS"
         '
         'TextBox33
         '
@@ -11771,7 +11898,7 @@ Partial Class Main
         Me.CheckBox113.Name = "CheckBox113"
         Me.CheckBox113.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox113.TabIndex = 4
-        Me.CheckBox113.Text = "Check Box 113"
+        Me.CheckBox113.Text =  or ABOVE
         '
         'CheckBox124
         '
@@ -11779,54 +11906,62 @@ Partial Class Main
         Me.CheckBox124.Name = "CheckBox124"
         Me.CheckBox124.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox124.TabIndex = 5
-        Me.CheckBox124.Text = "Check Box 124"
+        Me.CheckBox124.Text = "ARMED"
+        '
+        'Label180
+        '
+        Me.Label180.Location = New System.Drawing.Point(8, 98)
+        Me.Label180.Name = "Label180"
+        Me.Label180.Size = New System.Drawing.Size(150, 20)
+        Me.Label180.TabIndex = 6
+        Me.Label180.Text = "---"
         '
         'Label214
         '
-        Me.Label214.Location = New System.Drawing.Point(8, 98)
+        Me.Label214.Location = New System.Drawing.Point(166, 98)
         Me.Label214.Name = "Label214"
         Me.Label214.Size = New System.Drawing.Size(150, 20)
-        Me.Label214.TabIndex = 6
+        Me.Label214.TabIndex = 7
         Me.Label214.Text = "---"
         '
         'Label215
         '
-        Me.Label215.Location = New System.Drawing.Point(166, 98)
+        Me.Label215.Location = New System.Drawing.Point(8, 124)
         Me.Label215.Name = "Label215"
         Me.Label215.Size = New System.Drawing.Size(150, 20)
-        Me.Label215.TabIndex = 7
+        Me.Label215.TabIndex = 8
         Me.Label215.Text = "---"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(8, 124)
+        Me.Label218.Location = New System.Drawing.Point(166, 124)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(150, 20)
-        Me.Label218.TabIndex = 8
+        Me.Label218.TabIndex = 9
         Me.Label218.Text = "---"
         '
         'Label219
         '
-        Me.Label219.Location = New System.Drawing.Point(166, 124)
+        Me.Label219.Location = New System.Drawing.Point(8, 150)
         Me.Label219.Name = "Label219"
         Me.Label219.Size = New System.Drawing.Size(150, 20)
-        Me.Label219.TabIndex = 9
+        Me.Label219.TabIndex = 10
         Me.Label219.Text = "---"
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(8, 150)
+        Me.Label216.Location = New System.Drawing.Point(166, 150)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(150, 20)
-        Me.Label216.TabIndex = 10
+        Me.Label216.TabIndex = 11
         Me.Label216.Text = "---"
         '
         'Label217
         '
-        Me.Label217.Location = New System.Drawing.Point(166, 150)
+        Me.Label217.Location = New System.Drawing.Point(8, 176)
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(150, 20)
-        Me.Label217.TabIndex = 11
+        Me.Label217.TabIndex = 12
         Me.Label217.Text = "---"
         '
         'GroupBox26
@@ -11837,17 +11972,18 @@ Partial Class Main
         Me.GroupBox26.Controls.Add(Me.lblunits)
         Me.GroupBox26.Controls.Add(Me.CheckBox113)
         Me.GroupBox26.Controls.Add(Me.CheckBox124)
+        Me.GroupBox26.Controls.Add(Me.Label180)
         Me.GroupBox26.Controls.Add(Me.Label214)
         Me.GroupBox26.Controls.Add(Me.Label215)
         Me.GroupBox26.Controls.Add(Me.Label218)
         Me.GroupBox26.Controls.Add(Me.Label219)
         Me.GroupBox26.Controls.Add(Me.Label216)
         Me.GroupBox26.Controls.Add(Me.Label217)
-        Me.GroupBox26.Location = New System.Drawing.Point(418, 38)
+        Me.GroupBox26.Location = New System.Drawing.Point(6, 203)
         Me.GroupBox26.Name = "GroupBox26"
-        Me.GroupBox26.Size = New System.Drawing.Size(404, 178)
+        Me.GroupBox26.Size = New System.Drawing.Size(404, 204)
         Me.GroupBox26.TabIndex = 5
-        Me.GroupBox26.Text = "Group Box 26"
+        Me.GroupBox26.Text = "SPEED / ALTITUDE TRIGGER"
         '
         'CheckBox52
         '
@@ -11855,7 +11991,7 @@ Partial Class Main
         Me.CheckBox52.Name = "CheckBox52"
         Me.CheckBox52.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox52.TabIndex = 0
-        Me.CheckBox52.Text = "Check Box 52"
+        Me.CheckBox52.Text = "FAIL 52"
         '
         'CheckBox53
         '
@@ -11863,7 +11999,7 @@ Partial Class Main
         Me.CheckBox53.Name = "CheckBox53"
         Me.CheckBox53.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox53.TabIndex = 1
-        Me.CheckBox53.Text = "Check Box 53"
+        Me.CheckBox53.Text = "FAIL 53"
         '
         'Button62
         '
@@ -11871,18 +12007,18 @@ Partial Class Main
         Me.Button62.Name = "Button62"
         Me.Button62.Size = New System.Drawing.Size(150, 26)
         Me.Button62.TabIndex = 2
-        Me.Button62.Text = "Button 62"
+        Me.Button62.Text = "RESET"
         '
         'GroupBox27
         '
         Me.GroupBox27.Controls.Add(Me.CheckBox52)
         Me.GroupBox27.Controls.Add(Me.CheckBox53)
         Me.GroupBox27.Controls.Add(Me.Button62)
-        Me.GroupBox27.Location = New System.Drawing.Point(830, 38)
+        Me.GroupBox27.Location = New System.Drawing.Point(418, 203)
         Me.GroupBox27.Name = "GroupBox27"
         Me.GroupBox27.Size = New System.Drawing.Size(206, 106)
         Me.GroupBox27.TabIndex = 6
-        Me.GroupBox27.Text = "Group Box 27"
+        Me.GroupBox27.Text = "B737 OTHER"
         '
         'CheckBox105
         '
@@ -11890,7 +12026,7 @@ Partial Class Main
         Me.CheckBox105.Name = "CheckBox105"
         Me.CheckBox105.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox105.TabIndex = 0
-        Me.CheckBox105.Text = "Check Box 105"
+        Me.CheckBox105.Text = "FAIL 105"
         '
         'CheckBox106
         '
@@ -11898,7 +12034,7 @@ Partial Class Main
         Me.CheckBox106.Name = "CheckBox106"
         Me.CheckBox106.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox106.TabIndex = 1
-        Me.CheckBox106.Text = "Check Box 106"
+        Me.CheckBox106.Text = "FAIL 106"
         '
         'CheckBox108
         '
@@ -11906,7 +12042,7 @@ Partial Class Main
         Me.CheckBox108.Name = "CheckBox108"
         Me.CheckBox108.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox108.TabIndex = 2
-        Me.CheckBox108.Text = "Check Box 108"
+        Me.CheckBox108.Text = "FAIL 108"
         '
         'Button88
         '
@@ -11914,7 +12050,7 @@ Partial Class Main
         Me.Button88.Name = "Button88"
         Me.Button88.Size = New System.Drawing.Size(150, 26)
         Me.Button88.TabIndex = 3
-        Me.Button88.Text = "Button 88"
+        Me.Button88.Text = "RESET"
         '
         'CheckBox112
         '
@@ -11922,7 +12058,7 @@ Partial Class Main
         Me.CheckBox112.Name = "CheckBox112"
         Me.CheckBox112.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox112.TabIndex = 4
-        Me.CheckBox112.Text = "Check Box 112"
+        Me.CheckBox112.Text = "FAIL 112"
         '
         'CheckBox114
         '
@@ -11930,7 +12066,7 @@ Partial Class Main
         Me.CheckBox114.Name = "CheckBox114"
         Me.CheckBox114.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox114.TabIndex = 5
-        Me.CheckBox114.Text = "Check Box 114"
+        Me.CheckBox114.Text = "FAIL 114"
         '
         'CheckBox115
         '
@@ -11938,7 +12074,7 @@ Partial Class Main
         Me.CheckBox115.Name = "CheckBox115"
         Me.CheckBox115.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox115.TabIndex = 6
-        Me.CheckBox115.Text = "Check Box 115"
+        Me.CheckBox115.Text = "FAIL 115"
         '
         'CheckBox116
         '
@@ -11946,7 +12082,7 @@ Partial Class Main
         Me.CheckBox116.Name = "CheckBox116"
         Me.CheckBox116.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox116.TabIndex = 7
-        Me.CheckBox116.Text = "Check Box 116"
+        Me.CheckBox116.Text = "FAIL 116"
         '
         'Button89
         '
@@ -11954,7 +12090,7 @@ Partial Class Main
         Me.Button89.Name = "Button89"
         Me.Button89.Size = New System.Drawing.Size(150, 26)
         Me.Button89.TabIndex = 8
-        Me.Button89.Text = "Button 89"
+        Me.Button89.Text = "RESET"
         '
         'GroupBox28
         '
@@ -11967,11 +12103,11 @@ Partial Class Main
         Me.GroupBox28.Controls.Add(Me.CheckBox115)
         Me.GroupBox28.Controls.Add(Me.CheckBox116)
         Me.GroupBox28.Controls.Add(Me.Button89)
-        Me.GroupBox28.Location = New System.Drawing.Point(6, 222)
+        Me.GroupBox28.Location = New System.Drawing.Point(632, 203)
         Me.GroupBox28.Name = "GroupBox28"
         Me.GroupBox28.Size = New System.Drawing.Size(404, 164)
         Me.GroupBox28.TabIndex = 7
-        Me.GroupBox28.Text = "Group Box 28"
+        Me.GroupBox28.Text = "A320 OTHER"
         '
         'CheckBox19
         '
@@ -11979,7 +12115,7 @@ Partial Class Main
         Me.CheckBox19.Name = "CheckBox19"
         Me.CheckBox19.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox19.TabIndex = 0
-        Me.CheckBox19.Text = "Check Box 19"
+        Me.CheckBox19.Text = "FAIL 19"
         '
         'CheckBox20
         '
@@ -11987,7 +12123,7 @@ Partial Class Main
         Me.CheckBox20.Name = "CheckBox20"
         Me.CheckBox20.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox20.TabIndex = 1
-        Me.CheckBox20.Text = "Check Box 20"
+        Me.CheckBox20.Text = "FAIL 20"
         '
         'CheckBox21
         '
@@ -11995,7 +12131,7 @@ Partial Class Main
         Me.CheckBox21.Name = "CheckBox21"
         Me.CheckBox21.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox21.TabIndex = 2
-        Me.CheckBox21.Text = "Check Box 21"
+        Me.CheckBox21.Text = "FAIL 21"
         '
         'CheckBox23
         '
@@ -12003,7 +12139,7 @@ Partial Class Main
         Me.CheckBox23.Name = "CheckBox23"
         Me.CheckBox23.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox23.TabIndex = 3
-        Me.CheckBox23.Text = "Check Box 23"
+        Me.CheckBox23.Text = "FAIL 23"
         '
         'CheckBox24
         '
@@ -12011,7 +12147,7 @@ Partial Class Main
         Me.CheckBox24.Name = "CheckBox24"
         Me.CheckBox24.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox24.TabIndex = 4
-        Me.CheckBox24.Text = "Check Box 24"
+        Me.CheckBox24.Text = "FAIL 24"
         '
         'CheckBox25
         '
@@ -12019,7 +12155,7 @@ Partial Class Main
         Me.CheckBox25.Name = "CheckBox25"
         Me.CheckBox25.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox25.TabIndex = 5
-        Me.CheckBox25.Text = "Check Box 25"
+        Me.CheckBox25.Text = "FAIL 25"
         '
         'CheckBox22
         '
@@ -12027,7 +12163,7 @@ Partial Class Main
         Me.CheckBox22.Name = "CheckBox22"
         Me.CheckBox22.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox22.TabIndex = 6
-        Me.CheckBox22.Text = "Check Box 22"
+        Me.CheckBox22.Text = "FAIL 22"
         '
         'CheckBox26
         '
@@ -12035,7 +12171,7 @@ Partial Class Main
         Me.CheckBox26.Name = "CheckBox26"
         Me.CheckBox26.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox26.TabIndex = 7
-        Me.CheckBox26.Text = "Check Box 26"
+        Me.CheckBox26.Text = "FAIL 26"
         '
         'tbELEV
         '
@@ -12070,7 +12206,7 @@ Partial Class Main
         Me.Button45.Name = "Button45"
         Me.Button45.Size = New System.Drawing.Size(150, 26)
         Me.Button45.TabIndex = 11
-        Me.Button45.Text = "Button 45"
+        Me.Button45.Text = "RESET SURFACES"
         '
         'gbxCTRL
         '
@@ -12086,11 +12222,11 @@ Partial Class Main
         Me.gbxCTRL.Controls.Add(Me.tbALIERONS)
         Me.gbxCTRL.Controls.Add(Me.tbRUDDER)
         Me.gbxCTRL.Controls.Add(Me.Button45)
-        Me.gbxCTRL.Location = New System.Drawing.Point(418, 222)
+        Me.gbxCTRL.Location = New System.Drawing.Point(6, 413)
         Me.gbxCTRL.Name = "gbxCTRL"
         Me.gbxCTRL.Size = New System.Drawing.Size(404, 228)
         Me.gbxCTRL.TabIndex = 8
-        Me.gbxCTRL.Text = "gbx CTRL"
+        Me.gbxCTRL.Text = "FLIGHT CONTROLS"
         '
         'CheckBox45
         '
@@ -12098,7 +12234,7 @@ Partial Class Main
         Me.CheckBox45.Name = "CheckBox45"
         Me.CheckBox45.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox45.TabIndex = 0
-        Me.CheckBox45.Text = "Check Box 45"
+        Me.CheckBox45.Text = "FAIL 45"
         '
         'CheckBox46
         '
@@ -12106,7 +12242,7 @@ Partial Class Main
         Me.CheckBox46.Name = "CheckBox46"
         Me.CheckBox46.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox46.TabIndex = 1
-        Me.CheckBox46.Text = "Check Box 46"
+        Me.CheckBox46.Text = "FAIL 46"
         '
         'CheckBox117
         '
@@ -12114,7 +12250,7 @@ Partial Class Main
         Me.CheckBox117.Name = "CheckBox117"
         Me.CheckBox117.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox117.TabIndex = 2
-        Me.CheckBox117.Text = "Check Box 117"
+        Me.CheckBox117.Text = "FAIL 117"
         '
         'CheckBox118
         '
@@ -12122,7 +12258,7 @@ Partial Class Main
         Me.CheckBox118.Name = "CheckBox118"
         Me.CheckBox118.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox118.TabIndex = 3
-        Me.CheckBox118.Text = "Check Box 118"
+        Me.CheckBox118.Text = "FAIL 118"
         '
         'CheckBox119
         '
@@ -12130,7 +12266,7 @@ Partial Class Main
         Me.CheckBox119.Name = "CheckBox119"
         Me.CheckBox119.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox119.TabIndex = 4
-        Me.CheckBox119.Text = "Check Box 119"
+        Me.CheckBox119.Text = "FAIL 119"
         '
         'CheckBox120
         '
@@ -12138,7 +12274,7 @@ Partial Class Main
         Me.CheckBox120.Name = "CheckBox120"
         Me.CheckBox120.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox120.TabIndex = 5
-        Me.CheckBox120.Text = "Check Box 120"
+        Me.CheckBox120.Text = "FAIL 120"
         '
         'CheckBox121
         '
@@ -12146,7 +12282,7 @@ Partial Class Main
         Me.CheckBox121.Name = "CheckBox121"
         Me.CheckBox121.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox121.TabIndex = 6
-        Me.CheckBox121.Text = "Check Box 121"
+        Me.CheckBox121.Text = "FAIL 121"
         '
         'CheckBox122
         '
@@ -12154,7 +12290,7 @@ Partial Class Main
         Me.CheckBox122.Name = "CheckBox122"
         Me.CheckBox122.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox122.TabIndex = 7
-        Me.CheckBox122.Text = "Check Box 122"
+        Me.CheckBox122.Text = "FAIL 122"
         '
         'CheckBox123
         '
@@ -12162,7 +12298,7 @@ Partial Class Main
         Me.CheckBox123.Name = "CheckBox123"
         Me.CheckBox123.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox123.TabIndex = 8
-        Me.CheckBox123.Text = "Check Box 123"
+        Me.CheckBox123.Text = "FAIL 123"
         '
         'Button47
         '
@@ -12170,7 +12306,7 @@ Partial Class Main
         Me.Button47.Name = "Button47"
         Me.Button47.Size = New System.Drawing.Size(150, 26)
         Me.Button47.TabIndex = 9
-        Me.Button47.Text = "Button 47"
+        Me.Button47.Text = "RESET"
         '
         'Label212
         '
@@ -12202,11 +12338,11 @@ Partial Class Main
         Me.gbxCONTROL.Controls.Add(Me.Button47)
         Me.gbxCONTROL.Controls.Add(Me.Label212)
         Me.gbxCONTROL.Controls.Add(Me.Label213)
-        Me.gbxCONTROL.Location = New System.Drawing.Point(6, 456)
+        Me.gbxCONTROL.Location = New System.Drawing.Point(418, 413)
         Me.gbxCONTROL.Name = "gbxCONTROL"
         Me.gbxCONTROL.Size = New System.Drawing.Size(404, 184)
         Me.gbxCONTROL.TabIndex = 9
-        Me.gbxCONTROL.Text = "gbx CONTROL"
+        Me.gbxCONTROL.Text = "FUEL VALVES / THROTTLE / FIRE"
         '
         'CheckBox4
         '
@@ -12302,7 +12438,7 @@ Partial Class Main
         Me.Button49.Name = "Button49"
         Me.Button49.Size = New System.Drawing.Size(150, 26)
         Me.Button49.TabIndex = 11
-        Me.Button49.Text = "Button 49"
+        Me.Button49.Text = "RESET"
         '
         'Button53
         '
@@ -12310,7 +12446,7 @@ Partial Class Main
         Me.Button53.Name = "Button53"
         Me.Button53.Size = New System.Drawing.Size(150, 26)
         Me.Button53.TabIndex = 12
-        Me.Button53.Text = "Button 53"
+        Me.Button53.Text = "AUTO START 737"
         '
         'gbxELEC
         '
@@ -12327,11 +12463,11 @@ Partial Class Main
         Me.gbxELEC.Controls.Add(Me.CheckBox14)
         Me.gbxELEC.Controls.Add(Me.Button49)
         Me.gbxELEC.Controls.Add(Me.Button53)
-        Me.gbxELEC.Location = New System.Drawing.Point(418, 456)
+        Me.gbxELEC.Location = New System.Drawing.Point(6, 647)
         Me.gbxELEC.Name = "gbxELEC"
         Me.gbxELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxELEC.TabIndex = 10
-        Me.gbxELEC.Text = "gbx ELEC"
+        Me.gbxELEC.Text = "ELECTRICAL"
         '
         'CheckBox50
         '
@@ -12339,7 +12475,7 @@ Partial Class Main
         Me.CheckBox50.Name = "CheckBox50"
         Me.CheckBox50.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox50.TabIndex = 0
-        Me.CheckBox50.Text = "Check Box 50"
+        Me.CheckBox50.Text = "FAIL 50"
         '
         'CheckBox51
         '
@@ -12347,7 +12483,7 @@ Partial Class Main
         Me.CheckBox51.Name = "CheckBox51"
         Me.CheckBox51.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox51.TabIndex = 1
-        Me.CheckBox51.Text = "Check Box 51"
+        Me.CheckBox51.Text = "FAIL 51"
         '
         'CheckBox54
         '
@@ -12355,7 +12491,7 @@ Partial Class Main
         Me.CheckBox54.Name = "CheckBox54"
         Me.CheckBox54.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox54.TabIndex = 2
-        Me.CheckBox54.Text = "Check Box 54"
+        Me.CheckBox54.Text = "FAIL 54"
         '
         'CheckBox55
         '
@@ -12363,7 +12499,7 @@ Partial Class Main
         Me.CheckBox55.Name = "CheckBox55"
         Me.CheckBox55.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox55.TabIndex = 3
-        Me.CheckBox55.Text = "Check Box 55"
+        Me.CheckBox55.Text = "FAIL 55"
         '
         'CheckBox56
         '
@@ -12371,7 +12507,7 @@ Partial Class Main
         Me.CheckBox56.Name = "CheckBox56"
         Me.CheckBox56.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox56.TabIndex = 4
-        Me.CheckBox56.Text = "Check Box 56"
+        Me.CheckBox56.Text = "FAIL 56"
         '
         'CheckBox57
         '
@@ -12379,7 +12515,7 @@ Partial Class Main
         Me.CheckBox57.Name = "CheckBox57"
         Me.CheckBox57.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox57.TabIndex = 5
-        Me.CheckBox57.Text = "Check Box 57"
+        Me.CheckBox57.Text = "FAIL 57"
         '
         'CheckBox58
         '
@@ -12387,7 +12523,7 @@ Partial Class Main
         Me.CheckBox58.Name = "CheckBox58"
         Me.CheckBox58.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox58.TabIndex = 6
-        Me.CheckBox58.Text = "Check Box 58"
+        Me.CheckBox58.Text = "FAIL 58"
         '
         'CheckBox59
         '
@@ -12395,7 +12531,7 @@ Partial Class Main
         Me.CheckBox59.Name = "CheckBox59"
         Me.CheckBox59.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox59.TabIndex = 7
-        Me.CheckBox59.Text = "Check Box 59"
+        Me.CheckBox59.Text = "FAIL 59"
         '
         'CheckBox60
         '
@@ -12403,7 +12539,7 @@ Partial Class Main
         Me.CheckBox60.Name = "CheckBox60"
         Me.CheckBox60.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox60.TabIndex = 8
-        Me.CheckBox60.Text = "Check Box 60"
+        Me.CheckBox60.Text = "FAIL 60"
         '
         'CheckBox61
         '
@@ -12411,7 +12547,7 @@ Partial Class Main
         Me.CheckBox61.Name = "CheckBox61"
         Me.CheckBox61.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox61.TabIndex = 9
-        Me.CheckBox61.Text = "Check Box 61"
+        Me.CheckBox61.Text = "FAIL 61"
         '
         'CheckBox62
         '
@@ -12419,7 +12555,7 @@ Partial Class Main
         Me.CheckBox62.Name = "CheckBox62"
         Me.CheckBox62.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox62.TabIndex = 10
-        Me.CheckBox62.Text = "Check Box 62"
+        Me.CheckBox62.Text = "FAIL 62"
         '
         'CheckBox63
         '
@@ -12427,7 +12563,7 @@ Partial Class Main
         Me.CheckBox63.Name = "CheckBox63"
         Me.CheckBox63.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox63.TabIndex = 11
-        Me.CheckBox63.Text = "Check Box 63"
+        Me.CheckBox63.Text = "FAIL 63"
         '
         'CheckBox64
         '
@@ -12435,7 +12571,7 @@ Partial Class Main
         Me.CheckBox64.Name = "CheckBox64"
         Me.CheckBox64.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox64.TabIndex = 12
-        Me.CheckBox64.Text = "Check Box 64"
+        Me.CheckBox64.Text = "FAIL 64"
         '
         'CheckBox65
         '
@@ -12443,7 +12579,7 @@ Partial Class Main
         Me.CheckBox65.Name = "CheckBox65"
         Me.CheckBox65.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox65.TabIndex = 13
-        Me.CheckBox65.Text = "Check Box 65"
+        Me.CheckBox65.Text = "FAIL 65"
         '
         'CheckBox66
         '
@@ -12451,7 +12587,7 @@ Partial Class Main
         Me.CheckBox66.Name = "CheckBox66"
         Me.CheckBox66.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox66.TabIndex = 14
-        Me.CheckBox66.Text = "Check Box 66"
+        Me.CheckBox66.Text = "FAIL 66"
         '
         'CheckBox67
         '
@@ -12459,7 +12595,7 @@ Partial Class Main
         Me.CheckBox67.Name = "CheckBox67"
         Me.CheckBox67.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox67.TabIndex = 15
-        Me.CheckBox67.Text = "Check Box 67"
+        Me.CheckBox67.Text = "FAIL 67"
         '
         'Button63
         '
@@ -12467,7 +12603,7 @@ Partial Class Main
         Me.Button63.Name = "Button63"
         Me.Button63.Size = New System.Drawing.Size(150, 26)
         Me.Button63.TabIndex = 16
-        Me.Button63.Text = "Button 63"
+        Me.Button63.Text = "RESET"
         '
         'txtOUTLK
         '
@@ -12496,11 +12632,11 @@ Partial Class Main
         Me.gbxPANELFAIL.Controls.Add(Me.CheckBox67)
         Me.gbxPANELFAIL.Controls.Add(Me.Button63)
         Me.gbxPANELFAIL.Controls.Add(Me.txtOUTLK)
-        Me.gbxPANELFAIL.Location = New System.Drawing.Point(6, 678)
+        Me.gbxPANELFAIL.Location = New System.Drawing.Point(418, 647)
         Me.gbxPANELFAIL.Name = "gbxPANELFAIL"
         Me.gbxPANELFAIL.Size = New System.Drawing.Size(602, 184)
         Me.gbxPANELFAIL.TabIndex = 11
-        Me.gbxPANELFAIL.Text = "gbx PANELFAIL"
+        Me.gbxPANELFAIL.Text = "INSTRUMENTS"
         '
         'CheckBox27
         '
@@ -12516,7 +12652,7 @@ Partial Class Main
         Me.CheckBox28.Name = "CheckBox28"
         Me.CheckBox28.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox28.TabIndex = 1
-        Me.CheckBox28.Text = "Check Box 28"
+        Me.CheckBox28.Text = "FAIL 28"
         '
         'CheckBox29
         '
@@ -12524,7 +12660,7 @@ Partial Class Main
         Me.CheckBox29.Name = "CheckBox29"
         Me.CheckBox29.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox29.TabIndex = 2
-        Me.CheckBox29.Text = "Check Box 29"
+        Me.CheckBox29.Text = "FAIL 29"
         '
         'CheckBox30
         '
@@ -12540,7 +12676,7 @@ Partial Class Main
         Me.CheckBox31.Name = "CheckBox31"
         Me.CheckBox31.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox31.TabIndex = 4
-        Me.CheckBox31.Text = "Check Box 31"
+        Me.CheckBox31.Text = "FAIL 31"
         '
         'CheckBox41
         '
@@ -12564,7 +12700,7 @@ Partial Class Main
         Me.CheckBox43.Name = "CheckBox43"
         Me.CheckBox43.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox43.TabIndex = 7
-        Me.CheckBox43.Text = "Check Box 43"
+        Me.CheckBox43.Text = "FAIL 43"
         '
         'Button50
         '
@@ -12572,7 +12708,7 @@ Partial Class Main
         Me.Button50.Name = "Button50"
         Me.Button50.Size = New System.Drawing.Size(150, 26)
         Me.Button50.TabIndex = 8
-        Me.Button50.Text = "Button 50"
+        Me.Button50.Text = "RESET"
         '
         'gbxHYD
         '
@@ -12585,11 +12721,11 @@ Partial Class Main
         Me.gbxHYD.Controls.Add(Me.CheckBox42)
         Me.gbxHYD.Controls.Add(Me.CheckBox43)
         Me.gbxHYD.Controls.Add(Me.Button50)
-        Me.gbxHYD.Location = New System.Drawing.Point(616, 678)
+        Me.gbxHYD.Location = New System.Drawing.Point(6, 869)
         Me.gbxHYD.Name = "gbxHYD"
         Me.gbxHYD.Size = New System.Drawing.Size(404, 158)
         Me.gbxHYD.TabIndex = 12
-        Me.gbxHYD.Text = "gbx HYD"
+        Me.gbxHYD.Text = "B737 HYDRAULICS"
         '
         'CheckBox32
         '
@@ -12597,7 +12733,7 @@ Partial Class Main
         Me.CheckBox32.Name = "CheckBox32"
         Me.CheckBox32.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox32.TabIndex = 0
-        Me.CheckBox32.Text = "Check Box 32"
+        Me.CheckBox32.Text = "FAIL 32"
         '
         'CheckBox33
         '
@@ -12605,7 +12741,7 @@ Partial Class Main
         Me.CheckBox33.Name = "CheckBox33"
         Me.CheckBox33.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox33.TabIndex = 1
-        Me.CheckBox33.Text = "Check Box 33"
+        Me.CheckBox33.Text = "FAIL 33"
         '
         'CheckBox34
         '
@@ -12613,7 +12749,7 @@ Partial Class Main
         Me.CheckBox34.Name = "CheckBox34"
         Me.CheckBox34.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox34.TabIndex = 2
-        Me.CheckBox34.Text = "Check Box 34"
+        Me.CheckBox34.Text = "FAIL 34"
         '
         'CheckBox35
         '
@@ -12621,7 +12757,7 @@ Partial Class Main
         Me.CheckBox35.Name = "CheckBox35"
         Me.CheckBox35.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox35.TabIndex = 3
-        Me.CheckBox35.Text = "Check Box 35"
+        Me.CheckBox35.Text = "FAIL 35"
         '
         'CheckBox36
         '
@@ -12629,7 +12765,7 @@ Partial Class Main
         Me.CheckBox36.Name = "CheckBox36"
         Me.CheckBox36.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox36.TabIndex = 4
-        Me.CheckBox36.Text = "Check Box 36"
+        Me.CheckBox36.Text = "FAIL 36"
         '
         'CheckBox37
         '
@@ -12637,7 +12773,7 @@ Partial Class Main
         Me.CheckBox37.Name = "CheckBox37"
         Me.CheckBox37.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox37.TabIndex = 5
-        Me.CheckBox37.Text = "Check Box 37"
+        Me.CheckBox37.Text = "FAIL 37"
         '
         'CheckBox47
         '
@@ -12645,7 +12781,7 @@ Partial Class Main
         Me.CheckBox47.Name = "CheckBox47"
         Me.CheckBox47.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox47.TabIndex = 6
-        Me.CheckBox47.Text = "Check Box 47"
+        Me.CheckBox47.Text = "FAIL 47"
         '
         'CheckBox48
         '
@@ -12653,7 +12789,7 @@ Partial Class Main
         Me.CheckBox48.Name = "CheckBox48"
         Me.CheckBox48.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox48.TabIndex = 7
-        Me.CheckBox48.Text = "Check Box 48"
+        Me.CheckBox48.Text = "FAIL 48"
         '
         'CheckBox49
         '
@@ -12661,7 +12797,7 @@ Partial Class Main
         Me.CheckBox49.Name = "CheckBox49"
         Me.CheckBox49.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox49.TabIndex = 8
-        Me.CheckBox49.Text = "Check Box 49"
+        Me.CheckBox49.Text = "FAIL 49"
         '
         'Button51
         '
@@ -12669,7 +12805,7 @@ Partial Class Main
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(150, 26)
         Me.Button51.TabIndex = 9
-        Me.Button51.Text = "Button 51"
+        Me.Button51.Text = "RESET"
         '
         'gbxFUEL
         '
@@ -12683,11 +12819,11 @@ Partial Class Main
         Me.gbxFUEL.Controls.Add(Me.CheckBox48)
         Me.gbxFUEL.Controls.Add(Me.CheckBox49)
         Me.gbxFUEL.Controls.Add(Me.Button51)
-        Me.gbxFUEL.Location = New System.Drawing.Point(6, 868)
+        Me.gbxFUEL.Location = New System.Drawing.Point(418, 869)
         Me.gbxFUEL.Name = "gbxFUEL"
         Me.gbxFUEL.Size = New System.Drawing.Size(404, 158)
         Me.gbxFUEL.TabIndex = 13
-        Me.gbxFUEL.Text = "gbx FUEL"
+        Me.gbxFUEL.Text = "B737 FUEL"
         '
         'CheckBox38
         '
@@ -12695,7 +12831,7 @@ Partial Class Main
         Me.CheckBox38.Name = "CheckBox38"
         Me.CheckBox38.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox38.TabIndex = 0
-        Me.CheckBox38.Text = "Check Box 38"
+        Me.CheckBox38.Text = "FAIL 38"
         '
         'CheckBox39
         '
@@ -12703,7 +12839,7 @@ Partial Class Main
         Me.CheckBox39.Name = "CheckBox39"
         Me.CheckBox39.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox39.TabIndex = 1
-        Me.CheckBox39.Text = "Check Box 39"
+        Me.CheckBox39.Text = "FAIL 39"
         '
         'CheckBox40
         '
@@ -12711,7 +12847,7 @@ Partial Class Main
         Me.CheckBox40.Name = "CheckBox40"
         Me.CheckBox40.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox40.TabIndex = 2
-        Me.CheckBox40.Text = "Check Box 40"
+        Me.CheckBox40.Text = "FAIL 40"
         '
         'CheckBox44
         '
@@ -12719,7 +12855,7 @@ Partial Class Main
         Me.CheckBox44.Name = "CheckBox44"
         Me.CheckBox44.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox44.TabIndex = 3
-        Me.CheckBox44.Text = "Check Box 44"
+        Me.CheckBox44.Text = "FAIL 44"
         '
         'Button52
         '
@@ -12727,7 +12863,7 @@ Partial Class Main
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(150, 26)
         Me.Button52.TabIndex = 4
-        Me.Button52.Text = "Button 52"
+        Me.Button52.Text = "RESET"
         '
         'gbxAIRCOND
         '
@@ -12736,11 +12872,11 @@ Partial Class Main
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox40)
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox44)
         Me.gbxAIRCOND.Controls.Add(Me.Button52)
-        Me.gbxAIRCOND.Location = New System.Drawing.Point(418, 868)
+        Me.gbxAIRCOND.Location = New System.Drawing.Point(830, 869)
         Me.gbxAIRCOND.Name = "gbxAIRCOND"
         Me.gbxAIRCOND.Size = New System.Drawing.Size(206, 158)
         Me.gbxAIRCOND.TabIndex = 14
-        Me.gbxAIRCOND.Text = "gbx AIRCOND"
+        Me.gbxAIRCOND.Text = "B737 AIR COND"
         '
         'CheckBox94
         '
@@ -12748,7 +12884,7 @@ Partial Class Main
         Me.CheckBox94.Name = "CheckBox94"
         Me.CheckBox94.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox94.TabIndex = 0
-        Me.CheckBox94.Text = "Check Box 94"
+        Me.CheckBox94.Text = "FAIL 94"
         '
         'CheckBox95
         '
@@ -12756,7 +12892,7 @@ Partial Class Main
         Me.CheckBox95.Name = "CheckBox95"
         Me.CheckBox95.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox95.TabIndex = 1
-        Me.CheckBox95.Text = "Check Box 95"
+        Me.CheckBox95.Text = "FAIL 95"
         '
         'Button86
         '
@@ -12764,7 +12900,7 @@ Partial Class Main
         Me.Button86.Name = "Button86"
         Me.Button86.Size = New System.Drawing.Size(150, 26)
         Me.Button86.TabIndex = 2
-        Me.Button86.Text = "Button 86"
+        Me.Button86.Text = "RESET"
         '
         'CheckBox96
         '
@@ -12772,7 +12908,7 @@ Partial Class Main
         Me.CheckBox96.Name = "CheckBox96"
         Me.CheckBox96.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox96.TabIndex = 3
-        Me.CheckBox96.Text = "Check Box 96"
+        Me.CheckBox96.Text = "FAIL 96"
         '
         'CheckBox97
         '
@@ -12780,7 +12916,7 @@ Partial Class Main
         Me.CheckBox97.Name = "CheckBox97"
         Me.CheckBox97.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox97.TabIndex = 4
-        Me.CheckBox97.Text = "Check Box 97"
+        Me.CheckBox97.Text = "FAIL 97"
         '
         'CheckBox98
         '
@@ -12788,7 +12924,7 @@ Partial Class Main
         Me.CheckBox98.Name = "CheckBox98"
         Me.CheckBox98.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox98.TabIndex = 5
-        Me.CheckBox98.Text = "Check Box 98"
+        Me.CheckBox98.Text = "FAIL 98"
         '
         'CheckBox99
         '
@@ -12796,7 +12932,7 @@ Partial Class Main
         Me.CheckBox99.Name = "CheckBox99"
         Me.CheckBox99.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox99.TabIndex = 6
-        Me.CheckBox99.Text = "Check Box 99"
+        Me.CheckBox99.Text = "FAIL 99"
         '
         'CheckBox100
         '
@@ -12804,7 +12940,7 @@ Partial Class Main
         Me.CheckBox100.Name = "CheckBox100"
         Me.CheckBox100.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox100.TabIndex = 7
-        Me.CheckBox100.Text = "Check Box 100"
+        Me.CheckBox100.Text = "FAIL 100"
         '
         'CheckBox101
         '
@@ -12812,7 +12948,7 @@ Partial Class Main
         Me.CheckBox101.Name = "CheckBox101"
         Me.CheckBox101.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox101.TabIndex = 8
-        Me.CheckBox101.Text = "Check Box 101"
+        Me.CheckBox101.Text = "FAIL 101"
         '
         'CheckBox102
         '
@@ -12820,7 +12956,7 @@ Partial Class Main
         Me.CheckBox102.Name = "CheckBox102"
         Me.CheckBox102.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox102.TabIndex = 9
-        Me.CheckBox102.Text = "Check Box 102"
+        Me.CheckBox102.Text = "FAIL 102"
         '
         'CheckBox103
         '
@@ -12828,7 +12964,7 @@ Partial Class Main
         Me.CheckBox103.Name = "CheckBox103"
         Me.CheckBox103.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox103.TabIndex = 10
-        Me.CheckBox103.Text = "Check Box 103"
+        Me.CheckBox103.Text = "FAIL 103"
         '
         'CheckBox104
         '
@@ -12836,7 +12972,7 @@ Partial Class Main
         Me.CheckBox104.Name = "CheckBox104"
         Me.CheckBox104.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox104.TabIndex = 11
-        Me.CheckBox104.Text = "Check Box 104"
+        Me.CheckBox104.Text = "FAIL 104"
         '
         'Button87
         '
@@ -12844,7 +12980,7 @@ Partial Class Main
         Me.Button87.Name = "Button87"
         Me.Button87.Size = New System.Drawing.Size(150, 26)
         Me.Button87.TabIndex = 12
-        Me.Button87.Text = "Button 87"
+        Me.Button87.Text = "RESET"
         '
         'gbxPMELEC
         '
@@ -12861,11 +12997,11 @@ Partial Class Main
         Me.gbxPMELEC.Controls.Add(Me.CheckBox103)
         Me.gbxPMELEC.Controls.Add(Me.CheckBox104)
         Me.gbxPMELEC.Controls.Add(Me.Button87)
-        Me.gbxPMELEC.Location = New System.Drawing.Point(632, 868)
+        Me.gbxPMELEC.Location = New System.Drawing.Point(6, 1033)
         Me.gbxPMELEC.Name = "gbxPMELEC"
         Me.gbxPMELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxPMELEC.TabIndex = 15
-        Me.gbxPMELEC.Text = "gbx PMELEC"
+        Me.gbxPMELEC.Text = "A320 ELEC / HYD"
         '
         'ComboBox1
         '
@@ -12947,13 +13083,13 @@ Partial Class Main
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.Size = New System.Drawing.Size(1208, 1076)
         Me.TabPage6.TabIndex = 0
-        Me.TabPage6.Text = "Tab Page 6"
+        Me.TabPage6.Text = "SYSTEM DIAGRAMS"
         '
         'TabControl3
         '
         Me.TabControl3.Controls.Add(Me.TabPage6)
         Me.TabControl3.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
-        Me.TabControl3.Location = New System.Drawing.Point(6, 1090)
+        Me.TabControl3.Location = New System.Drawing.Point(6, 1255)
         Me.TabControl3.Name = "TabControl3"
         Me.TabControl3.Size = New System.Drawing.Size(1216, 1102)
         Me.TabControl3.TabIndex = 16
@@ -12989,7 +13125,7 @@ Partial Class Main
         Me.Button112.Name = "Button112"
         Me.Button112.Size = New System.Drawing.Size(150, 26)
         Me.Button112.TabIndex = 0
-        Me.Button112.Text = "Button 112"
+        Me.Button112.Text = "DISCONNECT"
         '
         'Button116
         '
@@ -12997,7 +13133,7 @@ Partial Class Main
         Me.Button116.Name = "Button116"
         Me.Button116.Size = New System.Drawing.Size(150, 26)
         Me.Button116.TabIndex = 1
-        Me.Button116.Text = "Button 116"
+        Me.Button116.Text = "CONTROL 65752"
         '
         'PictureBox16
         '
@@ -13012,7 +13148,7 @@ Partial Class Main
         Me.Button64.Name = "Button64"
         Me.Button64.Size = New System.Drawing.Size(150, 26)
         Me.Button64.TabIndex = 0
-        Me.Button64.Text = "Button 64"
+        Me.Button64.Text = "CONTROL 65567"
         '
         'Button65
         '
@@ -13020,7 +13156,7 @@ Partial Class Main
         Me.Button65.Name = "Button65"
         Me.Button65.Size = New System.Drawing.Size(150, 26)
         Me.Button65.TabIndex = 1
-        Me.Button65.Text = "Button 65"
+        Me.Button65.Text = "CONTROL 65676"
         '
         'Button66
         '
@@ -13028,7 +13164,7 @@ Partial Class Main
         Me.Button66.Name = "Button66"
         Me.Button66.Size = New System.Drawing.Size(150, 26)
         Me.Button66.TabIndex = 2
-        Me.Button66.Text = "Button 66"
+        Me.Button66.Text = "CONTROL 65680"
         '
         'Button67
         '
@@ -13036,7 +13172,7 @@ Partial Class Main
         Me.Button67.Name = "Button67"
         Me.Button67.Size = New System.Drawing.Size(150, 26)
         Me.Button67.TabIndex = 3
-        Me.Button67.Text = "Button 67"
+        Me.Button67.Text = "CONTROL 65678"
         '
         'Button68
         '
@@ -13044,7 +13180,7 @@ Partial Class Main
         Me.Button68.Name = "Button68"
         Me.Button68.Size = New System.Drawing.Size(150, 26)
         Me.Button68.TabIndex = 4
-        Me.Button68.Text = "Button 68"
+        Me.Button68.Text = "CONTROL 65674"
         '
         'Button69
         '
@@ -13052,7 +13188,7 @@ Partial Class Main
         Me.Button69.Name = "Button69"
         Me.Button69.Size = New System.Drawing.Size(150, 26)
         Me.Button69.TabIndex = 5
-        Me.Button69.Text = "Button 69"
+        Me.Button69.Text = "CONTROL 65677"
         '
         'Button70
         '
@@ -13060,7 +13196,7 @@ Partial Class Main
         Me.Button70.Name = "Button70"
         Me.Button70.Size = New System.Drawing.Size(150, 26)
         Me.Button70.TabIndex = 6
-        Me.Button70.Text = "Button 70"
+        Me.Button70.Text = "CONTROL 65675"
         '
         'GroupBox20
         '
@@ -13075,7 +13211,7 @@ Partial Class Main
         Me.GroupBox20.Name = "GroupBox20"
         Me.GroupBox20.Size = New System.Drawing.Size(324, 150)
         Me.GroupBox20.TabIndex = 3
-        Me.GroupBox20.Text = "Group Box 20"
+        Me.GroupBox20.Text = "KEYS 1"
         '
         'Button71
         '
@@ -13083,7 +13219,7 @@ Partial Class Main
         Me.Button71.Name = "Button71"
         Me.Button71.Size = New System.Drawing.Size(150, 26)
         Me.Button71.TabIndex = 0
-        Me.Button71.Text = "Button 71"
+        Me.Button71.Text = "CONTROL 65681"
         '
         'Button72
         '
@@ -13091,7 +13227,7 @@ Partial Class Main
         Me.Button72.Name = "Button72"
         Me.Button72.Size = New System.Drawing.Size(150, 26)
         Me.Button72.TabIndex = 1
-        Me.Button72.Text = "Button 72"
+        Me.Button72.Text = "CONTROL 65679"
         '
         'Button73
         '
@@ -13099,7 +13235,7 @@ Partial Class Main
         Me.Button73.Name = "Button73"
         Me.Button73.Size = New System.Drawing.Size(150, 26)
         Me.Button73.TabIndex = 2
-        Me.Button73.Text = "Button 73"
+        Me.Button73.Text = "CONTROL 65655"
         '
         'Button74
         '
@@ -13107,7 +13243,7 @@ Partial Class Main
         Me.Button74.Name = "Button74"
         Me.Button74.Size = New System.Drawing.Size(150, 26)
         Me.Button74.TabIndex = 3
-        Me.Button74.Text = "Button 74"
+        Me.Button74.Text = "CONTROL 65755"
         '
         'Button75
         '
@@ -13115,7 +13251,7 @@ Partial Class Main
         Me.Button75.Name = "Button75"
         Me.Button75.Size = New System.Drawing.Size(150, 26)
         Me.Button75.TabIndex = 4
-        Me.Button75.Text = "Button 75"
+        Me.Button75.Text = "CONTROL 65754"
         '
         'Button76
         '
@@ -13123,7 +13259,7 @@ Partial Class Main
         Me.Button76.Name = "Button76"
         Me.Button76.Size = New System.Drawing.Size(150, 26)
         Me.Button76.TabIndex = 5
-        Me.Button76.Text = "Button 76"
+        Me.Button76.Text = "CONTROL 65656"
         '
         'GroupBox21
         '
@@ -13137,7 +13273,7 @@ Partial Class Main
         Me.GroupBox21.Name = "GroupBox21"
         Me.GroupBox21.Size = New System.Drawing.Size(166, 214)
         Me.GroupBox21.TabIndex = 4
-        Me.GroupBox21.Text = "Group Box 21"
+        Me.GroupBox21.Text = "KEYS 2"
         '
         'Button77
         '
@@ -13145,7 +13281,7 @@ Partial Class Main
         Me.Button77.Name = "Button77"
         Me.Button77.Size = New System.Drawing.Size(150, 26)
         Me.Button77.TabIndex = 0
-        Me.Button77.Text = "Button 77"
+        Me.Button77.Text = "CONTROL 65734"
         '
         'Button78
         '
@@ -13153,7 +13289,7 @@ Partial Class Main
         Me.Button78.Name = "Button78"
         Me.Button78.Size = New System.Drawing.Size(150, 26)
         Me.Button78.TabIndex = 1
-        Me.Button78.Text = "Button 78"
+        Me.Button78.Text = "CONTROL 65735"
         '
         'Button79
         '
@@ -13161,7 +13297,7 @@ Partial Class Main
         Me.Button79.Name = "Button79"
         Me.Button79.Size = New System.Drawing.Size(150, 26)
         Me.Button79.TabIndex = 2
-        Me.Button79.Text = "Button 79"
+        Me.Button79.Text = "CONTROL 65789"
         '
         'Button80
         '
@@ -13169,7 +13305,7 @@ Partial Class Main
         Me.Button80.Name = "Button80"
         Me.Button80.Size = New System.Drawing.Size(150, 26)
         Me.Button80.TabIndex = 3
-        Me.Button80.Text = "Button 80"
+        Me.Button80.Text = "CONTROL 65790"
         '
         'txtSIMRATE
         '
@@ -13189,7 +13325,7 @@ Partial Class Main
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(166, 176)
         Me.GroupBox22.TabIndex = 5
-        Me.GroupBox22.Text = "Group Box 22"
+        Me.GroupBox22.Text = "SIM RATE"
         '
         'Button90
         '
@@ -13197,7 +13333,7 @@ Partial Class Main
         Me.Button90.Name = "Button90"
         Me.Button90.Size = New System.Drawing.Size(150, 26)
         Me.Button90.TabIndex = 0
-        Me.Button90.Text = "Button 90"
+        Me.Button90.Text = "CONTROL 65591"
         '
         'Button149
         '
@@ -13205,7 +13341,7 @@ Partial Class Main
         Me.Button149.Name = "Button149"
         Me.Button149.Size = New System.Drawing.Size(150, 26)
         Me.Button149.TabIndex = 1
-        Me.Button149.Text = "Button 149"
+        Me.Button149.Text = "CONTROL 66063"
         '
         'Button150
         '
@@ -13213,7 +13349,7 @@ Partial Class Main
         Me.Button150.Name = "Button150"
         Me.Button150.Size = New System.Drawing.Size(150, 26)
         Me.Button150.TabIndex = 2
-        Me.Button150.Text = "Button 150"
+        Me.Button150.Text = "CONTROL 66062"
         '
         'Button94
         '
@@ -13221,7 +13357,7 @@ Partial Class Main
         Me.Button94.Name = "Button94"
         Me.Button94.Size = New System.Drawing.Size(150, 26)
         Me.Button94.TabIndex = 3
-        Me.Button94.Text = "Button 94"
+        Me.Button94.Text = "CONTROL 65744"
         '
         'Button95
         '
@@ -13229,7 +13365,7 @@ Partial Class Main
         Me.Button95.Name = "Button95"
         Me.Button95.Size = New System.Drawing.Size(150, 26)
         Me.Button95.TabIndex = 4
-        Me.Button95.Text = "Button 95"
+        Me.Button95.Text = "CONTROL 65741"
         '
         'Button96
         '
@@ -13237,7 +13373,7 @@ Partial Class Main
         Me.Button96.Name = "Button96"
         Me.Button96.Size = New System.Drawing.Size(150, 26)
         Me.Button96.TabIndex = 5
-        Me.Button96.Text = "Button 96"
+        Me.Button96.Text = "CONTROL 65743"
         '
         'Button97
         '
@@ -13245,7 +13381,7 @@ Partial Class Main
         Me.Button97.Name = "Button97"
         Me.Button97.Size = New System.Drawing.Size(150, 26)
         Me.Button97.TabIndex = 6
-        Me.Button97.Text = "Button 97"
+        Me.Button97.Text = "CONTROL 65739"
         '
         'Button98
         '
@@ -13253,7 +13389,7 @@ Partial Class Main
         Me.Button98.Name = "Button98"
         Me.Button98.Size = New System.Drawing.Size(150, 26)
         Me.Button98.TabIndex = 7
-        Me.Button98.Text = "Button 98"
+        Me.Button98.Text = "CONTROL 65745"
         '
         'Button99
         '
@@ -13261,7 +13397,7 @@ Partial Class Main
         Me.Button99.Name = "Button99"
         Me.Button99.Size = New System.Drawing.Size(150, 26)
         Me.Button99.TabIndex = 8
-        Me.Button99.Text = "Button 99"
+        Me.Button99.Text = "CONTROL 65746"
         '
         'Button102
         '
@@ -13269,7 +13405,7 @@ Partial Class Main
         Me.Button102.Name = "Button102"
         Me.Button102.Size = New System.Drawing.Size(150, 26)
         Me.Button102.TabIndex = 9
-        Me.Button102.Text = "Button 102"
+        Me.Button102.Text = "CONTROL 65557"
         '
         'GroupBox23
         '
@@ -13287,7 +13423,7 @@ Partial Class Main
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(324, 182)
         Me.GroupBox23.TabIndex = 6
-        Me.GroupBox23.Text = "Group Box 23"
+        Me.GroupBox23.Text = "KEYS 3"
         '
         'txtIR
         '
@@ -13311,7 +13447,7 @@ Partial Class Main
         Me.gbxIR.Name = "gbxIR"
         Me.gbxIR.Size = New System.Drawing.Size(126, 102)
         Me.gbxIR.TabIndex = 7
-        Me.gbxIR.Text = "gbx IR"
+        Me.gbxIR.Text = "IR ALIGN"
         '
         'Button152
         '
@@ -13319,7 +13455,7 @@ Partial Class Main
         Me.Button152.Name = "Button152"
         Me.Button152.Size = New System.Drawing.Size(150, 26)
         Me.Button152.TabIndex = 0
-        Me.Button152.Text = "Button 152"
+        Me.Button152.Text = "CONTROL 66153"
         '
         'Button153
         '
@@ -13327,7 +13463,7 @@ Partial Class Main
         Me.Button153.Name = "Button153"
         Me.Button153.Size = New System.Drawing.Size(150, 26)
         Me.Button153.TabIndex = 1
-        Me.Button153.Text = "Button 153"
+        Me.Button153.Text = "CONTROL 65598"
         '
         'Button154
         '
@@ -13335,7 +13471,7 @@ Partial Class Main
         Me.Button154.Name = "Button154"
         Me.Button154.Size = New System.Drawing.Size(150, 26)
         Me.Button154.TabIndex = 2
-        Me.Button154.Text = "Button 154"
+        Me.Button154.Text = "CONTROL 65602"
         '
         'Button155
         '
@@ -13343,7 +13479,7 @@ Partial Class Main
         Me.Button155.Name = "Button155"
         Me.Button155.Size = New System.Drawing.Size(150, 26)
         Me.Button155.TabIndex = 3
-        Me.Button155.Text = "Button 155"
+        Me.Button155.Text = "CONTROL 65596"
         '
         'Button156
         '
@@ -13351,7 +13487,7 @@ Partial Class Main
         Me.Button156.Name = "Button156"
         Me.Button156.Size = New System.Drawing.Size(150, 26)
         Me.Button156.TabIndex = 4
-        Me.Button156.Text = "Button 156"
+        Me.Button156.Text = "CONTROL 65604"
         '
         'Button157
         '
@@ -13359,7 +13495,7 @@ Partial Class Main
         Me.Button157.Name = "Button157"
         Me.Button157.Size = New System.Drawing.Size(150, 26)
         Me.Button157.TabIndex = 5
-        Me.Button157.Text = "Button 157"
+        Me.Button157.Text = "CONTROL 65772"
         '
         'Button158
         '
@@ -13367,7 +13503,7 @@ Partial Class Main
         Me.Button158.Name = "Button158"
         Me.Button158.Size = New System.Drawing.Size(150, 26)
         Me.Button158.TabIndex = 6
-        Me.Button158.Text = "Button 158"
+        Me.Button158.Text = "CONTROL 65768"
         '
         'Button159
         '
@@ -13375,7 +13511,7 @@ Partial Class Main
         Me.Button159.Name = "Button159"
         Me.Button159.Size = New System.Drawing.Size(150, 26)
         Me.Button159.TabIndex = 7
-        Me.Button159.Text = "Button 159"
+        Me.Button159.Text = "CONTROL 65771"
         '
         'Button160
         '
@@ -13383,7 +13519,7 @@ Partial Class Main
         Me.Button160.Name = "Button160"
         Me.Button160.Size = New System.Drawing.Size(150, 26)
         Me.Button160.TabIndex = 8
-        Me.Button160.Text = "Button 160"
+        Me.Button160.Text = "CONTROL 65769"
         '
         'Button161
         '
@@ -13391,7 +13527,7 @@ Partial Class Main
         Me.Button161.Name = "Button161"
         Me.Button161.Size = New System.Drawing.Size(150, 26)
         Me.Button161.TabIndex = 9
-        Me.Button161.Text = "Button 161"
+        Me.Button161.Text = "CONTROL 65778"
         '
         'Button162
         '
@@ -13399,7 +13535,7 @@ Partial Class Main
         Me.Button162.Name = "Button162"
         Me.Button162.Size = New System.Drawing.Size(150, 26)
         Me.Button162.TabIndex = 10
-        Me.Button162.Text = "Button 162"
+        Me.Button162.Text = "CONTROL 65774"
         '
         'Button163
         '
@@ -13407,7 +13543,7 @@ Partial Class Main
         Me.Button163.Name = "Button163"
         Me.Button163.Size = New System.Drawing.Size(150, 26)
         Me.Button163.TabIndex = 11
-        Me.Button163.Text = "Button 163"
+        Me.Button163.Text = "CONTROL 65777"
         '
         'Button164
         '
@@ -13415,7 +13551,7 @@ Partial Class Main
         Me.Button164.Name = "Button164"
         Me.Button164.Size = New System.Drawing.Size(150, 26)
         Me.Button164.TabIndex = 12
-        Me.Button164.Text = "Button 164"
+        Me.Button164.Text = "CONTROL 65775"
         '
         'Button165
         '
@@ -13423,7 +13559,7 @@ Partial Class Main
         Me.Button165.Name = "Button165"
         Me.Button165.Size = New System.Drawing.Size(150, 26)
         Me.Button165.TabIndex = 13
-        Me.Button165.Text = "Button 165"
+        Me.Button165.Text = "CONTROL 65603"
         '
         'Button166
         '
@@ -13431,7 +13567,7 @@ Partial Class Main
         Me.Button166.Name = "Button166"
         Me.Button166.Size = New System.Drawing.Size(150, 26)
         Me.Button166.TabIndex = 14
-        Me.Button166.Text = "Button 166"
+        Me.Button166.Text = "CONTROL 65595"
         '
         'Button167
         '
@@ -13439,7 +13575,7 @@ Partial Class Main
         Me.Button167.Name = "Button167"
         Me.Button167.Size = New System.Drawing.Size(150, 26)
         Me.Button167.TabIndex = 15
-        Me.Button167.Text = "Button 167"
+        Me.Button167.Text = "CONTROL 65758"
         '
         'Button168
         '
@@ -13447,7 +13583,7 @@ Partial Class Main
         Me.Button168.Name = "Button168"
         Me.Button168.Size = New System.Drawing.Size(150, 26)
         Me.Button168.TabIndex = 16
-        Me.Button168.Text = "Button 168"
+        Me.Button168.Text = "CONTROL 65759"
         '
         'Button210
         '
@@ -13455,7 +13591,7 @@ Partial Class Main
         Me.Button210.Name = "Button210"
         Me.Button210.Size = New System.Drawing.Size(150, 26)
         Me.Button210.TabIndex = 17
-        Me.Button210.Text = "Button 210"
+        Me.Button210.Text = "CONTROL 65792"
         '
         'Button211
         '
@@ -13463,7 +13599,7 @@ Partial Class Main
         Me.Button211.Name = "Button211"
         Me.Button211.Size = New System.Drawing.Size(150, 26)
         Me.Button211.TabIndex = 18
-        Me.Button211.Text = "Button 211"
+        Me.Button211.Text = "CONTROL 65791"
         '
         'Button212
         '
@@ -13471,7 +13607,7 @@ Partial Class Main
         Me.Button212.Name = "Button212"
         Me.Button212.Size = New System.Drawing.Size(150, 26)
         Me.Button212.TabIndex = 19
-        Me.Button212.Text = "Button 212"
+        Me.Button212.Text = "CONTROL 65879"
         '
         'Button213
         '
@@ -13479,7 +13615,7 @@ Partial Class Main
         Me.Button213.Name = "Button213"
         Me.Button213.Size = New System.Drawing.Size(150, 26)
         Me.Button213.TabIndex = 20
-        Me.Button213.Text = "Button 213"
+        Me.Button213.Text = "CONTROL 65880"
         '
         'Button214
         '
@@ -13487,7 +13623,7 @@ Partial Class Main
         Me.Button214.Name = "Button214"
         Me.Button214.Size = New System.Drawing.Size(150, 26)
         Me.Button214.TabIndex = 21
-        Me.Button214.Text = "Button 214"
+        Me.Button214.Text = "CONTROL 65662"
         '
         'Button215
         '
@@ -13495,7 +13631,7 @@ Partial Class Main
         Me.Button215.Name = "Button215"
         Me.Button215.Size = New System.Drawing.Size(150, 26)
         Me.Button215.TabIndex = 22
-        Me.Button215.Text = "Button 215"
+        Me.Button215.Text = "CONTROL 65663"
         '
         'Button216
         '
@@ -13503,7 +13639,7 @@ Partial Class Main
         Me.Button216.Name = "Button216"
         Me.Button216.Size = New System.Drawing.Size(150, 26)
         Me.Button216.TabIndex = 23
-        Me.Button216.Text = "Button 216"
+        Me.Button216.Text = "CONTROL 65725"
         '
         'Button217
         '
@@ -13511,7 +13647,7 @@ Partial Class Main
         Me.Button217.Name = "Button217"
         Me.Button217.Size = New System.Drawing.Size(150, 26)
         Me.Button217.TabIndex = 24
-        Me.Button217.Text = "Button 217"
+        Me.Button217.Text = "CONTROL 65729"
         '
         'Button218
         '
@@ -13519,7 +13655,7 @@ Partial Class Main
         Me.Button218.Name = "Button218"
         Me.Button218.Size = New System.Drawing.Size(150, 26)
         Me.Button218.TabIndex = 25
-        Me.Button218.Text = "Button 218"
+        Me.Button218.Text = "CONTROL 65726"
         '
         'Button219
         '
@@ -13527,7 +13663,7 @@ Partial Class Main
         Me.Button219.Name = "Button219"
         Me.Button219.Size = New System.Drawing.Size(150, 26)
         Me.Button219.TabIndex = 26
-        Me.Button219.Text = "Button 219"
+        Me.Button219.Text = "CONTROL 65893"
         '
         'Button220
         '
@@ -13535,7 +13671,7 @@ Partial Class Main
         Me.Button220.Name = "Button220"
         Me.Button220.Size = New System.Drawing.Size(150, 26)
         Me.Button220.TabIndex = 27
-        Me.Button220.Text = "Button 220"
+        Me.Button220.Text = "CONTROL 65892"
         '
         'Button221
         '
@@ -13543,7 +13679,7 @@ Partial Class Main
         Me.Button221.Name = "Button221"
         Me.Button221.Size = New System.Drawing.Size(150, 26)
         Me.Button221.TabIndex = 28
-        Me.Button221.Text = "Button 221"
+        Me.Button221.Text = "CONTROL 66099"
         '
         'Button222
         '
@@ -13551,7 +13687,7 @@ Partial Class Main
         Me.Button222.Name = "Button222"
         Me.Button222.Size = New System.Drawing.Size(150, 26)
         Me.Button222.TabIndex = 29
-        Me.Button222.Text = "Button 222"
+        Me.Button222.Text = "CONTROL 65895"
         '
         'Button223
         '
@@ -13559,7 +13695,7 @@ Partial Class Main
         Me.Button223.Name = "Button223"
         Me.Button223.Size = New System.Drawing.Size(150, 26)
         Me.Button223.TabIndex = 30
-        Me.Button223.Text = "Button 223"
+        Me.Button223.Text = "CONTROL 65894"
         '
         'Label335
         '
@@ -13716,7 +13852,7 @@ Partial Class Main
         Me.TabPage13.Name = "TabPage13"
         Me.TabPage13.Size = New System.Drawing.Size(1208, 224)
         Me.TabPage13.TabIndex = 0
-        Me.TabPage13.Text = "Tab Page 13"
+        Me.TabPage13.Text = "KEYS"
         '
         'TabControl5
         '
@@ -13725,125 +13861,6 @@ Partial Class Main
         Me.TabControl5.Name = "TabControl5"
         Me.TabControl5.Size = New System.Drawing.Size(1216, 250)
         Me.TabControl5.TabIndex = 8
-        '
-        'PictureBox1
-        '
-        Me.PictureBox1.Location = New System.Drawing.Point(6, 670)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox1.TabIndex = 9
-        '
-        'PictureBox5
-        '
-        Me.PictureBox5.Location = New System.Drawing.Point(62, 670)
-        Me.PictureBox5.Name = "PictureBox5"
-        Me.PictureBox5.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox5.TabIndex = 10
-        '
-        'PictureBox8
-        '
-        Me.PictureBox8.Location = New System.Drawing.Point(118, 670)
-        Me.PictureBox8.Name = "PictureBox8"
-        Me.PictureBox8.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox8.TabIndex = 11
-        '
-        'PictureBox15
-        '
-        Me.PictureBox15.Location = New System.Drawing.Point(174, 670)
-        Me.PictureBox15.Name = "PictureBox15"
-        Me.PictureBox15.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox15.TabIndex = 12
-        '
-        'mom14
-        '
-        Me.mom14.Location = New System.Drawing.Point(230, 670)
-        Me.mom14.Name = "mom14"
-        Me.mom14.Size = New System.Drawing.Size(110, 20)
-        Me.mom14.TabIndex = 13
-        '
-        'mom13
-        '
-        Me.mom13.Location = New System.Drawing.Point(348, 670)
-        Me.mom13.Name = "mom13"
-        Me.mom13.Size = New System.Drawing.Size(110, 20)
-        Me.mom13.TabIndex = 14
-        '
-        'mom12
-        '
-        Me.mom12.Location = New System.Drawing.Point(466, 670)
-        Me.mom12.Name = "mom12"
-        Me.mom12.Size = New System.Drawing.Size(110, 20)
-        Me.mom12.TabIndex = 15
-        '
-        'mom11
-        '
-        Me.mom11.Location = New System.Drawing.Point(584, 670)
-        Me.mom11.Name = "mom11"
-        Me.mom11.Size = New System.Drawing.Size(110, 20)
-        Me.mom11.TabIndex = 16
-        '
-        'mom10
-        '
-        Me.mom10.Location = New System.Drawing.Point(702, 670)
-        Me.mom10.Name = "mom10"
-        Me.mom10.Size = New System.Drawing.Size(110, 20)
-        Me.mom10.TabIndex = 17
-        '
-        'mom9
-        '
-        Me.mom9.Location = New System.Drawing.Point(820, 670)
-        Me.mom9.Name = "mom9"
-        Me.mom9.Size = New System.Drawing.Size(110, 20)
-        Me.mom9.TabIndex = 18
-        '
-        'mom8
-        '
-        Me.mom8.Location = New System.Drawing.Point(938, 670)
-        Me.mom8.Name = "mom8"
-        Me.mom8.Size = New System.Drawing.Size(110, 20)
-        Me.mom8.TabIndex = 19
-        '
-        'mom7
-        '
-        Me.mom7.Location = New System.Drawing.Point(1056, 670)
-        Me.mom7.Name = "mom7"
-        Me.mom7.Size = New System.Drawing.Size(110, 20)
-        Me.mom7.TabIndex = 20
-        '
-        'mom6
-        '
-        Me.mom6.Location = New System.Drawing.Point(6, 724)
-        Me.mom6.Name = "mom6"
-        Me.mom6.Size = New System.Drawing.Size(110, 20)
-        Me.mom6.TabIndex = 21
-        '
-        'mom5
-        '
-        Me.mom5.Location = New System.Drawing.Point(124, 724)
-        Me.mom5.Name = "mom5"
-        Me.mom5.Size = New System.Drawing.Size(110, 20)
-        Me.mom5.TabIndex = 22
-        '
-        'mom4
-        '
-        Me.mom4.Location = New System.Drawing.Point(242, 724)
-        Me.mom4.Name = "mom4"
-        Me.mom4.Size = New System.Drawing.Size(110, 20)
-        Me.mom4.TabIndex = 23
-        '
-        'mom3
-        '
-        Me.mom3.Location = New System.Drawing.Point(360, 724)
-        Me.mom3.Name = "mom3"
-        Me.mom3.Size = New System.Drawing.Size(110, 20)
-        Me.mom3.TabIndex = 24
-        '
-        'mom2
-        '
-        Me.mom2.Location = New System.Drawing.Point(478, 724)
-        Me.mom2.Name = "mom2"
-        Me.mom2.Size = New System.Drawing.Size(110, 20)
-        Me.mom2.TabIndex = 25
         '
         'TabPage27
         '
@@ -13856,28 +13873,11 @@ Partial Class Main
         Me.TabPage27.Controls.Add(Me.GroupBox23)
         Me.TabPage27.Controls.Add(Me.gbxIR)
         Me.TabPage27.Controls.Add(Me.TabControl5)
-        Me.TabPage27.Controls.Add(Me.PictureBox1)
-        Me.TabPage27.Controls.Add(Me.PictureBox5)
-        Me.TabPage27.Controls.Add(Me.PictureBox8)
-        Me.TabPage27.Controls.Add(Me.PictureBox15)
-        Me.TabPage27.Controls.Add(Me.mom14)
-        Me.TabPage27.Controls.Add(Me.mom13)
-        Me.TabPage27.Controls.Add(Me.mom12)
-        Me.TabPage27.Controls.Add(Me.mom11)
-        Me.TabPage27.Controls.Add(Me.mom10)
-        Me.TabPage27.Controls.Add(Me.mom9)
-        Me.TabPage27.Controls.Add(Me.mom8)
-        Me.TabPage27.Controls.Add(Me.mom7)
-        Me.TabPage27.Controls.Add(Me.mom6)
-        Me.TabPage27.Controls.Add(Me.mom5)
-        Me.TabPage27.Controls.Add(Me.mom4)
-        Me.TabPage27.Controls.Add(Me.mom3)
-        Me.TabPage27.Controls.Add(Me.mom2)
         Me.TabPage27.AutoScroll = True
         Me.TabPage27.Location = New System.Drawing.Point(4, 22)
         Me.TabPage27.Name = "TabPage27"
         Me.TabPage27.TabIndex = 7
-        Me.TabPage27.Text = "Tab Page 27"
+        Me.TabPage27.Text = "SIM CONTROL"
         '
         'lblNAV1
         '
@@ -13900,7 +13900,7 @@ Partial Class Main
         Me.Button129.Name = "Button129"
         Me.Button129.Size = New System.Drawing.Size(150, 26)
         Me.Button129.TabIndex = 2
-        Me.Button129.Text = "Button 129"
+        Me.Button129.Text = "SET NAV1 STBY"
         '
         'Button136
         '
@@ -13908,7 +13908,7 @@ Partial Class Main
         Me.Button136.Name = "Button136"
         Me.Button136.Size = New System.Drawing.Size(150, 26)
         Me.Button136.TabIndex = 3
-        Me.Button136.Text = "Button 136"
+        Me.Button136.Text = "SET NAV1"
         '
         'Button135
         '
@@ -13916,7 +13916,7 @@ Partial Class Main
         Me.Button135.Name = "Button135"
         Me.Button135.Size = New System.Drawing.Size(150, 26)
         Me.Button135.TabIndex = 4
-        Me.Button135.Text = "Button 135"
+        Me.Button135.Text = "SWAP NAV1"
         '
         'Label246
         '
@@ -13965,7 +13965,7 @@ Partial Class Main
         Me.GroupBox33.Name = "GroupBox33"
         Me.GroupBox33.Size = New System.Drawing.Size(324, 164)
         Me.GroupBox33.TabIndex = 0
-        Me.GroupBox33.Text = "Group Box 33"
+        Me.GroupBox33.Text = "NAV1"
         '
         'lblNAV2
         '
@@ -13988,7 +13988,7 @@ Partial Class Main
         Me.Button130.Name = "Button130"
         Me.Button130.Size = New System.Drawing.Size(150, 26)
         Me.Button130.TabIndex = 2
-        Me.Button130.Text = "Button 130"
+        Me.Button130.Text = "SET NAV2 STBY"
         '
         'Button137
         '
@@ -13996,7 +13996,7 @@ Partial Class Main
         Me.Button137.Name = "Button137"
         Me.Button137.Size = New System.Drawing.Size(150, 26)
         Me.Button137.TabIndex = 3
-        Me.Button137.Text = "Button 137"
+        Me.Button137.Text = "SET NAV2"
         '
         'Button138
         '
@@ -14004,7 +14004,7 @@ Partial Class Main
         Me.Button138.Name = "Button138"
         Me.Button138.Size = New System.Drawing.Size(150, 26)
         Me.Button138.TabIndex = 4
-        Me.Button138.Text = "Button 138"
+        Me.Button138.Text = "SWAP NAV2"
         '
         'Label250
         '
@@ -14044,7 +14044,7 @@ Partial Class Main
         Me.GroupBox34.Name = "GroupBox34"
         Me.GroupBox34.Size = New System.Drawing.Size(324, 138)
         Me.GroupBox34.TabIndex = 1
-        Me.GroupBox34.Text = "Group Box 34"
+        Me.GroupBox34.Text = "NAV2"
         '
         'lblCOM1
         '
@@ -14067,7 +14067,7 @@ Partial Class Main
         Me.Button139.Name = "Button139"
         Me.Button139.Size = New System.Drawing.Size(150, 26)
         Me.Button139.TabIndex = 2
-        Me.Button139.Text = "Button 139"
+        Me.Button139.Text = "SET COM1 STBY"
         '
         'Button132
         '
@@ -14075,7 +14075,7 @@ Partial Class Main
         Me.Button132.Name = "Button132"
         Me.Button132.Size = New System.Drawing.Size(150, 26)
         Me.Button132.TabIndex = 3
-        Me.Button132.Text = "Button 132"
+        Me.Button132.Text = "SET COM1"
         '
         'Button140
         '
@@ -14083,7 +14083,7 @@ Partial Class Main
         Me.Button140.Name = "Button140"
         Me.Button140.Size = New System.Drawing.Size(150, 26)
         Me.Button140.TabIndex = 4
-        Me.Button140.Text = "Button 140"
+        Me.Button140.Text = "SWAP COM1"
         '
         'Label253
         '
@@ -14123,7 +14123,7 @@ Partial Class Main
         Me.GroupBox35.Name = "GroupBox35"
         Me.GroupBox35.Size = New System.Drawing.Size(324, 138)
         Me.GroupBox35.TabIndex = 2
-        Me.GroupBox35.Text = "Group Box 35"
+        Me.GroupBox35.Text = "COM1"
         '
         'lblADF1
         '
@@ -14146,7 +14146,7 @@ Partial Class Main
         Me.Button131.Name = "Button131"
         Me.Button131.Size = New System.Drawing.Size(150, 26)
         Me.Button131.TabIndex = 2
-        Me.Button131.Text = "Button 131"
+        Me.Button131.Text = "SET ADF"
         '
         'GroupBox36
         '
@@ -14157,7 +14157,7 @@ Partial Class Main
         Me.GroupBox36.Name = "GroupBox36"
         Me.GroupBox36.Size = New System.Drawing.Size(166, 106)
         Me.GroupBox36.TabIndex = 3
-        Me.GroupBox36.Text = "Group Box 36"
+        Me.GroupBox36.Text = "ADF"
         '
         'lblXPNDR
         '
@@ -14188,7 +14188,7 @@ Partial Class Main
         Me.Button134.Name = "Button134"
         Me.Button134.Size = New System.Drawing.Size(150, 26)
         Me.Button134.TabIndex = 3
-        Me.Button134.Text = "Button 134"
+        Me.Button134.Text = "SET XPDR"
         '
         'GroupBox37
         '
@@ -14200,7 +14200,7 @@ Partial Class Main
         Me.GroupBox37.Name = "GroupBox37"
         Me.GroupBox37.Size = New System.Drawing.Size(166, 133)
         Me.GroupBox37.TabIndex = 4
-        Me.GroupBox37.Text = "Group Box 37"
+        Me.GroupBox37.Text = "TRANSPONDER"
         '
         'Button141
         '
@@ -14208,7 +14208,7 @@ Partial Class Main
         Me.Button141.Name = "Button141"
         Me.Button141.Size = New System.Drawing.Size(150, 26)
         Me.Button141.TabIndex = 0
-        Me.Button141.Text = "Button 141"
+        Me.Button141.Text = "TOLERANCES"
         '
         'CheckBox125
         '
@@ -14216,7 +14216,7 @@ Partial Class Main
         Me.CheckBox125.Name = "CheckBox125"
         Me.CheckBox125.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox125.TabIndex = 1
-        Me.CheckBox125.Text = "Check Box 125"
+        Me.CheckBox125.Text = "SHOW TOLERANCES"
         '
         'Button142
         '
@@ -14224,7 +14224,7 @@ Partial Class Main
         Me.Button142.Name = "Button142"
         Me.Button142.Size = New System.Drawing.Size(150, 26)
         Me.Button142.TabIndex = 2
-        Me.Button142.Text = "Button 142"
+        Me.Button142.Text = "ATC"
         '
         'Button151
         '
@@ -14232,7 +14232,7 @@ Partial Class Main
         Me.Button151.Name = "Button151"
         Me.Button151.Size = New System.Drawing.Size(150, 26)
         Me.Button151.TabIndex = 3
-        Me.Button151.Text = "Button 151"
+        Me.Button151.Text = "BLUETOOTH"
         '
         'Button35
         '
@@ -14240,7 +14240,7 @@ Partial Class Main
         Me.Button35.Name = "Button35"
         Me.Button35.Size = New System.Drawing.Size(150, 26)
         Me.Button35.TabIndex = 4
-        Me.Button35.Text = "Button 35"
+        Me.Button35.Text = "REF SPEEDS"
         '
         'Button119
         '
@@ -14249,7 +14249,7 @@ Partial Class Main
         Me.Button119.Name = "Button119"
         Me.Button119.Size = New System.Drawing.Size(150, 26)
         Me.Button119.TabIndex = 5
-        Me.Button119.Text = "Button 119"
+        Me.Button119.Text = "TRACKER"
         '
         'Button24
         '
@@ -14257,7 +14257,7 @@ Partial Class Main
         Me.Button24.Name = "Button24"
         Me.Button24.Size = New System.Drawing.Size(150, 26)
         Me.Button24.TabIndex = 6
-        Me.Button24.Text = "Button 24"
+        Me.Button24.Text = "ABOUT"
         '
         'GroupBox38
         '
@@ -14272,7 +14272,7 @@ Partial Class Main
         Me.GroupBox38.Name = "GroupBox38"
         Me.GroupBox38.Size = New System.Drawing.Size(364, 150)
         Me.GroupBox38.TabIndex = 5
-        Me.GroupBox38.Text = "Group Box 38"
+        Me.GroupBox38.Text = "WINDOWS"
         '
         'lblCOM2
         '
@@ -14295,7 +14295,7 @@ Partial Class Main
         Me.Button175.Name = "Button175"
         Me.Button175.Size = New System.Drawing.Size(150, 26)
         Me.Button175.TabIndex = 2
-        Me.Button175.Text = "Button 175"
+        Me.Button175.Text = "SET COM2"
         '
         'Button174
         '
@@ -14303,7 +14303,7 @@ Partial Class Main
         Me.Button174.Name = "Button174"
         Me.Button174.Size = New System.Drawing.Size(150, 26)
         Me.Button174.TabIndex = 3
-        Me.Button174.Text = "Button 174"
+        Me.Button174.Text = "SET COM2 STBY"
         '
         'Button176
         '
@@ -14311,7 +14311,7 @@ Partial Class Main
         Me.Button176.Name = "Button176"
         Me.Button176.Size = New System.Drawing.Size(150, 26)
         Me.Button176.TabIndex = 4
-        Me.Button176.Text = "Button 176"
+        Me.Button176.Text = "SWAP COM2"
         '
         'Label314
         '
@@ -14351,7 +14351,7 @@ Partial Class Main
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(324, 138)
         Me.GroupBox4.TabIndex = 6
-        Me.GroupBox4.Text = "Group Box 4"
+        Me.GroupBox4.Text = "COM2"
         '
         'Label312
         '
@@ -14376,7 +14376,7 @@ Partial Class Main
         Me.TabPage20.Name = "TabPage20"
         Me.TabPage20.Size = New System.Drawing.Size(1208, 338)
         Me.TabPage20.TabIndex = 0
-        Me.TabPage20.Text = "Tab Page 20"
+        Me.TabPage20.Text = "RADIOS"
         '
         'chkNAV
         '
@@ -14384,7 +14384,7 @@ Partial Class Main
         Me.chkNAV.Name = "chkNAV"
         Me.chkNAV.Size = New System.Drawing.Size(190, 20)
         Me.chkNAV.TabIndex = 0
-        Me.chkNAV.Text = "NAV"
+        Me.chkNAV.Text = "NAV DATABASE"
         '
         'ComboBox6
         '
@@ -14414,7 +14414,7 @@ Partial Class Main
         Me.Button127.Name = "Button127"
         Me.Button127.Size = New System.Drawing.Size(150, 26)
         Me.Button127.TabIndex = 4
-        Me.Button127.Text = "Button 127"
+        Me.Button127.Text = "CLEAR"
         '
         'lblName
         '
@@ -14526,7 +14526,7 @@ Partial Class Main
         Me.Button128.Name = "Button128"
         Me.Button128.Size = New System.Drawing.Size(150, 26)
         Me.Button128.TabIndex = 18
-        Me.Button128.Text = "Button 128"
+        Me.Button128.Text = "SEND TO NAV1"
         '
         'RadioButton12
         '
@@ -14534,7 +14534,7 @@ Partial Class Main
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton12.TabIndex = 19
-        Me.RadioButton12.Text = "Radio Button 12"
+        Me.RadioButton12.Text = "NAV1"
         '
         'RadioButton13
         '
@@ -14542,7 +14542,7 @@ Partial Class Main
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton13.TabIndex = 20
-        Me.RadioButton13.Text = "Radio Button 13"
+        Me.RadioButton13.Text = "NAV2"
         '
         'Button133
         '
@@ -14550,7 +14550,7 @@ Partial Class Main
         Me.Button133.Name = "Button133"
         Me.Button133.Size = New System.Drawing.Size(150, 26)
         Me.Button133.TabIndex = 21
-        Me.Button133.Text = "Button 133"
+        Me.Button133.Text = "USE AS POSITION"
         '
         'Label393
         '
@@ -14770,7 +14770,7 @@ Partial Class Main
         Me.TabPage11.Name = "TabPage11"
         Me.TabPage11.Size = New System.Drawing.Size(1208, 338)
         Me.TabPage11.TabIndex = 1
-        Me.TabPage11.Text = "Tab Page 11"
+        Me.TabPage11.Text = "NAVAIDS"
         '
         'CheckBox141
         '
@@ -14778,7 +14778,7 @@ Partial Class Main
         Me.CheckBox141.Name = "CheckBox141"
         Me.CheckBox141.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox141.TabIndex = 0
-        Me.CheckBox141.Text = "Check Box 141"
+        Me.CheckBox141.Text = "COM1"
         '
         'CheckBox142
         '
@@ -14786,7 +14786,7 @@ Partial Class Main
         Me.CheckBox142.Name = "CheckBox142"
         Me.CheckBox142.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox142.TabIndex = 1
-        Me.CheckBox142.Text = "Check Box 142"
+        Me.CheckBox142.Text = "COM2"
         '
         'CheckBox139
         '
@@ -14794,7 +14794,7 @@ Partial Class Main
         Me.CheckBox139.Name = "CheckBox139"
         Me.CheckBox139.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox139.TabIndex = 2
-        Me.CheckBox139.Text = "Check Box 139"
+        Me.CheckBox139.Text = "NAV1"
         '
         'CheckBox140
         '
@@ -14802,7 +14802,7 @@ Partial Class Main
         Me.CheckBox140.Name = "CheckBox140"
         Me.CheckBox140.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox140.TabIndex = 3
-        Me.CheckBox140.Text = "Check Box 140"
+        Me.CheckBox140.Text = "NAV2"
         '
         'CheckBox134
         '
@@ -14810,7 +14810,7 @@ Partial Class Main
         Me.CheckBox134.Name = "CheckBox134"
         Me.CheckBox134.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox134.TabIndex = 4
-        Me.CheckBox134.Text = "Check Box 134"
+        Me.CheckBox134.Text = "MKR"
         '
         'CheckBox137
         '
@@ -14818,7 +14818,7 @@ Partial Class Main
         Me.CheckBox137.Name = "CheckBox137"
         Me.CheckBox137.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox137.TabIndex = 5
-        Me.CheckBox137.Text = "Check Box 137"
+        Me.CheckBox137.Text = "ALL"
         '
         'CheckBox138
         '
@@ -14826,7 +14826,7 @@ Partial Class Main
         Me.CheckBox138.Name = "CheckBox138"
         Me.CheckBox138.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox138.TabIndex = 6
-        Me.CheckBox138.Text = "Check Box 138"
+        Me.CheckBox138.Text = "NONE"
         '
         'CheckBox136
         '
@@ -14834,7 +14834,7 @@ Partial Class Main
         Me.CheckBox136.Name = "CheckBox136"
         Me.CheckBox136.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox136.TabIndex = 7
-        Me.CheckBox136.Text = "Check Box 136"
+        Me.CheckBox136.Text = "DME"
         '
         'CheckBox135
         '
@@ -14842,7 +14842,7 @@ Partial Class Main
         Me.CheckBox135.Name = "CheckBox135"
         Me.CheckBox135.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox135.TabIndex = 8
-        Me.CheckBox135.Text = "Check Box 135"
+        Me.CheckBox135.Text = "SPKR"
         '
         'GroupBox46
         '
@@ -14859,7 +14859,7 @@ Partial Class Main
         Me.GroupBox46.Name = "GroupBox46"
         Me.GroupBox46.Size = New System.Drawing.Size(404, 152)
         Me.GroupBox46.TabIndex = 0
-        Me.GroupBox46.Text = "Group Box 46"
+        Me.GroupBox46.Text = "AUDIO SELECT"
         '
         'CheckBox143
         '
@@ -14867,7 +14867,7 @@ Partial Class Main
         Me.CheckBox143.Name = "CheckBox143"
         Me.CheckBox143.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox143.TabIndex = 0
-        Me.CheckBox143.Text = "Check Box 143"
+        Me.CheckBox143.Text = "AUDIO OPTIONS"
         '
         'ComboBox12
         '
@@ -14921,7 +14921,7 @@ Partial Class Main
         Me.GroupBox47.Name = "GroupBox47"
         Me.GroupBox47.Size = New System.Drawing.Size(212, 181)
         Me.GroupBox47.TabIndex = 1
-        Me.GroupBox47.Text = "Group Box 47"
+        Me.GroupBox47.Text = "AUDIO OPTIONS"
         '
         'TabPage21
         '
@@ -14932,7 +14932,7 @@ Partial Class Main
         Me.TabPage21.Name = "TabPage21"
         Me.TabPage21.Size = New System.Drawing.Size(1208, 338)
         Me.TabPage21.TabIndex = 2
-        Me.TabPage21.Text = "Tab Page 21"
+        Me.TabPage21.Text = "AUDIO PANEL"
         '
         'ListView1
         '
@@ -14950,7 +14950,7 @@ Partial Class Main
         Me.TabPage22.Name = "TabPage22"
         Me.TabPage22.Size = New System.Drawing.Size(1208, 338)
         Me.TabPage22.TabIndex = 3
-        Me.TabPage22.Text = "Tab Page 22"
+        Me.TabPage22.Text = "LIST"
         '
         'TabControl7
         '
@@ -14979,7 +14979,7 @@ Partial Class Main
         Me.chkEnableAIRadar.Name = "chkEnableAIRadar"
         Me.chkEnableAIRadar.Size = New System.Drawing.Size(190, 20)
         Me.chkEnableAIRadar.TabIndex = 0
-        Me.chkEnableAIRadar.Text = "Enable AIRadar"
+        Me.chkEnableAIRadar.Text = "RADAR ON"
         '
         'chkShowAirborneAI
         '
@@ -14987,7 +14987,7 @@ Partial Class Main
         Me.chkShowAirborneAI.Name = "chkShowAirborneAI"
         Me.chkShowAirborneAI.Size = New System.Drawing.Size(190, 20)
         Me.chkShowAirborneAI.TabIndex = 1
-        Me.chkShowAirborneAI.Text = "Show Airborne AI"
+        Me.chkShowAirborneAI.Text = "AIRBORNE"
         '
         'chkShowGroundAI
         '
@@ -14995,7 +14995,7 @@ Partial Class Main
         Me.chkShowGroundAI.Name = "chkShowGroundAI"
         Me.chkShowGroundAI.Size = New System.Drawing.Size(190, 20)
         Me.chkShowGroundAI.TabIndex = 2
-        Me.chkShowGroundAI.Text = "Show Ground AI"
+        Me.chkShowGroundAI.Text = "GROUND"
         '
         'cbxRadarRange
         '
@@ -15075,7 +15075,7 @@ Partial Class Main
         Me.CheckBox126.Name = "CheckBox126"
         Me.CheckBox126.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox126.TabIndex = 7
-        Me.CheckBox126.Text = "Check Box 126"
+        Me.CheckBox126.Text = "TCAS TARGET OFF"
         '
         'Label296
         '
@@ -15154,7 +15154,7 @@ Partial Class Main
         Me.GroupBox39.Name = "GroupBox39"
         Me.GroupBox39.Size = New System.Drawing.Size(600, 126)
         Me.GroupBox39.TabIndex = 0
-        Me.GroupBox39.Text = "Group Box 39"
+        Me.GroupBox39.Text = "TCAS TARGET"
         '
         'RadioButton21
         '
@@ -15162,7 +15162,7 @@ Partial Class Main
         Me.RadioButton21.Name = "RadioButton21"
         Me.RadioButton21.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton21.TabIndex = 1
-        Me.RadioButton21.Text = "Radio Button 21"
+        Me.RadioButton21.Text = "LEVEL"
         '
         'RadioButton22
         '
@@ -15170,7 +15170,7 @@ Partial Class Main
         Me.RadioButton22.Name = "RadioButton22"
         Me.RadioButton22.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton22.TabIndex = 2
-        Me.RadioButton22.Text = "Radio Button 22"
+        Me.RadioButton22.Text = "CLIMB"
         '
         'RadioButton23
         '
@@ -15178,7 +15178,7 @@ Partial Class Main
         Me.RadioButton23.Name = "RadioButton23"
         Me.RadioButton23.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton23.TabIndex = 3
-        Me.RadioButton23.Text = "Radio Button 23"
+        Me.RadioButton23.Text = "DESCEND"
         '
         'TextBox105
         '
@@ -15336,7 +15336,7 @@ Partial Class Main
         Me.CheckBox133.Name = "CheckBox133"
         Me.CheckBox133.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox133.TabIndex = 10
-        Me.CheckBox133.Text = "Check Box 133"
+        Me.CheckBox133.Text = "COMPUTE TARGET"
         '
         'Label374
         '
@@ -15383,7 +15383,7 @@ Partial Class Main
         Me.TabPage24.Name = "TabPage24"
         Me.TabPage24.Size = New System.Drawing.Size(1208, 400)
         Me.TabPage24.TabIndex = 0
-        Me.TabPage24.Text = "Tab Page 24"
+        Me.TabPage24.Text = "TCAS TARGET"
         '
         'GroupBox41
         '
@@ -15391,7 +15391,7 @@ Partial Class Main
         Me.GroupBox41.Name = "GroupBox41"
         Me.GroupBox41.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox41.TabIndex = 0
-        Me.GroupBox41.Text = "Group Box 41"
+        Me.GroupBox41.Text = ""
         '
         'GroupBox44
         '
@@ -15399,7 +15399,7 @@ Partial Class Main
         Me.GroupBox44.Name = "GroupBox44"
         Me.GroupBox44.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox44.TabIndex = 1
-        Me.GroupBox44.Text = "Group Box 44"
+        Me.GroupBox44.Text = ""
         '
         'GroupBox45
         '
@@ -15407,7 +15407,7 @@ Partial Class Main
         Me.GroupBox45.Name = "GroupBox45"
         Me.GroupBox45.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox45.TabIndex = 2
-        Me.GroupBox45.Text = "Group Box 45"
+        Me.GroupBox45.Text = ""
         '
         'Label381
         '
@@ -15428,7 +15428,7 @@ Partial Class Main
         Me.TabPage25.Name = "TabPage25"
         Me.TabPage25.Size = New System.Drawing.Size(1208, 400)
         Me.TabPage25.TabIndex = 1
-        Me.TabPage25.Text = "Tab Page 25"
+        Me.TabPage25.Text = "MORE"
         '
         'TabControl8
         '
@@ -15523,7 +15523,7 @@ Partial Class Main
         Me.TabPage12.Location = New System.Drawing.Point(4, 22)
         Me.TabPage12.Name = "TabPage12"
         Me.TabPage12.TabIndex = 9
-        Me.TabPage12.Text = "Tab Page 12"
+        Me.TabPage12.Text = "TRAFFIC"
         '
         'Button190
         '
@@ -15531,7 +15531,7 @@ Partial Class Main
         Me.Button190.Name = "Button190"
         Me.Button190.Size = New System.Drawing.Size(150, 26)
         Me.Button190.TabIndex = 0
-        Me.Button190.Text = "Button 190"
+        Me.Button190.Text = "WEB: instructorstation.example"
         '
         'Button191
         '
@@ -15539,7 +15539,7 @@ Partial Class Main
         Me.Button191.Name = "Button191"
         Me.Button191.Size = New System.Drawing.Size(150, 26)
         Me.Button191.TabIndex = 1
-        Me.Button191.Text = "Button 191"
+        Me.Button191.Text = "WEB: instructorstation.example"
         '
         'Button192
         '
@@ -15547,7 +15547,7 @@ Partial Class Main
         Me.Button192.Name = "Button192"
         Me.Button192.Size = New System.Drawing.Size(150, 26)
         Me.Button192.TabIndex = 2
-        Me.Button192.Text = "Button 192"
+        Me.Button192.Text = "WEB: instructorstation.example"
         '
         'Button193
         '
@@ -15555,7 +15555,7 @@ Partial Class Main
         Me.Button193.Name = "Button193"
         Me.Button193.Size = New System.Drawing.Size(150, 26)
         Me.Button193.TabIndex = 3
-        Me.Button193.Text = "Button 193"
+        Me.Button193.Text = "WEB: cockpitbuilders.com"
         '
         'Button194
         '
@@ -15563,7 +15563,7 @@ Partial Class Main
         Me.Button194.Name = "Button194"
         Me.Button194.Size = New System.Drawing.Size(150, 26)
         Me.Button194.TabIndex = 4
-        Me.Button194.Text = "Button 194"
+        Me.Button194.Text = "WEB: instructorstation.example"
         '
         'Button195
         '
@@ -15571,7 +15571,7 @@ Partial Class Main
         Me.Button195.Name = "Button195"
         Me.Button195.Size = New System.Drawing.Size(150, 26)
         Me.Button195.TabIndex = 5
-        Me.Button195.Text = "Button 195"
+        Me.Button195.Text = "WEB: itunes.apple.com"
         '
         'Button196
         '
@@ -15579,7 +15579,7 @@ Partial Class Main
         Me.Button196.Name = "Button196"
         Me.Button196.Size = New System.Drawing.Size(150, 26)
         Me.Button196.TabIndex = 6
-        Me.Button196.Text = "Button 196"
+        Me.Button196.Text = "WEB: instructorstation.example"
         '
         'Label402
         '
@@ -15603,7 +15603,7 @@ Partial Class Main
         Me.GroupBox42.Name = "GroupBox42"
         Me.GroupBox42.Size = New System.Drawing.Size(324, 150)
         Me.GroupBox42.TabIndex = 0
-        Me.GroupBox42.Text = "Group Box 42"
+        Me.GroupBox42.Text = "WEB LINKS"
         '
         'GroupBox43
         '
@@ -15611,7 +15611,7 @@ Partial Class Main
         Me.GroupBox43.Name = "GroupBox43"
         Me.GroupBox43.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox43.TabIndex = 1
-        Me.GroupBox43.Text = "Group Box 43"
+        Me.GroupBox43.Text = ""
         '
         'GroupBox49
         '
@@ -15619,7 +15619,7 @@ Partial Class Main
         Me.GroupBox49.Name = "GroupBox49"
         Me.GroupBox49.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox49.TabIndex = 2
-        Me.GroupBox49.Text = "Group Box 49"
+        Me.GroupBox49.Text = ""
         '
         'GroupBox50
         '
@@ -15627,7 +15627,7 @@ Partial Class Main
         Me.GroupBox50.Name = "GroupBox50"
         Me.GroupBox50.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox50.TabIndex = 3
-        Me.GroupBox50.Text = "Group Box 50"
+        Me.GroupBox50.Text = ""
         '
         'GroupBox51
         '
@@ -15635,7 +15635,7 @@ Partial Class Main
         Me.GroupBox51.Name = "GroupBox51"
         Me.GroupBox51.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox51.TabIndex = 4
-        Me.GroupBox51.Text = "Group Box 51"
+        Me.GroupBox51.Text = ""
         '
         'GroupBox52
         '
@@ -15643,7 +15643,7 @@ Partial Class Main
         Me.GroupBox52.Name = "GroupBox52"
         Me.GroupBox52.Size = New System.Drawing.Size(60, 28)
         Me.GroupBox52.TabIndex = 5
-        Me.GroupBox52.Text = "Group Box 52"
+        Me.GroupBox52.Text = ""
         '
         'LogoPictureBox
         '
@@ -15740,7 +15740,7 @@ Partial Class Main
         Me.TabPage57.Name = "TabPage57"
         Me.TabPage57.Size = New System.Drawing.Size(1208, 332)
         Me.TabPage57.TabIndex = 0
-        Me.TabPage57.Text = "Tab Page 57"
+        Me.TabPage57.Text = "ABOUT"
         '
         'TabPage14
         '
@@ -15749,7 +15749,7 @@ Partial Class Main
         Me.TabPage14.Name = "TabPage14"
         Me.TabPage14.Size = New System.Drawing.Size(1208, 332)
         Me.TabPage14.TabIndex = 1
-        Me.TabPage14.Text = "Tab Page 14"
+        Me.TabPage14.Text = "HELP"
         '
         'TabPage16
         '
@@ -15758,7 +15758,7 @@ Partial Class Main
         Me.TabPage16.Name = "TabPage16"
         Me.TabPage16.Size = New System.Drawing.Size(1208, 332)
         Me.TabPage16.TabIndex = 2
-        Me.TabPage16.Text = "Tab Page 16"
+        Me.TabPage16.Text = "LINKS"
         '
         'TabPage33
         '
@@ -15767,7 +15767,7 @@ Partial Class Main
         Me.TabPage33.Name = "TabPage33"
         Me.TabPage33.Size = New System.Drawing.Size(1208, 332)
         Me.TabPage33.TabIndex = 3
-        Me.TabPage33.Text = "Tab Page 33"
+        Me.TabPage33.Text = "NOTES"
         '
         'TabControl16
         '
@@ -15794,7 +15794,7 @@ Partial Class Main
         Me.TabPage26.Location = New System.Drawing.Point(4, 22)
         Me.TabPage26.Name = "TabPage26"
         Me.TabPage26.TabIndex = 10
-        Me.TabPage26.Text = "Tab Page 26"
+        Me.TabPage26.Text = "UTILITIES"
         '
         'TabControl1
         '

@@ -111,8 +111,7 @@ Partial Public Class Main
     End Sub
     ' Scrolls the About text a line per tick, back to the top after the last line.
     Private Sub Timer13_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer13.Tick
-        Dim i As Integer = TextBoxDescription.GetFirstCharIndexFromLine(TextBoxDescription.GetLineFromCharIndex(TextBoxDescription.SelectionStart) + 1)
-        TextBoxDescription.SelectionStart = Math.Max(i, 0)
+        TextBoxDescription.SelectionStart = TextBoxDescription.Text.IndexOf(vbLf, TextBoxDescription.SelectionStart) + 1
         TextBoxDescription.ScrollToCaret()
     End Sub
 End Class

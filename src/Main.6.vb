@@ -46,6 +46,7 @@ Partial Public Class Main
         Timer11.Enabled = True
         clbVARS.CheckOnClick = True
         appPath = System.IO.Path.GetDirectoryName(Application.ExecutablePath)
+        AboutBox1.FillAbout(LogoPictureBox, LabelProductName, LabelVersion, LabelCopyright, TextBoxDescription)
 
         txtICAO.MaxLength = 4
         setwxr = 0
