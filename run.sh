@@ -10,4 +10,6 @@ exe=src/bin/Release/net48/INSTRUCTORSTATION.exe
 mono stubs/daytime/bin/Release/net48/daytime.exe 13013 & day=$!
 mono stubs/metar/bin/Release/net48/metar.exe 13080 & met=$!
 trap 'kill $day $met 2>/dev/null' EXIT
+# The time-server hosts are a setting: point it at the stand-in on this machine.
+sed -i 's|<value>time.nist.gov,time-a.nist.gov,time-b.nist.gov</value>|<value>127.0.0.1:13013</value>|' "$exe.config"
 cd "$(dirname "$exe")" && MONO_IOMAP=all http_proxy=http://127.0.0.1:13080 mono INSTRUCTORSTATION.exe "$@"

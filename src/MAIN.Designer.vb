@@ -11898,7 +11898,7 @@ Partial Class Main
         Me.CheckBox113.Name = "CheckBox113"
         Me.CheckBox113.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox113.TabIndex = 4
-        Me.CheckBox113.Text =  or ABOVE
+        Me.CheckBox113.Text = "@ or ABOVE"
         '
         'CheckBox124
         '
@@ -15909,8 +15909,6 @@ Partial Class Main
         '
         'Main
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1264, 822)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.StatusStrip1)

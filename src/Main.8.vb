@@ -2052,12 +2052,12 @@ Partial Public Class Main
                 Dim posc2 As FsLatLonPoint
                 If Label244.Text = "N" Then
                     ' A hemisphere other than "N" makes the typed latitude negative. The longitude
-                    ' test below checks this same Label244 for "E".
+                    ' test below checks Label245 for "E".
                     lat = Label240.Text
                 Else
                     lat = -1 * Label240.Text
                 End If
-                If Label244.Text = "E" Then
+                If Label245.Text = "E" Then
                     [long] = Label242.Text
                 Else
                     [long] = -1 * Label242.Text

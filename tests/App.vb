@@ -24,7 +24,12 @@ Public Module App
         thread.IsBackground = True
         thread.Start()
         MainForm = WaitFor(Function() OpenForm("Main"))
-        watcher = New System.Threading.Timer(Sub(state) MainForm.BeginInvoke(New Action(AddressOf AnswerBoxes)), Nothing, 100, 100)
+        watcher = New System.Threading.Timer(Sub(state)
+                                                 Try
+                                                     If Not MainForm.IsDisposed Then MainForm.BeginInvoke(New Action(AddressOf AnswerBoxes))
+                                                 Catch ex As Exception
+                                                 End Try
+                                             End Sub, Nothing, 100, 100)
         Login = WaitFor(Function() Ui(Function() OpenForm("LoginForm1")))
     End Sub
 
@@ -35,6 +40,13 @@ Public Module App
         Ui(Sub() Member(Login, "Cancel").PerformClick())
         WaitFor(Function() Ui(Function() MainForm.Enabled))
     End Sub
+
+    ''' <summary>Whether a message box has said the text since the n-th message.</summary>
+    Public Function Said(text As String, Optional n As Integer = 0) As Boolean
+        SyncLock Messages
+            Return Messages.Skip(n).Any(Function(m) m.Contains(text))
+        End SyncLock
+    End Function
 
     Private Sub AnswerBoxes()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()

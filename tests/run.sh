@@ -14,6 +14,7 @@ trap 'kill $day $met 2>/dev/null' EXIT
 sleep 1
 rm -rf "$out/results"; mkdir -p "$out/results"
 for class in $(grep -ho "^Public Class [A-Za-z0-9_]*" tests/*.vb | awk '{print $3}' | sort -u); do
+  rm -rf ~/.local/share/.NET\ Foundation/xunit.console.exe_*   # each class starts from the default settings
   (cd "$out" && http_proxy=http://127.0.0.1:13080 timeout 400 mono xunit.console.exe INSTRUCTORSTATION.Tests.dll -noappdomain -parallel none \
      -class "INSTRUCTORSTATION.Tests.$class" -xml "results/$class.xml" -nologo) || true
   [ -f "$out/results/$class.xml" ] || echo "$class: no result" | tee -a "$out/results/missing.txt"
