@@ -2338,56 +2338,80 @@ Partial Class Main
         Me.Button1.TabIndex = 2
         Me.Button1.Text = "EXIT"
         '
-        'txtFSDateTime
-        '
-        Me.txtFSDateTime.Location = New System.Drawing.Point(630, 6)
-        Me.txtFSDateTime.Name = "txtFSDateTime"
-        Me.txtFSDateTime.Size = New System.Drawing.Size(110, 20)
-        Me.txtFSDateTime.TabIndex = 3
-        '
         'label3
         '
-        Me.label3.Location = New System.Drawing.Point(748, 6)
+        Me.label3.Location = New System.Drawing.Point(630, 9)
         Me.label3.Name = "label3"
-        Me.label3.Size = New System.Drawing.Size(150, 20)
-        Me.label3.TabIndex = 4
-        Me.label3.Text = "---"
+        Me.label3.Size = New System.Drawing.Size(110, 20)
+        Me.label3.TabIndex = 3
+        Me.label3.Text = "FSDate Time"
         '
-        'txtSYSDateTime
+        'txtFSDateTime
         '
-        Me.txtSYSDateTime.Location = New System.Drawing.Point(906, 6)
-        Me.txtSYSDateTime.Name = "txtSYSDateTime"
-        Me.txtSYSDateTime.Size = New System.Drawing.Size(110, 20)
-        Me.txtSYSDateTime.TabIndex = 5
-        '
-        'txtFSUTCDateTime
-        '
-        Me.txtFSUTCDateTime.Location = New System.Drawing.Point(1024, 6)
-        Me.txtFSUTCDateTime.Name = "txtFSUTCDateTime"
-        Me.txtFSUTCDateTime.Size = New System.Drawing.Size(110, 20)
-        Me.txtFSUTCDateTime.TabIndex = 6
-        '
-        'txtUTCDateTime
-        '
-        Me.txtUTCDateTime.Location = New System.Drawing.Point(6, 38)
-        Me.txtUTCDateTime.Name = "txtUTCDateTime"
-        Me.txtUTCDateTime.Size = New System.Drawing.Size(110, 20)
-        Me.txtUTCDateTime.TabIndex = 7
-        '
-        'txtFPS
-        '
-        Me.txtFPS.Location = New System.Drawing.Point(124, 38)
-        Me.txtFPS.Name = "txtFPS"
-        Me.txtFPS.Size = New System.Drawing.Size(110, 20)
-        Me.txtFPS.TabIndex = 8
+        Me.txtFSDateTime.Location = New System.Drawing.Point(744, 6)
+        Me.txtFSDateTime.Name = "txtFSDateTime"
+        Me.txtFSDateTime.Size = New System.Drawing.Size(110, 20)
+        Me.txtFSDateTime.TabIndex = 4
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(242, 38)
+        Me.Label8.Location = New System.Drawing.Point(862, 9)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(150, 20)
-        Me.Label8.TabIndex = 9
-        Me.Label8.Text = "---"
+        Me.Label8.Size = New System.Drawing.Size(110, 20)
+        Me.Label8.TabIndex = 5
+        Me.Label8.Text = "SYSDate Time"
+        '
+        'txtSYSDateTime
+        '
+        Me.txtSYSDateTime.Location = New System.Drawing.Point(976, 6)
+        Me.txtSYSDateTime.Name = "txtSYSDateTime"
+        Me.txtSYSDateTime.Size = New System.Drawing.Size(110, 20)
+        Me.txtSYSDateTime.TabIndex = 6
+        '
+        'Label19
+        '
+        Me.Label19.Location = New System.Drawing.Point(6, 41)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(110, 20)
+        Me.Label19.TabIndex = 7
+        Me.Label19.Text = "FSUTCDate Time"
+        '
+        'txtFSUTCDateTime
+        '
+        Me.txtFSUTCDateTime.Location = New System.Drawing.Point(120, 38)
+        Me.txtFSUTCDateTime.Name = "txtFSUTCDateTime"
+        Me.txtFSUTCDateTime.Size = New System.Drawing.Size(110, 20)
+        Me.txtFSUTCDateTime.TabIndex = 8
+        '
+        'Label94
+        '
+        Me.Label94.Location = New System.Drawing.Point(238, 41)
+        Me.Label94.Name = "Label94"
+        Me.Label94.Size = New System.Drawing.Size(110, 20)
+        Me.Label94.TabIndex = 9
+        Me.Label94.Text = "UTCDate Time"
+        '
+        'txtUTCDateTime
+        '
+        Me.txtUTCDateTime.Location = New System.Drawing.Point(352, 38)
+        Me.txtUTCDateTime.Name = "txtUTCDateTime"
+        Me.txtUTCDateTime.Size = New System.Drawing.Size(110, 20)
+        Me.txtUTCDateTime.TabIndex = 10
+        '
+        'Label143
+        '
+        Me.Label143.Location = New System.Drawing.Point(470, 41)
+        Me.Label143.Name = "Label143"
+        Me.Label143.Size = New System.Drawing.Size(110, 20)
+        Me.Label143.TabIndex = 11
+        Me.Label143.Text = "FPS"
+        '
+        'txtFPS
+        '
+        Me.txtFPS.Location = New System.Drawing.Point(584, 38)
+        Me.txtFPS.Name = "txtFPS"
+        Me.txtFPS.Size = New System.Drawing.Size(110, 20)
+        Me.txtFPS.TabIndex = 12
         '
         'RadioButton7
         '
@@ -2407,7 +2431,7 @@ Partial Class Main
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(404, 20)
+        Me.RadioButton2.Location = New System.Drawing.Point(8, 46)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton2.TabIndex = 2
@@ -2415,7 +2439,7 @@ Partial Class Main
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(8, 46)
+        Me.RadioButton3.Location = New System.Drawing.Point(206, 46)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton3.TabIndex = 3
@@ -2423,126 +2447,86 @@ Partial Class Main
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(206, 46)
+        Me.RadioButton4.Location = New System.Drawing.Point(8, 72)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton4.TabIndex = 4
         Me.RadioButton4.Text = "A340"
         '
+        'Label207
+        '
+        Me.Label207.Location = New System.Drawing.Point(206, 75)
+        Me.Label207.Name = "Label207"
+        Me.Label207.Size = New System.Drawing.Size(110, 20)
+        Me.Label207.TabIndex = 5
+        Me.Label207.Text = "Aircraft Type"
+        '
         'txtAircraftType
         '
-        Me.txtAircraftType.Location = New System.Drawing.Point(404, 46)
+        Me.txtAircraftType.Location = New System.Drawing.Point(320, 72)
         Me.txtAircraftType.Name = "txtAircraftType"
         Me.txtAircraftType.Size = New System.Drawing.Size(110, 20)
-        Me.txtAircraftType.TabIndex = 5
+        Me.txtAircraftType.TabIndex = 6
         '
         'pbGENERAL
         '
-        Me.pbGENERAL.Location = New System.Drawing.Point(8, 72)
+        Me.pbGENERAL.Location = New System.Drawing.Point(8, 98)
         Me.pbGENERAL.Name = "pbGENERAL"
         Me.pbGENERAL.Size = New System.Drawing.Size(120, 60)
-        Me.pbGENERAL.TabIndex = 6
+        Me.pbGENERAL.TabIndex = 7
         '
         'pbA320
         '
-        Me.pbA320.Location = New System.Drawing.Point(136, 72)
+        Me.pbA320.Location = New System.Drawing.Point(136, 98)
         Me.pbA320.Name = "pbA320"
         Me.pbA320.Size = New System.Drawing.Size(120, 60)
-        Me.pbA320.TabIndex = 7
+        Me.pbA320.TabIndex = 8
         '
         'pbB737
         '
-        Me.pbB737.Location = New System.Drawing.Point(264, 72)
+        Me.pbB737.Location = New System.Drawing.Point(264, 98)
         Me.pbB737.Name = "pbB737"
         Me.pbB737.Size = New System.Drawing.Size(120, 60)
-        Me.pbB737.TabIndex = 8
-        '
-        'Label207
-        '
-        Me.Label207.Location = New System.Drawing.Point(392, 72)
-        Me.Label207.Name = "Label207"
-        Me.Label207.Size = New System.Drawing.Size(150, 20)
-        Me.Label207.TabIndex = 9
-        Me.Label207.Text = "---"
+        Me.pbB737.TabIndex = 9
         '
         'Label208
         '
-        Me.Label208.Location = New System.Drawing.Point(8, 138)
+        Me.Label208.Location = New System.Drawing.Point(8, 164)
         Me.Label208.Name = "Label208"
         Me.Label208.Size = New System.Drawing.Size(150, 20)
         Me.Label208.TabIndex = 10
-        Me.Label208.Text = "---"
+        Me.Label208.Text = ""
         '
         'Label211
         '
-        Me.Label211.Location = New System.Drawing.Point(166, 138)
+        Me.Label211.Location = New System.Drawing.Point(166, 164)
         Me.Label211.Name = "Label211"
         Me.Label211.Size = New System.Drawing.Size(150, 20)
         Me.Label211.TabIndex = 11
-        Me.Label211.Text = "---"
+        Me.Label211.Text = ""
         '
         'Label210
         '
-        Me.Label210.Location = New System.Drawing.Point(324, 138)
+        Me.Label210.Location = New System.Drawing.Point(8, 190)
         Me.Label210.Name = "Label210"
         Me.Label210.Size = New System.Drawing.Size(150, 20)
         Me.Label210.TabIndex = 12
-        Me.Label210.Text = "---"
+        Me.Label210.Text = ""
         '
         'Label209
         '
-        Me.Label209.Location = New System.Drawing.Point(8, 164)
+        Me.Label209.Location = New System.Drawing.Point(166, 190)
         Me.Label209.Name = "Label209"
         Me.Label209.Size = New System.Drawing.Size(150, 20)
         Me.Label209.TabIndex = 13
-        Me.Label209.Text = "---"
-        '
-        'Label96
-        '
-        Me.Label96.Location = New System.Drawing.Point(166, 164)
-        Me.Label96.Name = "Label96"
-        Me.Label96.Size = New System.Drawing.Size(150, 20)
-        Me.Label96.TabIndex = 14
-        Me.Label96.Text = "---"
+        Me.Label209.Text = ""
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(324, 164)
+        Me.PictureBox4.Location = New System.Drawing.Point(324, 190)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox4.TabIndex = 15
-        '
-        'Label63
-        '
-        Me.Label63.Location = New System.Drawing.Point(380, 164)
-        Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(150, 20)
-        Me.Label63.TabIndex = 16
-        Me.Label63.Text = "---"
-        '
-        'Label111
-        '
-        Me.Label111.Location = New System.Drawing.Point(8, 218)
-        Me.Label111.Name = "Label111"
-        Me.Label111.Size = New System.Drawing.Size(150, 20)
-        Me.Label111.TabIndex = 17
-        Me.Label111.Text = "---"
-        '
-        'Label110
-        '
-        Me.Label110.Location = New System.Drawing.Point(166, 218)
-        Me.Label110.Name = "Label110"
-        Me.Label110.Size = New System.Drawing.Size(150, 20)
-        Me.Label110.TabIndex = 18
-        Me.Label110.Text = "---"
-        '
-        'Label109
-        '
-        Me.Label109.Location = New System.Drawing.Point(324, 218)
-        Me.Label109.Name = "Label109"
-        Me.Label109.Size = New System.Drawing.Size(150, 20)
-        Me.Label109.TabIndex = 19
-        Me.Label109.Text = "---"
+        Me.PictureBox4.TabIndex = 14
         '
         'GroupBox17
         '
@@ -2552,24 +2536,19 @@ Partial Class Main
         Me.GroupBox17.Controls.Add(Me.RadioButton3)
         Me.GroupBox17.Controls.Add(Me.RadioButton4)
         Me.GroupBox17.Controls.Add(Me.txtAircraftType)
+        Me.GroupBox17.Controls.Add(Me.Label207)
         Me.GroupBox17.Controls.Add(Me.pbGENERAL)
         Me.GroupBox17.Controls.Add(Me.pbA320)
         Me.GroupBox17.Controls.Add(Me.pbB737)
-        Me.GroupBox17.Controls.Add(Me.Label207)
         Me.GroupBox17.Controls.Add(Me.Label208)
         Me.GroupBox17.Controls.Add(Me.Label211)
         Me.GroupBox17.Controls.Add(Me.Label210)
         Me.GroupBox17.Controls.Add(Me.Label209)
-        Me.GroupBox17.Controls.Add(Me.Label96)
         Me.GroupBox17.Controls.Add(Me.PictureBox4)
-        Me.GroupBox17.Controls.Add(Me.Label63)
-        Me.GroupBox17.Controls.Add(Me.Label111)
-        Me.GroupBox17.Controls.Add(Me.Label110)
-        Me.GroupBox17.Controls.Add(Me.Label109)
-        Me.GroupBox17.Location = New System.Drawing.Point(400, 38)
+        Me.GroupBox17.Location = New System.Drawing.Point(702, 38)
         Me.GroupBox17.Name = "GroupBox17"
-        Me.GroupBox17.Size = New System.Drawing.Size(602, 246)
-        Me.GroupBox17.TabIndex = 10
+        Me.GroupBox17.Size = New System.Drawing.Size(438, 246)
+        Me.GroupBox17.TabIndex = 13
         Me.GroupBox17.Text = "AIRCRAFT TYPE"
         '
         'ButtonGeneralSU
@@ -2584,10 +2563,10 @@ Partial Class Main
         '
         Me.gbxGENERALSU.Controls.Add(Me.ButtonGeneralSU)
         Me.gbxGENERALSU.Enabled = False
-        Me.gbxGENERALSU.Location = New System.Drawing.Point(1010, 38)
+        Me.gbxGENERALSU.Location = New System.Drawing.Point(6, 290)
         Me.gbxGENERALSU.Name = "gbxGENERALSU"
         Me.gbxGENERALSU.Size = New System.Drawing.Size(166, 54)
-        Me.gbxGENERALSU.TabIndex = 11
+        Me.gbxGENERALSU.TabIndex = 14
         Me.gbxGENERALSU.Text = "GENERAL START-UP"
         '
         'lblSystems
@@ -2596,7 +2575,7 @@ Partial Class Main
         Me.lblSystems.Name = "lblSystems"
         Me.lblSystems.Size = New System.Drawing.Size(150, 20)
         Me.lblSystems.TabIndex = 0
-        Me.lblSystems.Text = "---"
+        Me.lblSystems.Text = ""
         '
         'chkBAT
         '
@@ -2638,10 +2617,10 @@ Partial Class Main
         Me.gbxPMSYSTEMSa320.Controls.Add(Me.chkSU)
         Me.gbxPMSYSTEMSa320.Controls.Add(Me.chkENG)
         Me.gbxPMSYSTEMSa320.Enabled = False
-        Me.gbxPMSYSTEMSa320.Location = New System.Drawing.Point(6, 290)
+        Me.gbxPMSYSTEMSa320.Location = New System.Drawing.Point(180, 290)
         Me.gbxPMSYSTEMSa320.Name = "gbxPMSYSTEMSa320"
         Me.gbxPMSYSTEMSa320.Size = New System.Drawing.Size(206, 152)
-        Me.gbxPMSYSTEMSa320.TabIndex = 12
+        Me.gbxPMSYSTEMSa320.TabIndex = 15
         Me.gbxPMSYSTEMSa320.Text = "A320 START-UP"
         '
         'lblpmSystems737
@@ -2650,7 +2629,7 @@ Partial Class Main
         Me.lblpmSystems737.Name = "lblpmSystems737"
         Me.lblpmSystems737.Size = New System.Drawing.Size(150, 20)
         Me.lblpmSystems737.TabIndex = 0
-        Me.lblpmSystems737.Text = "---"
+        Me.lblpmSystems737.Text = ""
         '
         'chkBat737
         '
@@ -2707,10 +2686,10 @@ Partial Class Main
         Me.start737.Controls.Add(Me.ChkENG737)
         Me.start737.Controls.Add(Me.PictureBox12)
         Me.start737.Controls.Add(Me.PictureBox32)
-        Me.start737.Location = New System.Drawing.Point(220, 290)
+        Me.start737.Location = New System.Drawing.Point(394, 290)
         Me.start737.Name = "start737"
         Me.start737.Size = New System.Drawing.Size(404, 128)
-        Me.start737.TabIndex = 13
+        Me.start737.TabIndex = 16
         Me.start737.Text = "B737 START-UP"
         '
         'lblAST
@@ -2719,7 +2698,7 @@ Partial Class Main
         Me.lblAST.Name = "lblAST"
         Me.lblAST.Size = New System.Drawing.Size(150, 20)
         Me.lblAST.TabIndex = 0
-        Me.lblAST.Text = "---"
+        Me.lblAST.Text = ""
         '
         'chkBATast
         '
@@ -2769,10 +2748,10 @@ Partial Class Main
         Me.startAST.Controls.Add(Me.chkSUast)
         Me.startAST.Controls.Add(Me.chkENGast)
         Me.startAST.Controls.Add(Me.Button120)
-        Me.startAST.Location = New System.Drawing.Point(632, 290)
+        Me.startAST.Location = New System.Drawing.Point(806, 290)
         Me.startAST.Name = "startAST"
         Me.startAST.Size = New System.Drawing.Size(206, 184)
-        Me.startAST.TabIndex = 14
+        Me.startAST.TabIndex = 17
         Me.startAST.Text = "AST START-UP"
         '
         'Button55
@@ -2795,10 +2774,10 @@ Partial Class Main
         Me.gbxAP.Controls.Add(Me.Button55)
         Me.gbxAP.Controls.Add(Me.PictureBox2)
         Me.gbxAP.Enabled = False
-        Me.gbxAP.Location = New System.Drawing.Point(846, 290)
+        Me.gbxAP.Location = New System.Drawing.Point(1020, 290)
         Me.gbxAP.Name = "gbxAP"
         Me.gbxAP.Size = New System.Drawing.Size(166, 108)
-        Me.gbxAP.TabIndex = 15
+        Me.gbxAP.TabIndex = 18
         Me.gbxAP.Text = "AUTOPILOT (GENERAL)"
         '
         'Button14
@@ -2830,10 +2809,10 @@ Partial Class Main
         Me.gbxMCP.Controls.Add(Me.Button14)
         Me.gbxMCP.Controls.Add(Me.chkfcuAP1)
         Me.gbxMCP.Controls.Add(Me.chkfcufd1)
-        Me.gbxMCP.Location = New System.Drawing.Point(1020, 290)
+        Me.gbxMCP.Location = New System.Drawing.Point(6, 480)
         Me.gbxMCP.Name = "gbxMCP"
         Me.gbxMCP.Size = New System.Drawing.Size(206, 106)
-        Me.gbxMCP.TabIndex = 16
+        Me.gbxMCP.TabIndex = 19
         Me.gbxMCP.Text = "MCP"
         '
         'Button122
@@ -2860,78 +2839,60 @@ Partial Class Main
         Me.CheckBox110.TabIndex = 2
         Me.CheckBox110.Text = "AST ENGINE"
         '
-        'Label206
-        '
-        Me.Label206.Location = New System.Drawing.Point(8, 104)
-        Me.Label206.Name = "Label206"
-        Me.Label206.Size = New System.Drawing.Size(150, 20)
-        Me.Label206.TabIndex = 3
-        Me.Label206.Text = "---"
-        '
         'gbxFCUast
         '
         Me.gbxFCUast.Controls.Add(Me.Button122)
         Me.gbxFCUast.Controls.Add(Me.CheckBox109)
         Me.gbxFCUast.Controls.Add(Me.CheckBox110)
-        Me.gbxFCUast.Controls.Add(Me.Label206)
-        Me.gbxFCUast.Location = New System.Drawing.Point(6, 480)
+        Me.gbxFCUast.Location = New System.Drawing.Point(220, 480)
         Me.gbxFCUast.Name = "gbxFCUast"
-        Me.gbxFCUast.Size = New System.Drawing.Size(206, 132)
-        Me.gbxFCUast.TabIndex = 17
+        Me.gbxFCUast.Size = New System.Drawing.Size(206, 106)
+        Me.gbxFCUast.TabIndex = 20
         Me.gbxFCUast.Text = "AST FCU"
-        '
-        'Label64
-        '
-        Me.Label64.Location = New System.Drawing.Point(8, 20)
-        Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(150, 20)
-        Me.Label64.TabIndex = 0
-        Me.Label64.Text = "---"
         '
         'Button81
         '
-        Me.Button81.Location = New System.Drawing.Point(8, 46)
+        Me.Button81.Location = New System.Drawing.Point(8, 20)
         Me.Button81.Name = "Button81"
         Me.Button81.Size = New System.Drawing.Size(150, 26)
-        Me.Button81.TabIndex = 1
+        Me.Button81.TabIndex = 0
         Me.Button81.Text = "SET FCU FOR APP"
         '
         'CheckBox68
         '
-        Me.CheckBox68.Location = New System.Drawing.Point(8, 78)
+        Me.CheckBox68.Location = New System.Drawing.Point(8, 52)
         Me.CheckBox68.Name = "CheckBox68"
         Me.CheckBox68.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox68.TabIndex = 2
+        Me.CheckBox68.TabIndex = 1
         Me.CheckBox68.Text = "LOC"
         '
         'CheckBox69
         '
-        Me.CheckBox69.Location = New System.Drawing.Point(8, 104)
+        Me.CheckBox69.Location = New System.Drawing.Point(8, 78)
         Me.CheckBox69.Name = "CheckBox69"
         Me.CheckBox69.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox69.TabIndex = 3
+        Me.CheckBox69.TabIndex = 2
         Me.CheckBox69.Text = "FD"
         '
         'CheckBox70
         '
-        Me.CheckBox70.Location = New System.Drawing.Point(8, 130)
+        Me.CheckBox70.Location = New System.Drawing.Point(8, 104)
         Me.CheckBox70.Name = "CheckBox70"
         Me.CheckBox70.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox70.TabIndex = 4
+        Me.CheckBox70.TabIndex = 3
         Me.CheckBox70.Text = "APPR"
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label64)
         Me.GroupBox6.Controls.Add(Me.Button81)
         Me.GroupBox6.Controls.Add(Me.CheckBox68)
         Me.GroupBox6.Controls.Add(Me.CheckBox69)
         Me.GroupBox6.Controls.Add(Me.CheckBox70)
         Me.GroupBox6.Enabled = False
-        Me.GroupBox6.Location = New System.Drawing.Point(220, 480)
+        Me.GroupBox6.Location = New System.Drawing.Point(434, 480)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(206, 158)
-        Me.GroupBox6.TabIndex = 18
+        Me.GroupBox6.Size = New System.Drawing.Size(206, 132)
+        Me.GroupBox6.TabIndex = 21
         Me.GroupBox6.Text = "A320 FCU"
         '
         'Labelpause
@@ -2940,7 +2901,7 @@ Partial Class Main
         Me.Labelpause.Name = "Labelpause"
         Me.Labelpause.Size = New System.Drawing.Size(150, 20)
         Me.Labelpause.TabIndex = 0
-        Me.Labelpause.Text = "---"
+        Me.Labelpause.Text = ""
         '
         'Button8
         '
@@ -2964,7 +2925,7 @@ Partial Class Main
         Me.Label224.Name = "Label224"
         Me.Label224.Size = New System.Drawing.Size(150, 20)
         Me.Label224.TabIndex = 3
-        Me.Label224.Text = "---"
+        Me.Label224.Text = ""
         '
         'GroupBox1
         '
@@ -2973,10 +2934,10 @@ Partial Class Main
         Me.GroupBox1.Controls.Add(Me.Button125)
         Me.GroupBox1.Controls.Add(Me.Label224)
         Me.GroupBox1.Enabled = False
-        Me.GroupBox1.Location = New System.Drawing.Point(434, 480)
+        Me.GroupBox1.Location = New System.Drawing.Point(648, 480)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(166, 138)
-        Me.GroupBox1.TabIndex = 19
+        Me.GroupBox1.TabIndex = 22
         Me.GroupBox1.Text = "PAUSE / FREEZE"
         '
         'Button20
@@ -2989,7 +2950,7 @@ Partial Class Main
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(166, 20)
+        Me.Button10.Location = New System.Drawing.Point(8, 52)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(150, 26)
         Me.Button10.TabIndex = 1
@@ -2998,7 +2959,7 @@ Partial Class Main
         'btnCANCEL
         '
         Me.btnCANCEL.Visible = False
-        Me.btnCANCEL.Location = New System.Drawing.Point(8, 52)
+        Me.btnCANCEL.Location = New System.Drawing.Point(8, 84)
         Me.btnCANCEL.Name = "btnCANCEL"
         Me.btnCANCEL.Size = New System.Drawing.Size(150, 26)
         Me.btnCANCEL.TabIndex = 2
@@ -3007,35 +2968,19 @@ Partial Class Main
         'Label77
         '
         Me.Label77.Visible = False
-        Me.Label77.Location = New System.Drawing.Point(166, 52)
+        Me.Label77.Location = New System.Drawing.Point(8, 116)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(150, 20)
         Me.Label77.TabIndex = 3
-        Me.Label77.Text = "---"
+        Me.Label77.Text = ""
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 84)
+        Me.Label2.Location = New System.Drawing.Point(8, 142)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(150, 20)
         Me.Label2.TabIndex = 4
-        Me.Label2.Text = "---"
-        '
-        'Label76
-        '
-        Me.Label76.Location = New System.Drawing.Point(166, 84)
-        Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(150, 20)
-        Me.Label76.TabIndex = 5
-        Me.Label76.Text = "---"
-        '
-        'Label75
-        '
-        Me.Label75.Location = New System.Drawing.Point(8, 110)
-        Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(150, 20)
-        Me.Label75.TabIndex = 6
-        Me.Label75.Text = "---"
+        Me.Label2.Text = ""
         '
         'GroupBox14
         '
@@ -3044,13 +2989,11 @@ Partial Class Main
         Me.GroupBox14.Controls.Add(Me.btnCANCEL)
         Me.GroupBox14.Controls.Add(Me.Label77)
         Me.GroupBox14.Controls.Add(Me.Label2)
-        Me.GroupBox14.Controls.Add(Me.Label76)
-        Me.GroupBox14.Controls.Add(Me.Label75)
         Me.GroupBox14.Enabled = False
-        Me.GroupBox14.Location = New System.Drawing.Point(608, 480)
+        Me.GroupBox14.Location = New System.Drawing.Point(822, 480)
         Me.GroupBox14.Name = "GroupBox14"
-        Me.GroupBox14.Size = New System.Drawing.Size(324, 138)
-        Me.GroupBox14.TabIndex = 20
+        Me.GroupBox14.Size = New System.Drawing.Size(166, 170)
+        Me.GroupBox14.TabIndex = 23
         Me.GroupBox14.Text = "AUTO SITUATION"
         '
         'pboff
@@ -3059,7 +3002,7 @@ Partial Class Main
         Me.pboff.Name = "pboff"
         Me.pboff.Size = New System.Drawing.Size(150, 20)
         Me.pboff.TabIndex = 0
-        Me.pboff.Text = "---"
+        Me.pboff.Text = ""
         '
         'pbstraight
         '
@@ -3067,7 +3010,7 @@ Partial Class Main
         Me.pbstraight.Name = "pbstraight"
         Me.pbstraight.Size = New System.Drawing.Size(150, 20)
         Me.pbstraight.TabIndex = 1
-        Me.pbstraight.Text = "---"
+        Me.pbstraight.Text = ""
         '
         'pbright
         '
@@ -3075,7 +3018,7 @@ Partial Class Main
         Me.pbright.Name = "pbright"
         Me.pbright.Size = New System.Drawing.Size(150, 20)
         Me.pbright.TabIndex = 2
-        Me.pbright.Text = "---"
+        Me.pbright.Text = ""
         '
         'pbleft
         '
@@ -3083,7 +3026,7 @@ Partial Class Main
         Me.pbleft.Name = "pbleft"
         Me.pbleft.Size = New System.Drawing.Size(150, 20)
         Me.pbleft.TabIndex = 3
-        Me.pbleft.Text = "---"
+        Me.pbleft.Text = ""
         '
         'Button15
         '
@@ -3146,38 +3089,6 @@ Partial Class Main
         Me.Button19.TabIndex = 11
         Me.Button19.Text = "SYNC TIME (PC UTC)"
         '
-        'Label74
-        '
-        Me.Label74.Location = New System.Drawing.Point(166, 156)
-        Me.Label74.Name = "Label74"
-        Me.Label74.Size = New System.Drawing.Size(150, 20)
-        Me.Label74.TabIndex = 12
-        Me.Label74.Text = "---"
-        '
-        'Label73
-        '
-        Me.Label73.Location = New System.Drawing.Point(8, 188)
-        Me.Label73.Name = "Label73"
-        Me.Label73.Size = New System.Drawing.Size(150, 20)
-        Me.Label73.TabIndex = 13
-        Me.Label73.Text = "---"
-        '
-        'Label72
-        '
-        Me.Label72.Location = New System.Drawing.Point(166, 188)
-        Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(150, 20)
-        Me.Label72.TabIndex = 14
-        Me.Label72.Text = "---"
-        '
-        'Label71
-        '
-        Me.Label71.Location = New System.Drawing.Point(8, 214)
-        Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(150, 20)
-        Me.Label71.TabIndex = 15
-        Me.Label71.Text = "---"
-        '
         'GroupBox11
         '
         Me.GroupBox11.Controls.Add(Me.pboff)
@@ -3192,15 +3103,11 @@ Partial Class Main
         Me.GroupBox11.Controls.Add(Me.Panel3)
         Me.GroupBox11.Controls.Add(Me.Panel4)
         Me.GroupBox11.Controls.Add(Me.Button19)
-        Me.GroupBox11.Controls.Add(Me.Label74)
-        Me.GroupBox11.Controls.Add(Me.Label73)
-        Me.GroupBox11.Controls.Add(Me.Label72)
-        Me.GroupBox11.Controls.Add(Me.Label71)
         Me.GroupBox11.Enabled = False
-        Me.GroupBox11.Location = New System.Drawing.Point(6, 644)
+        Me.GroupBox11.Location = New System.Drawing.Point(6, 656)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(324, 242)
-        Me.GroupBox11.TabIndex = 21
+        Me.GroupBox11.Size = New System.Drawing.Size(324, 190)
+        Me.GroupBox11.TabIndex = 24
         Me.GroupBox11.Text = "PUSHBACK"
         '
         'lblWINDDIR
@@ -3242,10 +3149,10 @@ Partial Class Main
         Me.Panel1.Controls.Add(Me.lblwxrhdg)
         Me.Panel1.Controls.Add(Me.lblTAT)
         Me.Panel1.Enabled = False
-        Me.Panel1.Location = New System.Drawing.Point(338, 644)
+        Me.Panel1.Location = New System.Drawing.Point(338, 656)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(162, 112)
-        Me.Panel1.TabIndex = 22
+        Me.Panel1.TabIndex = 25
         '
         'LabelREC
         '
@@ -3257,455 +3164,536 @@ Partial Class Main
         Me.LabelREC.TabIndex = 0
         Me.LabelREC.Text = "REC"
         '
-        'LabelFail
-        '
-        Me.LabelFail.Location = New System.Drawing.Point(164, 6)
-        Me.LabelFail.Name = "LabelFail"
-        Me.LabelFail.Size = New System.Drawing.Size(300, 20)
-        Me.LabelFail.TabIndex = 1
-        Me.LabelFail.Text = "---"
-        '
-        'ProgressBar4
-        '
-        Me.ProgressBar4.Location = New System.Drawing.Point(472, 6)
-        Me.ProgressBar4.Name = "ProgressBar4"
-        Me.ProgressBar4.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar4.TabIndex = 2
-        '
-        'ProgressBar5
-        '
-        Me.ProgressBar5.Location = New System.Drawing.Point(630, 6)
-        Me.ProgressBar5.Name = "ProgressBar5"
-        Me.ProgressBar5.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar5.TabIndex = 3
-        '
-        'ProgressBar6
-        '
-        Me.ProgressBar6.Location = New System.Drawing.Point(6, 32)
-        Me.ProgressBar6.Name = "ProgressBar6"
-        Me.ProgressBar6.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar6.TabIndex = 4
-        '
-        'ProgressBar7
-        '
-        Me.ProgressBar7.Location = New System.Drawing.Point(164, 32)
-        Me.ProgressBar7.Name = "ProgressBar7"
-        Me.ProgressBar7.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar7.TabIndex = 5
-        '
-        'ProgressBar8
-        '
-        Me.ProgressBar8.Location = New System.Drawing.Point(322, 32)
-        Me.ProgressBar8.Name = "ProgressBar8"
-        Me.ProgressBar8.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar8.TabIndex = 6
-        '
         'Label387
         '
-        Me.Label387.Location = New System.Drawing.Point(480, 32)
+        Me.Label387.Location = New System.Drawing.Point(164, 9)
         Me.Label387.Name = "Label387"
-        Me.Label387.Size = New System.Drawing.Size(150, 20)
-        Me.Label387.TabIndex = 7
-        Me.Label387.Text = "---"
+        Me.Label387.Size = New System.Drawing.Size(110, 20)
+        Me.Label387.TabIndex = 1
+        Me.Label387.Text = "Label Fail"
+        '
+        'LabelFail
+        '
+        Me.LabelFail.Location = New System.Drawing.Point(278, 6)
+        Me.LabelFail.Name = "LabelFail"
+        Me.LabelFail.Size = New System.Drawing.Size(300, 20)
+        Me.LabelFail.TabIndex = 2
+        Me.LabelFail.Text = "---"
         '
         'Label389
         '
-        Me.Label389.Location = New System.Drawing.Point(638, 32)
+        Me.Label389.Location = New System.Drawing.Point(586, 9)
         Me.Label389.Name = "Label389"
-        Me.Label389.Size = New System.Drawing.Size(150, 20)
-        Me.Label389.TabIndex = 8
-        Me.Label389.Text = "---"
+        Me.Label389.Size = New System.Drawing.Size(110, 20)
+        Me.Label389.TabIndex = 3
+        Me.Label389.Text = "Progress Bar 4"
+        '
+        'ProgressBar4
+        '
+        Me.ProgressBar4.Location = New System.Drawing.Point(700, 6)
+        Me.ProgressBar4.Name = "ProgressBar4"
+        Me.ProgressBar4.Size = New System.Drawing.Size(150, 18)
+        Me.ProgressBar4.TabIndex = 4
         '
         'Label388
         '
-        Me.Label388.Location = New System.Drawing.Point(6, 58)
+        Me.Label388.Location = New System.Drawing.Point(6, 35)
         Me.Label388.Name = "Label388"
-        Me.Label388.Size = New System.Drawing.Size(150, 20)
-        Me.Label388.TabIndex = 9
-        Me.Label388.Text = "---"
+        Me.Label388.Size = New System.Drawing.Size(110, 20)
+        Me.Label388.TabIndex = 5
+        Me.Label388.Text = "Progress Bar 5"
+        '
+        'ProgressBar5
+        '
+        Me.ProgressBar5.Location = New System.Drawing.Point(120, 32)
+        Me.ProgressBar5.Name = "ProgressBar5"
+        Me.ProgressBar5.Size = New System.Drawing.Size(150, 18)
+        Me.ProgressBar5.TabIndex = 6
         '
         'Label391
         '
-        Me.Label391.Location = New System.Drawing.Point(164, 58)
+        Me.Label391.Location = New System.Drawing.Point(278, 35)
         Me.Label391.Name = "Label391"
-        Me.Label391.Size = New System.Drawing.Size(150, 20)
-        Me.Label391.TabIndex = 10
-        Me.Label391.Text = "---"
+        Me.Label391.Size = New System.Drawing.Size(110, 20)
+        Me.Label391.TabIndex = 7
+        Me.Label391.Text = "Progress Bar 6"
+        '
+        'ProgressBar6
+        '
+        Me.ProgressBar6.Location = New System.Drawing.Point(392, 32)
+        Me.ProgressBar6.Name = "ProgressBar6"
+        Me.ProgressBar6.Size = New System.Drawing.Size(150, 18)
+        Me.ProgressBar6.TabIndex = 8
         '
         'Label390
         '
-        Me.Label390.Location = New System.Drawing.Point(322, 58)
+        Me.Label390.Location = New System.Drawing.Point(550, 35)
         Me.Label390.Name = "Label390"
-        Me.Label390.Size = New System.Drawing.Size(150, 20)
-        Me.Label390.TabIndex = 11
-        Me.Label390.Text = "---"
+        Me.Label390.Size = New System.Drawing.Size(110, 20)
+        Me.Label390.TabIndex = 9
+        Me.Label390.Text = "Progress Bar 7"
+        '
+        'ProgressBar7
+        '
+        Me.ProgressBar7.Location = New System.Drawing.Point(664, 32)
+        Me.ProgressBar7.Name = "ProgressBar7"
+        Me.ProgressBar7.Size = New System.Drawing.Size(150, 18)
+        Me.ProgressBar7.TabIndex = 10
         '
         'Label398
         '
-        Me.Label398.Location = New System.Drawing.Point(480, 58)
+        Me.Label398.Location = New System.Drawing.Point(6, 61)
         Me.Label398.Name = "Label398"
-        Me.Label398.Size = New System.Drawing.Size(150, 20)
-        Me.Label398.TabIndex = 12
-        Me.Label398.Text = "---"
+        Me.Label398.Size = New System.Drawing.Size(110, 20)
+        Me.Label398.TabIndex = 11
+        Me.Label398.Text = "Progress Bar 8"
         '
-        'Label397
+        'ProgressBar8
         '
-        Me.Label397.Location = New System.Drawing.Point(638, 58)
-        Me.Label397.Name = "Label397"
-        Me.Label397.Size = New System.Drawing.Size(150, 20)
-        Me.Label397.TabIndex = 13
-        Me.Label397.Text = "---"
-        '
-        'Label401
-        '
-        Me.Label401.Location = New System.Drawing.Point(6, 84)
-        Me.Label401.Name = "Label401"
-        Me.Label401.Size = New System.Drawing.Size(150, 20)
-        Me.Label401.TabIndex = 14
-        Me.Label401.Text = "---"
-        '
-        'Label400
-        '
-        Me.Label400.Location = New System.Drawing.Point(164, 84)
-        Me.Label400.Name = "Label400"
-        Me.Label400.Size = New System.Drawing.Size(150, 20)
-        Me.Label400.TabIndex = 15
-        Me.Label400.Text = "---"
-        '
-        'Label399
-        '
-        Me.Label399.Location = New System.Drawing.Point(322, 84)
-        Me.Label399.Name = "Label399"
-        Me.Label399.Size = New System.Drawing.Size(150, 20)
-        Me.Label399.TabIndex = 16
-        Me.Label399.Text = "---"
+        Me.ProgressBar8.Location = New System.Drawing.Point(120, 58)
+        Me.ProgressBar8.Name = "ProgressBar8"
+        Me.ProgressBar8.Size = New System.Drawing.Size(150, 18)
+        Me.ProgressBar8.TabIndex = 12
         '
         'Panel10
         '
         Me.Panel10.Controls.Add(Me.LabelREC)
         Me.Panel10.Controls.Add(Me.LabelFail)
-        Me.Panel10.Controls.Add(Me.ProgressBar4)
-        Me.Panel10.Controls.Add(Me.ProgressBar5)
-        Me.Panel10.Controls.Add(Me.ProgressBar6)
-        Me.Panel10.Controls.Add(Me.ProgressBar7)
-        Me.Panel10.Controls.Add(Me.ProgressBar8)
         Me.Panel10.Controls.Add(Me.Label387)
+        Me.Panel10.Controls.Add(Me.ProgressBar4)
         Me.Panel10.Controls.Add(Me.Label389)
+        Me.Panel10.Controls.Add(Me.ProgressBar5)
         Me.Panel10.Controls.Add(Me.Label388)
+        Me.Panel10.Controls.Add(Me.ProgressBar6)
         Me.Panel10.Controls.Add(Me.Label391)
+        Me.Panel10.Controls.Add(Me.ProgressBar7)
         Me.Panel10.Controls.Add(Me.Label390)
+        Me.Panel10.Controls.Add(Me.ProgressBar8)
         Me.Panel10.Controls.Add(Me.Label398)
-        Me.Panel10.Controls.Add(Me.Label397)
-        Me.Panel10.Controls.Add(Me.Label401)
-        Me.Panel10.Controls.Add(Me.Label400)
-        Me.Panel10.Controls.Add(Me.Label399)
-        Me.Panel10.Location = New System.Drawing.Point(6, 892)
+        Me.Panel10.Location = New System.Drawing.Point(6, 852)
         Me.Panel10.Name = "Panel10"
-        Me.Panel10.Size = New System.Drawing.Size(794, 112)
-        Me.Panel10.TabIndex = 23
-        '
-        'txtIAS
-        '
-        Me.txtIAS.Location = New System.Drawing.Point(6, 6)
-        Me.txtIAS.Name = "txtIAS"
-        Me.txtIAS.Size = New System.Drawing.Size(110, 20)
-        Me.txtIAS.TabIndex = 0
-        '
-        'txtTAS
-        '
-        Me.txtTAS.Location = New System.Drawing.Point(124, 6)
-        Me.txtTAS.Name = "txtTAS"
-        Me.txtTAS.Size = New System.Drawing.Size(110, 20)
-        Me.txtTAS.TabIndex = 1
-        '
-        'txtGS
-        '
-        Me.txtGS.Location = New System.Drawing.Point(242, 6)
-        Me.txtGS.Name = "txtGS"
-        Me.txtGS.Size = New System.Drawing.Size(110, 20)
-        Me.txtGS.TabIndex = 2
-        '
-        'txtALT
-        '
-        Me.txtALT.Location = New System.Drawing.Point(360, 6)
-        Me.txtALT.Name = "txtALT"
-        Me.txtALT.Size = New System.Drawing.Size(110, 20)
-        Me.txtALT.TabIndex = 3
-        '
-        'txtAGL
-        '
-        Me.txtAGL.Location = New System.Drawing.Point(478, 6)
-        Me.txtAGL.Name = "txtAGL"
-        Me.txtAGL.Size = New System.Drawing.Size(110, 20)
-        Me.txtAGL.TabIndex = 4
-        '
-        'txtVS
-        '
-        Me.txtVS.Location = New System.Drawing.Point(596, 6)
-        Me.txtVS.Name = "txtVS"
-        Me.txtVS.Size = New System.Drawing.Size(110, 20)
-        Me.txtVS.TabIndex = 5
-        '
-        'txtHDG
-        '
-        Me.txtHDG.Location = New System.Drawing.Point(714, 6)
-        Me.txtHDG.Name = "txtHDG"
-        Me.txtHDG.Size = New System.Drawing.Size(110, 20)
-        Me.txtHDG.TabIndex = 6
-        '
-        'txtMHDG
-        '
-        Me.txtMHDG.Location = New System.Drawing.Point(832, 6)
-        Me.txtMHDG.Name = "txtMHDG"
-        Me.txtMHDG.Size = New System.Drawing.Size(110, 20)
-        Me.txtMHDG.TabIndex = 7
-        '
-        'txtBANK
-        '
-        Me.txtBANK.Location = New System.Drawing.Point(950, 6)
-        Me.txtBANK.Name = "txtBANK"
-        Me.txtBANK.Size = New System.Drawing.Size(110, 20)
-        Me.txtBANK.TabIndex = 8
-        '
-        'txtPITCH
-        '
-        Me.txtPITCH.Location = New System.Drawing.Point(1068, 6)
-        Me.txtPITCH.Name = "txtPITCH"
-        Me.txtPITCH.Size = New System.Drawing.Size(110, 20)
-        Me.txtPITCH.TabIndex = 9
-        '
-        'txtSS
-        '
-        Me.txtSS.Location = New System.Drawing.Point(6, 32)
-        Me.txtSS.Name = "txtSS"
-        Me.txtSS.Size = New System.Drawing.Size(110, 20)
-        Me.txtSS.TabIndex = 10
-        '
-        'txtgforce
-        '
-        Me.txtgforce.Location = New System.Drawing.Point(124, 32)
-        Me.txtgforce.Name = "txtgforce"
-        Me.txtgforce.Size = New System.Drawing.Size(110, 20)
-        Me.txtgforce.TabIndex = 11
-        '
-        'txtelevtrim
-        '
-        Me.txtelevtrim.Location = New System.Drawing.Point(242, 32)
-        Me.txtelevtrim.Name = "txtelevtrim"
-        Me.txtelevtrim.Size = New System.Drawing.Size(110, 20)
-        Me.txtelevtrim.TabIndex = 12
-        '
-        'txtFFStll
-        '
-        Me.txtFFStll.Location = New System.Drawing.Point(360, 32)
-        Me.txtFFStll.Name = "txtFFStll"
-        Me.txtFFStll.Size = New System.Drawing.Size(110, 20)
-        Me.txtFFStll.TabIndex = 13
-        '
-        'txtClnStll
-        '
-        Me.txtClnStll.Location = New System.Drawing.Point(478, 32)
-        Me.txtClnStll.Name = "txtClnStll"
-        Me.txtClnStll.Size = New System.Drawing.Size(110, 20)
-        Me.txtClnStll.TabIndex = 14
-        '
-        'txtLAT
-        '
-        Me.txtLAT.Location = New System.Drawing.Point(596, 32)
-        Me.txtLAT.Name = "txtLAT"
-        Me.txtLAT.Size = New System.Drawing.Size(110, 20)
-        Me.txtLAT.TabIndex = 15
-        '
-        'txtLAT1
-        '
-        Me.txtLAT1.Location = New System.Drawing.Point(714, 32)
-        Me.txtLAT1.Name = "txtLAT1"
-        Me.txtLAT1.Size = New System.Drawing.Size(110, 20)
-        Me.txtLAT1.TabIndex = 16
-        '
-        'txtLONG
-        '
-        Me.txtLONG.Location = New System.Drawing.Point(832, 32)
-        Me.txtLONG.Name = "txtLONG"
-        Me.txtLONG.Size = New System.Drawing.Size(110, 20)
-        Me.txtLONG.TabIndex = 17
-        '
-        'txtLONG1
-        '
-        Me.txtLONG1.Location = New System.Drawing.Point(950, 32)
-        Me.txtLONG1.Name = "txtLONG1"
-        Me.txtLONG1.Size = New System.Drawing.Size(110, 20)
-        Me.txtLONG1.TabIndex = 18
-        '
-        'txtSEASON
-        '
-        Me.txtSEASON.Location = New System.Drawing.Point(1068, 32)
-        Me.txtSEASON.Name = "txtSEASON"
-        Me.txtSEASON.Size = New System.Drawing.Size(110, 20)
-        Me.txtSEASON.TabIndex = 19
-        '
-        'txtRWYcond
-        '
-        Me.txtRWYcond.Location = New System.Drawing.Point(6, 58)
-        Me.txtRWYcond.Name = "txtRWYcond"
-        Me.txtRWYcond.Size = New System.Drawing.Size(110, 20)
-        Me.txtRWYcond.TabIndex = 20
-        '
-        'Label93
-        '
-        Me.Label93.Location = New System.Drawing.Point(124, 58)
-        Me.Label93.Name = "Label93"
-        Me.Label93.Size = New System.Drawing.Size(150, 20)
-        Me.Label93.TabIndex = 21
-        Me.Label93.Text = "---"
-        '
-        'Button5
-        '
-        Me.Button5.Location = New System.Drawing.Point(282, 58)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(150, 26)
-        Me.Button5.TabIndex = 22
-        Me.Button5.Text = "Button 5"
-        '
-        'TextBox28
-        '
-        Me.TextBox28.Location = New System.Drawing.Point(440, 58)
-        Me.TextBox28.Name = "TextBox28"
-        Me.TextBox28.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox28.TabIndex = 23
-        '
-        'TextBox29
-        '
-        Me.TextBox29.Location = New System.Drawing.Point(558, 58)
-        Me.TextBox29.Name = "TextBox29"
-        Me.TextBox29.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox29.TabIndex = 24
+        Me.Panel10.Size = New System.Drawing.Size(856, 86)
+        Me.Panel10.TabIndex = 26
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(676, 58)
+        Me.Label55.Location = New System.Drawing.Point(6, 9)
         Me.Label55.Name = "Label55"
-        Me.Label55.Size = New System.Drawing.Size(150, 20)
-        Me.Label55.TabIndex = 25
-        Me.Label55.Text = "---"
+        Me.Label55.Size = New System.Drawing.Size(110, 20)
+        Me.Label55.TabIndex = 0
+        Me.Label55.Text = "IAS"
+        '
+        'txtIAS
+        '
+        Me.txtIAS.Location = New System.Drawing.Point(120, 6)
+        Me.txtIAS.Name = "txtIAS"
+        Me.txtIAS.Size = New System.Drawing.Size(110, 20)
+        Me.txtIAS.TabIndex = 1
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(834, 58)
+        Me.Label56.Location = New System.Drawing.Point(238, 9)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(150, 20)
-        Me.Label56.TabIndex = 26
-        Me.Label56.Text = "---"
+        Me.Label56.Size = New System.Drawing.Size(110, 20)
+        Me.Label56.TabIndex = 2
+        Me.Label56.Text = "TAS"
         '
-        'TextBox30
+        'txtTAS
         '
-        Me.TextBox30.Location = New System.Drawing.Point(992, 58)
-        Me.TextBox30.Name = "TextBox30"
-        Me.TextBox30.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox30.TabIndex = 27
+        Me.txtTAS.Location = New System.Drawing.Point(352, 6)
+        Me.txtTAS.Name = "txtTAS"
+        Me.txtTAS.Size = New System.Drawing.Size(110, 20)
+        Me.txtTAS.TabIndex = 3
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(6, 90)
+        Me.Label61.Location = New System.Drawing.Point(470, 9)
         Me.Label61.Name = "Label61"
-        Me.Label61.Size = New System.Drawing.Size(150, 20)
-        Me.Label61.TabIndex = 28
-        Me.Label61.Text = "---"
+        Me.Label61.Size = New System.Drawing.Size(110, 20)
+        Me.Label61.TabIndex = 4
+        Me.Label61.Text = "GS"
+        '
+        'txtGS
+        '
+        Me.txtGS.Location = New System.Drawing.Point(584, 6)
+        Me.txtGS.Name = "txtGS"
+        Me.txtGS.Size = New System.Drawing.Size(110, 20)
+        Me.txtGS.TabIndex = 5
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(164, 90)
+        Me.Label60.Location = New System.Drawing.Point(702, 9)
         Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(150, 20)
-        Me.Label60.TabIndex = 29
-        Me.Label60.Text = "---"
+        Me.Label60.Size = New System.Drawing.Size(110, 20)
+        Me.Label60.TabIndex = 6
+        Me.Label60.Text = "ALT"
+        '
+        'txtALT
+        '
+        Me.txtALT.Location = New System.Drawing.Point(816, 6)
+        Me.txtALT.Name = "txtALT"
+        Me.txtALT.Size = New System.Drawing.Size(110, 20)
+        Me.txtALT.TabIndex = 7
         '
         'Label221
         '
-        Me.Label221.Location = New System.Drawing.Point(322, 90)
+        Me.Label221.Location = New System.Drawing.Point(934, 9)
         Me.Label221.Name = "Label221"
-        Me.Label221.Size = New System.Drawing.Size(150, 20)
-        Me.Label221.TabIndex = 30
-        Me.Label221.Text = "---"
+        Me.Label221.Size = New System.Drawing.Size(110, 20)
+        Me.Label221.TabIndex = 8
+        Me.Label221.Text = "AGL"
+        '
+        'txtAGL
+        '
+        Me.txtAGL.Location = New System.Drawing.Point(1048, 6)
+        Me.txtAGL.Name = "txtAGL"
+        Me.txtAGL.Size = New System.Drawing.Size(110, 20)
+        Me.txtAGL.TabIndex = 9
         '
         'Label220
         '
-        Me.Label220.Location = New System.Drawing.Point(480, 90)
+        Me.Label220.Location = New System.Drawing.Point(6, 35)
         Me.Label220.Name = "Label220"
-        Me.Label220.Size = New System.Drawing.Size(150, 20)
-        Me.Label220.TabIndex = 31
-        Me.Label220.Text = "---"
+        Me.Label220.Size = New System.Drawing.Size(110, 20)
+        Me.Label220.TabIndex = 10
+        Me.Label220.Text = "VS"
+        '
+        'txtVS
+        '
+        Me.txtVS.Location = New System.Drawing.Point(120, 32)
+        Me.txtVS.Name = "txtVS"
+        Me.txtVS.Size = New System.Drawing.Size(110, 20)
+        Me.txtVS.TabIndex = 11
         '
         'Label202
         '
-        Me.Label202.Location = New System.Drawing.Point(638, 90)
+        Me.Label202.Location = New System.Drawing.Point(238, 35)
         Me.Label202.Name = "Label202"
-        Me.Label202.Size = New System.Drawing.Size(150, 20)
-        Me.Label202.TabIndex = 32
-        Me.Label202.Text = "---"
+        Me.Label202.Size = New System.Drawing.Size(110, 20)
+        Me.Label202.TabIndex = 12
+        Me.Label202.Text = "HDG"
+        '
+        'txtHDG
+        '
+        Me.txtHDG.Location = New System.Drawing.Point(352, 32)
+        Me.txtHDG.Name = "txtHDG"
+        Me.txtHDG.Size = New System.Drawing.Size(110, 20)
+        Me.txtHDG.TabIndex = 13
         '
         'Label204
         '
-        Me.Label204.Location = New System.Drawing.Point(796, 90)
+        Me.Label204.Location = New System.Drawing.Point(470, 35)
         Me.Label204.Name = "Label204"
-        Me.Label204.Size = New System.Drawing.Size(150, 20)
-        Me.Label204.TabIndex = 33
-        Me.Label204.Text = "---"
+        Me.Label204.Size = New System.Drawing.Size(110, 20)
+        Me.Label204.TabIndex = 14
+        Me.Label204.Text = "MHDG"
+        '
+        'txtMHDG
+        '
+        Me.txtMHDG.Location = New System.Drawing.Point(584, 32)
+        Me.txtMHDG.Name = "txtMHDG"
+        Me.txtMHDG.Size = New System.Drawing.Size(110, 20)
+        Me.txtMHDG.TabIndex = 15
         '
         'Label203
         '
-        Me.Label203.Location = New System.Drawing.Point(954, 90)
+        Me.Label203.Location = New System.Drawing.Point(702, 35)
         Me.Label203.Name = "Label203"
-        Me.Label203.Size = New System.Drawing.Size(150, 20)
-        Me.Label203.TabIndex = 34
-        Me.Label203.Text = "---"
+        Me.Label203.Size = New System.Drawing.Size(110, 20)
+        Me.Label203.TabIndex = 16
+        Me.Label203.Text = "BANK"
+        '
+        'txtBANK
+        '
+        Me.txtBANK.Location = New System.Drawing.Point(816, 32)
+        Me.txtBANK.Name = "txtBANK"
+        Me.txtBANK.Size = New System.Drawing.Size(110, 20)
+        Me.txtBANK.TabIndex = 17
         '
         'Label205
         '
-        Me.Label205.Location = New System.Drawing.Point(6, 116)
+        Me.Label205.Location = New System.Drawing.Point(934, 35)
         Me.Label205.Name = "Label205"
-        Me.Label205.Size = New System.Drawing.Size(150, 20)
-        Me.Label205.TabIndex = 35
-        Me.Label205.Text = "---"
+        Me.Label205.Size = New System.Drawing.Size(110, 20)
+        Me.Label205.TabIndex = 18
+        Me.Label205.Text = "PITCH"
+        '
+        'txtPITCH
+        '
+        Me.txtPITCH.Location = New System.Drawing.Point(1048, 32)
+        Me.txtPITCH.Name = "txtPITCH"
+        Me.txtPITCH.Size = New System.Drawing.Size(110, 20)
+        Me.txtPITCH.TabIndex = 19
+        '
+        'Label147
+        '
+        Me.Label147.Location = New System.Drawing.Point(6, 61)
+        Me.Label147.Name = "Label147"
+        Me.Label147.Size = New System.Drawing.Size(110, 20)
+        Me.Label147.TabIndex = 20
+        Me.Label147.Text = "SS"
+        '
+        'txtSS
+        '
+        Me.txtSS.Location = New System.Drawing.Point(120, 58)
+        Me.txtSS.Name = "txtSS"
+        Me.txtSS.Size = New System.Drawing.Size(110, 20)
+        Me.txtSS.TabIndex = 21
+        '
+        'Label96
+        '
+        Me.Label96.Location = New System.Drawing.Point(238, 61)
+        Me.Label96.Name = "Label96"
+        Me.Label96.Size = New System.Drawing.Size(110, 20)
+        Me.Label96.TabIndex = 22
+        Me.Label96.Text = "gforce"
+        '
+        'txtgforce
+        '
+        Me.txtgforce.Location = New System.Drawing.Point(352, 58)
+        Me.txtgforce.Name = "txtgforce"
+        Me.txtgforce.Size = New System.Drawing.Size(110, 20)
+        Me.txtgforce.TabIndex = 23
+        '
+        'Label63
+        '
+        Me.Label63.Location = New System.Drawing.Point(470, 61)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(110, 20)
+        Me.Label63.TabIndex = 24
+        Me.Label63.Text = "elevtrim"
+        '
+        'txtelevtrim
+        '
+        Me.txtelevtrim.Location = New System.Drawing.Point(584, 58)
+        Me.txtelevtrim.Name = "txtelevtrim"
+        Me.txtelevtrim.Size = New System.Drawing.Size(110, 20)
+        Me.txtelevtrim.TabIndex = 25
+        '
+        'Label111
+        '
+        Me.Label111.Location = New System.Drawing.Point(702, 61)
+        Me.Label111.Name = "Label111"
+        Me.Label111.Size = New System.Drawing.Size(110, 20)
+        Me.Label111.TabIndex = 26
+        Me.Label111.Text = "FFStll"
+        '
+        'txtFFStll
+        '
+        Me.txtFFStll.Location = New System.Drawing.Point(816, 58)
+        Me.txtFFStll.Name = "txtFFStll"
+        Me.txtFFStll.Size = New System.Drawing.Size(110, 20)
+        Me.txtFFStll.TabIndex = 27
+        '
+        'Label110
+        '
+        Me.Label110.Location = New System.Drawing.Point(934, 61)
+        Me.Label110.Name = "Label110"
+        Me.Label110.Size = New System.Drawing.Size(110, 20)
+        Me.Label110.TabIndex = 28
+        Me.Label110.Text = "Cln Stll"
+        '
+        'txtClnStll
+        '
+        Me.txtClnStll.Location = New System.Drawing.Point(1048, 58)
+        Me.txtClnStll.Name = "txtClnStll"
+        Me.txtClnStll.Size = New System.Drawing.Size(110, 20)
+        Me.txtClnStll.TabIndex = 29
+        '
+        'Label109
+        '
+        Me.Label109.Location = New System.Drawing.Point(6, 87)
+        Me.Label109.Name = "Label109"
+        Me.Label109.Size = New System.Drawing.Size(110, 20)
+        Me.Label109.TabIndex = 30
+        Me.Label109.Text = "LAT"
+        '
+        'txtLAT
+        '
+        Me.txtLAT.Location = New System.Drawing.Point(120, 84)
+        Me.txtLAT.Name = "txtLAT"
+        Me.txtLAT.Size = New System.Drawing.Size(110, 20)
+        Me.txtLAT.TabIndex = 31
+        '
+        'Label206
+        '
+        Me.Label206.Location = New System.Drawing.Point(238, 87)
+        Me.Label206.Name = "Label206"
+        Me.Label206.Size = New System.Drawing.Size(110, 20)
+        Me.Label206.TabIndex = 32
+        Me.Label206.Text = "LAT1"
+        '
+        'txtLAT1
+        '
+        Me.txtLAT1.Location = New System.Drawing.Point(352, 84)
+        Me.txtLAT1.Name = "txtLAT1"
+        Me.txtLAT1.Size = New System.Drawing.Size(110, 20)
+        Me.txtLAT1.TabIndex = 33
+        '
+        'Label64
+        '
+        Me.Label64.Location = New System.Drawing.Point(470, 87)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(110, 20)
+        Me.Label64.TabIndex = 34
+        Me.Label64.Text = "LONG"
+        '
+        'txtLONG
+        '
+        Me.txtLONG.Location = New System.Drawing.Point(584, 84)
+        Me.txtLONG.Name = "txtLONG"
+        Me.txtLONG.Size = New System.Drawing.Size(110, 20)
+        Me.txtLONG.TabIndex = 35
+        '
+        'Label76
+        '
+        Me.Label76.Location = New System.Drawing.Point(702, 87)
+        Me.Label76.Name = "Label76"
+        Me.Label76.Size = New System.Drawing.Size(110, 20)
+        Me.Label76.TabIndex = 36
+        Me.Label76.Text = "LONG1"
+        '
+        'txtLONG1
+        '
+        Me.txtLONG1.Location = New System.Drawing.Point(816, 84)
+        Me.txtLONG1.Name = "txtLONG1"
+        Me.txtLONG1.Size = New System.Drawing.Size(110, 20)
+        Me.txtLONG1.TabIndex = 37
+        '
+        'Label75
+        '
+        Me.Label75.Location = New System.Drawing.Point(934, 87)
+        Me.Label75.Name = "Label75"
+        Me.Label75.Size = New System.Drawing.Size(110, 20)
+        Me.Label75.TabIndex = 38
+        Me.Label75.Text = "SEASON"
+        '
+        'txtSEASON
+        '
+        Me.txtSEASON.Location = New System.Drawing.Point(1048, 84)
+        Me.txtSEASON.Name = "txtSEASON"
+        Me.txtSEASON.Size = New System.Drawing.Size(110, 20)
+        Me.txtSEASON.TabIndex = 39
+        '
+        'Label74
+        '
+        Me.Label74.Location = New System.Drawing.Point(6, 113)
+        Me.Label74.Name = "Label74"
+        Me.Label74.Size = New System.Drawing.Size(110, 20)
+        Me.Label74.TabIndex = 40
+        Me.Label74.Text = "RWYcond"
+        '
+        'txtRWYcond
+        '
+        Me.txtRWYcond.Location = New System.Drawing.Point(120, 110)
+        Me.txtRWYcond.Name = "txtRWYcond"
+        Me.txtRWYcond.Size = New System.Drawing.Size(110, 20)
+        Me.txtRWYcond.TabIndex = 41
+        '
+        'Button5
+        '
+        Me.Button5.Location = New System.Drawing.Point(238, 110)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(150, 26)
+        Me.Button5.TabIndex = 42
+        Me.Button5.Text = "Button 5"
+        '
+        'Label73
+        '
+        Me.Label73.Location = New System.Drawing.Point(396, 113)
+        Me.Label73.Name = "Label73"
+        Me.Label73.Size = New System.Drawing.Size(110, 20)
+        Me.Label73.TabIndex = 43
+        Me.Label73.Text = "Text Box 28"
+        '
+        'TextBox28
+        '
+        Me.TextBox28.Location = New System.Drawing.Point(510, 110)
+        Me.TextBox28.Name = "TextBox28"
+        Me.TextBox28.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox28.TabIndex = 44
+        '
+        'Label72
+        '
+        Me.Label72.Location = New System.Drawing.Point(628, 113)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(110, 20)
+        Me.Label72.TabIndex = 45
+        Me.Label72.Text = "Text Box 29"
+        '
+        'TextBox29
+        '
+        Me.TextBox29.Location = New System.Drawing.Point(742, 110)
+        Me.TextBox29.Name = "TextBox29"
+        Me.TextBox29.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox29.TabIndex = 46
+        '
+        'Label71
+        '
+        Me.Label71.Location = New System.Drawing.Point(860, 113)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(110, 20)
+        Me.Label71.TabIndex = 47
+        Me.Label71.Text = "Text Box 30"
+        '
+        'TextBox30
+        '
+        Me.TextBox30.Location = New System.Drawing.Point(974, 110)
+        Me.TextBox30.Name = "TextBox30"
+        Me.TextBox30.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox30.TabIndex = 48
         '
         'TabPage8
         '
         Me.TabPage8.Controls.Add(Me.txtIAS)
+        Me.TabPage8.Controls.Add(Me.Label55)
         Me.TabPage8.Controls.Add(Me.txtTAS)
+        Me.TabPage8.Controls.Add(Me.Label56)
         Me.TabPage8.Controls.Add(Me.txtGS)
+        Me.TabPage8.Controls.Add(Me.Label61)
         Me.TabPage8.Controls.Add(Me.txtALT)
+        Me.TabPage8.Controls.Add(Me.Label60)
         Me.TabPage8.Controls.Add(Me.txtAGL)
+        Me.TabPage8.Controls.Add(Me.Label221)
         Me.TabPage8.Controls.Add(Me.txtVS)
+        Me.TabPage8.Controls.Add(Me.Label220)
         Me.TabPage8.Controls.Add(Me.txtHDG)
+        Me.TabPage8.Controls.Add(Me.Label202)
         Me.TabPage8.Controls.Add(Me.txtMHDG)
+        Me.TabPage8.Controls.Add(Me.Label204)
         Me.TabPage8.Controls.Add(Me.txtBANK)
+        Me.TabPage8.Controls.Add(Me.Label203)
         Me.TabPage8.Controls.Add(Me.txtPITCH)
+        Me.TabPage8.Controls.Add(Me.Label205)
         Me.TabPage8.Controls.Add(Me.txtSS)
+        Me.TabPage8.Controls.Add(Me.Label147)
         Me.TabPage8.Controls.Add(Me.txtgforce)
+        Me.TabPage8.Controls.Add(Me.Label96)
         Me.TabPage8.Controls.Add(Me.txtelevtrim)
+        Me.TabPage8.Controls.Add(Me.Label63)
         Me.TabPage8.Controls.Add(Me.txtFFStll)
+        Me.TabPage8.Controls.Add(Me.Label111)
         Me.TabPage8.Controls.Add(Me.txtClnStll)
+        Me.TabPage8.Controls.Add(Me.Label110)
         Me.TabPage8.Controls.Add(Me.txtLAT)
+        Me.TabPage8.Controls.Add(Me.Label109)
         Me.TabPage8.Controls.Add(Me.txtLAT1)
+        Me.TabPage8.Controls.Add(Me.Label206)
         Me.TabPage8.Controls.Add(Me.txtLONG)
+        Me.TabPage8.Controls.Add(Me.Label64)
         Me.TabPage8.Controls.Add(Me.txtLONG1)
+        Me.TabPage8.Controls.Add(Me.Label76)
         Me.TabPage8.Controls.Add(Me.txtSEASON)
+        Me.TabPage8.Controls.Add(Me.Label75)
         Me.TabPage8.Controls.Add(Me.txtRWYcond)
-        Me.TabPage8.Controls.Add(Me.Label93)
+        Me.TabPage8.Controls.Add(Me.Label74)
         Me.TabPage8.Controls.Add(Me.Button5)
         Me.TabPage8.Controls.Add(Me.TextBox28)
+        Me.TabPage8.Controls.Add(Me.Label73)
         Me.TabPage8.Controls.Add(Me.TextBox29)
-        Me.TabPage8.Controls.Add(Me.Label55)
-        Me.TabPage8.Controls.Add(Me.Label56)
+        Me.TabPage8.Controls.Add(Me.Label72)
         Me.TabPage8.Controls.Add(Me.TextBox30)
-        Me.TabPage8.Controls.Add(Me.Label61)
-        Me.TabPage8.Controls.Add(Me.Label60)
-        Me.TabPage8.Controls.Add(Me.Label221)
-        Me.TabPage8.Controls.Add(Me.Label220)
-        Me.TabPage8.Controls.Add(Me.Label202)
-        Me.TabPage8.Controls.Add(Me.Label204)
-        Me.TabPage8.Controls.Add(Me.Label203)
-        Me.TabPage8.Controls.Add(Me.Label205)
+        Me.TabPage8.Controls.Add(Me.Label71)
         Me.TabPage8.AutoScroll = True
         Me.TabPage8.Location = New System.Drawing.Point(4, 22)
         Me.TabPage8.Name = "TabPage8"
@@ -3713,138 +3701,246 @@ Partial Class Main
         Me.TabPage8.TabIndex = 0
         Me.TabPage8.Text = "FLIGHT"
         '
-        'txtENG1N1
-        '
-        Me.txtENG1N1.Location = New System.Drawing.Point(6, 6)
-        Me.txtENG1N1.Name = "txtENG1N1"
-        Me.txtENG1N1.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG1N1.TabIndex = 0
-        '
-        'txtENG2N1
-        '
-        Me.txtENG2N1.Location = New System.Drawing.Point(124, 6)
-        Me.txtENG2N1.Name = "txtENG2N1"
-        Me.txtENG2N1.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG2N1.TabIndex = 1
-        '
-        'txtENG3N1
-        '
-        Me.txtENG3N1.Location = New System.Drawing.Point(242, 6)
-        Me.txtENG3N1.Name = "txtENG3N1"
-        Me.txtENG3N1.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG3N1.TabIndex = 2
-        '
-        'txtENG4N1
-        '
-        Me.txtENG4N1.Location = New System.Drawing.Point(360, 6)
-        Me.txtENG4N1.Name = "txtENG4N1"
-        Me.txtENG4N1.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG4N1.TabIndex = 3
-        '
-        'txtENG1N2
-        '
-        Me.txtENG1N2.Location = New System.Drawing.Point(478, 6)
-        Me.txtENG1N2.Name = "txtENG1N2"
-        Me.txtENG1N2.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG1N2.TabIndex = 4
-        '
-        'txtENG2N2
-        '
-        Me.txtENG2N2.Location = New System.Drawing.Point(596, 6)
-        Me.txtENG2N2.Name = "txtENG2N2"
-        Me.txtENG2N2.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG2N2.TabIndex = 5
-        '
-        'txtENG3N2
-        '
-        Me.txtENG3N2.Location = New System.Drawing.Point(714, 6)
-        Me.txtENG3N2.Name = "txtENG3N2"
-        Me.txtENG3N2.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG3N2.TabIndex = 6
-        '
-        'txtENG4N2
-        '
-        Me.txtENG4N2.Location = New System.Drawing.Point(832, 6)
-        Me.txtENG4N2.Name = "txtENG4N2"
-        Me.txtENG4N2.Size = New System.Drawing.Size(110, 20)
-        Me.txtENG4N2.TabIndex = 7
-        '
-        'eng1RPM
-        '
-        Me.eng1RPM.Location = New System.Drawing.Point(950, 6)
-        Me.eng1RPM.Name = "eng1RPM"
-        Me.eng1RPM.Size = New System.Drawing.Size(110, 20)
-        Me.eng1RPM.TabIndex = 8
-        '
-        'eng2RPM
-        '
-        Me.eng2RPM.Location = New System.Drawing.Point(1068, 6)
-        Me.eng2RPM.Name = "eng2RPM"
-        Me.eng2RPM.Size = New System.Drawing.Size(110, 20)
-        Me.eng2RPM.TabIndex = 9
-        '
-        'eng3RPM
-        '
-        Me.eng3RPM.Location = New System.Drawing.Point(6, 32)
-        Me.eng3RPM.Name = "eng3RPM"
-        Me.eng3RPM.Size = New System.Drawing.Size(110, 20)
-        Me.eng3RPM.TabIndex = 10
-        '
-        'eng4RPM
-        '
-        Me.eng4RPM.Location = New System.Drawing.Point(124, 32)
-        Me.eng4RPM.Name = "eng4RPM"
-        Me.eng4RPM.Size = New System.Drawing.Size(110, 20)
-        Me.eng4RPM.TabIndex = 11
-        '
-        'eng1man
-        '
-        Me.eng1man.Location = New System.Drawing.Point(242, 32)
-        Me.eng1man.Name = "eng1man"
-        Me.eng1man.Size = New System.Drawing.Size(110, 20)
-        Me.eng1man.TabIndex = 12
-        '
-        'eng2man
-        '
-        Me.eng2man.Location = New System.Drawing.Point(360, 32)
-        Me.eng2man.Name = "eng2man"
-        Me.eng2man.Size = New System.Drawing.Size(110, 20)
-        Me.eng2man.TabIndex = 13
-        '
         'Label256
         '
-        Me.Label256.Location = New System.Drawing.Point(478, 32)
+        Me.Label256.Location = New System.Drawing.Point(6, 9)
         Me.Label256.Name = "Label256"
-        Me.Label256.Size = New System.Drawing.Size(150, 20)
-        Me.Label256.TabIndex = 14
-        Me.Label256.Text = "---"
+        Me.Label256.Size = New System.Drawing.Size(110, 20)
+        Me.Label256.TabIndex = 0
+        Me.Label256.Text = "ENG1N1"
+        '
+        'txtENG1N1
+        '
+        Me.txtENG1N1.Location = New System.Drawing.Point(120, 6)
+        Me.txtENG1N1.Name = "txtENG1N1"
+        Me.txtENG1N1.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG1N1.TabIndex = 1
         '
         'Label257
         '
-        Me.Label257.Location = New System.Drawing.Point(636, 32)
+        Me.Label257.Location = New System.Drawing.Point(238, 9)
         Me.Label257.Name = "Label257"
-        Me.Label257.Size = New System.Drawing.Size(150, 20)
-        Me.Label257.TabIndex = 15
-        Me.Label257.Text = "---"
+        Me.Label257.Size = New System.Drawing.Size(110, 20)
+        Me.Label257.TabIndex = 2
+        Me.Label257.Text = "ENG2N1"
+        '
+        'txtENG2N1
+        '
+        Me.txtENG2N1.Location = New System.Drawing.Point(352, 6)
+        Me.txtENG2N1.Name = "txtENG2N1"
+        Me.txtENG2N1.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG2N1.TabIndex = 3
+        '
+        'Label397
+        '
+        Me.Label397.Location = New System.Drawing.Point(470, 9)
+        Me.Label397.Name = "Label397"
+        Me.Label397.Size = New System.Drawing.Size(110, 20)
+        Me.Label397.TabIndex = 4
+        Me.Label397.Text = "ENG3N1"
+        '
+        'txtENG3N1
+        '
+        Me.txtENG3N1.Location = New System.Drawing.Point(584, 6)
+        Me.txtENG3N1.Name = "txtENG3N1"
+        Me.txtENG3N1.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG3N1.TabIndex = 5
+        '
+        'Label401
+        '
+        Me.Label401.Location = New System.Drawing.Point(702, 9)
+        Me.Label401.Name = "Label401"
+        Me.Label401.Size = New System.Drawing.Size(110, 20)
+        Me.Label401.TabIndex = 6
+        Me.Label401.Text = "ENG4N1"
+        '
+        'txtENG4N1
+        '
+        Me.txtENG4N1.Location = New System.Drawing.Point(816, 6)
+        Me.txtENG4N1.Name = "txtENG4N1"
+        Me.txtENG4N1.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG4N1.TabIndex = 7
+        '
+        'Label400
+        '
+        Me.Label400.Location = New System.Drawing.Point(934, 9)
+        Me.Label400.Name = "Label400"
+        Me.Label400.Size = New System.Drawing.Size(110, 20)
+        Me.Label400.TabIndex = 8
+        Me.Label400.Text = "ENG1N2"
+        '
+        'txtENG1N2
+        '
+        Me.txtENG1N2.Location = New System.Drawing.Point(1048, 6)
+        Me.txtENG1N2.Name = "txtENG1N2"
+        Me.txtENG1N2.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG1N2.TabIndex = 9
+        '
+        'Label399
+        '
+        Me.Label399.Location = New System.Drawing.Point(6, 35)
+        Me.Label399.Name = "Label399"
+        Me.Label399.Size = New System.Drawing.Size(110, 20)
+        Me.Label399.TabIndex = 10
+        Me.Label399.Text = "ENG2N2"
+        '
+        'txtENG2N2
+        '
+        Me.txtENG2N2.Location = New System.Drawing.Point(120, 32)
+        Me.txtENG2N2.Name = "txtENG2N2"
+        Me.txtENG2N2.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG2N2.TabIndex = 11
+        '
+        'Label333
+        '
+        Me.Label333.Location = New System.Drawing.Point(238, 35)
+        Me.Label333.Name = "Label333"
+        Me.Label333.Size = New System.Drawing.Size(110, 20)
+        Me.Label333.TabIndex = 12
+        Me.Label333.Text = "ENG3N2"
+        '
+        'txtENG3N2
+        '
+        Me.txtENG3N2.Location = New System.Drawing.Point(352, 32)
+        Me.txtENG3N2.Name = "txtENG3N2"
+        Me.txtENG3N2.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG3N2.TabIndex = 13
+        '
+        'Label330
+        '
+        Me.Label330.Location = New System.Drawing.Point(470, 35)
+        Me.Label330.Name = "Label330"
+        Me.Label330.Size = New System.Drawing.Size(110, 20)
+        Me.Label330.TabIndex = 14
+        Me.Label330.Text = "ENG4N2"
+        '
+        'txtENG4N2
+        '
+        Me.txtENG4N2.Location = New System.Drawing.Point(584, 32)
+        Me.txtENG4N2.Name = "txtENG4N2"
+        Me.txtENG4N2.Size = New System.Drawing.Size(110, 20)
+        Me.txtENG4N2.TabIndex = 15
+        '
+        'Label85
+        '
+        Me.Label85.Location = New System.Drawing.Point(702, 35)
+        Me.Label85.Name = "Label85"
+        Me.Label85.Size = New System.Drawing.Size(110, 20)
+        Me.Label85.TabIndex = 16
+        Me.Label85.Text = "eng 1RPM"
+        '
+        'eng1RPM
+        '
+        Me.eng1RPM.Location = New System.Drawing.Point(816, 32)
+        Me.eng1RPM.Name = "eng1RPM"
+        Me.eng1RPM.Size = New System.Drawing.Size(110, 20)
+        Me.eng1RPM.TabIndex = 17
+        '
+        'Label386
+        '
+        Me.Label386.Location = New System.Drawing.Point(934, 35)
+        Me.Label386.Name = "Label386"
+        Me.Label386.Size = New System.Drawing.Size(110, 20)
+        Me.Label386.TabIndex = 18
+        Me.Label386.Text = "eng 2RPM"
+        '
+        'eng2RPM
+        '
+        Me.eng2RPM.Location = New System.Drawing.Point(1048, 32)
+        Me.eng2RPM.Name = "eng2RPM"
+        Me.eng2RPM.Size = New System.Drawing.Size(110, 20)
+        Me.eng2RPM.TabIndex = 19
+        '
+        'Label385
+        '
+        Me.Label385.Location = New System.Drawing.Point(6, 61)
+        Me.Label385.Name = "Label385"
+        Me.Label385.Size = New System.Drawing.Size(110, 20)
+        Me.Label385.TabIndex = 20
+        Me.Label385.Text = "eng 3RPM"
+        '
+        'eng3RPM
+        '
+        Me.eng3RPM.Location = New System.Drawing.Point(120, 58)
+        Me.eng3RPM.Name = "eng3RPM"
+        Me.eng3RPM.Size = New System.Drawing.Size(110, 20)
+        Me.eng3RPM.TabIndex = 21
+        '
+        'Label352
+        '
+        Me.Label352.Location = New System.Drawing.Point(238, 61)
+        Me.Label352.Name = "Label352"
+        Me.Label352.Size = New System.Drawing.Size(110, 20)
+        Me.Label352.TabIndex = 22
+        Me.Label352.Text = "eng 4RPM"
+        '
+        'eng4RPM
+        '
+        Me.eng4RPM.Location = New System.Drawing.Point(352, 58)
+        Me.eng4RPM.Name = "eng4RPM"
+        Me.eng4RPM.Size = New System.Drawing.Size(110, 20)
+        Me.eng4RPM.TabIndex = 23
+        '
+        'Label351
+        '
+        Me.Label351.Location = New System.Drawing.Point(470, 61)
+        Me.Label351.Name = "Label351"
+        Me.Label351.Size = New System.Drawing.Size(110, 20)
+        Me.Label351.TabIndex = 24
+        Me.Label351.Text = "eng 1man"
+        '
+        'eng1man
+        '
+        Me.eng1man.Location = New System.Drawing.Point(584, 58)
+        Me.eng1man.Name = "eng1man"
+        Me.eng1man.Size = New System.Drawing.Size(110, 20)
+        Me.eng1man.TabIndex = 25
+        '
+        'Label345
+        '
+        Me.Label345.Location = New System.Drawing.Point(702, 61)
+        Me.Label345.Name = "Label345"
+        Me.Label345.Size = New System.Drawing.Size(110, 20)
+        Me.Label345.TabIndex = 26
+        Me.Label345.Text = "eng 2man"
+        '
+        'eng2man
+        '
+        Me.eng2man.Location = New System.Drawing.Point(816, 58)
+        Me.eng2man.Name = "eng2man"
+        Me.eng2man.Size = New System.Drawing.Size(110, 20)
+        Me.eng2man.TabIndex = 27
         '
         'TabPage9
         '
         Me.TabPage9.Controls.Add(Me.txtENG1N1)
-        Me.TabPage9.Controls.Add(Me.txtENG2N1)
-        Me.TabPage9.Controls.Add(Me.txtENG3N1)
-        Me.TabPage9.Controls.Add(Me.txtENG4N1)
-        Me.TabPage9.Controls.Add(Me.txtENG1N2)
-        Me.TabPage9.Controls.Add(Me.txtENG2N2)
-        Me.TabPage9.Controls.Add(Me.txtENG3N2)
-        Me.TabPage9.Controls.Add(Me.txtENG4N2)
-        Me.TabPage9.Controls.Add(Me.eng1RPM)
-        Me.TabPage9.Controls.Add(Me.eng2RPM)
-        Me.TabPage9.Controls.Add(Me.eng3RPM)
-        Me.TabPage9.Controls.Add(Me.eng4RPM)
-        Me.TabPage9.Controls.Add(Me.eng1man)
-        Me.TabPage9.Controls.Add(Me.eng2man)
         Me.TabPage9.Controls.Add(Me.Label256)
+        Me.TabPage9.Controls.Add(Me.txtENG2N1)
         Me.TabPage9.Controls.Add(Me.Label257)
+        Me.TabPage9.Controls.Add(Me.txtENG3N1)
+        Me.TabPage9.Controls.Add(Me.Label397)
+        Me.TabPage9.Controls.Add(Me.txtENG4N1)
+        Me.TabPage9.Controls.Add(Me.Label401)
+        Me.TabPage9.Controls.Add(Me.txtENG1N2)
+        Me.TabPage9.Controls.Add(Me.Label400)
+        Me.TabPage9.Controls.Add(Me.txtENG2N2)
+        Me.TabPage9.Controls.Add(Me.Label399)
+        Me.TabPage9.Controls.Add(Me.txtENG3N2)
+        Me.TabPage9.Controls.Add(Me.Label333)
+        Me.TabPage9.Controls.Add(Me.txtENG4N2)
+        Me.TabPage9.Controls.Add(Me.Label330)
+        Me.TabPage9.Controls.Add(Me.eng1RPM)
+        Me.TabPage9.Controls.Add(Me.Label85)
+        Me.TabPage9.Controls.Add(Me.eng2RPM)
+        Me.TabPage9.Controls.Add(Me.Label386)
+        Me.TabPage9.Controls.Add(Me.eng3RPM)
+        Me.TabPage9.Controls.Add(Me.Label385)
+        Me.TabPage9.Controls.Add(Me.eng4RPM)
+        Me.TabPage9.Controls.Add(Me.Label352)
+        Me.TabPage9.Controls.Add(Me.eng1man)
+        Me.TabPage9.Controls.Add(Me.Label351)
+        Me.TabPage9.Controls.Add(Me.eng2man)
+        Me.TabPage9.Controls.Add(Me.Label345)
         Me.TabPage9.AutoScroll = True
         Me.TabPage9.Location = New System.Drawing.Point(4, 22)
         Me.TabPage9.Name = "TabPage9"
@@ -3856,29 +3952,29 @@ Partial Class Main
         '
         Me.TabControl4.Controls.Add(Me.TabPage8)
         Me.TabControl4.Controls.Add(Me.TabPage9)
-        Me.TabControl4.Location = New System.Drawing.Point(6, 1010)
+        Me.TabControl4.Location = New System.Drawing.Point(6, 944)
         Me.TabControl4.Name = "TabControl4"
         Me.TabControl4.Size = New System.Drawing.Size(1216, 174)
-        Me.TabControl4.TabIndex = 24
+        Me.TabControl4.TabIndex = 27
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(8, 20)
+        Me.Label59.Location = New System.Drawing.Point(8, 23)
         Me.Label59.Name = "Label59"
-        Me.Label59.Size = New System.Drawing.Size(150, 20)
+        Me.Label59.Size = New System.Drawing.Size(110, 20)
         Me.Label59.TabIndex = 0
-        Me.Label59.Text = "---"
+        Me.Label59.Text = "WIDEFS"
         '
         'txtWIDEFS
         '
-        Me.txtWIDEFS.Location = New System.Drawing.Point(8, 46)
+        Me.txtWIDEFS.Location = New System.Drawing.Point(122, 20)
         Me.txtWIDEFS.Name = "txtWIDEFS"
         Me.txtWIDEFS.Size = New System.Drawing.Size(110, 20)
         Me.txtWIDEFS.TabIndex = 1
         '
         'Labelwidefs
         '
-        Me.Labelwidefs.Location = New System.Drawing.Point(8, 72)
+        Me.Labelwidefs.Location = New System.Drawing.Point(8, 46)
         Me.Labelwidefs.Name = "Labelwidefs"
         Me.Labelwidefs.Size = New System.Drawing.Size(150, 20)
         Me.Labelwidefs.TabIndex = 2
@@ -3886,565 +3982,565 @@ Partial Class Main
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Label59)
         Me.GroupBox2.Controls.Add(Me.txtWIDEFS)
+        Me.GroupBox2.Controls.Add(Me.Label59)
         Me.GroupBox2.Controls.Add(Me.Labelwidefs)
         Me.GroupBox2.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(166, 100)
+        Me.GroupBox2.Size = New System.Drawing.Size(240, 74)
         Me.GroupBox2.TabIndex = 0
         Me.GroupBox2.Text = "WIDEFS"
         '
-        'txtFSUIPC
-        '
-        Me.txtFSUIPC.Location = New System.Drawing.Point(180, 6)
-        Me.txtFSUIPC.Name = "txtFSUIPC"
-        Me.txtFSUIPC.Size = New System.Drawing.Size(110, 20)
-        Me.txtFSUIPC.TabIndex = 1
-        '
-        'txtMSFS
-        '
-        Me.txtMSFS.Location = New System.Drawing.Point(298, 6)
-        Me.txtMSFS.Name = "txtMSFS"
-        Me.txtMSFS.Size = New System.Drawing.Size(110, 20)
-        Me.txtMSFS.TabIndex = 2
-        '
-        'Label57
-        '
-        Me.Label57.Location = New System.Drawing.Point(416, 6)
-        Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(150, 20)
-        Me.Label57.TabIndex = 3
-        Me.Label57.Text = "---"
-        '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(574, 6)
+        Me.Label21.Location = New System.Drawing.Point(254, 9)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(150, 20)
-        Me.Label21.TabIndex = 4
-        Me.Label21.Text = "---"
+        Me.Label21.Size = New System.Drawing.Size(110, 20)
+        Me.Label21.TabIndex = 1
+        Me.Label21.Text = "FSUIPC"
         '
-        'TextBox1
+        'txtFSUIPC
         '
-        Me.TextBox1.Location = New System.Drawing.Point(732, 6)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox1.TabIndex = 5
-        '
-        'TextBox2
-        '
-        Me.TextBox2.Location = New System.Drawing.Point(850, 6)
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox2.TabIndex = 6
-        '
-        'TextBox3
-        '
-        Me.TextBox3.Location = New System.Drawing.Point(968, 6)
-        Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox3.TabIndex = 7
+        Me.txtFSUIPC.Location = New System.Drawing.Point(368, 6)
+        Me.txtFSUIPC.Name = "txtFSUIPC"
+        Me.txtFSUIPC.Size = New System.Drawing.Size(110, 20)
+        Me.txtFSUIPC.TabIndex = 2
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(6, 112)
+        Me.Label22.Location = New System.Drawing.Point(486, 9)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(150, 20)
-        Me.Label22.TabIndex = 8
-        Me.Label22.Text = "---"
+        Me.Label22.Size = New System.Drawing.Size(110, 20)
+        Me.Label22.TabIndex = 3
+        Me.Label22.Text = "MSFS"
         '
-        'TextBox4
+        'txtMSFS
         '
-        Me.TextBox4.Location = New System.Drawing.Point(164, 112)
-        Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox4.TabIndex = 9
+        Me.txtMSFS.Location = New System.Drawing.Point(600, 6)
+        Me.txtMSFS.Name = "txtMSFS"
+        Me.txtMSFS.Size = New System.Drawing.Size(110, 20)
+        Me.txtMSFS.TabIndex = 4
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(282, 112)
+        Me.Label23.Location = New System.Drawing.Point(718, 9)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(150, 20)
-        Me.Label23.TabIndex = 10
-        Me.Label23.Text = "---"
+        Me.Label23.Size = New System.Drawing.Size(110, 20)
+        Me.Label23.TabIndex = 5
+        Me.Label23.Text = "Label 57"
         '
-        'TextBox5
+        'Label57
         '
-        Me.TextBox5.Location = New System.Drawing.Point(440, 112)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox5.TabIndex = 11
+        Me.Label57.Location = New System.Drawing.Point(832, 6)
+        Me.Label57.Name = "Label57"
+        Me.Label57.Size = New System.Drawing.Size(150, 20)
+        Me.Label57.TabIndex = 6
+        Me.Label57.Text = "---"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(558, 112)
+        Me.Label24.Location = New System.Drawing.Point(6, 89)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(150, 20)
-        Me.Label24.TabIndex = 12
-        Me.Label24.Text = "---"
+        Me.Label24.Size = New System.Drawing.Size(110, 20)
+        Me.Label24.TabIndex = 7
+        Me.Label24.Text = "Text Box 1"
         '
-        'TextBox6
+        'TextBox1
         '
-        Me.TextBox6.Location = New System.Drawing.Point(716, 112)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox6.TabIndex = 13
+        Me.TextBox1.Location = New System.Drawing.Point(120, 86)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox1.TabIndex = 8
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(834, 112)
+        Me.Label25.Location = New System.Drawing.Point(238, 89)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(150, 20)
-        Me.Label25.TabIndex = 14
-        Me.Label25.Text = "---"
+        Me.Label25.Size = New System.Drawing.Size(110, 20)
+        Me.Label25.TabIndex = 9
+        Me.Label25.Text = "Text Box 2"
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Location = New System.Drawing.Point(352, 86)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox2.TabIndex = 10
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(992, 112)
+        Me.Label26.Location = New System.Drawing.Point(470, 89)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(150, 20)
-        Me.Label26.TabIndex = 15
-        Me.Label26.Text = "---"
+        Me.Label26.Size = New System.Drawing.Size(110, 20)
+        Me.Label26.TabIndex = 11
+        Me.Label26.Text = "Text Box 3"
+        '
+        'TextBox3
+        '
+        Me.TextBox3.Location = New System.Drawing.Point(584, 86)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox3.TabIndex = 12
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(6, 138)
+        Me.Label27.Location = New System.Drawing.Point(702, 89)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(150, 20)
-        Me.Label27.TabIndex = 16
-        Me.Label27.Text = "---"
+        Me.Label27.Size = New System.Drawing.Size(110, 20)
+        Me.Label27.TabIndex = 13
+        Me.Label27.Text = "Text Box 4"
+        '
+        'TextBox4
+        '
+        Me.TextBox4.Location = New System.Drawing.Point(816, 86)
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox4.TabIndex = 14
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(164, 138)
+        Me.Label28.Location = New System.Drawing.Point(934, 89)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(150, 20)
-        Me.Label28.TabIndex = 17
-        Me.Label28.Text = "---"
+        Me.Label28.Size = New System.Drawing.Size(110, 20)
+        Me.Label28.TabIndex = 15
+        Me.Label28.Text = "Text Box 5"
         '
-        'TextBox7
+        'TextBox5
         '
-        Me.TextBox7.Location = New System.Drawing.Point(322, 138)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox7.TabIndex = 18
+        Me.TextBox5.Location = New System.Drawing.Point(1048, 86)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox5.TabIndex = 16
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(440, 138)
+        Me.Label29.Location = New System.Drawing.Point(6, 115)
         Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(150, 20)
-        Me.Label29.TabIndex = 19
-        Me.Label29.Text = "---"
+        Me.Label29.Size = New System.Drawing.Size(110, 20)
+        Me.Label29.TabIndex = 17
+        Me.Label29.Text = "Text Box 6"
         '
-        'CheckBox1
+        'TextBox6
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(598, 138)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox1.TabIndex = 20
-        Me.CheckBox1.Text = "Check Box 1"
+        Me.TextBox6.Location = New System.Drawing.Point(120, 112)
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox6.TabIndex = 18
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(796, 138)
+        Me.Label30.Location = New System.Drawing.Point(238, 115)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(150, 20)
-        Me.Label30.TabIndex = 21
-        Me.Label30.Text = "---"
+        Me.Label30.Size = New System.Drawing.Size(110, 20)
+        Me.Label30.TabIndex = 19
+        Me.Label30.Text = "Text Box 7"
+        '
+        'TextBox7
+        '
+        Me.TextBox7.Location = New System.Drawing.Point(352, 112)
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox7.TabIndex = 20
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.Location = New System.Drawing.Point(470, 112)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(190, 20)
+        Me.CheckBox1.TabIndex = 21
+        Me.CheckBox1.Text = "Check Box 1"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(954, 138)
+        Me.Button3.Location = New System.Drawing.Point(668, 112)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(150, 26)
         Me.Button3.TabIndex = 22
         Me.Button3.Text = "Button 3"
         '
-        'TextBox8
-        '
-        Me.TextBox8.Location = New System.Drawing.Point(6, 170)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox8.TabIndex = 23
-        '
-        'TextBox9
-        '
-        Me.TextBox9.Location = New System.Drawing.Point(124, 170)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox9.TabIndex = 24
-        '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(242, 170)
+        Me.Label31.Location = New System.Drawing.Point(826, 115)
         Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(150, 20)
-        Me.Label31.TabIndex = 25
-        Me.Label31.Text = "---"
+        Me.Label31.Size = New System.Drawing.Size(110, 20)
+        Me.Label31.TabIndex = 23
+        Me.Label31.Text = "Text Box 8"
+        '
+        'TextBox8
+        '
+        Me.TextBox8.Location = New System.Drawing.Point(940, 112)
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox8.TabIndex = 24
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(400, 170)
+        Me.Label32.Location = New System.Drawing.Point(6, 147)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(150, 20)
-        Me.Label32.TabIndex = 26
-        Me.Label32.Text = "---"
+        Me.Label32.Size = New System.Drawing.Size(110, 20)
+        Me.Label32.TabIndex = 25
+        Me.Label32.Text = "Text Box 9"
         '
-        'TextBox10
+        'TextBox9
         '
-        Me.TextBox10.Location = New System.Drawing.Point(558, 170)
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox10.TabIndex = 27
+        Me.TextBox9.Location = New System.Drawing.Point(120, 144)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox9.TabIndex = 26
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(676, 170)
+        Me.Label33.Location = New System.Drawing.Point(238, 147)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(150, 20)
-        Me.Label33.TabIndex = 28
-        Me.Label33.Text = "---"
+        Me.Label33.Size = New System.Drawing.Size(110, 20)
+        Me.Label33.TabIndex = 27
+        Me.Label33.Text = "Text Box 10"
         '
-        'TextBox11
+        'TextBox10
         '
-        Me.TextBox11.Location = New System.Drawing.Point(834, 170)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox11.TabIndex = 29
-        '
-        'TextBox12
-        '
-        Me.TextBox12.Location = New System.Drawing.Point(952, 170)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox12.TabIndex = 30
-        '
-        'TextBox13
-        '
-        Me.TextBox13.Location = New System.Drawing.Point(1070, 170)
-        Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox13.TabIndex = 31
+        Me.TextBox10.Location = New System.Drawing.Point(352, 144)
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox10.TabIndex = 28
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(6, 196)
+        Me.Label34.Location = New System.Drawing.Point(470, 147)
         Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(150, 20)
-        Me.Label34.TabIndex = 32
-        Me.Label34.Text = "---"
+        Me.Label34.Size = New System.Drawing.Size(110, 20)
+        Me.Label34.TabIndex = 29
+        Me.Label34.Text = "Text Box 11"
         '
-        'TextBox14
+        'TextBox11
         '
-        Me.TextBox14.Location = New System.Drawing.Point(164, 196)
-        Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox14.TabIndex = 33
+        Me.TextBox11.Location = New System.Drawing.Point(584, 144)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox11.TabIndex = 30
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(282, 196)
+        Me.Label35.Location = New System.Drawing.Point(702, 147)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(150, 20)
-        Me.Label35.TabIndex = 34
-        Me.Label35.Text = "---"
+        Me.Label35.Size = New System.Drawing.Size(110, 20)
+        Me.Label35.TabIndex = 31
+        Me.Label35.Text = "Text Box 12"
         '
-        'TextBox15
+        'TextBox12
         '
-        Me.TextBox15.Location = New System.Drawing.Point(440, 196)
-        Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox15.TabIndex = 35
+        Me.TextBox12.Location = New System.Drawing.Point(816, 144)
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox12.TabIndex = 32
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(558, 196)
+        Me.Label36.Location = New System.Drawing.Point(934, 147)
         Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(150, 20)
-        Me.Label36.TabIndex = 36
-        Me.Label36.Text = "---"
+        Me.Label36.Size = New System.Drawing.Size(110, 20)
+        Me.Label36.TabIndex = 33
+        Me.Label36.Text = "Text Box 13"
         '
-        'TextBox16
+        'TextBox13
         '
-        Me.TextBox16.Location = New System.Drawing.Point(716, 196)
-        Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox16.TabIndex = 37
+        Me.TextBox13.Location = New System.Drawing.Point(1048, 144)
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox13.TabIndex = 34
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(834, 196)
+        Me.Label37.Location = New System.Drawing.Point(6, 173)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(150, 20)
-        Me.Label37.TabIndex = 38
-        Me.Label37.Text = "---"
+        Me.Label37.Size = New System.Drawing.Size(110, 20)
+        Me.Label37.TabIndex = 35
+        Me.Label37.Text = "Text Box 14"
+        '
+        'TextBox14
+        '
+        Me.TextBox14.Location = New System.Drawing.Point(120, 170)
+        Me.TextBox14.Name = "TextBox14"
+        Me.TextBox14.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox14.TabIndex = 36
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(992, 196)
+        Me.Label38.Location = New System.Drawing.Point(238, 173)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(150, 20)
-        Me.Label38.TabIndex = 39
-        Me.Label38.Text = "---"
+        Me.Label38.Size = New System.Drawing.Size(110, 20)
+        Me.Label38.TabIndex = 37
+        Me.Label38.Text = "Text Box 15"
+        '
+        'TextBox15
+        '
+        Me.TextBox15.Location = New System.Drawing.Point(352, 170)
+        Me.TextBox15.Name = "TextBox15"
+        Me.TextBox15.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox15.TabIndex = 38
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(6, 222)
+        Me.Label39.Location = New System.Drawing.Point(470, 173)
         Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(150, 20)
-        Me.Label39.TabIndex = 40
-        Me.Label39.Text = "---"
+        Me.Label39.Size = New System.Drawing.Size(110, 20)
+        Me.Label39.TabIndex = 39
+        Me.Label39.Text = "Text Box 16"
+        '
+        'TextBox16
+        '
+        Me.TextBox16.Location = New System.Drawing.Point(584, 170)
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox16.TabIndex = 40
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(164, 222)
+        Me.Label40.Location = New System.Drawing.Point(702, 173)
         Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(150, 20)
+        Me.Label40.Size = New System.Drawing.Size(110, 20)
         Me.Label40.TabIndex = 41
-        Me.Label40.Text = "---"
+        Me.Label40.Text = "Text Box 17"
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(322, 222)
+        Me.TextBox17.Location = New System.Drawing.Point(816, 170)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(110, 20)
         Me.TextBox17.TabIndex = 42
         '
-        'Label41
-        '
-        Me.Label41.Location = New System.Drawing.Point(440, 222)
-        Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(150, 20)
-        Me.Label41.TabIndex = 43
-        Me.Label41.Text = "---"
-        '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(598, 222)
+        Me.CheckBox2.Location = New System.Drawing.Point(934, 170)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox2.TabIndex = 44
+        Me.CheckBox2.TabIndex = 43
         Me.CheckBox2.Text = "Check Box 2"
-        '
-        'Label42
-        '
-        Me.Label42.Location = New System.Drawing.Point(796, 222)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(150, 20)
-        Me.Label42.TabIndex = 45
-        Me.Label42.Text = "---"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(954, 222)
+        Me.Button4.Location = New System.Drawing.Point(6, 196)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(150, 26)
-        Me.Button4.TabIndex = 46
+        Me.Button4.TabIndex = 44
         Me.Button4.Text = "Button 4"
+        '
+        'Label41
+        '
+        Me.Label41.Location = New System.Drawing.Point(164, 199)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(110, 20)
+        Me.Label41.TabIndex = 45
+        Me.Label41.Text = "Text Box 18"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(6, 254)
+        Me.TextBox18.Location = New System.Drawing.Point(278, 196)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox18.TabIndex = 47
+        Me.TextBox18.TabIndex = 46
+        '
+        'Label42
+        '
+        Me.Label42.Location = New System.Drawing.Point(396, 199)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(110, 20)
+        Me.Label42.TabIndex = 47
+        Me.Label42.Text = "Text Box 19"
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(124, 254)
+        Me.TextBox19.Location = New System.Drawing.Point(510, 196)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(110, 20)
         Me.TextBox19.TabIndex = 48
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(242, 254)
+        Me.Label43.Location = New System.Drawing.Point(628, 199)
         Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(150, 20)
+        Me.Label43.Size = New System.Drawing.Size(110, 20)
         Me.Label43.TabIndex = 49
-        Me.Label43.Text = "---"
-        '
-        'Label44
-        '
-        Me.Label44.Location = New System.Drawing.Point(400, 254)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(150, 20)
-        Me.Label44.TabIndex = 50
-        Me.Label44.Text = "---"
+        Me.Label43.Text = "Text Box 20"
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(558, 254)
+        Me.TextBox20.Location = New System.Drawing.Point(742, 196)
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox20.TabIndex = 51
+        Me.TextBox20.TabIndex = 50
         '
-        'Label45
+        'Label44
         '
-        Me.Label45.Location = New System.Drawing.Point(676, 254)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(150, 20)
-        Me.Label45.TabIndex = 52
-        Me.Label45.Text = "---"
+        Me.Label44.Location = New System.Drawing.Point(860, 199)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(110, 20)
+        Me.Label44.TabIndex = 51
+        Me.Label44.Text = "Text Box 21"
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(834, 254)
+        Me.TextBox21.Location = New System.Drawing.Point(974, 196)
         Me.TextBox21.Name = "TextBox21"
         Me.TextBox21.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox21.TabIndex = 53
+        Me.TextBox21.TabIndex = 52
+        '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(6, 231)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(110, 20)
+        Me.Label45.TabIndex = 53
+        Me.Label45.Text = "Text Box 22"
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(952, 254)
+        Me.TextBox22.Location = New System.Drawing.Point(120, 228)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(110, 20)
         Me.TextBox22.TabIndex = 54
         '
-        'TextBox23
-        '
-        Me.TextBox23.Location = New System.Drawing.Point(1070, 254)
-        Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox23.TabIndex = 55
-        '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(6, 280)
+        Me.Label46.Location = New System.Drawing.Point(238, 231)
         Me.Label46.Name = "Label46"
-        Me.Label46.Size = New System.Drawing.Size(150, 20)
-        Me.Label46.TabIndex = 56
-        Me.Label46.Text = "---"
+        Me.Label46.Size = New System.Drawing.Size(110, 20)
+        Me.Label46.TabIndex = 55
+        Me.Label46.Text = "Text Box 23"
         '
-        'TextBox24
+        'TextBox23
         '
-        Me.TextBox24.Location = New System.Drawing.Point(164, 280)
-        Me.TextBox24.Name = "TextBox24"
-        Me.TextBox24.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox24.TabIndex = 57
+        Me.TextBox23.Location = New System.Drawing.Point(352, 228)
+        Me.TextBox23.Name = "TextBox23"
+        Me.TextBox23.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox23.TabIndex = 56
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(282, 280)
+        Me.Label47.Location = New System.Drawing.Point(470, 231)
         Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(150, 20)
-        Me.Label47.TabIndex = 58
-        Me.Label47.Text = "---"
+        Me.Label47.Size = New System.Drawing.Size(110, 20)
+        Me.Label47.TabIndex = 57
+        Me.Label47.Text = "Text Box 24"
         '
-        'TextBox25
+        'TextBox24
         '
-        Me.TextBox25.Location = New System.Drawing.Point(440, 280)
-        Me.TextBox25.Name = "TextBox25"
-        Me.TextBox25.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox25.TabIndex = 59
+        Me.TextBox24.Location = New System.Drawing.Point(584, 228)
+        Me.TextBox24.Name = "TextBox24"
+        Me.TextBox24.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox24.TabIndex = 58
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(558, 280)
+        Me.Label48.Location = New System.Drawing.Point(702, 231)
         Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(150, 20)
-        Me.Label48.TabIndex = 60
-        Me.Label48.Text = "---"
+        Me.Label48.Size = New System.Drawing.Size(110, 20)
+        Me.Label48.TabIndex = 59
+        Me.Label48.Text = "Text Box 25"
         '
-        'TextBox26
+        'TextBox25
         '
-        Me.TextBox26.Location = New System.Drawing.Point(716, 280)
-        Me.TextBox26.Name = "TextBox26"
-        Me.TextBox26.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox26.TabIndex = 61
+        Me.TextBox25.Location = New System.Drawing.Point(816, 228)
+        Me.TextBox25.Name = "TextBox25"
+        Me.TextBox25.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox25.TabIndex = 60
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(834, 280)
+        Me.Label49.Location = New System.Drawing.Point(934, 231)
         Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(150, 20)
-        Me.Label49.TabIndex = 62
-        Me.Label49.Text = "---"
+        Me.Label49.Size = New System.Drawing.Size(110, 20)
+        Me.Label49.TabIndex = 61
+        Me.Label49.Text = "Text Box 26"
+        '
+        'TextBox26
+        '
+        Me.TextBox26.Location = New System.Drawing.Point(1048, 228)
+        Me.TextBox26.Name = "TextBox26"
+        Me.TextBox26.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox26.TabIndex = 62
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(992, 280)
+        Me.Label50.Location = New System.Drawing.Point(6, 257)
         Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(150, 20)
+        Me.Label50.Size = New System.Drawing.Size(110, 20)
         Me.Label50.TabIndex = 63
-        Me.Label50.Text = "---"
-        '
-        'Label51
-        '
-        Me.Label51.Location = New System.Drawing.Point(6, 306)
-        Me.Label51.Name = "Label51"
-        Me.Label51.Size = New System.Drawing.Size(150, 20)
-        Me.Label51.TabIndex = 64
-        Me.Label51.Text = "---"
-        '
-        'Label52
-        '
-        Me.Label52.Location = New System.Drawing.Point(164, 306)
-        Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(150, 20)
-        Me.Label52.TabIndex = 65
-        Me.Label52.Text = "---"
+        Me.Label50.Text = "Text Box 27"
         '
         'TextBox27
         '
-        Me.TextBox27.Location = New System.Drawing.Point(322, 306)
+        Me.TextBox27.Location = New System.Drawing.Point(120, 254)
         Me.TextBox27.Name = "TextBox27"
         Me.TextBox27.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox27.TabIndex = 66
-        '
-        'Label53
-        '
-        Me.Label53.Location = New System.Drawing.Point(440, 306)
-        Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(150, 20)
-        Me.Label53.TabIndex = 67
-        Me.Label53.Text = "---"
+        Me.TextBox27.TabIndex = 64
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(598, 306)
+        Me.CheckBox3.Location = New System.Drawing.Point(238, 254)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox3.TabIndex = 68
+        Me.CheckBox3.TabIndex = 65
         Me.CheckBox3.Text = "Check Box 3"
         '
-        'Label54
+        'Label51
         '
-        Me.Label54.Location = New System.Drawing.Point(796, 306)
-        Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(150, 20)
-        Me.Label54.TabIndex = 69
-        Me.Label54.Text = "---"
+        Me.Label51.Location = New System.Drawing.Point(436, 257)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(110, 20)
+        Me.Label51.TabIndex = 66
+        Me.Label51.Text = "STN17"
         '
         'lblSTN17
         '
-        Me.lblSTN17.Location = New System.Drawing.Point(954, 306)
+        Me.lblSTN17.Location = New System.Drawing.Point(550, 254)
         Me.lblSTN17.Name = "lblSTN17"
         Me.lblSTN17.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN17.TabIndex = 70
+        Me.lblSTN17.TabIndex = 67
         Me.lblSTN17.Text = "---"
+        '
+        'Label52
+        '
+        Me.Label52.Location = New System.Drawing.Point(708, 257)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(110, 20)
+        Me.Label52.TabIndex = 68
+        Me.Label52.Text = "STNwt 16"
         '
         'lblSTNwt16
         '
-        Me.lblSTNwt16.Location = New System.Drawing.Point(6, 332)
+        Me.lblSTNwt16.Location = New System.Drawing.Point(822, 254)
         Me.lblSTNwt16.Name = "lblSTNwt16"
         Me.lblSTNwt16.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt16.TabIndex = 71
+        Me.lblSTNwt16.TabIndex = 69
         Me.lblSTNwt16.Text = "---"
+        '
+        'Label53
+        '
+        Me.Label53.Location = New System.Drawing.Point(6, 283)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(110, 20)
+        Me.Label53.TabIndex = 70
+        Me.Label53.Text = "STN16"
         '
         'lblSTN16
         '
-        Me.lblSTN16.Location = New System.Drawing.Point(164, 332)
+        Me.lblSTN16.Location = New System.Drawing.Point(120, 280)
         Me.lblSTN16.Name = "lblSTN16"
         Me.lblSTN16.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN16.TabIndex = 72
+        Me.lblSTN16.TabIndex = 71
         Me.lblSTN16.Text = "---"
+        '
+        'Label54
+        '
+        Me.Label54.Location = New System.Drawing.Point(278, 283)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(110, 20)
+        Me.Label54.TabIndex = 72
+        Me.Label54.Text = "STNwt 15"
         '
         'lblSTNwt15
         '
-        Me.lblSTNwt15.Location = New System.Drawing.Point(322, 332)
+        Me.lblSTNwt15.Location = New System.Drawing.Point(392, 280)
         Me.lblSTNwt15.Name = "lblSTNwt15"
         Me.lblSTNwt15.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt15.TabIndex = 73
@@ -4452,7 +4548,7 @@ Partial Class Main
         '
         'lblSTN15
         '
-        Me.lblSTN15.Location = New System.Drawing.Point(480, 332)
+        Me.lblSTN15.Location = New System.Drawing.Point(550, 280)
         Me.lblSTN15.Name = "lblSTN15"
         Me.lblSTN15.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN15.TabIndex = 74
@@ -4460,7 +4556,7 @@ Partial Class Main
         '
         'lblSTNwt14
         '
-        Me.lblSTNwt14.Location = New System.Drawing.Point(638, 332)
+        Me.lblSTNwt14.Location = New System.Drawing.Point(708, 280)
         Me.lblSTNwt14.Name = "lblSTNwt14"
         Me.lblSTNwt14.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt14.TabIndex = 75
@@ -4468,7 +4564,7 @@ Partial Class Main
         '
         'lblSTN14
         '
-        Me.lblSTN14.Location = New System.Drawing.Point(796, 332)
+        Me.lblSTN14.Location = New System.Drawing.Point(866, 280)
         Me.lblSTN14.Name = "lblSTN14"
         Me.lblSTN14.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN14.TabIndex = 76
@@ -4476,7 +4572,7 @@ Partial Class Main
         '
         'lblSTNwt13
         '
-        Me.lblSTNwt13.Location = New System.Drawing.Point(954, 332)
+        Me.lblSTNwt13.Location = New System.Drawing.Point(1024, 280)
         Me.lblSTNwt13.Name = "lblSTNwt13"
         Me.lblSTNwt13.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt13.TabIndex = 77
@@ -4484,7 +4580,7 @@ Partial Class Main
         '
         'lblSTN13
         '
-        Me.lblSTN13.Location = New System.Drawing.Point(6, 358)
+        Me.lblSTN13.Location = New System.Drawing.Point(6, 306)
         Me.lblSTN13.Name = "lblSTN13"
         Me.lblSTN13.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN13.TabIndex = 78
@@ -4492,7 +4588,7 @@ Partial Class Main
         '
         'lblSTNwt12
         '
-        Me.lblSTNwt12.Location = New System.Drawing.Point(164, 358)
+        Me.lblSTNwt12.Location = New System.Drawing.Point(164, 306)
         Me.lblSTNwt12.Name = "lblSTNwt12"
         Me.lblSTNwt12.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt12.TabIndex = 79
@@ -4500,7 +4596,7 @@ Partial Class Main
         '
         'lblSTN12
         '
-        Me.lblSTN12.Location = New System.Drawing.Point(322, 358)
+        Me.lblSTN12.Location = New System.Drawing.Point(322, 306)
         Me.lblSTN12.Name = "lblSTN12"
         Me.lblSTN12.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN12.TabIndex = 80
@@ -4508,7 +4604,7 @@ Partial Class Main
         '
         'lblSTNwt11
         '
-        Me.lblSTNwt11.Location = New System.Drawing.Point(480, 358)
+        Me.lblSTNwt11.Location = New System.Drawing.Point(480, 306)
         Me.lblSTNwt11.Name = "lblSTNwt11"
         Me.lblSTNwt11.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt11.TabIndex = 81
@@ -4516,7 +4612,7 @@ Partial Class Main
         '
         'lblSTN11
         '
-        Me.lblSTN11.Location = New System.Drawing.Point(638, 358)
+        Me.lblSTN11.Location = New System.Drawing.Point(638, 306)
         Me.lblSTN11.Name = "lblSTN11"
         Me.lblSTN11.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN11.TabIndex = 82
@@ -4524,7 +4620,7 @@ Partial Class Main
         '
         'lblSTNwt10
         '
-        Me.lblSTNwt10.Location = New System.Drawing.Point(796, 358)
+        Me.lblSTNwt10.Location = New System.Drawing.Point(796, 306)
         Me.lblSTNwt10.Name = "lblSTNwt10"
         Me.lblSTNwt10.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt10.TabIndex = 83
@@ -4532,7 +4628,7 @@ Partial Class Main
         '
         'lblSTN10
         '
-        Me.lblSTN10.Location = New System.Drawing.Point(954, 358)
+        Me.lblSTN10.Location = New System.Drawing.Point(954, 306)
         Me.lblSTN10.Name = "lblSTN10"
         Me.lblSTN10.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN10.TabIndex = 84
@@ -4540,7 +4636,7 @@ Partial Class Main
         '
         'lblSTNwt9
         '
-        Me.lblSTNwt9.Location = New System.Drawing.Point(6, 384)
+        Me.lblSTNwt9.Location = New System.Drawing.Point(6, 332)
         Me.lblSTNwt9.Name = "lblSTNwt9"
         Me.lblSTNwt9.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt9.TabIndex = 85
@@ -4548,7 +4644,7 @@ Partial Class Main
         '
         'lblSTN9
         '
-        Me.lblSTN9.Location = New System.Drawing.Point(164, 384)
+        Me.lblSTN9.Location = New System.Drawing.Point(164, 332)
         Me.lblSTN9.Name = "lblSTN9"
         Me.lblSTN9.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN9.TabIndex = 86
@@ -4556,7 +4652,7 @@ Partial Class Main
         '
         'lblSTNwt8
         '
-        Me.lblSTNwt8.Location = New System.Drawing.Point(322, 384)
+        Me.lblSTNwt8.Location = New System.Drawing.Point(322, 332)
         Me.lblSTNwt8.Name = "lblSTNwt8"
         Me.lblSTNwt8.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt8.TabIndex = 87
@@ -4564,7 +4660,7 @@ Partial Class Main
         '
         'lblSTN8
         '
-        Me.lblSTN8.Location = New System.Drawing.Point(480, 384)
+        Me.lblSTN8.Location = New System.Drawing.Point(480, 332)
         Me.lblSTN8.Name = "lblSTN8"
         Me.lblSTN8.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN8.TabIndex = 88
@@ -4572,7 +4668,7 @@ Partial Class Main
         '
         'lblSTNwt7
         '
-        Me.lblSTNwt7.Location = New System.Drawing.Point(638, 384)
+        Me.lblSTNwt7.Location = New System.Drawing.Point(638, 332)
         Me.lblSTNwt7.Name = "lblSTNwt7"
         Me.lblSTNwt7.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt7.TabIndex = 89
@@ -4580,7 +4676,7 @@ Partial Class Main
         '
         'lblSTN7
         '
-        Me.lblSTN7.Location = New System.Drawing.Point(796, 384)
+        Me.lblSTN7.Location = New System.Drawing.Point(796, 332)
         Me.lblSTN7.Name = "lblSTN7"
         Me.lblSTN7.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN7.TabIndex = 90
@@ -4588,7 +4684,7 @@ Partial Class Main
         '
         'lblSTNwt6
         '
-        Me.lblSTNwt6.Location = New System.Drawing.Point(954, 384)
+        Me.lblSTNwt6.Location = New System.Drawing.Point(954, 332)
         Me.lblSTNwt6.Name = "lblSTNwt6"
         Me.lblSTNwt6.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt6.TabIndex = 91
@@ -4596,7 +4692,7 @@ Partial Class Main
         '
         'lblSTN6
         '
-        Me.lblSTN6.Location = New System.Drawing.Point(6, 410)
+        Me.lblSTN6.Location = New System.Drawing.Point(6, 358)
         Me.lblSTN6.Name = "lblSTN6"
         Me.lblSTN6.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN6.TabIndex = 92
@@ -4604,7 +4700,7 @@ Partial Class Main
         '
         'lblSTNwt5
         '
-        Me.lblSTNwt5.Location = New System.Drawing.Point(164, 410)
+        Me.lblSTNwt5.Location = New System.Drawing.Point(164, 358)
         Me.lblSTNwt5.Name = "lblSTNwt5"
         Me.lblSTNwt5.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt5.TabIndex = 93
@@ -4612,7 +4708,7 @@ Partial Class Main
         '
         'lblSTN5
         '
-        Me.lblSTN5.Location = New System.Drawing.Point(322, 410)
+        Me.lblSTN5.Location = New System.Drawing.Point(322, 358)
         Me.lblSTN5.Name = "lblSTN5"
         Me.lblSTN5.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN5.TabIndex = 94
@@ -4620,7 +4716,7 @@ Partial Class Main
         '
         'lblSTNwt4
         '
-        Me.lblSTNwt4.Location = New System.Drawing.Point(480, 410)
+        Me.lblSTNwt4.Location = New System.Drawing.Point(480, 358)
         Me.lblSTNwt4.Name = "lblSTNwt4"
         Me.lblSTNwt4.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt4.TabIndex = 95
@@ -4628,7 +4724,7 @@ Partial Class Main
         '
         'lblSTN4
         '
-        Me.lblSTN4.Location = New System.Drawing.Point(638, 410)
+        Me.lblSTN4.Location = New System.Drawing.Point(638, 358)
         Me.lblSTN4.Name = "lblSTN4"
         Me.lblSTN4.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN4.TabIndex = 96
@@ -4636,7 +4732,7 @@ Partial Class Main
         '
         'lblSTNwt3
         '
-        Me.lblSTNwt3.Location = New System.Drawing.Point(796, 410)
+        Me.lblSTNwt3.Location = New System.Drawing.Point(796, 358)
         Me.lblSTNwt3.Name = "lblSTNwt3"
         Me.lblSTNwt3.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt3.TabIndex = 97
@@ -4644,7 +4740,7 @@ Partial Class Main
         '
         'lblSTN3
         '
-        Me.lblSTN3.Location = New System.Drawing.Point(954, 410)
+        Me.lblSTN3.Location = New System.Drawing.Point(954, 358)
         Me.lblSTN3.Name = "lblSTN3"
         Me.lblSTN3.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN3.TabIndex = 98
@@ -4652,7 +4748,7 @@ Partial Class Main
         '
         'lblSTNwt2
         '
-        Me.lblSTNwt2.Location = New System.Drawing.Point(6, 436)
+        Me.lblSTNwt2.Location = New System.Drawing.Point(6, 384)
         Me.lblSTNwt2.Name = "lblSTNwt2"
         Me.lblSTNwt2.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt2.TabIndex = 99
@@ -4660,7 +4756,7 @@ Partial Class Main
         '
         'lblSTN2
         '
-        Me.lblSTN2.Location = New System.Drawing.Point(164, 436)
+        Me.lblSTN2.Location = New System.Drawing.Point(164, 384)
         Me.lblSTN2.Name = "lblSTN2"
         Me.lblSTN2.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN2.TabIndex = 100
@@ -4670,59 +4766,59 @@ Partial Class Main
         '
         Me.TabPage34.Controls.Add(Me.GroupBox2)
         Me.TabPage34.Controls.Add(Me.txtFSUIPC)
-        Me.TabPage34.Controls.Add(Me.txtMSFS)
-        Me.TabPage34.Controls.Add(Me.Label57)
         Me.TabPage34.Controls.Add(Me.Label21)
-        Me.TabPage34.Controls.Add(Me.TextBox1)
-        Me.TabPage34.Controls.Add(Me.TextBox2)
-        Me.TabPage34.Controls.Add(Me.TextBox3)
+        Me.TabPage34.Controls.Add(Me.txtMSFS)
         Me.TabPage34.Controls.Add(Me.Label22)
-        Me.TabPage34.Controls.Add(Me.TextBox4)
+        Me.TabPage34.Controls.Add(Me.Label57)
         Me.TabPage34.Controls.Add(Me.Label23)
-        Me.TabPage34.Controls.Add(Me.TextBox5)
+        Me.TabPage34.Controls.Add(Me.TextBox1)
         Me.TabPage34.Controls.Add(Me.Label24)
-        Me.TabPage34.Controls.Add(Me.TextBox6)
+        Me.TabPage34.Controls.Add(Me.TextBox2)
         Me.TabPage34.Controls.Add(Me.Label25)
+        Me.TabPage34.Controls.Add(Me.TextBox3)
         Me.TabPage34.Controls.Add(Me.Label26)
+        Me.TabPage34.Controls.Add(Me.TextBox4)
         Me.TabPage34.Controls.Add(Me.Label27)
+        Me.TabPage34.Controls.Add(Me.TextBox5)
         Me.TabPage34.Controls.Add(Me.Label28)
-        Me.TabPage34.Controls.Add(Me.TextBox7)
+        Me.TabPage34.Controls.Add(Me.TextBox6)
         Me.TabPage34.Controls.Add(Me.Label29)
-        Me.TabPage34.Controls.Add(Me.CheckBox1)
+        Me.TabPage34.Controls.Add(Me.TextBox7)
         Me.TabPage34.Controls.Add(Me.Label30)
+        Me.TabPage34.Controls.Add(Me.CheckBox1)
         Me.TabPage34.Controls.Add(Me.Button3)
         Me.TabPage34.Controls.Add(Me.TextBox8)
-        Me.TabPage34.Controls.Add(Me.TextBox9)
         Me.TabPage34.Controls.Add(Me.Label31)
+        Me.TabPage34.Controls.Add(Me.TextBox9)
         Me.TabPage34.Controls.Add(Me.Label32)
         Me.TabPage34.Controls.Add(Me.TextBox10)
         Me.TabPage34.Controls.Add(Me.Label33)
         Me.TabPage34.Controls.Add(Me.TextBox11)
-        Me.TabPage34.Controls.Add(Me.TextBox12)
-        Me.TabPage34.Controls.Add(Me.TextBox13)
         Me.TabPage34.Controls.Add(Me.Label34)
-        Me.TabPage34.Controls.Add(Me.TextBox14)
+        Me.TabPage34.Controls.Add(Me.TextBox12)
         Me.TabPage34.Controls.Add(Me.Label35)
-        Me.TabPage34.Controls.Add(Me.TextBox15)
+        Me.TabPage34.Controls.Add(Me.TextBox13)
         Me.TabPage34.Controls.Add(Me.Label36)
-        Me.TabPage34.Controls.Add(Me.TextBox16)
+        Me.TabPage34.Controls.Add(Me.TextBox14)
         Me.TabPage34.Controls.Add(Me.Label37)
+        Me.TabPage34.Controls.Add(Me.TextBox15)
         Me.TabPage34.Controls.Add(Me.Label38)
+        Me.TabPage34.Controls.Add(Me.TextBox16)
         Me.TabPage34.Controls.Add(Me.Label39)
-        Me.TabPage34.Controls.Add(Me.Label40)
         Me.TabPage34.Controls.Add(Me.TextBox17)
-        Me.TabPage34.Controls.Add(Me.Label41)
+        Me.TabPage34.Controls.Add(Me.Label40)
         Me.TabPage34.Controls.Add(Me.CheckBox2)
-        Me.TabPage34.Controls.Add(Me.Label42)
         Me.TabPage34.Controls.Add(Me.Button4)
         Me.TabPage34.Controls.Add(Me.TextBox18)
+        Me.TabPage34.Controls.Add(Me.Label41)
         Me.TabPage34.Controls.Add(Me.TextBox19)
-        Me.TabPage34.Controls.Add(Me.Label43)
-        Me.TabPage34.Controls.Add(Me.Label44)
+        Me.TabPage34.Controls.Add(Me.Label42)
         Me.TabPage34.Controls.Add(Me.TextBox20)
-        Me.TabPage34.Controls.Add(Me.Label45)
+        Me.TabPage34.Controls.Add(Me.Label43)
         Me.TabPage34.Controls.Add(Me.TextBox21)
+        Me.TabPage34.Controls.Add(Me.Label44)
         Me.TabPage34.Controls.Add(Me.TextBox22)
+        Me.TabPage34.Controls.Add(Me.Label45)
         Me.TabPage34.Controls.Add(Me.TextBox23)
         Me.TabPage34.Controls.Add(Me.Label46)
         Me.TabPage34.Controls.Add(Me.TextBox24)
@@ -4731,17 +4827,17 @@ Partial Class Main
         Me.TabPage34.Controls.Add(Me.Label48)
         Me.TabPage34.Controls.Add(Me.TextBox26)
         Me.TabPage34.Controls.Add(Me.Label49)
-        Me.TabPage34.Controls.Add(Me.Label50)
-        Me.TabPage34.Controls.Add(Me.Label51)
-        Me.TabPage34.Controls.Add(Me.Label52)
         Me.TabPage34.Controls.Add(Me.TextBox27)
-        Me.TabPage34.Controls.Add(Me.Label53)
+        Me.TabPage34.Controls.Add(Me.Label50)
         Me.TabPage34.Controls.Add(Me.CheckBox3)
-        Me.TabPage34.Controls.Add(Me.Label54)
         Me.TabPage34.Controls.Add(Me.lblSTN17)
+        Me.TabPage34.Controls.Add(Me.Label51)
         Me.TabPage34.Controls.Add(Me.lblSTNwt16)
+        Me.TabPage34.Controls.Add(Me.Label52)
         Me.TabPage34.Controls.Add(Me.lblSTN16)
+        Me.TabPage34.Controls.Add(Me.Label53)
         Me.TabPage34.Controls.Add(Me.lblSTNwt15)
+        Me.TabPage34.Controls.Add(Me.Label54)
         Me.TabPage34.Controls.Add(Me.lblSTN15)
         Me.TabPage34.Controls.Add(Me.lblSTNwt14)
         Me.TabPage34.Controls.Add(Me.lblSTN14)
@@ -4772,100 +4868,100 @@ Partial Class Main
         Me.TabPage34.AutoScroll = True
         Me.TabPage34.Location = New System.Drawing.Point(4, 22)
         Me.TabPage34.Name = "TabPage34"
-        Me.TabPage34.Size = New System.Drawing.Size(1208, 468)
+        Me.TabPage34.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage34.TabIndex = 0
         Me.TabPage34.Text = "SIM LINK"
         '
-        'txtPMSYSver
-        '
-        Me.txtPMSYSver.Location = New System.Drawing.Point(8, 20)
-        Me.txtPMSYSver.Name = "txtPMSYSver"
-        Me.txtPMSYSver.Size = New System.Drawing.Size(110, 20)
-        Me.txtPMSYSver.TabIndex = 0
-        '
-        'txtFCUver
-        '
-        Me.txtFCUver.Location = New System.Drawing.Point(126, 20)
-        Me.txtFCUver.Name = "txtFCUver"
-        Me.txtFCUver.Size = New System.Drawing.Size(110, 20)
-        Me.txtFCUver.TabIndex = 1
-        '
-        'txtMCDUver
-        '
-        Me.txtMCDUver.Location = New System.Drawing.Point(8, 46)
-        Me.txtMCDUver.Name = "txtMCDUver"
-        Me.txtMCDUver.Size = New System.Drawing.Size(110, 20)
-        Me.txtMCDUver.TabIndex = 2
-        '
-        'txtGCver
-        '
-        Me.txtGCver.Location = New System.Drawing.Point(126, 46)
-        Me.txtGCver.Name = "txtGCver"
-        Me.txtGCver.Size = New System.Drawing.Size(110, 20)
-        Me.txtGCver.TabIndex = 3
-        '
-        'txtPMSNDSver
-        '
-        Me.txtPMSNDSver.Location = New System.Drawing.Point(8, 72)
-        Me.txtPMSNDSver.Name = "txtPMSNDSver"
-        Me.txtPMSNDSver.Size = New System.Drawing.Size(110, 20)
-        Me.txtPMSNDSver.TabIndex = 4
-        '
         'Label184
         '
-        Me.Label184.Location = New System.Drawing.Point(126, 72)
+        Me.Label184.Location = New System.Drawing.Point(8, 23)
         Me.Label184.Name = "Label184"
-        Me.Label184.Size = New System.Drawing.Size(150, 20)
-        Me.Label184.TabIndex = 5
-        Me.Label184.Text = "---"
+        Me.Label184.Size = New System.Drawing.Size(110, 20)
+        Me.Label184.TabIndex = 0
+        Me.Label184.Text = "PMSYSver"
+        '
+        'txtPMSYSver
+        '
+        Me.txtPMSYSver.Location = New System.Drawing.Point(122, 20)
+        Me.txtPMSYSver.Name = "txtPMSYSver"
+        Me.txtPMSYSver.Size = New System.Drawing.Size(110, 20)
+        Me.txtPMSYSver.TabIndex = 1
         '
         'Label183
         '
-        Me.Label183.Location = New System.Drawing.Point(8, 98)
+        Me.Label183.Location = New System.Drawing.Point(8, 49)
         Me.Label183.Name = "Label183"
-        Me.Label183.Size = New System.Drawing.Size(150, 20)
-        Me.Label183.TabIndex = 6
-        Me.Label183.Text = "---"
+        Me.Label183.Size = New System.Drawing.Size(110, 20)
+        Me.Label183.TabIndex = 2
+        Me.Label183.Text = "FCUver"
+        '
+        'txtFCUver
+        '
+        Me.txtFCUver.Location = New System.Drawing.Point(122, 46)
+        Me.txtFCUver.Name = "txtFCUver"
+        Me.txtFCUver.Size = New System.Drawing.Size(110, 20)
+        Me.txtFCUver.TabIndex = 3
         '
         'Label149
         '
-        Me.Label149.Location = New System.Drawing.Point(166, 98)
+        Me.Label149.Location = New System.Drawing.Point(8, 75)
         Me.Label149.Name = "Label149"
-        Me.Label149.Size = New System.Drawing.Size(150, 20)
-        Me.Label149.TabIndex = 7
-        Me.Label149.Text = "---"
+        Me.Label149.Size = New System.Drawing.Size(110, 20)
+        Me.Label149.TabIndex = 4
+        Me.Label149.Text = "MCDUver"
+        '
+        'txtMCDUver
+        '
+        Me.txtMCDUver.Location = New System.Drawing.Point(122, 72)
+        Me.txtMCDUver.Name = "txtMCDUver"
+        Me.txtMCDUver.Size = New System.Drawing.Size(110, 20)
+        Me.txtMCDUver.TabIndex = 5
         '
         'Label181
         '
-        Me.Label181.Location = New System.Drawing.Point(8, 124)
+        Me.Label181.Location = New System.Drawing.Point(8, 101)
         Me.Label181.Name = "Label181"
-        Me.Label181.Size = New System.Drawing.Size(150, 20)
-        Me.Label181.TabIndex = 8
-        Me.Label181.Text = "---"
+        Me.Label181.Size = New System.Drawing.Size(110, 20)
+        Me.Label181.TabIndex = 6
+        Me.Label181.Text = "GCver"
+        '
+        'txtGCver
+        '
+        Me.txtGCver.Location = New System.Drawing.Point(122, 98)
+        Me.txtGCver.Name = "txtGCver"
+        Me.txtGCver.Size = New System.Drawing.Size(110, 20)
+        Me.txtGCver.TabIndex = 7
         '
         'Label182
         '
-        Me.Label182.Location = New System.Drawing.Point(166, 124)
+        Me.Label182.Location = New System.Drawing.Point(8, 127)
         Me.Label182.Name = "Label182"
-        Me.Label182.Size = New System.Drawing.Size(150, 20)
-        Me.Label182.TabIndex = 9
-        Me.Label182.Text = "---"
+        Me.Label182.Size = New System.Drawing.Size(110, 20)
+        Me.Label182.TabIndex = 8
+        Me.Label182.Text = "PMSNDSver"
+        '
+        'txtPMSNDSver
+        '
+        Me.txtPMSNDSver.Location = New System.Drawing.Point(122, 124)
+        Me.txtPMSNDSver.Name = "txtPMSNDSver"
+        Me.txtPMSNDSver.Size = New System.Drawing.Size(110, 20)
+        Me.txtPMSNDSver.TabIndex = 9
         '
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.txtPMSYSver)
-        Me.GroupBox5.Controls.Add(Me.txtFCUver)
-        Me.GroupBox5.Controls.Add(Me.txtMCDUver)
-        Me.GroupBox5.Controls.Add(Me.txtGCver)
-        Me.GroupBox5.Controls.Add(Me.txtPMSNDSver)
         Me.GroupBox5.Controls.Add(Me.Label184)
+        Me.GroupBox5.Controls.Add(Me.txtFCUver)
         Me.GroupBox5.Controls.Add(Me.Label183)
+        Me.GroupBox5.Controls.Add(Me.txtMCDUver)
         Me.GroupBox5.Controls.Add(Me.Label149)
+        Me.GroupBox5.Controls.Add(Me.txtGCver)
         Me.GroupBox5.Controls.Add(Me.Label181)
+        Me.GroupBox5.Controls.Add(Me.txtPMSNDSver)
         Me.GroupBox5.Controls.Add(Me.Label182)
         Me.GroupBox5.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(324, 152)
+        Me.GroupBox5.Size = New System.Drawing.Size(240, 152)
         Me.GroupBox5.TabIndex = 0
         Me.GroupBox5.Text = "PM VERSIONS"
         '
@@ -4875,7 +4971,7 @@ Partial Class Main
         Me.TabPage41.AutoScroll = True
         Me.TabPage41.Location = New System.Drawing.Point(4, 22)
         Me.TabPage41.Name = "TabPage41"
-        Me.TabPage41.Size = New System.Drawing.Size(1208, 468)
+        Me.TabPage41.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage41.TabIndex = 1
         Me.TabPage41.Text = "VERSIONS"
         '
@@ -4942,101 +5038,205 @@ Partial Class Main
         '
         'PictureBox15
         '
-        Me.PictureBox15.Location = New System.Drawing.Point(8, 100)
+        Me.PictureBox15.Location = New System.Drawing.Point(572, 46)
         Me.PictureBox15.Name = "PictureBox15"
         Me.PictureBox15.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox15.TabIndex = 8
         '
+        'Label353
+        '
+        Me.Label353.Location = New System.Drawing.Point(8, 103)
+        Me.Label353.Name = "Label353"
+        Me.Label353.Size = New System.Drawing.Size(110, 20)
+        Me.Label353.TabIndex = 9
+        Me.Label353.Text = "mom 14"
+        '
         'mom14
         '
-        Me.mom14.Location = New System.Drawing.Point(64, 100)
+        Me.mom14.Location = New System.Drawing.Point(122, 100)
         Me.mom14.Name = "mom14"
         Me.mom14.Size = New System.Drawing.Size(110, 20)
-        Me.mom14.TabIndex = 9
+        Me.mom14.TabIndex = 10
+        '
+        'Label350
+        '
+        Me.Label350.Location = New System.Drawing.Point(240, 103)
+        Me.Label350.Name = "Label350"
+        Me.Label350.Size = New System.Drawing.Size(110, 20)
+        Me.Label350.TabIndex = 11
+        Me.Label350.Text = "mom 13"
         '
         'mom13
         '
-        Me.mom13.Location = New System.Drawing.Point(182, 100)
+        Me.mom13.Location = New System.Drawing.Point(354, 100)
         Me.mom13.Name = "mom13"
         Me.mom13.Size = New System.Drawing.Size(110, 20)
-        Me.mom13.TabIndex = 10
+        Me.mom13.TabIndex = 12
+        '
+        'Label354
+        '
+        Me.Label354.Location = New System.Drawing.Point(472, 103)
+        Me.Label354.Name = "Label354"
+        Me.Label354.Size = New System.Drawing.Size(110, 20)
+        Me.Label354.TabIndex = 13
+        Me.Label354.Text = "mom 12"
         '
         'mom12
         '
-        Me.mom12.Location = New System.Drawing.Point(300, 100)
+        Me.mom12.Location = New System.Drawing.Point(586, 100)
         Me.mom12.Name = "mom12"
         Me.mom12.Size = New System.Drawing.Size(110, 20)
-        Me.mom12.TabIndex = 11
+        Me.mom12.TabIndex = 14
+        '
+        'Label349
+        '
+        Me.Label349.Location = New System.Drawing.Point(8, 129)
+        Me.Label349.Name = "Label349"
+        Me.Label349.Size = New System.Drawing.Size(110, 20)
+        Me.Label349.TabIndex = 15
+        Me.Label349.Text = "mom 11"
         '
         'mom11
         '
-        Me.mom11.Location = New System.Drawing.Point(418, 100)
+        Me.mom11.Location = New System.Drawing.Point(122, 126)
         Me.mom11.Name = "mom11"
         Me.mom11.Size = New System.Drawing.Size(110, 20)
-        Me.mom11.TabIndex = 12
+        Me.mom11.TabIndex = 16
+        '
+        'Label355
+        '
+        Me.Label355.Location = New System.Drawing.Point(240, 129)
+        Me.Label355.Name = "Label355"
+        Me.Label355.Size = New System.Drawing.Size(110, 20)
+        Me.Label355.TabIndex = 17
+        Me.Label355.Text = "mom 10"
         '
         'mom10
         '
-        Me.mom10.Location = New System.Drawing.Point(8, 154)
+        Me.mom10.Location = New System.Drawing.Point(354, 126)
         Me.mom10.Name = "mom10"
         Me.mom10.Size = New System.Drawing.Size(110, 20)
-        Me.mom10.TabIndex = 13
+        Me.mom10.TabIndex = 18
+        '
+        'Label348
+        '
+        Me.Label348.Location = New System.Drawing.Point(472, 129)
+        Me.Label348.Name = "Label348"
+        Me.Label348.Size = New System.Drawing.Size(110, 20)
+        Me.Label348.TabIndex = 19
+        Me.Label348.Text = "mom 9"
         '
         'mom9
         '
-        Me.mom9.Location = New System.Drawing.Point(126, 154)
+        Me.mom9.Location = New System.Drawing.Point(586, 126)
         Me.mom9.Name = "mom9"
         Me.mom9.Size = New System.Drawing.Size(110, 20)
-        Me.mom9.TabIndex = 14
+        Me.mom9.TabIndex = 20
+        '
+        'Label356
+        '
+        Me.Label356.Location = New System.Drawing.Point(8, 155)
+        Me.Label356.Name = "Label356"
+        Me.Label356.Size = New System.Drawing.Size(110, 20)
+        Me.Label356.TabIndex = 21
+        Me.Label356.Text = "mom 8"
         '
         'mom8
         '
-        Me.mom8.Location = New System.Drawing.Point(244, 154)
+        Me.mom8.Location = New System.Drawing.Point(122, 152)
         Me.mom8.Name = "mom8"
         Me.mom8.Size = New System.Drawing.Size(110, 20)
-        Me.mom8.TabIndex = 15
+        Me.mom8.TabIndex = 22
+        '
+        'Label347
+        '
+        Me.Label347.Location = New System.Drawing.Point(240, 155)
+        Me.Label347.Name = "Label347"
+        Me.Label347.Size = New System.Drawing.Size(110, 20)
+        Me.Label347.TabIndex = 23
+        Me.Label347.Text = "mom 7"
         '
         'mom7
         '
-        Me.mom7.Location = New System.Drawing.Point(362, 154)
+        Me.mom7.Location = New System.Drawing.Point(354, 152)
         Me.mom7.Name = "mom7"
         Me.mom7.Size = New System.Drawing.Size(110, 20)
-        Me.mom7.TabIndex = 16
+        Me.mom7.TabIndex = 24
+        '
+        'Label346
+        '
+        Me.Label346.Location = New System.Drawing.Point(472, 155)
+        Me.Label346.Name = "Label346"
+        Me.Label346.Size = New System.Drawing.Size(110, 20)
+        Me.Label346.TabIndex = 25
+        Me.Label346.Text = "mom 6"
         '
         'mom6
         '
-        Me.mom6.Location = New System.Drawing.Point(480, 154)
+        Me.mom6.Location = New System.Drawing.Point(586, 152)
         Me.mom6.Name = "mom6"
         Me.mom6.Size = New System.Drawing.Size(110, 20)
-        Me.mom6.TabIndex = 17
+        Me.mom6.TabIndex = 26
+        '
+        'Label357
+        '
+        Me.Label357.Location = New System.Drawing.Point(8, 181)
+        Me.Label357.Name = "Label357"
+        Me.Label357.Size = New System.Drawing.Size(110, 20)
+        Me.Label357.TabIndex = 27
+        Me.Label357.Text = "mom 5"
         '
         'mom5
         '
-        Me.mom5.Location = New System.Drawing.Point(8, 180)
+        Me.mom5.Location = New System.Drawing.Point(122, 178)
         Me.mom5.Name = "mom5"
         Me.mom5.Size = New System.Drawing.Size(110, 20)
-        Me.mom5.TabIndex = 18
+        Me.mom5.TabIndex = 28
+        '
+        'Label415
+        '
+        Me.Label415.Location = New System.Drawing.Point(240, 181)
+        Me.Label415.Name = "Label415"
+        Me.Label415.Size = New System.Drawing.Size(110, 20)
+        Me.Label415.TabIndex = 29
+        Me.Label415.Text = "mom 4"
         '
         'mom4
         '
-        Me.mom4.Location = New System.Drawing.Point(126, 180)
+        Me.mom4.Location = New System.Drawing.Point(354, 178)
         Me.mom4.Name = "mom4"
         Me.mom4.Size = New System.Drawing.Size(110, 20)
-        Me.mom4.TabIndex = 19
+        Me.mom4.TabIndex = 30
+        '
+        'Label427
+        '
+        Me.Label427.Location = New System.Drawing.Point(472, 181)
+        Me.Label427.Name = "Label427"
+        Me.Label427.Size = New System.Drawing.Size(110, 20)
+        Me.Label427.TabIndex = 31
+        Me.Label427.Text = "mom 3"
         '
         'mom3
         '
-        Me.mom3.Location = New System.Drawing.Point(244, 180)
+        Me.mom3.Location = New System.Drawing.Point(586, 178)
         Me.mom3.Name = "mom3"
         Me.mom3.Size = New System.Drawing.Size(110, 20)
-        Me.mom3.TabIndex = 20
+        Me.mom3.TabIndex = 32
+        '
+        'Label430
+        '
+        Me.Label430.Location = New System.Drawing.Point(8, 207)
+        Me.Label430.Name = "Label430"
+        Me.Label430.Size = New System.Drawing.Size(110, 20)
+        Me.Label430.TabIndex = 33
+        Me.Label430.Text = "mom 2"
         '
         'mom2
         '
-        Me.mom2.Location = New System.Drawing.Point(362, 180)
+        Me.mom2.Location = New System.Drawing.Point(122, 204)
         Me.mom2.Name = "mom2"
         Me.mom2.Size = New System.Drawing.Size(110, 20)
-        Me.mom2.TabIndex = 21
+        Me.mom2.TabIndex = 34
         '
         'GroupBox15
         '
@@ -5050,21 +5250,34 @@ Partial Class Main
         Me.GroupBox15.Controls.Add(Me.PictureBox8)
         Me.GroupBox15.Controls.Add(Me.PictureBox15)
         Me.GroupBox15.Controls.Add(Me.mom14)
+        Me.GroupBox15.Controls.Add(Me.Label353)
         Me.GroupBox15.Controls.Add(Me.mom13)
+        Me.GroupBox15.Controls.Add(Me.Label350)
         Me.GroupBox15.Controls.Add(Me.mom12)
+        Me.GroupBox15.Controls.Add(Me.Label354)
         Me.GroupBox15.Controls.Add(Me.mom11)
+        Me.GroupBox15.Controls.Add(Me.Label349)
         Me.GroupBox15.Controls.Add(Me.mom10)
+        Me.GroupBox15.Controls.Add(Me.Label355)
         Me.GroupBox15.Controls.Add(Me.mom9)
+        Me.GroupBox15.Controls.Add(Me.Label348)
         Me.GroupBox15.Controls.Add(Me.mom8)
+        Me.GroupBox15.Controls.Add(Me.Label356)
         Me.GroupBox15.Controls.Add(Me.mom7)
+        Me.GroupBox15.Controls.Add(Me.Label347)
         Me.GroupBox15.Controls.Add(Me.mom6)
+        Me.GroupBox15.Controls.Add(Me.Label346)
         Me.GroupBox15.Controls.Add(Me.mom5)
+        Me.GroupBox15.Controls.Add(Me.Label357)
         Me.GroupBox15.Controls.Add(Me.mom4)
+        Me.GroupBox15.Controls.Add(Me.Label415)
         Me.GroupBox15.Controls.Add(Me.mom3)
+        Me.GroupBox15.Controls.Add(Me.Label427)
         Me.GroupBox15.Controls.Add(Me.mom2)
+        Me.GroupBox15.Controls.Add(Me.Label430)
         Me.GroupBox15.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox15.Name = "GroupBox15"
-        Me.GroupBox15.Size = New System.Drawing.Size(602, 208)
+        Me.GroupBox15.Size = New System.Drawing.Size(704, 232)
         Me.GroupBox15.TabIndex = 0
         Me.GroupBox15.Text = "OPTIONS"
         '
@@ -5132,14 +5345,6 @@ Partial Class Main
         Me.Button209.TabIndex = 7
         Me.Button209.Text = "RESET DEFAULTS"
         '
-        'Label330
-        '
-        Me.Label330.Location = New System.Drawing.Point(8, 130)
-        Me.Label330.Name = "Label330"
-        Me.Label330.Size = New System.Drawing.Size(150, 20)
-        Me.Label330.TabIndex = 8
-        Me.Label330.Text = "---"
-        '
         'GroupBox53
         '
         Me.GroupBox53.Controls.Add(Me.wxron)
@@ -5150,30 +5355,20 @@ Partial Class Main
         Me.GroupBox53.Controls.Add(Me.CheckBox145)
         Me.GroupBox53.Controls.Add(Me.CheckBox146)
         Me.GroupBox53.Controls.Add(Me.Button209)
-        Me.GroupBox53.Controls.Add(Me.Label330)
-        Me.GroupBox53.Location = New System.Drawing.Point(616, 6)
+        Me.GroupBox53.Location = New System.Drawing.Point(718, 6)
         Me.GroupBox53.Name = "GroupBox53"
-        Me.GroupBox53.Size = New System.Drawing.Size(404, 158)
+        Me.GroupBox53.Size = New System.Drawing.Size(404, 132)
         Me.GroupBox53.TabIndex = 1
         Me.GroupBox53.Text = "DEFAULTS"
-        '
-        'Label333
-        '
-        Me.Label333.Location = New System.Drawing.Point(1028, 6)
-        Me.Label333.Name = "Label333"
-        Me.Label333.Size = New System.Drawing.Size(150, 20)
-        Me.Label333.TabIndex = 2
-        Me.Label333.Text = "---"
         '
         'TabPage42
         '
         Me.TabPage42.Controls.Add(Me.GroupBox15)
         Me.TabPage42.Controls.Add(Me.GroupBox53)
-        Me.TabPage42.Controls.Add(Me.Label333)
         Me.TabPage42.AutoScroll = True
         Me.TabPage42.Location = New System.Drawing.Point(4, 22)
         Me.TabPage42.Name = "TabPage42"
-        Me.TabPage42.Size = New System.Drawing.Size(1208, 468)
+        Me.TabPage42.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage42.TabIndex = 2
         Me.TabPage42.Text = "OPTIONS"
         '
@@ -5209,7 +5404,7 @@ Partial Class Main
         Me.TabPage43.AutoScroll = True
         Me.TabPage43.Location = New System.Drawing.Point(4, 22)
         Me.TabPage43.Name = "TabPage43"
-        Me.TabPage43.Size = New System.Drawing.Size(1208, 468)
+        Me.TabPage43.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage43.TabIndex = 3
         Me.TabPage43.Text = "IS.CFG"
         '
@@ -5281,7 +5476,7 @@ Partial Class Main
         Me.TabPage44.AutoScroll = True
         Me.TabPage44.Location = New System.Drawing.Point(4, 22)
         Me.TabPage44.Name = "TabPage44"
-        Me.TabPage44.Size = New System.Drawing.Size(1208, 468)
+        Me.TabPage44.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage44.TabIndex = 4
         Me.TabPage44.Text = "SWITCHES"
         '
@@ -5293,42 +5488,11 @@ Partial Class Main
         Me.TabControl12.Controls.Add(Me.TabPage43)
         Me.TabControl12.Controls.Add(Me.TabPage44)
         Me.TabControl12.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
-        Me.TabControl12.Location = New System.Drawing.Point(6, 1190)
+        Me.TabControl12.ItemSize = New System.Drawing.Size(0, 22)
+        Me.TabControl12.Location = New System.Drawing.Point(6, 1124)
         Me.TabControl12.Name = "TabControl12"
-        Me.TabControl12.Size = New System.Drawing.Size(1216, 494)
-        Me.TabControl12.TabIndex = 25
-        '
-        'Label19
-        '
-        Me.Label19.Location = New System.Drawing.Point(6, 1690)
-        Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(150, 20)
-        Me.Label19.TabIndex = 26
-        Me.Label19.Text = "---"
-        '
-        'Label94
-        '
-        Me.Label94.Location = New System.Drawing.Point(164, 1690)
-        Me.Label94.Name = "Label94"
-        Me.Label94.Size = New System.Drawing.Size(150, 20)
-        Me.Label94.TabIndex = 27
-        Me.Label94.Text = "---"
-        '
-        'Label143
-        '
-        Me.Label143.Location = New System.Drawing.Point(322, 1690)
-        Me.Label143.Name = "Label143"
-        Me.Label143.Size = New System.Drawing.Size(150, 20)
-        Me.Label143.TabIndex = 28
-        Me.Label143.Text = "---"
-        '
-        'Label147
-        '
-        Me.Label147.Location = New System.Drawing.Point(480, 1690)
-        Me.Label147.Name = "Label147"
-        Me.Label147.Size = New System.Drawing.Size(150, 20)
-        Me.Label147.TabIndex = 29
-        Me.Label147.Text = "---"
+        Me.TabControl12.Size = New System.Drawing.Size(1216, 442)
+        Me.TabControl12.TabIndex = 28
         '
         'GENERAL
         '
@@ -5338,10 +5502,13 @@ Partial Class Main
         Me.GENERAL.Controls.Add(Me.txtFSDateTime)
         Me.GENERAL.Controls.Add(Me.label3)
         Me.GENERAL.Controls.Add(Me.txtSYSDateTime)
-        Me.GENERAL.Controls.Add(Me.txtFSUTCDateTime)
-        Me.GENERAL.Controls.Add(Me.txtUTCDateTime)
-        Me.GENERAL.Controls.Add(Me.txtFPS)
         Me.GENERAL.Controls.Add(Me.Label8)
+        Me.GENERAL.Controls.Add(Me.txtFSUTCDateTime)
+        Me.GENERAL.Controls.Add(Me.Label19)
+        Me.GENERAL.Controls.Add(Me.txtUTCDateTime)
+        Me.GENERAL.Controls.Add(Me.Label94)
+        Me.GENERAL.Controls.Add(Me.txtFPS)
+        Me.GENERAL.Controls.Add(Me.Label143)
         Me.GENERAL.Controls.Add(Me.GroupBox17)
         Me.GENERAL.Controls.Add(Me.gbxGENERALSU)
         Me.GENERAL.Controls.Add(Me.gbxPMSYSTEMSa320)
@@ -5358,10 +5525,6 @@ Partial Class Main
         Me.GENERAL.Controls.Add(Me.Panel10)
         Me.GENERAL.Controls.Add(Me.TabControl4)
         Me.GENERAL.Controls.Add(Me.TabControl12)
-        Me.GENERAL.Controls.Add(Me.Label19)
-        Me.GENERAL.Controls.Add(Me.Label94)
-        Me.GENERAL.Controls.Add(Me.Label143)
-        Me.GENERAL.Controls.Add(Me.Label147)
         Me.GENERAL.AutoScroll = True
         Me.GENERAL.Location = New System.Drawing.Point(4, 22)
         Me.GENERAL.Name = "GENERAL"
@@ -5375,47 +5538,47 @@ Partial Class Main
         Me.ListBox1.Size = New System.Drawing.Size(300, 150)
         Me.ListBox1.TabIndex = 0
         '
+        'Label65
+        '
+        Me.Label65.Location = New System.Drawing.Point(8, 179)
+        Me.Label65.Name = "Label65"
+        Me.Label65.Size = New System.Drawing.Size(110, 20)
+        Me.Label65.TabIndex = 1
+        Me.Label65.Text = "Progress Bar 1"
+        '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(8, 176)
+        Me.ProgressBar1.Location = New System.Drawing.Point(122, 176)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar1.TabIndex = 1
+        Me.ProgressBar1.TabIndex = 2
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(166, 176)
+        Me.Button12.Location = New System.Drawing.Point(8, 202)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(150, 26)
-        Me.Button12.TabIndex = 2
+        Me.Button12.TabIndex = 3
         Me.Button12.Text = "WAKE SELECTED PC"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(8, 208)
+        Me.Button13.Location = New System.Drawing.Point(166, 202)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(150, 26)
-        Me.Button13.TabIndex = 3
+        Me.Button13.TabIndex = 4
         Me.Button13.Text = "WAKE ALL PCs"
-        '
-        'Label65
-        '
-        Me.Label65.Location = New System.Drawing.Point(166, 208)
-        Me.Label65.Name = "Label65"
-        Me.Label65.Size = New System.Drawing.Size(150, 20)
-        Me.Label65.TabIndex = 4
-        Me.Label65.Text = "---"
         '
         'GroupBox7
         '
         Me.GroupBox7.Controls.Add(Me.ListBox1)
         Me.GroupBox7.Controls.Add(Me.ProgressBar1)
+        Me.GroupBox7.Controls.Add(Me.Label65)
         Me.GroupBox7.Controls.Add(Me.Button12)
         Me.GroupBox7.Controls.Add(Me.Button13)
-        Me.GroupBox7.Controls.Add(Me.Label65)
         Me.GroupBox7.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(324, 242)
+        Me.GroupBox7.Size = New System.Drawing.Size(324, 236)
         Me.GroupBox7.TabIndex = 0
         Me.GroupBox7.Text = "WAKE ON LAN"
         '
@@ -5482,14 +5645,14 @@ Partial Class Main
         '
         'lbxNETWORK
         '
-        Me.lbxNETWORK.Location = New System.Drawing.Point(6, 254)
+        Me.lbxNETWORK.Location = New System.Drawing.Point(6, 248)
         Me.lbxNETWORK.Name = "lbxNETWORK"
         Me.lbxNETWORK.Size = New System.Drawing.Size(600, 220)
         Me.lbxNETWORK.TabIndex = 3
         '
         'Button32
         '
-        Me.Button32.Location = New System.Drawing.Point(614, 254)
+        Me.Button32.Location = New System.Drawing.Point(614, 248)
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(150, 26)
         Me.Button32.TabIndex = 4
@@ -5497,7 +5660,7 @@ Partial Class Main
         '
         'Button33
         '
-        Me.Button33.Location = New System.Drawing.Point(772, 254)
+        Me.Button33.Location = New System.Drawing.Point(772, 248)
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(150, 26)
         Me.Button33.TabIndex = 5
@@ -5527,24 +5690,24 @@ Partial Class Main
         Me.RadioButton18.TabIndex = 2
         Me.RadioButton18.Text = "IP"
         '
-        'txtIP
-        '
-        Me.txtIP.Location = New System.Drawing.Point(8, 98)
-        Me.txtIP.Name = "txtIP"
-        Me.txtIP.Size = New System.Drawing.Size(110, 20)
-        Me.txtIP.TabIndex = 3
-        '
         'Label118
         '
-        Me.Label118.Location = New System.Drawing.Point(8, 124)
+        Me.Label118.Location = New System.Drawing.Point(8, 101)
         Me.Label118.Name = "Label118"
-        Me.Label118.Size = New System.Drawing.Size(150, 20)
-        Me.Label118.TabIndex = 4
-        Me.Label118.Text = "---"
+        Me.Label118.Size = New System.Drawing.Size(110, 20)
+        Me.Label118.TabIndex = 3
+        Me.Label118.Text = "IP"
+        '
+        'txtIP
+        '
+        Me.txtIP.Location = New System.Drawing.Point(122, 98)
+        Me.txtIP.Name = "txtIP"
+        Me.txtIP.Size = New System.Drawing.Size(110, 20)
+        Me.txtIP.TabIndex = 4
         '
         'Label292
         '
-        Me.Label292.Location = New System.Drawing.Point(8, 150)
+        Me.Label292.Location = New System.Drawing.Point(8, 124)
         Me.Label292.Name = "Label292"
         Me.Label292.Size = New System.Drawing.Size(150, 20)
         Me.Label292.TabIndex = 5
@@ -5558,65 +5721,57 @@ Partial Class Main
         Me.GroupBox40.Controls.Add(Me.txtIP)
         Me.GroupBox40.Controls.Add(Me.Label118)
         Me.GroupBox40.Controls.Add(Me.Label292)
-        Me.GroupBox40.Location = New System.Drawing.Point(930, 254)
+        Me.GroupBox40.Location = New System.Drawing.Point(930, 248)
         Me.GroupBox40.Name = "GroupBox40"
-        Me.GroupBox40.Size = New System.Drawing.Size(206, 178)
+        Me.GroupBox40.Size = New System.Drawing.Size(240, 152)
         Me.GroupBox40.TabIndex = 6
         Me.GroupBox40.Text = "FOREFLIGHT GPS"
         '
+        'Label90
+        '
+        Me.Label90.Location = New System.Drawing.Point(6, 477)
+        Me.Label90.Name = "Label90"
+        Me.Label90.Size = New System.Drawing.Size(110, 20)
+        Me.Label90.TabIndex = 7
+        Me.Label90.Text = "Text Box 85"
+        '
         'TextBox85
         '
-        Me.TextBox85.Location = New System.Drawing.Point(6, 480)
+        Me.TextBox85.Location = New System.Drawing.Point(120, 474)
         Me.TextBox85.Name = "TextBox85"
         Me.TextBox85.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox85.TabIndex = 7
+        Me.TextBox85.TabIndex = 8
+        '
+        'Label91
+        '
+        Me.Label91.Location = New System.Drawing.Point(238, 477)
+        Me.Label91.Name = "Label91"
+        Me.Label91.Size = New System.Drawing.Size(110, 20)
+        Me.Label91.TabIndex = 9
+        Me.Label91.Text = "Text Box 86"
         '
         'TextBox86
         '
         Me.TextBox86.Multiline = True
-        Me.TextBox86.Location = New System.Drawing.Point(124, 480)
+        Me.TextBox86.Location = New System.Drawing.Point(352, 474)
         Me.TextBox86.Name = "TextBox86"
         Me.TextBox86.Size = New System.Drawing.Size(300, 60)
-        Me.TextBox86.TabIndex = 8
+        Me.TextBox86.TabIndex = 10
         '
         'CheckBox107
         '
-        Me.CheckBox107.Location = New System.Drawing.Point(432, 480)
+        Me.CheckBox107.Location = New System.Drawing.Point(660, 474)
         Me.CheckBox107.Name = "CheckBox107"
         Me.CheckBox107.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox107.TabIndex = 9
+        Me.CheckBox107.TabIndex = 11
         Me.CheckBox107.Text = "UDP RECEIVE"
-        '
-        'Label90
-        '
-        Me.Label90.Location = New System.Drawing.Point(630, 480)
-        Me.Label90.Name = "Label90"
-        Me.Label90.Size = New System.Drawing.Size(150, 20)
-        Me.Label90.TabIndex = 10
-        Me.Label90.Text = "---"
-        '
-        'Label91
-        '
-        Me.Label91.Location = New System.Drawing.Point(788, 480)
-        Me.Label91.Name = "Label91"
-        Me.Label91.Size = New System.Drawing.Size(150, 20)
-        Me.Label91.TabIndex = 11
-        Me.Label91.Text = "---"
-        '
-        'Label85
-        '
-        Me.Label85.Location = New System.Drawing.Point(946, 480)
-        Me.Label85.Name = "Label85"
-        Me.Label85.Size = New System.Drawing.Size(150, 20)
-        Me.Label85.TabIndex = 12
-        Me.Label85.Text = "---"
         '
         'PictureBox11
         '
-        Me.PictureBox11.Location = New System.Drawing.Point(1104, 480)
+        Me.PictureBox11.Location = New System.Drawing.Point(858, 474)
         Me.PictureBox11.Name = "PictureBox11"
         Me.PictureBox11.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox11.TabIndex = 13
+        Me.PictureBox11.TabIndex = 12
         '
         'NETWORK
         '
@@ -5628,11 +5783,10 @@ Partial Class Main
         Me.NETWORK.Controls.Add(Me.Button33)
         Me.NETWORK.Controls.Add(Me.GroupBox40)
         Me.NETWORK.Controls.Add(Me.TextBox85)
-        Me.NETWORK.Controls.Add(Me.TextBox86)
-        Me.NETWORK.Controls.Add(Me.CheckBox107)
         Me.NETWORK.Controls.Add(Me.Label90)
+        Me.NETWORK.Controls.Add(Me.TextBox86)
         Me.NETWORK.Controls.Add(Me.Label91)
-        Me.NETWORK.Controls.Add(Me.Label85)
+        Me.NETWORK.Controls.Add(Me.CheckBox107)
         Me.NETWORK.Controls.Add(Me.PictureBox11)
         Me.NETWORK.AutoScroll = True
         Me.NETWORK.Location = New System.Drawing.Point(4, 22)
@@ -5640,235 +5794,217 @@ Partial Class Main
         Me.NETWORK.TabIndex = 1
         Me.NETWORK.Text = "NETWORK"
         '
+        'Label358
+        '
+        Me.Label358.Location = New System.Drawing.Point(6, 9)
+        Me.Label358.Name = "Label358"
+        Me.Label358.Size = New System.Drawing.Size(110, 20)
+        Me.Label358.TabIndex = 0
+        Me.Label358.Text = "ICAO"
+        '
         'ICAO
         '
-        Me.ICAO.Location = New System.Drawing.Point(6, 6)
+        Me.ICAO.Location = New System.Drawing.Point(120, 6)
         Me.ICAO.Name = "ICAO"
         Me.ICAO.Size = New System.Drawing.Size(140, 21)
-        Me.ICAO.TabIndex = 0
+        Me.ICAO.TabIndex = 1
+        '
+        'Label359
+        '
+        Me.Label359.Location = New System.Drawing.Point(268, 9)
+        Me.Label359.Name = "Label359"
+        Me.Label359.Size = New System.Drawing.Size(110, 20)
+        Me.Label359.TabIndex = 2
+        Me.Label359.Text = "Label 368"
         '
         'Label368
         '
-        Me.Label368.Location = New System.Drawing.Point(154, 6)
+        Me.Label368.Location = New System.Drawing.Point(382, 6)
         Me.Label368.Name = "Label368"
         Me.Label368.Size = New System.Drawing.Size(150, 20)
-        Me.Label368.TabIndex = 1
+        Me.Label368.TabIndex = 3
         Me.Label368.Text = "---"
+        '
+        'Label360
+        '
+        Me.Label360.Location = New System.Drawing.Point(6, 36)
+        Me.Label360.Name = "Label360"
+        Me.Label360.Size = New System.Drawing.Size(110, 20)
+        Me.Label360.TabIndex = 4
+        Me.Label360.Text = "RWY"
         '
         'RWY
         '
-        Me.RWY.Location = New System.Drawing.Point(312, 6)
+        Me.RWY.Location = New System.Drawing.Point(120, 33)
         Me.RWY.Name = "RWY"
         Me.RWY.Size = New System.Drawing.Size(140, 21)
-        Me.RWY.TabIndex = 2
+        Me.RWY.TabIndex = 5
+        '
+        'Label361
+        '
+        Me.Label361.Location = New System.Drawing.Point(268, 36)
+        Me.Label361.Name = "Label361"
+        Me.Label361.Size = New System.Drawing.Size(110, 20)
+        Me.Label361.TabIndex = 6
+        Me.Label361.Text = "RWYALT"
         '
         'lblRWYALT
         '
-        Me.lblRWYALT.Location = New System.Drawing.Point(6, 33)
+        Me.lblRWYALT.Location = New System.Drawing.Point(382, 33)
         Me.lblRWYALT.Name = "lblRWYALT"
         Me.lblRWYALT.Size = New System.Drawing.Size(150, 20)
-        Me.lblRWYALT.TabIndex = 3
+        Me.lblRWYALT.TabIndex = 7
         Me.lblRWYALT.Text = "---"
+        '
+        'Label366
+        '
+        Me.Label366.Location = New System.Drawing.Point(6, 63)
+        Me.Label366.Name = "Label366"
+        Me.Label366.Size = New System.Drawing.Size(110, 20)
+        Me.Label366.TabIndex = 8
+        Me.Label366.Text = "Label 365"
         '
         'Label365
         '
-        Me.Label365.Location = New System.Drawing.Point(164, 33)
+        Me.Label365.Location = New System.Drawing.Point(120, 60)
         Me.Label365.Name = "Label365"
         Me.Label365.Size = New System.Drawing.Size(150, 20)
-        Me.Label365.TabIndex = 4
+        Me.Label365.TabIndex = 9
         Me.Label365.Text = "---"
+        '
+        'Label369
+        '
+        Me.Label369.Location = New System.Drawing.Point(278, 63)
+        Me.Label369.Name = "Label369"
+        Me.Label369.Size = New System.Drawing.Size(110, 20)
+        Me.Label369.TabIndex = 10
+        Me.Label369.Text = "Label 367"
         '
         'Label367
         '
-        Me.Label367.Location = New System.Drawing.Point(322, 33)
+        Me.Label367.Location = New System.Drawing.Point(392, 60)
         Me.Label367.Name = "Label367"
         Me.Label367.Size = New System.Drawing.Size(150, 20)
-        Me.Label367.TabIndex = 5
+        Me.Label367.TabIndex = 11
         Me.Label367.Text = "---"
+        '
+        'Label370
+        '
+        Me.Label370.Location = New System.Drawing.Point(6, 89)
+        Me.Label370.Name = "Label370"
+        Me.Label370.Size = New System.Drawing.Size(110, 20)
+        Me.Label370.TabIndex = 12
+        Me.Label370.Text = "GATE"
         '
         'GATE
         '
-        Me.GATE.Location = New System.Drawing.Point(6, 59)
+        Me.GATE.Location = New System.Drawing.Point(120, 86)
         Me.GATE.Name = "GATE"
         Me.GATE.Size = New System.Drawing.Size(140, 21)
-        Me.GATE.TabIndex = 6
+        Me.GATE.TabIndex = 13
         '
         'RadioButton20
         '
-        Me.RadioButton20.Location = New System.Drawing.Point(154, 59)
+        Me.RadioButton20.Location = New System.Drawing.Point(268, 86)
         Me.RadioButton20.Name = "RadioButton20"
         Me.RadioButton20.Size = New System.Drawing.Size(190, 20)
-        Me.RadioButton20.TabIndex = 7
+        Me.RadioButton20.TabIndex = 14
         Me.RadioButton20.Text = "RUNWAY"
         '
         'RadioButton19
         '
-        Me.RadioButton19.Location = New System.Drawing.Point(352, 59)
+        Me.RadioButton19.Location = New System.Drawing.Point(6, 113)
         Me.RadioButton19.Name = "RadioButton19"
         Me.RadioButton19.Size = New System.Drawing.Size(190, 20)
-        Me.RadioButton19.TabIndex = 8
+        Me.RadioButton19.TabIndex = 15
         Me.RadioButton19.Text = "GATE"
         '
         'CheckBox132
         '
-        Me.CheckBox132.Location = New System.Drawing.Point(6, 86)
+        Me.CheckBox132.Location = New System.Drawing.Point(204, 113)
         Me.CheckBox132.Name = "CheckBox132"
         Me.CheckBox132.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox132.TabIndex = 9
+        Me.CheckBox132.TabIndex = 16
         Me.CheckBox132.Text = "TUNE ILS"
-        '
-        'Label358
-        '
-        Me.Label358.Location = New System.Drawing.Point(204, 86)
-        Me.Label358.Name = "Label358"
-        Me.Label358.Size = New System.Drawing.Size(150, 20)
-        Me.Label358.TabIndex = 10
-        Me.Label358.Text = "---"
-        '
-        'Label359
-        '
-        Me.Label359.Location = New System.Drawing.Point(362, 86)
-        Me.Label359.Name = "Label359"
-        Me.Label359.Size = New System.Drawing.Size(150, 20)
-        Me.Label359.TabIndex = 11
-        Me.Label359.Text = "---"
-        '
-        'Label360
-        '
-        Me.Label360.Location = New System.Drawing.Point(6, 112)
-        Me.Label360.Name = "Label360"
-        Me.Label360.Size = New System.Drawing.Size(150, 20)
-        Me.Label360.TabIndex = 12
-        Me.Label360.Text = "---"
-        '
-        'Label361
-        '
-        Me.Label361.Location = New System.Drawing.Point(164, 112)
-        Me.Label361.Name = "Label361"
-        Me.Label361.Size = New System.Drawing.Size(150, 20)
-        Me.Label361.TabIndex = 13
-        Me.Label361.Text = "---"
-        '
-        'Label366
-        '
-        Me.Label366.Location = New System.Drawing.Point(322, 112)
-        Me.Label366.Name = "Label366"
-        Me.Label366.Size = New System.Drawing.Size(150, 20)
-        Me.Label366.TabIndex = 14
-        Me.Label366.Text = "---"
-        '
-        'Label369
-        '
-        Me.Label369.Location = New System.Drawing.Point(6, 138)
-        Me.Label369.Name = "Label369"
-        Me.Label369.Size = New System.Drawing.Size(150, 20)
-        Me.Label369.TabIndex = 15
-        Me.Label369.Text = "---"
-        '
-        'Label370
-        '
-        Me.Label370.Location = New System.Drawing.Point(164, 138)
-        Me.Label370.Name = "Label370"
-        Me.Label370.Size = New System.Drawing.Size(150, 20)
-        Me.Label370.TabIndex = 16
-        Me.Label370.Text = "---"
-        '
-        'Label352
-        '
-        Me.Label352.Location = New System.Drawing.Point(322, 138)
-        Me.Label352.Name = "Label352"
-        Me.Label352.Size = New System.Drawing.Size(150, 20)
-        Me.Label352.TabIndex = 17
-        Me.Label352.Text = "---"
         '
         'PictureBox14
         '
-        Me.PictureBox14.Location = New System.Drawing.Point(480, 138)
+        Me.PictureBox14.Location = New System.Drawing.Point(402, 113)
         Me.PictureBox14.Name = "PictureBox14"
         Me.PictureBox14.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox14.TabIndex = 18
-        '
-        'Label351
-        '
-        Me.Label351.Location = New System.Drawing.Point(6, 192)
-        Me.Label351.Name = "Label351"
-        Me.Label351.Size = New System.Drawing.Size(150, 20)
-        Me.Label351.TabIndex = 19
-        Me.Label351.Text = "---"
+        Me.PictureBox14.TabIndex = 17
         '
         'Panel5
         '
         Me.Panel5.Controls.Add(Me.ICAO)
+        Me.Panel5.Controls.Add(Me.Label358)
         Me.Panel5.Controls.Add(Me.Label368)
+        Me.Panel5.Controls.Add(Me.Label359)
         Me.Panel5.Controls.Add(Me.RWY)
+        Me.Panel5.Controls.Add(Me.Label360)
         Me.Panel5.Controls.Add(Me.lblRWYALT)
+        Me.Panel5.Controls.Add(Me.Label361)
         Me.Panel5.Controls.Add(Me.Label365)
+        Me.Panel5.Controls.Add(Me.Label366)
         Me.Panel5.Controls.Add(Me.Label367)
+        Me.Panel5.Controls.Add(Me.Label369)
         Me.Panel5.Controls.Add(Me.GATE)
+        Me.Panel5.Controls.Add(Me.Label370)
         Me.Panel5.Controls.Add(Me.RadioButton20)
         Me.Panel5.Controls.Add(Me.RadioButton19)
         Me.Panel5.Controls.Add(Me.CheckBox132)
-        Me.Panel5.Controls.Add(Me.Label358)
-        Me.Panel5.Controls.Add(Me.Label359)
-        Me.Panel5.Controls.Add(Me.Label360)
-        Me.Panel5.Controls.Add(Me.Label361)
-        Me.Panel5.Controls.Add(Me.Label366)
-        Me.Panel5.Controls.Add(Me.Label369)
-        Me.Panel5.Controls.Add(Me.Label370)
-        Me.Panel5.Controls.Add(Me.Label352)
         Me.Panel5.Controls.Add(Me.PictureBox14)
-        Me.Panel5.Controls.Add(Me.Label351)
         Me.Panel5.Location = New System.Drawing.Point(6, 6)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(548, 220)
+        Me.Panel5.Size = New System.Drawing.Size(548, 169)
         Me.Panel5.TabIndex = 0
-        '
-        'lblPOS
-        '
-        Me.lblPOS.Location = New System.Drawing.Point(6, 6)
-        Me.lblPOS.Name = "lblPOS"
-        Me.lblPOS.Size = New System.Drawing.Size(150, 20)
-        Me.lblPOS.TabIndex = 0
-        Me.lblPOS.Text = "---"
-        '
-        'Label362
-        '
-        Me.Label362.Location = New System.Drawing.Point(6, 32)
-        Me.Label362.Name = "Label362"
-        Me.Label362.Size = New System.Drawing.Size(150, 20)
-        Me.Label362.TabIndex = 1
-        Me.Label362.Text = "---"
         '
         'Label363
         '
-        Me.Label363.Location = New System.Drawing.Point(6, 58)
+        Me.Label363.Location = New System.Drawing.Point(6, 9)
         Me.Label363.Name = "Label363"
-        Me.Label363.Size = New System.Drawing.Size(150, 20)
-        Me.Label363.TabIndex = 2
-        Me.Label363.Text = "---"
+        Me.Label363.Size = New System.Drawing.Size(110, 20)
+        Me.Label363.TabIndex = 0
+        Me.Label363.Text = "POS"
+        '
+        'lblPOS
+        '
+        Me.lblPOS.Location = New System.Drawing.Point(120, 6)
+        Me.lblPOS.Name = "lblPOS"
+        Me.lblPOS.Size = New System.Drawing.Size(150, 20)
+        Me.lblPOS.TabIndex = 1
+        Me.lblPOS.Text = "---"
         '
         'Label364
         '
-        Me.Label364.Location = New System.Drawing.Point(6, 84)
+        Me.Label364.Location = New System.Drawing.Point(6, 35)
         Me.Label364.Name = "Label364"
-        Me.Label364.Size = New System.Drawing.Size(150, 20)
-        Me.Label364.TabIndex = 3
-        Me.Label364.Text = "---"
+        Me.Label364.Size = New System.Drawing.Size(110, 20)
+        Me.Label364.TabIndex = 2
+        Me.Label364.Text = "Label 362"
+        '
+        'Label362
+        '
+        Me.Label362.Location = New System.Drawing.Point(120, 32)
+        Me.Label362.Name = "Label362"
+        Me.Label362.Size = New System.Drawing.Size(150, 20)
+        Me.Label362.TabIndex = 3
+        Me.Label362.Text = "---"
         '
         'Panel6
         '
         Me.Panel6.Controls.Add(Me.lblPOS)
-        Me.Panel6.Controls.Add(Me.Label362)
         Me.Panel6.Controls.Add(Me.Label363)
+        Me.Panel6.Controls.Add(Me.Label362)
         Me.Panel6.Controls.Add(Me.Label364)
         Me.Panel6.Location = New System.Drawing.Point(562, 6)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(162, 112)
+        Me.Panel6.Size = New System.Drawing.Size(276, 60)
         Me.Panel6.TabIndex = 1
         '
         'OK_Button
         '
-        Me.OK_Button.Location = New System.Drawing.Point(732, 6)
+        Me.OK_Button.Location = New System.Drawing.Point(846, 6)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(150, 26)
         Me.OK_Button.TabIndex = 2
@@ -5876,7 +6012,7 @@ Partial Class Main
         '
         'Button93
         '
-        Me.Button93.Location = New System.Drawing.Point(890, 6)
+        Me.Button93.Location = New System.Drawing.Point(1004, 6)
         Me.Button93.Name = "Button93"
         Me.Button93.Size = New System.Drawing.Size(150, 26)
         Me.Button93.TabIndex = 3
@@ -5884,7 +6020,7 @@ Partial Class Main
         '
         'Button188
         '
-        Me.Button188.Location = New System.Drawing.Point(6, 232)
+        Me.Button188.Location = New System.Drawing.Point(6, 181)
         Me.Button188.Name = "Button188"
         Me.Button188.Size = New System.Drawing.Size(150, 26)
         Me.Button188.TabIndex = 4
@@ -5892,7 +6028,7 @@ Partial Class Main
         '
         'Button189
         '
-        Me.Button189.Location = New System.Drawing.Point(164, 232)
+        Me.Button189.Location = New System.Drawing.Point(164, 181)
         Me.Button189.Name = "Button189"
         Me.Button189.Size = New System.Drawing.Size(150, 26)
         Me.Button189.TabIndex = 5
@@ -5900,26 +6036,10 @@ Partial Class Main
         '
         'PictureBox47
         '
-        Me.PictureBox47.Location = New System.Drawing.Point(322, 232)
+        Me.PictureBox47.Location = New System.Drawing.Point(322, 181)
         Me.PictureBox47.Name = "PictureBox47"
         Me.PictureBox47.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox47.TabIndex = 6
-        '
-        'Label386
-        '
-        Me.Label386.Location = New System.Drawing.Point(378, 232)
-        Me.Label386.Name = "Label386"
-        Me.Label386.Size = New System.Drawing.Size(150, 20)
-        Me.Label386.TabIndex = 7
-        Me.Label386.Text = "---"
-        '
-        'Label385
-        '
-        Me.Label385.Location = New System.Drawing.Point(536, 232)
-        Me.Label385.Name = "Label385"
-        Me.Label385.Size = New System.Drawing.Size(150, 20)
-        Me.Label385.TabIndex = 8
-        Me.Label385.Text = "---"
         '
         'TabPage23
         '
@@ -5930,8 +6050,6 @@ Partial Class Main
         Me.TabPage23.Controls.Add(Me.Button188)
         Me.TabPage23.Controls.Add(Me.Button189)
         Me.TabPage23.Controls.Add(Me.PictureBox47)
-        Me.TabPage23.Controls.Add(Me.Label386)
-        Me.TabPage23.Controls.Add(Me.Label385)
         Me.TabPage23.AutoScroll = True
         Me.TabPage23.Location = New System.Drawing.Point(4, 22)
         Me.TabPage23.Name = "TabPage23"
@@ -5976,202 +6094,122 @@ Partial Class Main
         '
         'PictureBox42
         '
-        Me.PictureBox42.Location = New System.Drawing.Point(286, 6)
+        Me.PictureBox42.Location = New System.Drawing.Point(6, 60)
         Me.PictureBox42.Name = "PictureBox42"
         Me.PictureBox42.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox42.TabIndex = 5
         '
         'PictureBox43
         '
-        Me.PictureBox43.Location = New System.Drawing.Point(342, 6)
+        Me.PictureBox43.Location = New System.Drawing.Point(62, 60)
         Me.PictureBox43.Name = "PictureBox43"
         Me.PictureBox43.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox43.TabIndex = 6
         '
         'PictureBox44
         '
-        Me.PictureBox44.Location = New System.Drawing.Point(398, 6)
+        Me.PictureBox44.Location = New System.Drawing.Point(118, 60)
         Me.PictureBox44.Name = "PictureBox44"
         Me.PictureBox44.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox44.TabIndex = 7
         '
         'PictureBox41
         '
-        Me.PictureBox41.Location = New System.Drawing.Point(454, 6)
+        Me.PictureBox41.Location = New System.Drawing.Point(174, 60)
         Me.PictureBox41.Name = "PictureBox41"
         Me.PictureBox41.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox41.TabIndex = 8
         '
         'PictureBox38
         '
-        Me.PictureBox38.Location = New System.Drawing.Point(510, 6)
+        Me.PictureBox38.Location = New System.Drawing.Point(230, 60)
         Me.PictureBox38.Name = "PictureBox38"
         Me.PictureBox38.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox38.TabIndex = 9
         '
         'PictureBox45
         '
-        Me.PictureBox45.Location = New System.Drawing.Point(566, 6)
+        Me.PictureBox45.Location = New System.Drawing.Point(6, 114)
         Me.PictureBox45.Name = "PictureBox45"
         Me.PictureBox45.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox45.TabIndex = 10
         '
         'PictureBox37
         '
-        Me.PictureBox37.Location = New System.Drawing.Point(6, 60)
+        Me.PictureBox37.Location = New System.Drawing.Point(62, 114)
         Me.PictureBox37.Name = "PictureBox37"
         Me.PictureBox37.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox37.TabIndex = 11
         '
         'PictureBox21
         '
-        Me.PictureBox21.Location = New System.Drawing.Point(62, 60)
+        Me.PictureBox21.Location = New System.Drawing.Point(118, 114)
         Me.PictureBox21.Name = "PictureBox21"
         Me.PictureBox21.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox21.TabIndex = 12
         '
-        'Label353
-        '
-        Me.Label353.Location = New System.Drawing.Point(118, 60)
-        Me.Label353.Name = "Label353"
-        Me.Label353.Size = New System.Drawing.Size(150, 20)
-        Me.Label353.TabIndex = 13
-        Me.Label353.Text = "---"
-        '
         'PictureBox22
         '
-        Me.PictureBox22.Location = New System.Drawing.Point(276, 60)
+        Me.PictureBox22.Location = New System.Drawing.Point(174, 114)
         Me.PictureBox22.Name = "PictureBox22"
         Me.PictureBox22.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox22.TabIndex = 14
-        '
-        'Label350
-        '
-        Me.Label350.Location = New System.Drawing.Point(332, 60)
-        Me.Label350.Name = "Label350"
-        Me.Label350.Size = New System.Drawing.Size(150, 20)
-        Me.Label350.TabIndex = 15
-        Me.Label350.Text = "---"
+        Me.PictureBox22.TabIndex = 13
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(490, 60)
+        Me.PictureBox7.Location = New System.Drawing.Point(230, 114)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox7.TabIndex = 16
-        '
-        'Label354
-        '
-        Me.Label354.Location = New System.Drawing.Point(6, 114)
-        Me.Label354.Name = "Label354"
-        Me.Label354.Size = New System.Drawing.Size(150, 20)
-        Me.Label354.TabIndex = 17
-        Me.Label354.Text = "---"
+        Me.PictureBox7.TabIndex = 14
         '
         'PictureBox20
         '
-        Me.PictureBox20.Location = New System.Drawing.Point(164, 114)
+        Me.PictureBox20.Location = New System.Drawing.Point(6, 168)
         Me.PictureBox20.Name = "PictureBox20"
         Me.PictureBox20.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox20.TabIndex = 18
-        '
-        'Label349
-        '
-        Me.Label349.Location = New System.Drawing.Point(220, 114)
-        Me.Label349.Name = "Label349"
-        Me.Label349.Size = New System.Drawing.Size(150, 20)
-        Me.Label349.TabIndex = 19
-        Me.Label349.Text = "---"
+        Me.PictureBox20.TabIndex = 15
         '
         'PictureBox19
         '
-        Me.PictureBox19.Location = New System.Drawing.Point(378, 114)
+        Me.PictureBox19.Location = New System.Drawing.Point(62, 168)
         Me.PictureBox19.Name = "PictureBox19"
         Me.PictureBox19.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox19.TabIndex = 20
+        Me.PictureBox19.TabIndex = 16
         '
         'PictureBox46
         '
-        Me.PictureBox46.Location = New System.Drawing.Point(434, 114)
+        Me.PictureBox46.Location = New System.Drawing.Point(118, 168)
         Me.PictureBox46.Name = "PictureBox46"
         Me.PictureBox46.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox46.TabIndex = 21
-        '
-        'Label355
-        '
-        Me.Label355.Location = New System.Drawing.Point(6, 168)
-        Me.Label355.Name = "Label355"
-        Me.Label355.Size = New System.Drawing.Size(150, 20)
-        Me.Label355.TabIndex = 22
-        Me.Label355.Text = "---"
+        Me.PictureBox46.TabIndex = 17
         '
         'PictureBox18
         '
-        Me.PictureBox18.Location = New System.Drawing.Point(164, 168)
+        Me.PictureBox18.Location = New System.Drawing.Point(174, 168)
         Me.PictureBox18.Name = "PictureBox18"
         Me.PictureBox18.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox18.TabIndex = 23
-        '
-        'Label348
-        '
-        Me.Label348.Location = New System.Drawing.Point(220, 168)
-        Me.Label348.Name = "Label348"
-        Me.Label348.Size = New System.Drawing.Size(150, 20)
-        Me.Label348.TabIndex = 24
-        Me.Label348.Text = "---"
+        Me.PictureBox18.TabIndex = 18
         '
         'PictureBox13
         '
-        Me.PictureBox13.Location = New System.Drawing.Point(378, 168)
+        Me.PictureBox13.Location = New System.Drawing.Point(230, 168)
         Me.PictureBox13.Name = "PictureBox13"
         Me.PictureBox13.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox13.TabIndex = 25
-        '
-        'Label356
-        '
-        Me.Label356.Location = New System.Drawing.Point(434, 168)
-        Me.Label356.Name = "Label356"
-        Me.Label356.Size = New System.Drawing.Size(150, 20)
-        Me.Label356.TabIndex = 26
-        Me.Label356.Text = "---"
+        Me.PictureBox13.TabIndex = 19
         '
         'PictureBox24
         '
         Me.PictureBox24.Location = New System.Drawing.Point(6, 222)
         Me.PictureBox24.Name = "PictureBox24"
         Me.PictureBox24.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox24.TabIndex = 27
-        '
-        'Label347
-        '
-        Me.Label347.Location = New System.Drawing.Point(62, 222)
-        Me.Label347.Name = "Label347"
-        Me.Label347.Size = New System.Drawing.Size(150, 20)
-        Me.Label347.TabIndex = 28
-        Me.Label347.Text = "---"
+        Me.PictureBox24.TabIndex = 20
         '
         'PictureBox25
         '
-        Me.PictureBox25.Location = New System.Drawing.Point(220, 222)
+        Me.PictureBox25.Location = New System.Drawing.Point(62, 222)
         Me.PictureBox25.Name = "PictureBox25"
         Me.PictureBox25.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox25.TabIndex = 29
-        '
-        'Label346
-        '
-        Me.Label346.Location = New System.Drawing.Point(276, 222)
-        Me.Label346.Name = "Label346"
-        Me.Label346.Size = New System.Drawing.Size(150, 20)
-        Me.Label346.TabIndex = 30
-        Me.Label346.Text = "---"
-        '
-        'Label357
-        '
-        Me.Label357.Location = New System.Drawing.Point(434, 222)
-        Me.Label357.Name = "Label357"
-        Me.Label357.Size = New System.Drawing.Size(150, 20)
-        Me.Label357.TabIndex = 31
-        Me.Label357.Text = "---"
+        Me.PictureBox25.TabIndex = 21
         '
         'Panel7
         '
@@ -6188,42 +6226,23 @@ Partial Class Main
         Me.Panel7.Controls.Add(Me.PictureBox45)
         Me.Panel7.Controls.Add(Me.PictureBox37)
         Me.Panel7.Controls.Add(Me.PictureBox21)
-        Me.Panel7.Controls.Add(Me.Label353)
         Me.Panel7.Controls.Add(Me.PictureBox22)
-        Me.Panel7.Controls.Add(Me.Label350)
         Me.Panel7.Controls.Add(Me.PictureBox7)
-        Me.Panel7.Controls.Add(Me.Label354)
         Me.Panel7.Controls.Add(Me.PictureBox20)
-        Me.Panel7.Controls.Add(Me.Label349)
         Me.Panel7.Controls.Add(Me.PictureBox19)
         Me.Panel7.Controls.Add(Me.PictureBox46)
-        Me.Panel7.Controls.Add(Me.Label355)
         Me.Panel7.Controls.Add(Me.PictureBox18)
-        Me.Panel7.Controls.Add(Me.Label348)
         Me.Panel7.Controls.Add(Me.PictureBox13)
-        Me.Panel7.Controls.Add(Me.Label356)
         Me.Panel7.Controls.Add(Me.PictureBox24)
-        Me.Panel7.Controls.Add(Me.Label347)
         Me.Panel7.Controls.Add(Me.PictureBox25)
-        Me.Panel7.Controls.Add(Me.Label346)
-        Me.Panel7.Controls.Add(Me.Label357)
         Me.Panel7.Location = New System.Drawing.Point(6, 6)
         Me.Panel7.Name = "Panel7"
-        Me.Panel7.Size = New System.Drawing.Size(620, 278)
+        Me.Panel7.Size = New System.Drawing.Size(284, 278)
         Me.Panel7.TabIndex = 0
-        '
-        'Label345
-        '
-        Me.Label345.Location = New System.Drawing.Point(634, 6)
-        Me.Label345.Name = "Label345"
-        Me.Label345.Size = New System.Drawing.Size(150, 20)
-        Me.Label345.TabIndex = 1
-        Me.Label345.Text = "---"
         '
         'TabPage30
         '
         Me.TabPage30.Controls.Add(Me.Panel7)
-        Me.TabPage30.Controls.Add(Me.Label345)
         Me.TabPage30.AutoScroll = True
         Me.TabPage30.Location = New System.Drawing.Point(4, 22)
         Me.TabPage30.Name = "TabPage30"
@@ -6256,6 +6275,7 @@ Partial Class Main
         Me.TabControl10.Controls.Add(Me.TabPage31)
         Me.TabControl10.Controls.Add(Me.TabPage32)
         Me.TabControl10.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl10.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl10.Location = New System.Drawing.Point(6, 6)
         Me.TabControl10.Name = "TabControl10"
         Me.TabControl10.Size = New System.Drawing.Size(1188, 322)
@@ -6267,375 +6287,375 @@ Partial Class Main
         Me.TabPage49.AutoScroll = True
         Me.TabPage49.Location = New System.Drawing.Point(4, 22)
         Me.TabPage49.Name = "TabPage49"
-        Me.TabPage49.Size = New System.Drawing.Size(1208, 383)
+        Me.TabPage49.Size = New System.Drawing.Size(1208, 358)
         Me.TabPage49.TabIndex = 0
         Me.TabPage49.Text = "AIRPORT"
+        '
+        'Label20
+        '
+        Me.Label20.Location = New System.Drawing.Point(6, 9)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(110, 20)
+        Me.Label20.TabIndex = 0
+        Me.Label20.Text = "Combo Box 4"
         '
         'ComboBox4
         '
         Me.ComboBox4.Items.AddRange(New Object() {"N", "S"})
-        Me.ComboBox4.Location = New System.Drawing.Point(6, 6)
+        Me.ComboBox4.Location = New System.Drawing.Point(120, 6)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox4.TabIndex = 0
+        Me.ComboBox4.TabIndex = 1
+        '
+        'Label58
+        '
+        Me.Label58.Location = New System.Drawing.Point(268, 9)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(110, 20)
+        Me.Label58.TabIndex = 2
+        Me.Label58.Text = "LATin"
         '
         'txtLATin
         '
-        Me.txtLATin.Location = New System.Drawing.Point(154, 6)
+        Me.txtLATin.Location = New System.Drawing.Point(382, 6)
         Me.txtLATin.Name = "txtLATin"
         Me.txtLATin.Size = New System.Drawing.Size(110, 20)
-        Me.txtLATin.TabIndex = 1
+        Me.txtLATin.TabIndex = 3
+        '
+        'Label82
+        '
+        Me.Label82.Location = New System.Drawing.Point(500, 9)
+        Me.Label82.Name = "Label82"
+        Me.Label82.Size = New System.Drawing.Size(110, 20)
+        Me.Label82.TabIndex = 4
+        Me.Label82.Text = "LAT1in"
         '
         'txtLAT1in
         '
-        Me.txtLAT1in.Location = New System.Drawing.Point(272, 6)
+        Me.txtLAT1in.Location = New System.Drawing.Point(614, 6)
         Me.txtLAT1in.Name = "txtLAT1in"
         Me.txtLAT1in.Size = New System.Drawing.Size(110, 20)
-        Me.txtLAT1in.TabIndex = 2
+        Me.txtLAT1in.TabIndex = 5
+        '
+        'Label83
+        '
+        Me.Label83.Location = New System.Drawing.Point(732, 9)
+        Me.Label83.Name = "Label83"
+        Me.Label83.Size = New System.Drawing.Size(110, 20)
+        Me.Label83.TabIndex = 6
+        Me.Label83.Text = "LAT2in"
         '
         'txtLAT2in
         '
-        Me.txtLAT2in.Location = New System.Drawing.Point(390, 6)
+        Me.txtLAT2in.Location = New System.Drawing.Point(846, 6)
         Me.txtLAT2in.Name = "txtLAT2in"
         Me.txtLAT2in.Size = New System.Drawing.Size(110, 20)
-        Me.txtLAT2in.TabIndex = 3
+        Me.txtLAT2in.TabIndex = 7
+        '
+        'Label80
+        '
+        Me.Label80.Location = New System.Drawing.Point(6, 36)
+        Me.Label80.Name = "Label80"
+        Me.Label80.Size = New System.Drawing.Size(110, 20)
+        Me.Label80.TabIndex = 8
+        Me.Label80.Text = "Combo Box 5"
         '
         'ComboBox5
         '
         Me.ComboBox5.Items.AddRange(New Object() {"E", "W"})
-        Me.ComboBox5.Location = New System.Drawing.Point(508, 6)
+        Me.ComboBox5.Location = New System.Drawing.Point(120, 33)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox5.TabIndex = 4
+        Me.ComboBox5.TabIndex = 9
+        '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(268, 36)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(110, 20)
+        Me.Label81.TabIndex = 10
+        Me.Label81.Text = "LONGin"
         '
         'txtLONGin
         '
-        Me.txtLONGin.Location = New System.Drawing.Point(656, 6)
+        Me.txtLONGin.Location = New System.Drawing.Point(382, 33)
         Me.txtLONGin.Name = "txtLONGin"
         Me.txtLONGin.Size = New System.Drawing.Size(110, 20)
-        Me.txtLONGin.TabIndex = 5
+        Me.txtLONGin.TabIndex = 11
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(500, 36)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(110, 20)
+        Me.Label10.TabIndex = 12
+        Me.Label10.Text = "LONG1in"
         '
         'txtLONG1in
         '
-        Me.txtLONG1in.Location = New System.Drawing.Point(774, 6)
+        Me.txtLONG1in.Location = New System.Drawing.Point(614, 33)
         Me.txtLONG1in.Name = "txtLONG1in"
         Me.txtLONG1in.Size = New System.Drawing.Size(110, 20)
-        Me.txtLONG1in.TabIndex = 6
+        Me.txtLONG1in.TabIndex = 13
+        '
+        'label1
+        '
+        Me.label1.Location = New System.Drawing.Point(732, 36)
+        Me.label1.Name = "label1"
+        Me.label1.Size = New System.Drawing.Size(110, 20)
+        Me.label1.TabIndex = 14
+        Me.label1.Text = "LONG2in"
         '
         'txtLONG2in
         '
-        Me.txtLONG2in.Location = New System.Drawing.Point(892, 6)
+        Me.txtLONG2in.Location = New System.Drawing.Point(846, 33)
         Me.txtLONG2in.Name = "txtLONG2in"
         Me.txtLONG2in.Size = New System.Drawing.Size(110, 20)
-        Me.txtLONG2in.TabIndex = 7
+        Me.txtLONG2in.TabIndex = 15
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(6, 63)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(110, 20)
+        Me.Label11.TabIndex = 16
+        Me.Label11.Text = "DECIMAL"
         '
         'cbxDECIMAL
         '
         Me.cbxDECIMAL.Items.AddRange(New Object() {"No", "Yes"})
-        Me.cbxDECIMAL.Location = New System.Drawing.Point(1010, 6)
+        Me.cbxDECIMAL.Location = New System.Drawing.Point(120, 60)
         Me.cbxDECIMAL.Name = "cbxDECIMAL"
         Me.cbxDECIMAL.Size = New System.Drawing.Size(140, 21)
-        Me.cbxDECIMAL.TabIndex = 8
+        Me.cbxDECIMAL.TabIndex = 17
+        '
+        'Label12
+        '
+        Me.Label12.Location = New System.Drawing.Point(268, 63)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(110, 20)
+        Me.Label12.TabIndex = 18
+        Me.Label12.Text = "DIST"
         '
         'cbxDIST
         '
         Me.cbxDIST.Items.AddRange(New Object() {"No", "5", "10", "15", "20", "18 (ILS - R)", "18 (ILS - L)", "HOLD R", "HOLD L", "R Downwind", "L Downwind"})
-        Me.cbxDIST.Location = New System.Drawing.Point(6, 33)
+        Me.cbxDIST.Location = New System.Drawing.Point(382, 60)
         Me.cbxDIST.Name = "cbxDIST"
         Me.cbxDIST.Size = New System.Drawing.Size(140, 21)
-        Me.cbxDIST.TabIndex = 9
+        Me.cbxDIST.TabIndex = 19
+        '
+        'Label16
+        '
+        Me.Label16.Location = New System.Drawing.Point(530, 63)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(110, 20)
+        Me.Label16.TabIndex = 20
+        Me.Label16.Text = "IASIN"
         '
         'txtIASIN
         '
-        Me.txtIASIN.Location = New System.Drawing.Point(154, 33)
+        Me.txtIASIN.Location = New System.Drawing.Point(644, 60)
         Me.txtIASIN.Name = "txtIASIN"
         Me.txtIASIN.Size = New System.Drawing.Size(110, 20)
-        Me.txtIASIN.TabIndex = 10
+        Me.txtIASIN.TabIndex = 21
+        '
+        'Label14
+        '
+        Me.Label14.Location = New System.Drawing.Point(762, 63)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(110, 20)
+        Me.Label14.TabIndex = 22
+        Me.Label14.Text = "ALTIN"
         '
         'txtALTIN
         '
-        Me.txtALTIN.Location = New System.Drawing.Point(272, 33)
+        Me.txtALTIN.Location = New System.Drawing.Point(876, 60)
         Me.txtALTIN.Name = "txtALTIN"
         Me.txtALTIN.Size = New System.Drawing.Size(110, 20)
-        Me.txtALTIN.TabIndex = 11
+        Me.txtALTIN.TabIndex = 23
+        '
+        'Label15
+        '
+        Me.Label15.Location = New System.Drawing.Point(6, 90)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(110, 20)
+        Me.Label15.TabIndex = 24
+        Me.Label15.Text = "HDGin"
         '
         'txtHDGin
         '
-        Me.txtHDGin.Location = New System.Drawing.Point(390, 33)
+        Me.txtHDGin.Location = New System.Drawing.Point(120, 87)
         Me.txtHDGin.Name = "txtHDGin"
         Me.txtHDGin.Size = New System.Drawing.Size(110, 20)
-        Me.txtHDGin.TabIndex = 12
+        Me.txtHDGin.TabIndex = 25
+        '
+        'Label89
+        '
+        Me.Label89.Location = New System.Drawing.Point(238, 90)
+        Me.Label89.Name = "Label89"
+        Me.Label89.Size = New System.Drawing.Size(110, 20)
+        Me.Label89.TabIndex = 26
+        Me.Label89.Text = "elevtrim IN"
         '
         'txtelevtrimIN
         '
-        Me.txtelevtrimIN.Location = New System.Drawing.Point(508, 33)
+        Me.txtelevtrimIN.Location = New System.Drawing.Point(352, 87)
         Me.txtelevtrimIN.Name = "txtelevtrimIN"
         Me.txtelevtrimIN.Size = New System.Drawing.Size(110, 20)
-        Me.txtelevtrimIN.TabIndex = 13
+        Me.txtelevtrimIN.TabIndex = 27
         '
         'chkGND
         '
-        Me.chkGND.Location = New System.Drawing.Point(626, 33)
+        Me.chkGND.Location = New System.Drawing.Point(470, 87)
         Me.chkGND.Name = "chkGND"
         Me.chkGND.Size = New System.Drawing.Size(190, 20)
-        Me.chkGND.TabIndex = 14
+        Me.chkGND.TabIndex = 28
         Me.chkGND.Text = "ON GROUND"
         '
         'chkgear
         '
-        Me.chkgear.Location = New System.Drawing.Point(824, 33)
+        Me.chkgear.Location = New System.Drawing.Point(668, 87)
         Me.chkgear.Name = "chkgear"
         Me.chkgear.Size = New System.Drawing.Size(190, 20)
-        Me.chkgear.TabIndex = 15
+        Me.chkgear.TabIndex = 29
         Me.chkgear.Text = "GEAR DOWN"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(1022, 33)
+        Me.Button2.Location = New System.Drawing.Point(866, 87)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(150, 26)
-        Me.Button2.TabIndex = 16
+        Me.Button2.TabIndex = 30
         Me.Button2.Text = "SET POSITION"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(6, 65)
+        Me.Button21.Location = New System.Drawing.Point(1024, 87)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(150, 26)
-        Me.Button21.TabIndex = 17
+        Me.Button21.TabIndex = 31
         Me.Button21.Text = "COPY CURRENT POSITION"
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(6, 122)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(110, 20)
+        Me.Label5.TabIndex = 32
+        Me.Label5.Text = "KXXX"
         '
         'lblKXXX
         '
-        Me.lblKXXX.Location = New System.Drawing.Point(164, 65)
+        Me.lblKXXX.Location = New System.Drawing.Point(120, 119)
         Me.lblKXXX.Name = "lblKXXX"
         Me.lblKXXX.Size = New System.Drawing.Size(150, 20)
-        Me.lblKXXX.TabIndex = 18
+        Me.lblKXXX.TabIndex = 33
         Me.lblKXXX.Text = "---"
+        '
+        'Label62
+        '
+        Me.Label62.Location = New System.Drawing.Point(278, 122)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Size = New System.Drawing.Size(110, 20)
+        Me.Label62.TabIndex = 34
+        Me.Label62.Text = "RUNWAY"
         '
         'lblRUNWAY
         '
-        Me.lblRUNWAY.Location = New System.Drawing.Point(322, 65)
+        Me.lblRUNWAY.Location = New System.Drawing.Point(392, 119)
         Me.lblRUNWAY.Name = "lblRUNWAY"
         Me.lblRUNWAY.Size = New System.Drawing.Size(150, 20)
-        Me.lblRUNWAY.TabIndex = 19
+        Me.lblRUNWAY.TabIndex = 35
         Me.lblRUNWAY.Text = "---"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(550, 122)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(110, 20)
+        Me.Label9.TabIndex = 36
+        Me.Label9.Text = "Label 79"
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(480, 65)
+        Me.Label79.Location = New System.Drawing.Point(664, 119)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(150, 20)
-        Me.Label79.TabIndex = 20
+        Me.Label79.TabIndex = 37
         Me.Label79.Text = "---"
+        '
+        'Label223
+        '
+        Me.Label223.Location = New System.Drawing.Point(822, 122)
+        Me.Label223.Name = "Label223"
+        Me.Label223.Size = New System.Drawing.Size(110, 20)
+        Me.Label223.TabIndex = 38
+        Me.Label223.Text = "Label 78"
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(638, 65)
+        Me.Label78.Location = New System.Drawing.Point(936, 119)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(150, 20)
-        Me.Label78.TabIndex = 21
+        Me.Label78.TabIndex = 39
         Me.Label78.Text = "---"
         '
         'Label290
         '
-        Me.Label290.Location = New System.Drawing.Point(796, 65)
+        Me.Label290.Location = New System.Drawing.Point(6, 145)
         Me.Label290.Name = "Label290"
         Me.Label290.Size = New System.Drawing.Size(150, 20)
-        Me.Label290.TabIndex = 22
+        Me.Label290.TabIndex = 40
         Me.Label290.Text = "---"
-        '
-        'Label20
-        '
-        Me.Label20.Location = New System.Drawing.Point(954, 65)
-        Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(150, 20)
-        Me.Label20.TabIndex = 23
-        Me.Label20.Text = "---"
-        '
-        'Label58
-        '
-        Me.Label58.Location = New System.Drawing.Point(6, 97)
-        Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(150, 20)
-        Me.Label58.TabIndex = 24
-        Me.Label58.Text = "---"
-        '
-        'Label82
-        '
-        Me.Label82.Location = New System.Drawing.Point(164, 97)
-        Me.Label82.Name = "Label82"
-        Me.Label82.Size = New System.Drawing.Size(150, 20)
-        Me.Label82.TabIndex = 25
-        Me.Label82.Text = "---"
-        '
-        'Label83
-        '
-        Me.Label83.Location = New System.Drawing.Point(322, 97)
-        Me.Label83.Name = "Label83"
-        Me.Label83.Size = New System.Drawing.Size(150, 20)
-        Me.Label83.TabIndex = 26
-        Me.Label83.Text = "---"
-        '
-        'Label80
-        '
-        Me.Label80.Location = New System.Drawing.Point(480, 97)
-        Me.Label80.Name = "Label80"
-        Me.Label80.Size = New System.Drawing.Size(150, 20)
-        Me.Label80.TabIndex = 27
-        Me.Label80.Text = "---"
-        '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(638, 97)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(150, 20)
-        Me.Label81.TabIndex = 28
-        Me.Label81.Text = "---"
-        '
-        'Label10
-        '
-        Me.Label10.Location = New System.Drawing.Point(796, 97)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(150, 20)
-        Me.Label10.TabIndex = 29
-        Me.Label10.Text = "---"
-        '
-        'label1
-        '
-        Me.label1.Location = New System.Drawing.Point(954, 97)
-        Me.label1.Name = "label1"
-        Me.label1.Size = New System.Drawing.Size(150, 20)
-        Me.label1.TabIndex = 30
-        Me.label1.Text = "---"
-        '
-        'Label11
-        '
-        Me.Label11.Location = New System.Drawing.Point(6, 123)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(150, 20)
-        Me.Label11.TabIndex = 31
-        Me.Label11.Text = "---"
-        '
-        'Label12
-        '
-        Me.Label12.Location = New System.Drawing.Point(164, 123)
-        Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(150, 20)
-        Me.Label12.TabIndex = 32
-        Me.Label12.Text = "---"
-        '
-        'Label16
-        '
-        Me.Label16.Location = New System.Drawing.Point(322, 123)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(150, 20)
-        Me.Label16.TabIndex = 33
-        Me.Label16.Text = "---"
-        '
-        'Label14
-        '
-        Me.Label14.Location = New System.Drawing.Point(480, 123)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(150, 20)
-        Me.Label14.TabIndex = 34
-        Me.Label14.Text = "---"
-        '
-        'Label15
-        '
-        Me.Label15.Location = New System.Drawing.Point(638, 123)
-        Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(150, 20)
-        Me.Label15.TabIndex = 35
-        Me.Label15.Text = "---"
-        '
-        'Label89
-        '
-        Me.Label89.Location = New System.Drawing.Point(796, 123)
-        Me.Label89.Name = "Label89"
-        Me.Label89.Size = New System.Drawing.Size(150, 20)
-        Me.Label89.TabIndex = 36
-        Me.Label89.Text = "---"
-        '
-        'Label5
-        '
-        Me.Label5.Location = New System.Drawing.Point(954, 123)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(150, 20)
-        Me.Label5.TabIndex = 37
-        Me.Label5.Text = "---"
-        '
-        'Label62
-        '
-        Me.Label62.Location = New System.Drawing.Point(6, 149)
-        Me.Label62.Name = "Label62"
-        Me.Label62.Size = New System.Drawing.Size(150, 20)
-        Me.Label62.TabIndex = 38
-        Me.Label62.Text = "---"
-        '
-        'Label9
-        '
-        Me.Label9.Location = New System.Drawing.Point(164, 149)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(150, 20)
-        Me.Label9.TabIndex = 39
-        Me.Label9.Text = "---"
-        '
-        'Label223
-        '
-        Me.Label223.Location = New System.Drawing.Point(322, 149)
-        Me.Label223.Name = "Label223"
-        Me.Label223.Size = New System.Drawing.Size(150, 20)
-        Me.Label223.TabIndex = 40
-        Me.Label223.Text = "---"
         '
         'TabPage50
         '
         Me.TabPage50.Controls.Add(Me.ComboBox4)
+        Me.TabPage50.Controls.Add(Me.Label20)
         Me.TabPage50.Controls.Add(Me.txtLATin)
+        Me.TabPage50.Controls.Add(Me.Label58)
         Me.TabPage50.Controls.Add(Me.txtLAT1in)
+        Me.TabPage50.Controls.Add(Me.Label82)
         Me.TabPage50.Controls.Add(Me.txtLAT2in)
+        Me.TabPage50.Controls.Add(Me.Label83)
         Me.TabPage50.Controls.Add(Me.ComboBox5)
+        Me.TabPage50.Controls.Add(Me.Label80)
         Me.TabPage50.Controls.Add(Me.txtLONGin)
+        Me.TabPage50.Controls.Add(Me.Label81)
         Me.TabPage50.Controls.Add(Me.txtLONG1in)
+        Me.TabPage50.Controls.Add(Me.Label10)
         Me.TabPage50.Controls.Add(Me.txtLONG2in)
+        Me.TabPage50.Controls.Add(Me.label1)
         Me.TabPage50.Controls.Add(Me.cbxDECIMAL)
+        Me.TabPage50.Controls.Add(Me.Label11)
         Me.TabPage50.Controls.Add(Me.cbxDIST)
+        Me.TabPage50.Controls.Add(Me.Label12)
         Me.TabPage50.Controls.Add(Me.txtIASIN)
+        Me.TabPage50.Controls.Add(Me.Label16)
         Me.TabPage50.Controls.Add(Me.txtALTIN)
+        Me.TabPage50.Controls.Add(Me.Label14)
         Me.TabPage50.Controls.Add(Me.txtHDGin)
+        Me.TabPage50.Controls.Add(Me.Label15)
         Me.TabPage50.Controls.Add(Me.txtelevtrimIN)
+        Me.TabPage50.Controls.Add(Me.Label89)
         Me.TabPage50.Controls.Add(Me.chkGND)
         Me.TabPage50.Controls.Add(Me.chkgear)
         Me.TabPage50.Controls.Add(Me.Button2)
         Me.TabPage50.Controls.Add(Me.Button21)
         Me.TabPage50.Controls.Add(Me.lblKXXX)
-        Me.TabPage50.Controls.Add(Me.lblRUNWAY)
-        Me.TabPage50.Controls.Add(Me.Label79)
-        Me.TabPage50.Controls.Add(Me.Label78)
-        Me.TabPage50.Controls.Add(Me.Label290)
-        Me.TabPage50.Controls.Add(Me.Label20)
-        Me.TabPage50.Controls.Add(Me.Label58)
-        Me.TabPage50.Controls.Add(Me.Label82)
-        Me.TabPage50.Controls.Add(Me.Label83)
-        Me.TabPage50.Controls.Add(Me.Label80)
-        Me.TabPage50.Controls.Add(Me.Label81)
-        Me.TabPage50.Controls.Add(Me.Label10)
-        Me.TabPage50.Controls.Add(Me.label1)
-        Me.TabPage50.Controls.Add(Me.Label11)
-        Me.TabPage50.Controls.Add(Me.Label12)
-        Me.TabPage50.Controls.Add(Me.Label16)
-        Me.TabPage50.Controls.Add(Me.Label14)
-        Me.TabPage50.Controls.Add(Me.Label15)
-        Me.TabPage50.Controls.Add(Me.Label89)
         Me.TabPage50.Controls.Add(Me.Label5)
+        Me.TabPage50.Controls.Add(Me.lblRUNWAY)
         Me.TabPage50.Controls.Add(Me.Label62)
+        Me.TabPage50.Controls.Add(Me.Label79)
         Me.TabPage50.Controls.Add(Me.Label9)
+        Me.TabPage50.Controls.Add(Me.Label78)
         Me.TabPage50.Controls.Add(Me.Label223)
+        Me.TabPage50.Controls.Add(Me.Label290)
         Me.TabPage50.AutoScroll = True
         Me.TabPage50.Location = New System.Drawing.Point(4, 22)
         Me.TabPage50.Name = "TabPage50"
-        Me.TabPage50.Size = New System.Drawing.Size(1208, 383)
+        Me.TabPage50.Size = New System.Drawing.Size(1208, 358)
         Me.TabPage50.TabIndex = 1
         Me.TabPage50.Text = "MANUAL POSITION"
         '
@@ -6689,127 +6709,119 @@ Partial Class Main
         Me.GroupBox48.TabIndex = 2
         Me.GroupBox48.Text = "LOAD OPTIONS"
         '
+        'Label409
+        '
+        Me.Label409.Location = New System.Drawing.Point(332, 9)
+        Me.Label409.Name = "Label409"
+        Me.Label409.Size = New System.Drawing.Size(110, 20)
+        Me.Label409.TabIndex = 3
+        Me.Label409.Text = "Text Box 114"
+        '
         'TextBox114
         '
-        Me.TextBox114.Location = New System.Drawing.Point(332, 6)
+        Me.TextBox114.Location = New System.Drawing.Point(446, 6)
         Me.TextBox114.Name = "TextBox114"
         Me.TextBox114.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox114.TabIndex = 3
+        Me.TextBox114.TabIndex = 4
+        '
+        'Label410
+        '
+        Me.Label410.Location = New System.Drawing.Point(564, 9)
+        Me.Label410.Name = "Label410"
+        Me.Label410.Size = New System.Drawing.Size(110, 20)
+        Me.Label410.TabIndex = 5
+        Me.Label410.Text = "Text Box 115"
         '
         'TextBox115
         '
-        Me.TextBox115.Location = New System.Drawing.Point(450, 6)
+        Me.TextBox115.Location = New System.Drawing.Point(678, 6)
         Me.TextBox115.Name = "TextBox115"
         Me.TextBox115.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox115.TabIndex = 4
+        Me.TextBox115.TabIndex = 6
+        '
+        'Label411
+        '
+        Me.Label411.Location = New System.Drawing.Point(796, 9)
+        Me.Label411.Name = "Label411"
+        Me.Label411.Size = New System.Drawing.Size(110, 20)
+        Me.Label411.TabIndex = 7
+        Me.Label411.Text = "Text Box 116"
         '
         'TextBox116
         '
-        Me.TextBox116.Location = New System.Drawing.Point(568, 6)
+        Me.TextBox116.Location = New System.Drawing.Point(910, 6)
         Me.TextBox116.Name = "TextBox116"
         Me.TextBox116.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox116.TabIndex = 5
+        Me.TextBox116.TabIndex = 8
+        '
+        'Label412
+        '
+        Me.Label412.Location = New System.Drawing.Point(6, 115)
+        Me.Label412.Name = "Label412"
+        Me.Label412.Size = New System.Drawing.Size(110, 20)
+        Me.Label412.TabIndex = 9
+        Me.Label412.Text = "Text Box 117"
         '
         'TextBox117
         '
-        Me.TextBox117.Location = New System.Drawing.Point(686, 6)
+        Me.TextBox117.Location = New System.Drawing.Point(120, 112)
         Me.TextBox117.Name = "TextBox117"
         Me.TextBox117.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox117.TabIndex = 6
+        Me.TextBox117.TabIndex = 10
+        '
+        'Label413
+        '
+        Me.Label413.Location = New System.Drawing.Point(238, 115)
+        Me.Label413.Name = "Label413"
+        Me.Label413.Size = New System.Drawing.Size(110, 20)
+        Me.Label413.TabIndex = 11
+        Me.Label413.Text = "Text Box 118"
         '
         'TextBox118
         '
-        Me.TextBox118.Location = New System.Drawing.Point(804, 6)
+        Me.TextBox118.Location = New System.Drawing.Point(352, 112)
         Me.TextBox118.Name = "TextBox118"
         Me.TextBox118.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox118.TabIndex = 7
+        Me.TextBox118.TabIndex = 12
+        '
+        'Label414
+        '
+        Me.Label414.Location = New System.Drawing.Point(470, 115)
+        Me.Label414.Name = "Label414"
+        Me.Label414.Size = New System.Drawing.Size(110, 20)
+        Me.Label414.TabIndex = 13
+        Me.Label414.Text = "Text Box 119"
         '
         'TextBox119
         '
-        Me.TextBox119.Location = New System.Drawing.Point(922, 6)
+        Me.TextBox119.Location = New System.Drawing.Point(584, 112)
         Me.TextBox119.Name = "TextBox119"
         Me.TextBox119.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox119.TabIndex = 8
+        Me.TextBox119.TabIndex = 14
         '
         'Button204
         '
-        Me.Button204.Location = New System.Drawing.Point(1040, 6)
+        Me.Button204.Location = New System.Drawing.Point(702, 112)
         Me.Button204.Name = "Button204"
         Me.Button204.Size = New System.Drawing.Size(150, 26)
-        Me.Button204.TabIndex = 9
+        Me.Button204.TabIndex = 15
         Me.Button204.Text = "OPEN .SIT"
         '
         'Button205
         '
-        Me.Button205.Location = New System.Drawing.Point(6, 112)
+        Me.Button205.Location = New System.Drawing.Point(860, 112)
         Me.Button205.Name = "Button205"
         Me.Button205.Size = New System.Drawing.Size(150, 26)
-        Me.Button205.TabIndex = 10
+        Me.Button205.TabIndex = 16
         Me.Button205.Text = "SAVE .SIT"
         '
         'Button206
         '
-        Me.Button206.Location = New System.Drawing.Point(164, 112)
+        Me.Button206.Location = New System.Drawing.Point(1018, 112)
         Me.Button206.Name = "Button206"
         Me.Button206.Size = New System.Drawing.Size(150, 26)
-        Me.Button206.TabIndex = 11
+        Me.Button206.TabIndex = 17
         Me.Button206.Text = "LOAD .SIT"
-        '
-        'Label409
-        '
-        Me.Label409.Location = New System.Drawing.Point(322, 112)
-        Me.Label409.Name = "Label409"
-        Me.Label409.Size = New System.Drawing.Size(150, 20)
-        Me.Label409.TabIndex = 12
-        Me.Label409.Text = "---"
-        '
-        'Label410
-        '
-        Me.Label410.Location = New System.Drawing.Point(480, 112)
-        Me.Label410.Name = "Label410"
-        Me.Label410.Size = New System.Drawing.Size(150, 20)
-        Me.Label410.TabIndex = 13
-        Me.Label410.Text = "---"
-        '
-        'Label411
-        '
-        Me.Label411.Location = New System.Drawing.Point(638, 112)
-        Me.Label411.Name = "Label411"
-        Me.Label411.Size = New System.Drawing.Size(150, 20)
-        Me.Label411.TabIndex = 14
-        Me.Label411.Text = "---"
-        '
-        'Label412
-        '
-        Me.Label412.Location = New System.Drawing.Point(796, 112)
-        Me.Label412.Name = "Label412"
-        Me.Label412.Size = New System.Drawing.Size(150, 20)
-        Me.Label412.TabIndex = 15
-        Me.Label412.Text = "---"
-        '
-        'Label413
-        '
-        Me.Label413.Location = New System.Drawing.Point(954, 112)
-        Me.Label413.Name = "Label413"
-        Me.Label413.Size = New System.Drawing.Size(150, 20)
-        Me.Label413.TabIndex = 16
-        Me.Label413.Text = "---"
-        '
-        'Label414
-        '
-        Me.Label414.Location = New System.Drawing.Point(6, 144)
-        Me.Label414.Name = "Label414"
-        Me.Label414.Size = New System.Drawing.Size(150, 20)
-        Me.Label414.TabIndex = 17
-        Me.Label414.Text = "---"
-        '
-        'Label415
-        '
-        Me.Label415.Location = New System.Drawing.Point(164, 144)
-        Me.Label415.Name = "Label415"
-        Me.Label415.Size = New System.Drawing.Size(150, 20)
-        Me.Label415.TabIndex = 18
-        Me.Label415.Text = "---"
         '
         'TabPage51
         '
@@ -6817,425 +6829,380 @@ Partial Class Main
         Me.TabPage51.Controls.Add(Me.PictureBox29)
         Me.TabPage51.Controls.Add(Me.GroupBox48)
         Me.TabPage51.Controls.Add(Me.TextBox114)
+        Me.TabPage51.Controls.Add(Me.Label409)
         Me.TabPage51.Controls.Add(Me.TextBox115)
+        Me.TabPage51.Controls.Add(Me.Label410)
         Me.TabPage51.Controls.Add(Me.TextBox116)
+        Me.TabPage51.Controls.Add(Me.Label411)
         Me.TabPage51.Controls.Add(Me.TextBox117)
+        Me.TabPage51.Controls.Add(Me.Label412)
         Me.TabPage51.Controls.Add(Me.TextBox118)
+        Me.TabPage51.Controls.Add(Me.Label413)
         Me.TabPage51.Controls.Add(Me.TextBox119)
+        Me.TabPage51.Controls.Add(Me.Label414)
         Me.TabPage51.Controls.Add(Me.Button204)
         Me.TabPage51.Controls.Add(Me.Button205)
         Me.TabPage51.Controls.Add(Me.Button206)
-        Me.TabPage51.Controls.Add(Me.Label409)
-        Me.TabPage51.Controls.Add(Me.Label410)
-        Me.TabPage51.Controls.Add(Me.Label411)
-        Me.TabPage51.Controls.Add(Me.Label412)
-        Me.TabPage51.Controls.Add(Me.Label413)
-        Me.TabPage51.Controls.Add(Me.Label414)
-        Me.TabPage51.Controls.Add(Me.Label415)
         Me.TabPage51.AutoScroll = True
         Me.TabPage51.Location = New System.Drawing.Point(4, 22)
         Me.TabPage51.Name = "TabPage51"
-        Me.TabPage51.Size = New System.Drawing.Size(1208, 383)
+        Me.TabPage51.Size = New System.Drawing.Size(1208, 358)
         Me.TabPage51.TabIndex = 2
         Me.TabPage51.Text = "SITUATION"
         '
+        'Label417
+        '
+        Me.Label417.Location = New System.Drawing.Point(8, 23)
+        Me.Label417.Name = "Label417"
+        Me.Label417.Size = New System.Drawing.Size(110, 20)
+        Me.Label417.TabIndex = 0
+        Me.Label417.Text = "Text Box 120"
+        '
         'TextBox120
         '
-        Me.TextBox120.Location = New System.Drawing.Point(8, 20)
+        Me.TextBox120.Location = New System.Drawing.Point(122, 20)
         Me.TextBox120.Name = "TextBox120"
         Me.TextBox120.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox120.TabIndex = 0
+        Me.TextBox120.TabIndex = 1
+        '
+        'Label418
+        '
+        Me.Label418.Location = New System.Drawing.Point(240, 23)
+        Me.Label418.Name = "Label418"
+        Me.Label418.Size = New System.Drawing.Size(110, 20)
+        Me.Label418.TabIndex = 2
+        Me.Label418.Text = "Text Box 121"
         '
         'TextBox121
         '
-        Me.TextBox121.Location = New System.Drawing.Point(126, 20)
+        Me.TextBox121.Location = New System.Drawing.Point(354, 20)
         Me.TextBox121.Name = "TextBox121"
         Me.TextBox121.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox121.TabIndex = 1
+        Me.TextBox121.TabIndex = 3
+        '
+        'Label419
+        '
+        Me.Label419.Location = New System.Drawing.Point(472, 23)
+        Me.Label419.Name = "Label419"
+        Me.Label419.Size = New System.Drawing.Size(110, 20)
+        Me.Label419.TabIndex = 4
+        Me.Label419.Text = "Combo Box 15"
         '
         'ComboBox15
         '
         Me.ComboBox15.Items.AddRange(New Object() {"N - NORTH", "NE - NORTHEAST", "E - EAST", "SE - SOUTHEAST", "S - SOUTH", "SW - SOUTHWEST", "W - WEST", "NW - NORTHWEST"})
-        Me.ComboBox15.Location = New System.Drawing.Point(244, 20)
+        Me.ComboBox15.Location = New System.Drawing.Point(586, 20)
         Me.ComboBox15.Name = "ComboBox15"
         Me.ComboBox15.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox15.TabIndex = 2
+        Me.ComboBox15.TabIndex = 5
+        '
+        'Label420
+        '
+        Me.Label420.Location = New System.Drawing.Point(8, 50)
+        Me.Label420.Name = "Label420"
+        Me.Label420.Size = New System.Drawing.Size(110, 20)
+        Me.Label420.TabIndex = 6
+        Me.Label420.Text = "Text Box 126"
         '
         'TextBox126
         '
-        Me.TextBox126.Location = New System.Drawing.Point(392, 20)
+        Me.TextBox126.Location = New System.Drawing.Point(122, 47)
         Me.TextBox126.Name = "TextBox126"
         Me.TextBox126.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox126.TabIndex = 3
+        Me.TextBox126.TabIndex = 7
+        '
+        'Label421
+        '
+        Me.Label421.Location = New System.Drawing.Point(240, 50)
+        Me.Label421.Name = "Label421"
+        Me.Label421.Size = New System.Drawing.Size(110, 20)
+        Me.Label421.TabIndex = 8
+        Me.Label421.Text = "Combo Box 16"
         '
         'ComboBox16
         '
         Me.ComboBox16.Items.AddRange(New Object() {"LEFT", "RIGHT"})
-        Me.ComboBox16.Location = New System.Drawing.Point(510, 20)
+        Me.ComboBox16.Location = New System.Drawing.Point(354, 47)
         Me.ComboBox16.Name = "ComboBox16"
         Me.ComboBox16.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox16.TabIndex = 4
+        Me.ComboBox16.TabIndex = 9
+        '
+        'Label422
+        '
+        Me.Label422.Location = New System.Drawing.Point(502, 50)
+        Me.Label422.Name = "Label422"
+        Me.Label422.Size = New System.Drawing.Size(110, 20)
+        Me.Label422.TabIndex = 10
+        Me.Label422.Text = "Text Box 122"
         '
         'TextBox122
         '
-        Me.TextBox122.Location = New System.Drawing.Point(658, 20)
+        Me.TextBox122.Location = New System.Drawing.Point(616, 47)
         Me.TextBox122.Name = "TextBox122"
         Me.TextBox122.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox122.TabIndex = 5
+        Me.TextBox122.TabIndex = 11
+        '
+        'Label423
+        '
+        Me.Label423.Location = New System.Drawing.Point(8, 77)
+        Me.Label423.Name = "Label423"
+        Me.Label423.Size = New System.Drawing.Size(110, 20)
+        Me.Label423.TabIndex = 12
+        Me.Label423.Text = "Text Box 123"
         '
         'TextBox123
         '
-        Me.TextBox123.Location = New System.Drawing.Point(8, 47)
+        Me.TextBox123.Location = New System.Drawing.Point(122, 74)
         Me.TextBox123.Name = "TextBox123"
         Me.TextBox123.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox123.TabIndex = 6
+        Me.TextBox123.TabIndex = 13
+        '
+        'Label424
+        '
+        Me.Label424.Location = New System.Drawing.Point(240, 77)
+        Me.Label424.Name = "Label424"
+        Me.Label424.Size = New System.Drawing.Size(110, 20)
+        Me.Label424.TabIndex = 14
+        Me.Label424.Text = "Text Box 124"
         '
         'TextBox124
         '
-        Me.TextBox124.Location = New System.Drawing.Point(126, 47)
+        Me.TextBox124.Location = New System.Drawing.Point(354, 74)
         Me.TextBox124.Name = "TextBox124"
         Me.TextBox124.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox124.TabIndex = 7
+        Me.TextBox124.TabIndex = 15
+        '
+        'Label425
+        '
+        Me.Label425.Location = New System.Drawing.Point(472, 77)
+        Me.Label425.Name = "Label425"
+        Me.Label425.Size = New System.Drawing.Size(110, 20)
+        Me.Label425.TabIndex = 16
+        Me.Label425.Text = "Text Box 125"
         '
         'TextBox125
         '
-        Me.TextBox125.Location = New System.Drawing.Point(244, 47)
+        Me.TextBox125.Location = New System.Drawing.Point(586, 74)
         Me.TextBox125.Name = "TextBox125"
         Me.TextBox125.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox125.TabIndex = 8
+        Me.TextBox125.TabIndex = 17
         '
         'Button207
         '
-        Me.Button207.Location = New System.Drawing.Point(362, 47)
+        Me.Button207.Location = New System.Drawing.Point(8, 100)
         Me.Button207.Name = "Button207"
         Me.Button207.Size = New System.Drawing.Size(150, 26)
-        Me.Button207.TabIndex = 9
+        Me.Button207.TabIndex = 18
         Me.Button207.Text = "HOLD ENTRY"
+        '
+        'Label426
+        '
+        Me.Label426.Location = New System.Drawing.Point(166, 103)
+        Me.Label426.Name = "Label426"
+        Me.Label426.Size = New System.Drawing.Size(110, 20)
+        Me.Label426.TabIndex = 19
+        Me.Label426.Text = "Text Box 128"
         '
         'TextBox128
         '
-        Me.TextBox128.Location = New System.Drawing.Point(520, 47)
+        Me.TextBox128.Location = New System.Drawing.Point(280, 100)
         Me.TextBox128.Name = "TextBox128"
         Me.TextBox128.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox128.TabIndex = 10
+        Me.TextBox128.TabIndex = 20
+        '
+        'Label428
+        '
+        Me.Label428.Location = New System.Drawing.Point(398, 103)
+        Me.Label428.Name = "Label428"
+        Me.Label428.Size = New System.Drawing.Size(110, 20)
+        Me.Label428.TabIndex = 21
+        Me.Label428.Text = "Text Box 127"
         '
         'TextBox127
         '
-        Me.TextBox127.Location = New System.Drawing.Point(638, 47)
+        Me.TextBox127.Location = New System.Drawing.Point(512, 100)
         Me.TextBox127.Name = "TextBox127"
         Me.TextBox127.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox127.TabIndex = 11
+        Me.TextBox127.TabIndex = 22
         '
         'Button208
         '
-        Me.Button208.Location = New System.Drawing.Point(8, 79)
+        Me.Button208.Location = New System.Drawing.Point(630, 100)
         Me.Button208.Name = "Button208"
         Me.Button208.Size = New System.Drawing.Size(150, 26)
-        Me.Button208.TabIndex = 12
+        Me.Button208.TabIndex = 23
         Me.Button208.Text = "HOLD KML"
         '
         'PictureBox66
         '
-        Me.PictureBox66.Location = New System.Drawing.Point(166, 79)
+        Me.PictureBox66.Location = New System.Drawing.Point(8, 132)
         Me.PictureBox66.Name = "PictureBox66"
         Me.PictureBox66.Size = New System.Drawing.Size(200, 200)
-        Me.PictureBox66.TabIndex = 13
+        Me.PictureBox66.TabIndex = 24
         '
         'PictureBox67
         '
-        Me.PictureBox67.Location = New System.Drawing.Point(374, 79)
+        Me.PictureBox67.Location = New System.Drawing.Point(216, 132)
         Me.PictureBox67.Name = "PictureBox67"
         Me.PictureBox67.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox67.TabIndex = 14
-        '
-        'Label417
-        '
-        Me.Label417.Location = New System.Drawing.Point(430, 79)
-        Me.Label417.Name = "Label417"
-        Me.Label417.Size = New System.Drawing.Size(150, 20)
-        Me.Label417.TabIndex = 15
-        Me.Label417.Text = "---"
-        '
-        'Label418
-        '
-        Me.Label418.Location = New System.Drawing.Point(588, 79)
-        Me.Label418.Name = "Label418"
-        Me.Label418.Size = New System.Drawing.Size(150, 20)
-        Me.Label418.TabIndex = 16
-        Me.Label418.Text = "---"
-        '
-        'Label419
-        '
-        Me.Label419.Location = New System.Drawing.Point(8, 285)
-        Me.Label419.Name = "Label419"
-        Me.Label419.Size = New System.Drawing.Size(150, 20)
-        Me.Label419.TabIndex = 17
-        Me.Label419.Text = "---"
-        '
-        'Label420
-        '
-        Me.Label420.Location = New System.Drawing.Point(166, 285)
-        Me.Label420.Name = "Label420"
-        Me.Label420.Size = New System.Drawing.Size(150, 20)
-        Me.Label420.TabIndex = 18
-        Me.Label420.Text = "---"
-        '
-        'Label421
-        '
-        Me.Label421.Location = New System.Drawing.Point(324, 285)
-        Me.Label421.Name = "Label421"
-        Me.Label421.Size = New System.Drawing.Size(150, 20)
-        Me.Label421.TabIndex = 19
-        Me.Label421.Text = "---"
-        '
-        'Label422
-        '
-        Me.Label422.Location = New System.Drawing.Point(482, 285)
-        Me.Label422.Name = "Label422"
-        Me.Label422.Size = New System.Drawing.Size(150, 20)
-        Me.Label422.TabIndex = 20
-        Me.Label422.Text = "---"
-        '
-        'Label423
-        '
-        Me.Label423.Location = New System.Drawing.Point(640, 285)
-        Me.Label423.Name = "Label423"
-        Me.Label423.Size = New System.Drawing.Size(150, 20)
-        Me.Label423.TabIndex = 21
-        Me.Label423.Text = "---"
-        '
-        'Label424
-        '
-        Me.Label424.Location = New System.Drawing.Point(8, 311)
-        Me.Label424.Name = "Label424"
-        Me.Label424.Size = New System.Drawing.Size(150, 20)
-        Me.Label424.TabIndex = 22
-        Me.Label424.Text = "---"
-        '
-        'Label425
-        '
-        Me.Label425.Location = New System.Drawing.Point(166, 311)
-        Me.Label425.Name = "Label425"
-        Me.Label425.Size = New System.Drawing.Size(150, 20)
-        Me.Label425.TabIndex = 23
-        Me.Label425.Text = "---"
-        '
-        'Label426
-        '
-        Me.Label426.Location = New System.Drawing.Point(324, 311)
-        Me.Label426.Name = "Label426"
-        Me.Label426.Size = New System.Drawing.Size(150, 20)
-        Me.Label426.TabIndex = 24
-        Me.Label426.Text = "---"
-        '
-        'Label428
-        '
-        Me.Label428.Location = New System.Drawing.Point(482, 311)
-        Me.Label428.Name = "Label428"
-        Me.Label428.Size = New System.Drawing.Size(150, 20)
-        Me.Label428.TabIndex = 25
-        Me.Label428.Text = "---"
-        '
-        'Label430
-        '
-        Me.Label430.Location = New System.Drawing.Point(640, 311)
-        Me.Label430.Name = "Label430"
-        Me.Label430.Size = New System.Drawing.Size(150, 20)
-        Me.Label430.TabIndex = 26
-        Me.Label430.Text = "---"
-        '
-        'Label328
-        '
-        Me.Label328.Location = New System.Drawing.Point(8, 337)
-        Me.Label328.Name = "Label328"
-        Me.Label328.Size = New System.Drawing.Size(150, 20)
-        Me.Label328.TabIndex = 27
-        Me.Label328.Text = "---"
+        Me.PictureBox67.TabIndex = 25
         '
         'GroupBox24
         '
         Me.GroupBox24.Controls.Add(Me.TextBox120)
+        Me.GroupBox24.Controls.Add(Me.Label417)
         Me.GroupBox24.Controls.Add(Me.TextBox121)
+        Me.GroupBox24.Controls.Add(Me.Label418)
         Me.GroupBox24.Controls.Add(Me.ComboBox15)
+        Me.GroupBox24.Controls.Add(Me.Label419)
         Me.GroupBox24.Controls.Add(Me.TextBox126)
+        Me.GroupBox24.Controls.Add(Me.Label420)
         Me.GroupBox24.Controls.Add(Me.ComboBox16)
+        Me.GroupBox24.Controls.Add(Me.Label421)
         Me.GroupBox24.Controls.Add(Me.TextBox122)
+        Me.GroupBox24.Controls.Add(Me.Label422)
         Me.GroupBox24.Controls.Add(Me.TextBox123)
+        Me.GroupBox24.Controls.Add(Me.Label423)
         Me.GroupBox24.Controls.Add(Me.TextBox124)
+        Me.GroupBox24.Controls.Add(Me.Label424)
         Me.GroupBox24.Controls.Add(Me.TextBox125)
+        Me.GroupBox24.Controls.Add(Me.Label425)
         Me.GroupBox24.Controls.Add(Me.Button207)
         Me.GroupBox24.Controls.Add(Me.TextBox128)
+        Me.GroupBox24.Controls.Add(Me.Label426)
         Me.GroupBox24.Controls.Add(Me.TextBox127)
+        Me.GroupBox24.Controls.Add(Me.Label428)
         Me.GroupBox24.Controls.Add(Me.Button208)
         Me.GroupBox24.Controls.Add(Me.PictureBox66)
         Me.GroupBox24.Controls.Add(Me.PictureBox67)
-        Me.GroupBox24.Controls.Add(Me.Label417)
-        Me.GroupBox24.Controls.Add(Me.Label418)
-        Me.GroupBox24.Controls.Add(Me.Label419)
-        Me.GroupBox24.Controls.Add(Me.Label420)
-        Me.GroupBox24.Controls.Add(Me.Label421)
-        Me.GroupBox24.Controls.Add(Me.Label422)
-        Me.GroupBox24.Controls.Add(Me.Label423)
-        Me.GroupBox24.Controls.Add(Me.Label424)
-        Me.GroupBox24.Controls.Add(Me.Label425)
-        Me.GroupBox24.Controls.Add(Me.Label426)
-        Me.GroupBox24.Controls.Add(Me.Label428)
-        Me.GroupBox24.Controls.Add(Me.Label430)
-        Me.GroupBox24.Controls.Add(Me.Label328)
         Me.GroupBox24.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox24.Name = "GroupBox24"
-        Me.GroupBox24.Size = New System.Drawing.Size(798, 365)
+        Me.GroupBox24.Size = New System.Drawing.Size(788, 340)
         Me.GroupBox24.TabIndex = 0
         Me.GroupBox24.Text = "HOLDING ENTRY"
-        '
-        'Label427
-        '
-        Me.Label427.Location = New System.Drawing.Point(812, 6)
-        Me.Label427.Name = "Label427"
-        Me.Label427.Size = New System.Drawing.Size(150, 20)
-        Me.Label427.TabIndex = 1
-        Me.Label427.Text = "---"
         '
         'TabPage52
         '
         Me.TabPage52.Controls.Add(Me.GroupBox24)
-        Me.TabPage52.Controls.Add(Me.Label427)
         Me.TabPage52.AutoScroll = True
         Me.TabPage52.Location = New System.Drawing.Point(4, 22)
         Me.TabPage52.Name = "TabPage52"
-        Me.TabPage52.Size = New System.Drawing.Size(1208, 383)
+        Me.TabPage52.Size = New System.Drawing.Size(1208, 358)
         Me.TabPage52.TabIndex = 3
         Me.TabPage52.Text = "HOLDING"
         '
-        'Label196
-        '
-        Me.Label196.Location = New System.Drawing.Point(6, 6)
-        Me.Label196.Name = "Label196"
-        Me.Label196.Size = New System.Drawing.Size(150, 20)
-        Me.Label196.TabIndex = 0
-        Me.Label196.Text = "---"
-        '
         'SlewLabel
         '
-        Me.SlewLabel.Location = New System.Drawing.Point(164, 6)
+        Me.SlewLabel.Location = New System.Drawing.Point(6, 6)
         Me.SlewLabel.Name = "SlewLabel"
         Me.SlewLabel.Size = New System.Drawing.Size(150, 20)
-        Me.SlewLabel.TabIndex = 1
-        Me.SlewLabel.Text = "---"
+        Me.SlewLabel.TabIndex = 0
+        Me.SlewLabel.Text = ""
         '
         'Button100
         '
-        Me.Button100.Location = New System.Drawing.Point(322, 6)
+        Me.Button100.Location = New System.Drawing.Point(164, 6)
         Me.Button100.Name = "Button100"
         Me.Button100.Size = New System.Drawing.Size(150, 26)
-        Me.Button100.TabIndex = 2
+        Me.Button100.TabIndex = 1
         Me.Button100.Text = "CONTROL 65632"
         '
         'Button101
         '
-        Me.Button101.Location = New System.Drawing.Point(480, 6)
+        Me.Button101.Location = New System.Drawing.Point(322, 6)
         Me.Button101.Name = "Button101"
         Me.Button101.Size = New System.Drawing.Size(150, 26)
-        Me.Button101.TabIndex = 3
+        Me.Button101.TabIndex = 2
         Me.Button101.Text = "CONTROL 65633"
         '
         'Button103
         '
-        Me.Button103.Location = New System.Drawing.Point(638, 6)
+        Me.Button103.Location = New System.Drawing.Point(480, 6)
         Me.Button103.Name = "Button103"
         Me.Button103.Size = New System.Drawing.Size(150, 26)
-        Me.Button103.TabIndex = 4
+        Me.Button103.TabIndex = 3
         Me.Button103.Text = "CONTROL 65621"
         '
         'Button104
         '
-        Me.Button104.Location = New System.Drawing.Point(796, 6)
+        Me.Button104.Location = New System.Drawing.Point(638, 6)
         Me.Button104.Name = "Button104"
         Me.Button104.Size = New System.Drawing.Size(150, 26)
-        Me.Button104.TabIndex = 5
+        Me.Button104.TabIndex = 4
         Me.Button104.Text = "CONTROL 65623"
         '
         'Button105
         '
-        Me.Button105.Location = New System.Drawing.Point(954, 6)
+        Me.Button105.Location = New System.Drawing.Point(796, 6)
         Me.Button105.Name = "Button105"
         Me.Button105.Size = New System.Drawing.Size(150, 26)
-        Me.Button105.TabIndex = 6
+        Me.Button105.TabIndex = 5
         Me.Button105.Text = "CONTROL 65740"
         '
         'Button106
         '
-        Me.Button106.Location = New System.Drawing.Point(6, 38)
+        Me.Button106.Location = New System.Drawing.Point(954, 6)
         Me.Button106.Name = "Button106"
         Me.Button106.Size = New System.Drawing.Size(150, 26)
-        Me.Button106.TabIndex = 7
+        Me.Button106.TabIndex = 6
         Me.Button106.Text = "CONTROL 65738"
         '
         'Button107
         '
-        Me.Button107.Location = New System.Drawing.Point(164, 38)
+        Me.Button107.Location = New System.Drawing.Point(6, 38)
         Me.Button107.Name = "Button107"
         Me.Button107.Size = New System.Drawing.Size(150, 26)
-        Me.Button107.TabIndex = 8
+        Me.Button107.TabIndex = 7
         Me.Button107.Text = "CONTROL 65620"
         '
         'Button108
         '
-        Me.Button108.Location = New System.Drawing.Point(322, 38)
+        Me.Button108.Location = New System.Drawing.Point(164, 38)
         Me.Button108.Name = "Button108"
         Me.Button108.Size = New System.Drawing.Size(150, 26)
-        Me.Button108.TabIndex = 9
+        Me.Button108.TabIndex = 8
         Me.Button108.Text = "CONTROL 65624"
         '
         'Button109
         '
-        Me.Button109.Location = New System.Drawing.Point(480, 38)
+        Me.Button109.Location = New System.Drawing.Point(322, 38)
         Me.Button109.Name = "Button109"
         Me.Button109.Size = New System.Drawing.Size(150, 26)
-        Me.Button109.TabIndex = 10
+        Me.Button109.TabIndex = 9
         Me.Button109.Text = "CONTROL 65796"
         '
         'Button110
         '
-        Me.Button110.Location = New System.Drawing.Point(638, 38)
+        Me.Button110.Location = New System.Drawing.Point(480, 38)
         Me.Button110.Name = "Button110"
         Me.Button110.Size = New System.Drawing.Size(150, 26)
-        Me.Button110.TabIndex = 11
+        Me.Button110.TabIndex = 10
         Me.Button110.Text = "CONTROL 65752"
         '
         'Button111
         '
-        Me.Button111.Location = New System.Drawing.Point(796, 38)
+        Me.Button111.Location = New System.Drawing.Point(638, 38)
         Me.Button111.Name = "Button111"
         Me.Button111.Size = New System.Drawing.Size(150, 26)
-        Me.Button111.TabIndex = 12
+        Me.Button111.TabIndex = 11
         Me.Button111.Text = "CONTROL 65570"
         '
         'PictureBox31
         '
-        Me.PictureBox31.Location = New System.Drawing.Point(954, 38)
+        Me.PictureBox31.Location = New System.Drawing.Point(796, 38)
         Me.PictureBox31.Name = "PictureBox31"
         Me.PictureBox31.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox31.TabIndex = 13
+        Me.PictureBox31.TabIndex = 12
         '
         'PictureBox33
         '
-        Me.PictureBox33.Location = New System.Drawing.Point(1010, 38)
+        Me.PictureBox33.Location = New System.Drawing.Point(852, 38)
         Me.PictureBox33.Name = "PictureBox33"
         Me.PictureBox33.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox33.TabIndex = 14
-        '
-        'Label7
-        '
-        Me.Label7.Location = New System.Drawing.Point(6, 92)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(150, 20)
-        Me.Label7.TabIndex = 15
-        Me.Label7.Text = "---"
+        Me.PictureBox33.TabIndex = 13
         '
         'TabPage53
         '
-        Me.TabPage53.Controls.Add(Me.Label196)
         Me.TabPage53.Controls.Add(Me.SlewLabel)
         Me.TabPage53.Controls.Add(Me.Button100)
         Me.TabPage53.Controls.Add(Me.Button101)
@@ -7250,11 +7217,10 @@ Partial Class Main
         Me.TabPage53.Controls.Add(Me.Button111)
         Me.TabPage53.Controls.Add(Me.PictureBox31)
         Me.TabPage53.Controls.Add(Me.PictureBox33)
-        Me.TabPage53.Controls.Add(Me.Label7)
         Me.TabPage53.AutoScroll = True
         Me.TabPage53.Location = New System.Drawing.Point(4, 22)
         Me.TabPage53.Name = "TabPage53"
-        Me.TabPage53.Size = New System.Drawing.Size(1208, 383)
+        Me.TabPage53.Size = New System.Drawing.Size(1208, 358)
         Me.TabPage53.TabIndex = 4
         Me.TabPage53.Text = "SLEW"
         '
@@ -7266,9 +7232,10 @@ Partial Class Main
         Me.TabControl14.Controls.Add(Me.TabPage52)
         Me.TabControl14.Controls.Add(Me.TabPage53)
         Me.TabControl14.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl14.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl14.Location = New System.Drawing.Point(6, 6)
         Me.TabControl14.Name = "TabControl14"
-        Me.TabControl14.Size = New System.Drawing.Size(1216, 409)
+        Me.TabControl14.Size = New System.Drawing.Size(1216, 384)
         Me.TabControl14.TabIndex = 0
         '
         'POSITION
@@ -7289,25 +7256,25 @@ Partial Class Main
         Me.CheckBox18.TabIndex = 0
         Me.CheckBox18.Text = "WEATHER ENGINE"
         '
-        'Label291
-        '
-        Me.Label291.Location = New System.Drawing.Point(204, 6)
-        Me.Label291.Name = "Label291"
-        Me.Label291.Size = New System.Drawing.Size(150, 20)
-        Me.Label291.TabIndex = 1
-        Me.Label291.Text = "---"
-        '
         'Label392
         '
-        Me.Label392.Location = New System.Drawing.Point(362, 6)
+        Me.Label392.Location = New System.Drawing.Point(204, 9)
         Me.Label392.Name = "Label392"
-        Me.Label392.Size = New System.Drawing.Size(150, 20)
-        Me.Label392.TabIndex = 2
-        Me.Label392.Text = "---"
+        Me.Label392.Size = New System.Drawing.Size(110, 20)
+        Me.Label392.TabIndex = 1
+        Me.Label392.Text = "Label 291"
+        '
+        'Label291
+        '
+        Me.Label291.Location = New System.Drawing.Point(318, 6)
+        Me.Label291.Name = "Label291"
+        Me.Label291.Size = New System.Drawing.Size(150, 20)
+        Me.Label291.TabIndex = 2
+        Me.Label291.Text = "---"
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(520, 6)
+        Me.RadioButton5.Location = New System.Drawing.Point(476, 6)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton5.TabIndex = 3
@@ -7315,167 +7282,223 @@ Partial Class Main
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(718, 6)
+        Me.RadioButton6.Location = New System.Drawing.Point(674, 6)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton6.TabIndex = 4
         Me.RadioButton6.Text = "STATION"
         '
+        'Label328
+        '
+        Me.Label328.Location = New System.Drawing.Point(872, 9)
+        Me.Label328.Name = "Label328"
+        Me.Label328.Size = New System.Drawing.Size(110, 20)
+        Me.Label328.TabIndex = 5
+        Me.Label328.Text = "ICAO"
+        '
         'txtICAO
         '
-        Me.txtICAO.Location = New System.Drawing.Point(916, 6)
+        Me.txtICAO.Location = New System.Drawing.Point(986, 6)
         Me.txtICAO.Name = "txtICAO"
         Me.txtICAO.Size = New System.Drawing.Size(110, 20)
-        Me.txtICAO.TabIndex = 5
+        Me.txtICAO.TabIndex = 6
         '
         'Button37
         '
-        Me.Button37.Location = New System.Drawing.Point(1034, 6)
+        Me.Button37.Location = New System.Drawing.Point(6, 32)
         Me.Button37.Name = "Button37"
         Me.Button37.Size = New System.Drawing.Size(150, 26)
-        Me.Button37.TabIndex = 6
+        Me.Button37.TabIndex = 7
         Me.Button37.Text = "SET WEATHER"
         '
         'Button38
         '
-        Me.Button38.Location = New System.Drawing.Point(6, 38)
+        Me.Button38.Location = New System.Drawing.Point(164, 32)
         Me.Button38.Name = "Button38"
         Me.Button38.Size = New System.Drawing.Size(150, 26)
-        Me.Button38.TabIndex = 7
+        Me.Button38.TabIndex = 8
         Me.Button38.Text = "CLEAR WEATHER"
         '
         'Button36
         '
-        Me.Button36.Location = New System.Drawing.Point(164, 38)
+        Me.Button36.Location = New System.Drawing.Point(322, 32)
         Me.Button36.Name = "Button36"
         Me.Button36.Size = New System.Drawing.Size(150, 26)
-        Me.Button36.TabIndex = 8
+        Me.Button36.TabIndex = 9
         Me.Button36.Text = "SET DYNAMICS"
         '
         'Button39
         '
-        Me.Button39.Location = New System.Drawing.Point(322, 38)
+        Me.Button39.Location = New System.Drawing.Point(480, 32)
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(150, 26)
-        Me.Button39.TabIndex = 9
+        Me.Button39.TabIndex = 10
         Me.Button39.Text = "CROSSWIND"
         '
         'Button180
         '
-        Me.Button180.Location = New System.Drawing.Point(480, 38)
+        Me.Button180.Location = New System.Drawing.Point(638, 32)
         Me.Button180.Name = "Button180"
         Me.Button180.Size = New System.Drawing.Size(150, 26)
-        Me.Button180.TabIndex = 10
+        Me.Button180.TabIndex = 11
         Me.Button180.Text = "METAR FROM SIM"
         '
         'sandclock
         '
         Me.sandclock.Visible = False
-        Me.sandclock.Location = New System.Drawing.Point(638, 38)
+        Me.sandclock.Location = New System.Drawing.Point(796, 32)
         Me.sandclock.Name = "sandclock"
         Me.sandclock.Size = New System.Drawing.Size(48, 48)
-        Me.sandclock.TabIndex = 11
+        Me.sandclock.TabIndex = 12
+        '
+        'Label383
+        '
+        Me.Label383.Location = New System.Drawing.Point(6, 9)
+        Me.Label383.Name = "Label383"
+        Me.Label383.Size = New System.Drawing.Size(110, 20)
+        Me.Label383.TabIndex = 0
+        Me.Label383.Text = "Numeric Up Down 1"
         '
         'NumericUpDown1
         '
         Me.NumericUpDown1.Maximum = 23
-        Me.NumericUpDown1.Location = New System.Drawing.Point(6, 6)
+        Me.NumericUpDown1.Location = New System.Drawing.Point(120, 6)
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(70, 20)
-        Me.NumericUpDown1.TabIndex = 0
+        Me.NumericUpDown1.TabIndex = 1
+        '
+        'Label382
+        '
+        Me.Label382.Location = New System.Drawing.Point(198, 9)
+        Me.Label382.Name = "Label382"
+        Me.Label382.Size = New System.Drawing.Size(110, 20)
+        Me.Label382.TabIndex = 2
+        Me.Label382.Text = "Numeric Up Down 2"
         '
         'NumericUpDown2
         '
         Me.NumericUpDown2.Maximum = 59
-        Me.NumericUpDown2.Location = New System.Drawing.Point(84, 6)
+        Me.NumericUpDown2.Location = New System.Drawing.Point(312, 6)
         Me.NumericUpDown2.Name = "NumericUpDown2"
         Me.NumericUpDown2.Size = New System.Drawing.Size(70, 20)
-        Me.NumericUpDown2.TabIndex = 1
+        Me.NumericUpDown2.TabIndex = 3
         '
         'RadioButton25
         '
-        Me.RadioButton25.Location = New System.Drawing.Point(162, 6)
+        Me.RadioButton25.Location = New System.Drawing.Point(390, 6)
         Me.RadioButton25.Name = "RadioButton25"
         Me.RadioButton25.Size = New System.Drawing.Size(190, 20)
-        Me.RadioButton25.TabIndex = 2
+        Me.RadioButton25.TabIndex = 4
         Me.RadioButton25.Text = "UTC"
         '
         'RadioButton24
         '
-        Me.RadioButton24.Location = New System.Drawing.Point(360, 6)
+        Me.RadioButton24.Location = New System.Drawing.Point(588, 6)
         Me.RadioButton24.Name = "RadioButton24"
         Me.RadioButton24.Size = New System.Drawing.Size(190, 20)
-        Me.RadioButton24.TabIndex = 3
+        Me.RadioButton24.TabIndex = 5
         Me.RadioButton24.Text = "LOCAL"
         '
         'Button185
         '
-        Me.Button185.Location = New System.Drawing.Point(558, 6)
+        Me.Button185.Location = New System.Drawing.Point(786, 6)
         Me.Button185.Name = "Button185"
         Me.Button185.Size = New System.Drawing.Size(150, 26)
-        Me.Button185.TabIndex = 4
+        Me.Button185.TabIndex = 6
         Me.Button185.Text = "SET TIME"
+        '
+        'Label384
+        '
+        Me.Label384.Location = New System.Drawing.Point(6, 41)
+        Me.Label384.Name = "Label384"
+        Me.Label384.Size = New System.Drawing.Size(110, 20)
+        Me.Label384.TabIndex = 7
+        Me.Label384.Text = "Date Time Picker 1"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(716, 6)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(120, 38)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(200, 20)
-        Me.DateTimePicker1.TabIndex = 5
+        Me.DateTimePicker1.TabIndex = 8
         '
         'Button187
         '
-        Me.Button187.Location = New System.Drawing.Point(924, 6)
+        Me.Button187.Location = New System.Drawing.Point(328, 38)
         Me.Button187.Name = "Button187"
         Me.Button187.Size = New System.Drawing.Size(150, 26)
-        Me.Button187.TabIndex = 6
+        Me.Button187.TabIndex = 9
         Me.Button187.Text = "SET DATE"
         '
         'Button186
         '
-        Me.Button186.Location = New System.Drawing.Point(6, 38)
+        Me.Button186.Location = New System.Drawing.Point(486, 38)
         Me.Button186.Name = "Button186"
         Me.Button186.Size = New System.Drawing.Size(150, 26)
-        Me.Button186.TabIndex = 7
+        Me.Button186.TabIndex = 10
         Me.Button186.Text = "SYNC UTC TIME (internet)"
+        '
+        'Label196
+        '
+        Me.Label196.Location = New System.Drawing.Point(644, 41)
+        Me.Label196.Name = "Label196"
+        Me.Label196.Size = New System.Drawing.Size(110, 20)
+        Me.Label196.TabIndex = 11
+        Me.Label196.Text = "Progress Bar 3"
         '
         'ProgressBar3
         '
-        Me.ProgressBar3.Location = New System.Drawing.Point(164, 38)
+        Me.ProgressBar3.Location = New System.Drawing.Point(758, 38)
         Me.ProgressBar3.Name = "ProgressBar3"
         Me.ProgressBar3.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar3.TabIndex = 8
+        Me.ProgressBar3.TabIndex = 12
         '
         'PictureBox65
         '
-        Me.PictureBox65.Location = New System.Drawing.Point(322, 38)
+        Me.PictureBox65.Location = New System.Drawing.Point(916, 38)
         Me.PictureBox65.Name = "PictureBox65"
         Me.PictureBox65.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox65.TabIndex = 9
+        Me.PictureBox65.TabIndex = 13
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(6, 95)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(110, 20)
+        Me.Label7.TabIndex = 14
+        Me.Label7.Text = "Text Box 112"
         '
         'TextBox112
         '
         Me.TextBox112.Multiline = True
         Me.TextBox112.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox112.Location = New System.Drawing.Point(378, 38)
+        Me.TextBox112.Location = New System.Drawing.Point(120, 92)
         Me.TextBox112.Name = "TextBox112"
         Me.TextBox112.Size = New System.Drawing.Size(400, 80)
-        Me.TextBox112.TabIndex = 10
+        Me.TextBox112.TabIndex = 15
+        '
+        'Label404
+        '
+        Me.Label404.Location = New System.Drawing.Point(8, 23)
+        Me.Label404.Name = "Label404"
+        Me.Label404.Size = New System.Drawing.Size(110, 20)
+        Me.Label404.TabIndex = 0
+        Me.Label404.Text = "tod"
         '
         'cbxtod
         '
         Me.cbxtod.Items.AddRange(New Object() {"DAY", "DUSK", "DAWN", "NIGHT"})
-        Me.cbxtod.Location = New System.Drawing.Point(8, 20)
+        Me.cbxtod.Location = New System.Drawing.Point(122, 20)
         Me.cbxtod.Name = "cbxtod"
         Me.cbxtod.Size = New System.Drawing.Size(140, 21)
-        Me.cbxtod.TabIndex = 0
+        Me.cbxtod.TabIndex = 1
         '
         'Button54
         '
         Me.Button54.Location = New System.Drawing.Point(8, 47)
         Me.Button54.Name = "Button54"
         Me.Button54.Size = New System.Drawing.Size(150, 26)
-        Me.Button54.TabIndex = 1
+        Me.Button54.TabIndex = 2
         Me.Button54.Text = "SET TIME OF DAY"
         '
         'Button200
@@ -7483,7 +7506,7 @@ Partial Class Main
         Me.Button200.Location = New System.Drawing.Point(8, 79)
         Me.Button200.Name = "Button200"
         Me.Button200.Size = New System.Drawing.Size(150, 26)
-        Me.Button200.TabIndex = 2
+        Me.Button200.TabIndex = 3
         Me.Button200.Text = "SUNRISE +1H"
         '
         'Button201
@@ -7491,7 +7514,7 @@ Partial Class Main
         Me.Button201.Location = New System.Drawing.Point(8, 111)
         Me.Button201.Name = "Button201"
         Me.Button201.Size = New System.Drawing.Size(150, 26)
-        Me.Button201.TabIndex = 3
+        Me.Button201.TabIndex = 4
         Me.Button201.Text = "SUNRISE"
         '
         'Button202
@@ -7499,7 +7522,7 @@ Partial Class Main
         Me.Button202.Location = New System.Drawing.Point(8, 143)
         Me.Button202.Name = "Button202"
         Me.Button202.Size = New System.Drawing.Size(150, 26)
-        Me.Button202.TabIndex = 4
+        Me.Button202.TabIndex = 5
         Me.Button202.Text = "SUNSET"
         '
         'Button203
@@ -7507,37 +7530,46 @@ Partial Class Main
         Me.Button203.Location = New System.Drawing.Point(8, 175)
         Me.Button203.Name = "Button203"
         Me.Button203.Size = New System.Drawing.Size(150, 26)
-        Me.Button203.TabIndex = 5
+        Me.Button203.TabIndex = 6
         Me.Button203.Text = "SUNSET +1H"
         '
         'gbx5
         '
         Me.gbx5.Controls.Add(Me.cbxtod)
+        Me.gbx5.Controls.Add(Me.Label404)
         Me.gbx5.Controls.Add(Me.Button54)
         Me.gbx5.Controls.Add(Me.Button200)
         Me.gbx5.Controls.Add(Me.Button201)
         Me.gbx5.Controls.Add(Me.Button202)
         Me.gbx5.Controls.Add(Me.Button203)
-        Me.gbx5.Location = New System.Drawing.Point(786, 38)
+        Me.gbx5.Location = New System.Drawing.Point(528, 92)
         Me.gbx5.Name = "gbx5"
-        Me.gbx5.Size = New System.Drawing.Size(166, 209)
-        Me.gbx5.TabIndex = 11
+        Me.gbx5.Size = New System.Drawing.Size(270, 209)
+        Me.gbx5.TabIndex = 16
         Me.gbx5.Text = "TIME OF DAY"
+        '
+        'Label405
+        '
+        Me.Label405.Location = New System.Drawing.Point(8, 23)
+        Me.Label405.Name = "Label405"
+        Me.Label405.Size = New System.Drawing.Size(110, 20)
+        Me.Label405.TabIndex = 0
+        Me.Label405.Text = "Combo Box 11"
         '
         'ComboBox11
         '
         Me.ComboBox11.Items.AddRange(New Object() {"NEW MOON", "FIRST QUARTER", "FULL MOON", "LAST QUARTER"})
-        Me.ComboBox11.Location = New System.Drawing.Point(8, 20)
+        Me.ComboBox11.Location = New System.Drawing.Point(122, 20)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox11.TabIndex = 0
+        Me.ComboBox11.TabIndex = 1
         '
         'Button183
         '
-        Me.Button183.Location = New System.Drawing.Point(156, 20)
+        Me.Button183.Location = New System.Drawing.Point(270, 20)
         Me.Button183.Name = "Button183"
         Me.Button183.Size = New System.Drawing.Size(150, 26)
-        Me.Button183.TabIndex = 1
+        Me.Button183.TabIndex = 2
         Me.Button183.Text = "MOON (PC DATE)"
         '
         'Button184
@@ -7545,290 +7577,512 @@ Partial Class Main
         Me.Button184.Location = New System.Drawing.Point(8, 52)
         Me.Button184.Name = "Button184"
         Me.Button184.Size = New System.Drawing.Size(150, 26)
-        Me.Button184.TabIndex = 2
+        Me.Button184.TabIndex = 3
         Me.Button184.Text = "MOON (SIM DATE)"
+        '
+        'Label406
+        '
+        Me.Label406.Location = New System.Drawing.Point(166, 55)
+        Me.Label406.Name = "Label406"
+        Me.Label406.Size = New System.Drawing.Size(110, 20)
+        Me.Label406.TabIndex = 4
+        Me.Label406.Text = "Text Box 106"
         '
         'TextBox106
         '
-        Me.TextBox106.Location = New System.Drawing.Point(166, 52)
+        Me.TextBox106.Location = New System.Drawing.Point(280, 52)
         Me.TextBox106.Name = "TextBox106"
         Me.TextBox106.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox106.TabIndex = 3
+        Me.TextBox106.TabIndex = 5
+        '
+        'Label275
+        '
+        Me.Label275.Location = New System.Drawing.Point(8, 87)
+        Me.Label275.Name = "Label275"
+        Me.Label275.Size = New System.Drawing.Size(110, 20)
+        Me.Label275.TabIndex = 6
+        Me.Label275.Text = "Text Box 107"
         '
         'TextBox107
         '
-        Me.TextBox107.Location = New System.Drawing.Point(8, 84)
+        Me.TextBox107.Location = New System.Drawing.Point(122, 84)
         Me.TextBox107.Name = "TextBox107"
         Me.TextBox107.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox107.TabIndex = 4
+        Me.TextBox107.TabIndex = 7
+        '
+        'Label274
+        '
+        Me.Label274.Location = New System.Drawing.Point(240, 87)
+        Me.Label274.Name = "Label274"
+        Me.Label274.Size = New System.Drawing.Size(110, 20)
+        Me.Label274.TabIndex = 8
+        Me.Label274.Text = "Text Box 108"
         '
         'TextBox108
         '
-        Me.TextBox108.Location = New System.Drawing.Point(126, 84)
+        Me.TextBox108.Location = New System.Drawing.Point(354, 84)
         Me.TextBox108.Name = "TextBox108"
         Me.TextBox108.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox108.TabIndex = 5
+        Me.TextBox108.TabIndex = 9
+        '
+        'Label155
+        '
+        Me.Label155.Location = New System.Drawing.Point(8, 113)
+        Me.Label155.Name = "Label155"
+        Me.Label155.Size = New System.Drawing.Size(110, 20)
+        Me.Label155.TabIndex = 10
+        Me.Label155.Text = "Text Box 109"
         '
         'TextBox109
         '
-        Me.TextBox109.Location = New System.Drawing.Point(8, 110)
+        Me.TextBox109.Location = New System.Drawing.Point(122, 110)
         Me.TextBox109.Name = "TextBox109"
         Me.TextBox109.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox109.TabIndex = 6
+        Me.TextBox109.TabIndex = 11
         '
         'GroupBox16
         '
         Me.GroupBox16.Controls.Add(Me.ComboBox11)
+        Me.GroupBox16.Controls.Add(Me.Label405)
         Me.GroupBox16.Controls.Add(Me.Button183)
         Me.GroupBox16.Controls.Add(Me.Button184)
         Me.GroupBox16.Controls.Add(Me.TextBox106)
+        Me.GroupBox16.Controls.Add(Me.Label406)
         Me.GroupBox16.Controls.Add(Me.TextBox107)
+        Me.GroupBox16.Controls.Add(Me.Label275)
         Me.GroupBox16.Controls.Add(Me.TextBox108)
+        Me.GroupBox16.Controls.Add(Me.Label274)
         Me.GroupBox16.Controls.Add(Me.TextBox109)
-        Me.GroupBox16.Location = New System.Drawing.Point(6, 253)
+        Me.GroupBox16.Controls.Add(Me.Label155)
+        Me.GroupBox16.Location = New System.Drawing.Point(6, 307)
         Me.GroupBox16.Name = "GroupBox16"
-        Me.GroupBox16.Size = New System.Drawing.Size(314, 138)
-        Me.GroupBox16.TabIndex = 12
+        Me.GroupBox16.Size = New System.Drawing.Size(472, 138)
+        Me.GroupBox16.TabIndex = 17
         Me.GroupBox16.Text = "MOON PHASE"
-        '
-        'Label383
-        '
-        Me.Label383.Location = New System.Drawing.Point(328, 253)
-        Me.Label383.Name = "Label383"
-        Me.Label383.Size = New System.Drawing.Size(150, 20)
-        Me.Label383.TabIndex = 13
-        Me.Label383.Text = "---"
-        '
-        'Label382
-        '
-        Me.Label382.Location = New System.Drawing.Point(486, 253)
-        Me.Label382.Name = "Label382"
-        Me.Label382.Size = New System.Drawing.Size(150, 20)
-        Me.Label382.TabIndex = 14
-        Me.Label382.Text = "---"
-        '
-        'Label384
-        '
-        Me.Label384.Location = New System.Drawing.Point(644, 253)
-        Me.Label384.Name = "Label384"
-        Me.Label384.Size = New System.Drawing.Size(150, 20)
-        Me.Label384.TabIndex = 15
-        Me.Label384.Text = "---"
         '
         'TabPage54
         '
         Me.TabPage54.Controls.Add(Me.NumericUpDown1)
+        Me.TabPage54.Controls.Add(Me.Label383)
         Me.TabPage54.Controls.Add(Me.NumericUpDown2)
+        Me.TabPage54.Controls.Add(Me.Label382)
         Me.TabPage54.Controls.Add(Me.RadioButton25)
         Me.TabPage54.Controls.Add(Me.RadioButton24)
         Me.TabPage54.Controls.Add(Me.Button185)
         Me.TabPage54.Controls.Add(Me.DateTimePicker1)
+        Me.TabPage54.Controls.Add(Me.Label384)
         Me.TabPage54.Controls.Add(Me.Button187)
         Me.TabPage54.Controls.Add(Me.Button186)
         Me.TabPage54.Controls.Add(Me.ProgressBar3)
+        Me.TabPage54.Controls.Add(Me.Label196)
         Me.TabPage54.Controls.Add(Me.PictureBox65)
         Me.TabPage54.Controls.Add(Me.TextBox112)
+        Me.TabPage54.Controls.Add(Me.Label7)
         Me.TabPage54.Controls.Add(Me.gbx5)
         Me.TabPage54.Controls.Add(Me.GroupBox16)
-        Me.TabPage54.Controls.Add(Me.Label383)
-        Me.TabPage54.Controls.Add(Me.Label382)
-        Me.TabPage54.Controls.Add(Me.Label384)
         Me.TabPage54.AutoScroll = True
         Me.TabPage54.Location = New System.Drawing.Point(4, 22)
         Me.TabPage54.Name = "TabPage54"
-        Me.TabPage54.Size = New System.Drawing.Size(1208, 741)
+        Me.TabPage54.Size = New System.Drawing.Size(1208, 681)
         Me.TabPage54.TabIndex = 0
         Me.TabPage54.Text = "TIME & DATE"
         '
+        'Label172
+        '
+        Me.Label172.Location = New System.Drawing.Point(8, 23)
+        Me.Label172.Name = "Label172"
+        Me.Label172.Size = New System.Drawing.Size(110, 20)
+        Me.Label172.TabIndex = 0
+        Me.Label172.Text = "W1UPALT"
+        '
         'txtW1UPALT
         '
-        Me.txtW1UPALT.Location = New System.Drawing.Point(8, 20)
+        Me.txtW1UPALT.Location = New System.Drawing.Point(122, 20)
         Me.txtW1UPALT.Name = "txtW1UPALT"
         Me.txtW1UPALT.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1UPALT.TabIndex = 0
+        Me.txtW1UPALT.TabIndex = 1
+        '
+        'Label98
+        '
+        Me.Label98.Location = New System.Drawing.Point(240, 23)
+        Me.Label98.Name = "Label98"
+        Me.Label98.Size = New System.Drawing.Size(110, 20)
+        Me.Label98.TabIndex = 2
+        Me.Label98.Text = "W1DIR"
         '
         'txtW1DIR
         '
-        Me.txtW1DIR.Location = New System.Drawing.Point(126, 20)
+        Me.txtW1DIR.Location = New System.Drawing.Point(354, 20)
         Me.txtW1DIR.Name = "txtW1DIR"
         Me.txtW1DIR.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1DIR.TabIndex = 1
+        Me.txtW1DIR.TabIndex = 3
+        '
+        'Label102
+        '
+        Me.Label102.Location = New System.Drawing.Point(472, 23)
+        Me.Label102.Name = "Label102"
+        Me.Label102.Size = New System.Drawing.Size(110, 20)
+        Me.Label102.TabIndex = 4
+        Me.Label102.Text = "W1SPD"
         '
         'txtW1SPD
         '
-        Me.txtW1SPD.Location = New System.Drawing.Point(244, 20)
+        Me.txtW1SPD.Location = New System.Drawing.Point(586, 20)
         Me.txtW1SPD.Name = "txtW1SPD"
         Me.txtW1SPD.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1SPD.TabIndex = 2
+        Me.txtW1SPD.TabIndex = 5
+        '
+        'Label106
+        '
+        Me.Label106.Location = New System.Drawing.Point(8, 49)
+        Me.Label106.Name = "Label106"
+        Me.Label106.Size = New System.Drawing.Size(110, 20)
+        Me.Label106.TabIndex = 6
+        Me.Label106.Text = "W1GUST"
         '
         'txtW1GUST
         '
-        Me.txtW1GUST.Location = New System.Drawing.Point(8, 46)
+        Me.txtW1GUST.Location = New System.Drawing.Point(122, 46)
         Me.txtW1GUST.Name = "txtW1GUST"
         Me.txtW1GUST.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1GUST.TabIndex = 3
+        Me.txtW1GUST.TabIndex = 7
+        '
+        'Label105
+        '
+        Me.Label105.Location = New System.Drawing.Point(240, 49)
+        Me.Label105.Name = "Label105"
+        Me.Label105.Size = New System.Drawing.Size(110, 20)
+        Me.Label105.TabIndex = 8
+        Me.Label105.Text = "W1TURB"
         '
         'txtW1TURB
         '
-        Me.txtW1TURB.Location = New System.Drawing.Point(126, 46)
+        Me.txtW1TURB.Location = New System.Drawing.Point(354, 46)
         Me.txtW1TURB.Name = "txtW1TURB"
         Me.txtW1TURB.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1TURB.TabIndex = 4
+        Me.txtW1TURB.TabIndex = 9
+        '
+        'Label104
+        '
+        Me.Label104.Location = New System.Drawing.Point(472, 49)
+        Me.Label104.Name = "Label104"
+        Me.Label104.Size = New System.Drawing.Size(110, 20)
+        Me.Label104.TabIndex = 10
+        Me.Label104.Text = "W1SHEAR"
         '
         'txtW1SHEAR
         '
-        Me.txtW1SHEAR.Location = New System.Drawing.Point(244, 46)
+        Me.txtW1SHEAR.Location = New System.Drawing.Point(586, 46)
         Me.txtW1SHEAR.Name = "txtW1SHEAR"
         Me.txtW1SHEAR.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1SHEAR.TabIndex = 5
+        Me.txtW1SHEAR.TabIndex = 11
+        '
+        'Label103
+        '
+        Me.Label103.Location = New System.Drawing.Point(8, 75)
+        Me.Label103.Name = "Label103"
+        Me.Label103.Size = New System.Drawing.Size(110, 20)
+        Me.Label103.TabIndex = 12
+        Me.Label103.Text = "W1VARIANCE"
         '
         'txtW1VARIANCE
         '
-        Me.txtW1VARIANCE.Location = New System.Drawing.Point(8, 72)
+        Me.txtW1VARIANCE.Location = New System.Drawing.Point(122, 72)
         Me.txtW1VARIANCE.Name = "txtW1VARIANCE"
         Me.txtW1VARIANCE.Size = New System.Drawing.Size(110, 20)
-        Me.txtW1VARIANCE.TabIndex = 6
+        Me.txtW1VARIANCE.TabIndex = 13
+        '
+        'Label107
+        '
+        Me.Label107.Location = New System.Drawing.Point(240, 75)
+        Me.Label107.Name = "Label107"
+        Me.Label107.Size = New System.Drawing.Size(110, 20)
+        Me.Label107.TabIndex = 14
+        Me.Label107.Text = "V1UP"
         '
         'txtV1UP
         '
-        Me.txtV1UP.Location = New System.Drawing.Point(126, 72)
+        Me.txtV1UP.Location = New System.Drawing.Point(354, 72)
         Me.txtV1UP.Name = "txtV1UP"
         Me.txtV1UP.Size = New System.Drawing.Size(110, 20)
-        Me.txtV1UP.TabIndex = 7
+        Me.txtV1UP.TabIndex = 15
+        '
+        'Label108
+        '
+        Me.Label108.Location = New System.Drawing.Point(472, 75)
+        Me.Label108.Name = "Label108"
+        Me.Label108.Size = New System.Drawing.Size(110, 20)
+        Me.Label108.TabIndex = 16
+        Me.Label108.Text = "V1LOW"
         '
         'txtV1LOW
         '
-        Me.txtV1LOW.Location = New System.Drawing.Point(244, 72)
+        Me.txtV1LOW.Location = New System.Drawing.Point(586, 72)
         Me.txtV1LOW.Name = "txtV1LOW"
         Me.txtV1LOW.Size = New System.Drawing.Size(110, 20)
-        Me.txtV1LOW.TabIndex = 8
+        Me.txtV1LOW.TabIndex = 17
+        '
+        'Label200
+        '
+        Me.Label200.Location = New System.Drawing.Point(8, 101)
+        Me.Label200.Name = "Label200"
+        Me.Label200.Size = New System.Drawing.Size(110, 20)
+        Me.Label200.TabIndex = 18
+        Me.Label200.Text = "V1RANGE"
         '
         'txtV1RANGE
         '
-        Me.txtV1RANGE.Location = New System.Drawing.Point(8, 98)
+        Me.txtV1RANGE.Location = New System.Drawing.Point(122, 98)
         Me.txtV1RANGE.Name = "txtV1RANGE"
         Me.txtV1RANGE.Size = New System.Drawing.Size(110, 20)
-        Me.txtV1RANGE.TabIndex = 9
+        Me.txtV1RANGE.TabIndex = 19
+        '
+        'Label201
+        '
+        Me.Label201.Location = New System.Drawing.Point(240, 101)
+        Me.Label201.Name = "Label201"
+        Me.Label201.Size = New System.Drawing.Size(110, 20)
+        Me.Label201.TabIndex = 20
+        Me.Label201.Text = "C1COV"
         '
         'txtC1COV
         '
-        Me.txtC1COV.Location = New System.Drawing.Point(126, 98)
+        Me.txtC1COV.Location = New System.Drawing.Point(354, 98)
         Me.txtC1COV.Name = "txtC1COV"
         Me.txtC1COV.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1COV.TabIndex = 10
+        Me.txtC1COV.TabIndex = 21
+        '
+        'Label326
+        '
+        Me.Label326.Location = New System.Drawing.Point(472, 101)
+        Me.Label326.Name = "Label326"
+        Me.Label326.Size = New System.Drawing.Size(110, 20)
+        Me.Label326.TabIndex = 22
+        Me.Label326.Text = "C1TYPE"
         '
         'txtC1TYPE
         '
-        Me.txtC1TYPE.Location = New System.Drawing.Point(244, 98)
+        Me.txtC1TYPE.Location = New System.Drawing.Point(586, 98)
         Me.txtC1TYPE.Name = "txtC1TYPE"
         Me.txtC1TYPE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1TYPE.TabIndex = 11
+        Me.txtC1TYPE.TabIndex = 23
+        '
+        'Label218
+        '
+        Me.Label218.Location = New System.Drawing.Point(8, 127)
+        Me.Label218.Name = "Label218"
+        Me.Label218.Size = New System.Drawing.Size(110, 20)
+        Me.Label218.TabIndex = 24
+        Me.Label218.Text = "C1LOW"
         '
         'txtC1LOW
         '
-        Me.txtC1LOW.Location = New System.Drawing.Point(8, 124)
+        Me.txtC1LOW.Location = New System.Drawing.Point(122, 124)
         Me.txtC1LOW.Name = "txtC1LOW"
         Me.txtC1LOW.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1LOW.TabIndex = 12
+        Me.txtC1LOW.TabIndex = 25
+        '
+        'Label219
+        '
+        Me.Label219.Location = New System.Drawing.Point(240, 127)
+        Me.Label219.Name = "Label219"
+        Me.Label219.Size = New System.Drawing.Size(110, 20)
+        Me.Label219.TabIndex = 26
+        Me.Label219.Text = "C1TURB"
         '
         'txtC1TURB
         '
-        Me.txtC1TURB.Location = New System.Drawing.Point(126, 124)
+        Me.txtC1TURB.Location = New System.Drawing.Point(354, 124)
         Me.txtC1TURB.Name = "txtC1TURB"
         Me.txtC1TURB.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1TURB.TabIndex = 13
+        Me.txtC1TURB.TabIndex = 27
+        '
+        'Label216
+        '
+        Me.Label216.Location = New System.Drawing.Point(472, 127)
+        Me.Label216.Name = "Label216"
+        Me.Label216.Size = New System.Drawing.Size(110, 20)
+        Me.Label216.TabIndex = 28
+        Me.Label216.Text = "C1ICE"
         '
         'txtC1ICE
         '
-        Me.txtC1ICE.Location = New System.Drawing.Point(244, 124)
+        Me.txtC1ICE.Location = New System.Drawing.Point(586, 124)
         Me.txtC1ICE.Name = "txtC1ICE"
         Me.txtC1ICE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1ICE.TabIndex = 14
+        Me.txtC1ICE.TabIndex = 29
+        '
+        'Label217
+        '
+        Me.Label217.Location = New System.Drawing.Point(8, 153)
+        Me.Label217.Name = "Label217"
+        Me.Label217.Size = New System.Drawing.Size(110, 20)
+        Me.Label217.TabIndex = 30
+        Me.Label217.Text = "C1PTYPE"
         '
         'txtC1PTYPE
         '
-        Me.txtC1PTYPE.Location = New System.Drawing.Point(8, 150)
+        Me.txtC1PTYPE.Location = New System.Drawing.Point(122, 150)
         Me.txtC1PTYPE.Name = "txtC1PTYPE"
         Me.txtC1PTYPE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1PTYPE.TabIndex = 15
+        Me.txtC1PTYPE.TabIndex = 31
+        '
+        'Label212
+        '
+        Me.Label212.Location = New System.Drawing.Point(240, 153)
+        Me.Label212.Name = "Label212"
+        Me.Label212.Size = New System.Drawing.Size(110, 20)
+        Me.Label212.TabIndex = 32
+        Me.Label212.Text = "C1PRATE"
         '
         'txtC1PRATE
         '
-        Me.txtC1PRATE.Location = New System.Drawing.Point(126, 150)
+        Me.txtC1PRATE.Location = New System.Drawing.Point(354, 150)
         Me.txtC1PRATE.Name = "txtC1PRATE"
         Me.txtC1PRATE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1PRATE.TabIndex = 16
+        Me.txtC1PRATE.TabIndex = 33
+        '
+        'Label213
+        '
+        Me.Label213.Location = New System.Drawing.Point(472, 153)
+        Me.Label213.Name = "Label213"
+        Me.Label213.Size = New System.Drawing.Size(110, 20)
+        Me.Label213.TabIndex = 34
+        Me.Label213.Text = "C1PBASE"
         '
         'txtC1PBASE
         '
-        Me.txtC1PBASE.Location = New System.Drawing.Point(244, 150)
+        Me.txtC1PBASE.Location = New System.Drawing.Point(586, 150)
         Me.txtC1PBASE.Name = "txtC1PBASE"
         Me.txtC1PBASE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1PBASE.TabIndex = 17
+        Me.txtC1PBASE.TabIndex = 35
+        '
+        'Label435
+        '
+        Me.Label435.Location = New System.Drawing.Point(8, 179)
+        Me.Label435.Name = "Label435"
+        Me.Label435.Size = New System.Drawing.Size(110, 20)
+        Me.Label435.TabIndex = 36
+        Me.Label435.Text = "T1DAY"
         '
         'txtT1DAY
         '
-        Me.txtT1DAY.Location = New System.Drawing.Point(8, 176)
+        Me.txtT1DAY.Location = New System.Drawing.Point(122, 176)
         Me.txtT1DAY.Name = "txtT1DAY"
         Me.txtT1DAY.Size = New System.Drawing.Size(110, 20)
-        Me.txtT1DAY.TabIndex = 18
+        Me.txtT1DAY.TabIndex = 37
+        '
+        'Label301
+        '
+        Me.Label301.Location = New System.Drawing.Point(240, 179)
+        Me.Label301.Name = "Label301"
+        Me.Label301.Size = New System.Drawing.Size(110, 20)
+        Me.Label301.TabIndex = 38
+        Me.Label301.Text = "T1DEW"
         '
         'txtT1DEW
         '
-        Me.txtT1DEW.Location = New System.Drawing.Point(126, 176)
+        Me.txtT1DEW.Location = New System.Drawing.Point(354, 176)
         Me.txtT1DEW.Name = "txtT1DEW"
         Me.txtT1DEW.Size = New System.Drawing.Size(110, 20)
-        Me.txtT1DEW.TabIndex = 19
+        Me.txtT1DEW.TabIndex = 39
+        '
+        'Label300
+        '
+        Me.Label300.Location = New System.Drawing.Point(472, 179)
+        Me.Label300.Name = "Label300"
+        Me.Label300.Size = New System.Drawing.Size(110, 20)
+        Me.Label300.TabIndex = 40
+        Me.Label300.Text = "P1QNH"
         '
         'txtP1QNH
         '
-        Me.txtP1QNH.Location = New System.Drawing.Point(244, 176)
+        Me.txtP1QNH.Location = New System.Drawing.Point(586, 176)
         Me.txtP1QNH.Name = "txtP1QNH"
         Me.txtP1QNH.Size = New System.Drawing.Size(110, 20)
-        Me.txtP1QNH.TabIndex = 20
+        Me.txtP1QNH.TabIndex = 41
+        '
+        'Label299
+        '
+        Me.Label299.Location = New System.Drawing.Point(8, 205)
+        Me.Label299.Name = "Label299"
+        Me.Label299.Size = New System.Drawing.Size(110, 20)
+        Me.Label299.TabIndex = 42
+        Me.Label299.Text = "D1DYN"
         '
         'txtD1DYN
         '
-        Me.txtD1DYN.Location = New System.Drawing.Point(8, 202)
+        Me.txtD1DYN.Location = New System.Drawing.Point(122, 202)
         Me.txtD1DYN.Name = "txtD1DYN"
         Me.txtD1DYN.Size = New System.Drawing.Size(110, 20)
-        Me.txtD1DYN.TabIndex = 21
+        Me.txtD1DYN.TabIndex = 43
+        '
+        'Label113
+        '
+        Me.Label113.Location = New System.Drawing.Point(240, 205)
+        Me.Label113.Name = "Label113"
+        Me.Label113.Size = New System.Drawing.Size(110, 20)
+        Me.Label113.TabIndex = 44
+        Me.Label113.Text = "C1UP"
         '
         'txtC1UP
         '
-        Me.txtC1UP.Location = New System.Drawing.Point(126, 202)
+        Me.txtC1UP.Location = New System.Drawing.Point(354, 202)
         Me.txtC1UP.Name = "txtC1UP"
         Me.txtC1UP.Size = New System.Drawing.Size(110, 20)
-        Me.txtC1UP.TabIndex = 22
+        Me.txtC1UP.TabIndex = 45
         '
         'gbx1
         '
         Me.gbx1.Controls.Add(Me.txtW1UPALT)
+        Me.gbx1.Controls.Add(Me.Label172)
         Me.gbx1.Controls.Add(Me.txtW1DIR)
+        Me.gbx1.Controls.Add(Me.Label98)
         Me.gbx1.Controls.Add(Me.txtW1SPD)
+        Me.gbx1.Controls.Add(Me.Label102)
         Me.gbx1.Controls.Add(Me.txtW1GUST)
+        Me.gbx1.Controls.Add(Me.Label106)
         Me.gbx1.Controls.Add(Me.txtW1TURB)
+        Me.gbx1.Controls.Add(Me.Label105)
         Me.gbx1.Controls.Add(Me.txtW1SHEAR)
+        Me.gbx1.Controls.Add(Me.Label104)
         Me.gbx1.Controls.Add(Me.txtW1VARIANCE)
+        Me.gbx1.Controls.Add(Me.Label103)
         Me.gbx1.Controls.Add(Me.txtV1UP)
+        Me.gbx1.Controls.Add(Me.Label107)
         Me.gbx1.Controls.Add(Me.txtV1LOW)
+        Me.gbx1.Controls.Add(Me.Label108)
         Me.gbx1.Controls.Add(Me.txtV1RANGE)
+        Me.gbx1.Controls.Add(Me.Label200)
         Me.gbx1.Controls.Add(Me.txtC1COV)
+        Me.gbx1.Controls.Add(Me.Label201)
         Me.gbx1.Controls.Add(Me.txtC1TYPE)
+        Me.gbx1.Controls.Add(Me.Label326)
         Me.gbx1.Controls.Add(Me.txtC1LOW)
+        Me.gbx1.Controls.Add(Me.Label218)
         Me.gbx1.Controls.Add(Me.txtC1TURB)
+        Me.gbx1.Controls.Add(Me.Label219)
         Me.gbx1.Controls.Add(Me.txtC1ICE)
+        Me.gbx1.Controls.Add(Me.Label216)
         Me.gbx1.Controls.Add(Me.txtC1PTYPE)
+        Me.gbx1.Controls.Add(Me.Label217)
         Me.gbx1.Controls.Add(Me.txtC1PRATE)
+        Me.gbx1.Controls.Add(Me.Label212)
         Me.gbx1.Controls.Add(Me.txtC1PBASE)
+        Me.gbx1.Controls.Add(Me.Label213)
         Me.gbx1.Controls.Add(Me.txtT1DAY)
+        Me.gbx1.Controls.Add(Me.Label435)
         Me.gbx1.Controls.Add(Me.txtT1DEW)
+        Me.gbx1.Controls.Add(Me.Label301)
         Me.gbx1.Controls.Add(Me.txtP1QNH)
+        Me.gbx1.Controls.Add(Me.Label300)
         Me.gbx1.Controls.Add(Me.txtD1DYN)
+        Me.gbx1.Controls.Add(Me.Label299)
         Me.gbx1.Controls.Add(Me.txtC1UP)
+        Me.gbx1.Controls.Add(Me.Label113)
         Me.gbx1.Location = New System.Drawing.Point(6, 6)
         Me.gbx1.Name = "gbx1"
-        Me.gbx1.Size = New System.Drawing.Size(362, 230)
+        Me.gbx1.Size = New System.Drawing.Size(704, 230)
         Me.gbx1.TabIndex = 0
         Me.gbx1.Text = "CURRENT WEATHER"
         '
@@ -7838,59 +8092,99 @@ Partial Class Main
         Me.TabPage45.AutoScroll = True
         Me.TabPage45.Location = New System.Drawing.Point(4, 22)
         Me.TabPage45.Name = "TabPage45"
-        Me.TabPage45.Size = New System.Drawing.Size(1180, 297)
+        Me.TabPage45.Size = New System.Drawing.Size(1180, 538)
         Me.TabPage45.TabIndex = 0
         Me.TabPage45.Text = "CURRENT"
         '
+        'Label312
+        '
+        Me.Label312.Location = New System.Drawing.Point(8, 23)
+        Me.Label312.Name = "Label312"
+        Me.Label312.Size = New System.Drawing.Size(110, 20)
+        Me.Label312.TabIndex = 0
+        Me.Label312.Text = "W2ALT"
+        '
         'txtW2ALT
         '
-        Me.txtW2ALT.Location = New System.Drawing.Point(8, 20)
+        Me.txtW2ALT.Location = New System.Drawing.Point(122, 20)
         Me.txtW2ALT.Name = "txtW2ALT"
         Me.txtW2ALT.Size = New System.Drawing.Size(110, 20)
-        Me.txtW2ALT.TabIndex = 0
+        Me.txtW2ALT.TabIndex = 1
+        '
+        'Label281
+        '
+        Me.Label281.Location = New System.Drawing.Point(240, 23)
+        Me.Label281.Name = "Label281"
+        Me.Label281.Size = New System.Drawing.Size(110, 20)
+        Me.Label281.TabIndex = 2
+        Me.Label281.Text = "W2DIR"
         '
         'txtW2DIR
         '
-        Me.txtW2DIR.Location = New System.Drawing.Point(126, 20)
+        Me.txtW2DIR.Location = New System.Drawing.Point(354, 20)
         Me.txtW2DIR.Name = "txtW2DIR"
         Me.txtW2DIR.Size = New System.Drawing.Size(110, 20)
-        Me.txtW2DIR.TabIndex = 1
+        Me.txtW2DIR.TabIndex = 3
+        '
+        'Label375
+        '
+        Me.Label375.Location = New System.Drawing.Point(8, 49)
+        Me.Label375.Name = "Label375"
+        Me.Label375.Size = New System.Drawing.Size(110, 20)
+        Me.Label375.TabIndex = 4
+        Me.Label375.Text = "W2SPD"
         '
         'txtW2SPD
         '
-        Me.txtW2SPD.Location = New System.Drawing.Point(8, 46)
+        Me.txtW2SPD.Location = New System.Drawing.Point(122, 46)
         Me.txtW2SPD.Name = "txtW2SPD"
         Me.txtW2SPD.Size = New System.Drawing.Size(110, 20)
-        Me.txtW2SPD.TabIndex = 2
+        Me.txtW2SPD.TabIndex = 5
+        '
+        'Label381
+        '
+        Me.Label381.Location = New System.Drawing.Point(240, 49)
+        Me.Label381.Name = "Label381"
+        Me.Label381.Size = New System.Drawing.Size(110, 20)
+        Me.Label381.TabIndex = 6
+        Me.Label381.Text = "W2GUST"
         '
         'txtW2GUST
         '
-        Me.txtW2GUST.Location = New System.Drawing.Point(126, 46)
+        Me.txtW2GUST.Location = New System.Drawing.Point(354, 46)
         Me.txtW2GUST.Name = "txtW2GUST"
         Me.txtW2GUST.Size = New System.Drawing.Size(110, 20)
-        Me.txtW2GUST.TabIndex = 3
+        Me.txtW2GUST.TabIndex = 7
+        '
+        'Label402
+        '
+        Me.Label402.Location = New System.Drawing.Point(8, 75)
+        Me.Label402.Name = "Label402"
+        Me.Label402.Size = New System.Drawing.Size(110, 20)
+        Me.Label402.TabIndex = 8
+        Me.Label402.Text = "W2VAR"
         '
         'txtW2VAR
         '
-        Me.txtW2VAR.Location = New System.Drawing.Point(8, 72)
+        Me.txtW2VAR.Location = New System.Drawing.Point(122, 72)
         Me.txtW2VAR.Name = "txtW2VAR"
         Me.txtW2VAR.Size = New System.Drawing.Size(110, 20)
-        Me.txtW2VAR.TabIndex = 4
+        Me.txtW2VAR.TabIndex = 9
         '
         'TrackBar1
         '
         Me.TrackBar1.Maximum = 4
-        Me.TrackBar1.Location = New System.Drawing.Point(126, 72)
+        Me.TrackBar1.Location = New System.Drawing.Point(240, 72)
         Me.TrackBar1.Name = "TrackBar1"
         Me.TrackBar1.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar1.TabIndex = 5
+        Me.TrackBar1.TabIndex = 10
         '
         'Label141
         '
         Me.Label141.Location = New System.Drawing.Point(8, 123)
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New System.Drawing.Size(150, 20)
-        Me.Label141.TabIndex = 6
+        Me.Label141.TabIndex = 11
         Me.Label141.Text = "---"
         '
         'TrackBar2
@@ -7899,14 +8193,14 @@ Partial Class Main
         Me.TrackBar2.Location = New System.Drawing.Point(166, 123)
         Me.TrackBar2.Name = "TrackBar2"
         Me.TrackBar2.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar2.TabIndex = 7
+        Me.TrackBar2.TabIndex = 12
         '
         'Label69
         '
         Me.Label69.Location = New System.Drawing.Point(8, 174)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(150, 20)
-        Me.Label69.TabIndex = 8
+        Me.Label69.TabIndex = 13
         Me.Label69.Text = "---"
         '
         'txtT2TEMP
@@ -7914,38 +8208,51 @@ Partial Class Main
         Me.txtT2TEMP.Location = New System.Drawing.Point(166, 174)
         Me.txtT2TEMP.Name = "txtT2TEMP"
         Me.txtT2TEMP.Size = New System.Drawing.Size(110, 20)
-        Me.txtT2TEMP.TabIndex = 9
+        Me.txtT2TEMP.TabIndex = 14
         '
         'txtP2QNH
         '
-        Me.txtP2QNH.Location = New System.Drawing.Point(8, 200)
+        Me.txtP2QNH.Location = New System.Drawing.Point(284, 174)
         Me.txtP2QNH.Name = "txtP2QNH"
         Me.txtP2QNH.Size = New System.Drawing.Size(110, 20)
-        Me.txtP2QNH.TabIndex = 10
+        Me.txtP2QNH.TabIndex = 15
         '
         'TrackBar4
         '
         Me.TrackBar4.Maximum = 4
-        Me.TrackBar4.Location = New System.Drawing.Point(126, 200)
+        Me.TrackBar4.Location = New System.Drawing.Point(8, 200)
         Me.TrackBar4.Name = "TrackBar4"
         Me.TrackBar4.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar4.TabIndex = 11
+        Me.TrackBar4.TabIndex = 16
         '
         'Label144
         '
-        Me.Label144.Location = New System.Drawing.Point(8, 251)
+        Me.Label144.Location = New System.Drawing.Point(166, 200)
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(150, 20)
-        Me.Label144.TabIndex = 12
+        Me.Label144.TabIndex = 17
         Me.Label144.Text = "---"
+        '
+        'Label93
+        '
+        Me.Label93.Location = New System.Drawing.Point(8, 251)
+        Me.Label93.Name = "Label93"
+        Me.Label93.Size = New System.Drawing.Size(150, 20)
+        Me.Label93.TabIndex = 18
+        Me.Label93.Text = "---"
         '
         'gbx2
         '
         Me.gbx2.Controls.Add(Me.txtW2ALT)
+        Me.gbx2.Controls.Add(Me.Label312)
         Me.gbx2.Controls.Add(Me.txtW2DIR)
+        Me.gbx2.Controls.Add(Me.Label281)
         Me.gbx2.Controls.Add(Me.txtW2SPD)
+        Me.gbx2.Controls.Add(Me.Label375)
         Me.gbx2.Controls.Add(Me.txtW2GUST)
+        Me.gbx2.Controls.Add(Me.Label381)
         Me.gbx2.Controls.Add(Me.txtW2VAR)
+        Me.gbx2.Controls.Add(Me.Label402)
         Me.gbx2.Controls.Add(Me.TrackBar1)
         Me.gbx2.Controls.Add(Me.Label141)
         Me.gbx2.Controls.Add(Me.TrackBar2)
@@ -7954,9 +8261,10 @@ Partial Class Main
         Me.gbx2.Controls.Add(Me.txtP2QNH)
         Me.gbx2.Controls.Add(Me.TrackBar4)
         Me.gbx2.Controls.Add(Me.Label144)
+        Me.gbx2.Controls.Add(Me.Label93)
         Me.gbx2.Location = New System.Drawing.Point(6, 6)
         Me.gbx2.Name = "gbx2"
-        Me.gbx2.Size = New System.Drawing.Size(324, 279)
+        Me.gbx2.Size = New System.Drawing.Size(472, 279)
         Me.gbx2.TabIndex = 0
         Me.gbx2.Text = "WIND / TEMP / QNH"
         '
@@ -7996,7 +8304,7 @@ Partial Class Main
         Me.gbx3.Controls.Add(Me.Label145)
         Me.gbx3.Controls.Add(Me.txtV2UP)
         Me.gbx3.Controls.Add(Me.txtV2LOW)
-        Me.gbx3.Location = New System.Drawing.Point(338, 6)
+        Me.gbx3.Location = New System.Drawing.Point(486, 6)
         Me.gbx3.Name = "gbx3"
         Me.gbx3.Size = New System.Drawing.Size(166, 151)
         Me.gbx3.TabIndex = 1
@@ -8247,7 +8555,7 @@ Partial Class Main
         Me.gbx4.Controls.Add(Me.cbxC2_2PRATE)
         Me.gbx4.Controls.Add(Me.txtC2_2PBASE)
         Me.gbx4.Controls.Add(Me.TrackBar5)
-        Me.gbx4.Location = New System.Drawing.Point(512, 6)
+        Me.gbx4.Location = New System.Drawing.Point(6, 291)
         Me.gbx4.Name = "gbx4"
         Me.gbx4.Size = New System.Drawing.Size(600, 235)
         Me.gbx4.TabIndex = 2
@@ -8261,7 +8569,7 @@ Partial Class Main
         Me.TabPage46.AutoScroll = True
         Me.TabPage46.Location = New System.Drawing.Point(4, 22)
         Me.TabPage46.Name = "TabPage46"
-        Me.TabPage46.Size = New System.Drawing.Size(1180, 297)
+        Me.TabPage46.Size = New System.Drawing.Size(1180, 538)
         Me.TabPage46.TabIndex = 1
         Me.TabPage46.Text = "SET LAYERS"
         '
@@ -8309,84 +8617,57 @@ Partial Class Main
         Me.gbx6.TabIndex = 0
         Me.gbx6.Text = "PRESETS"
         '
+        'Label403
+        '
+        Me.Label403.Location = New System.Drawing.Point(180, 9)
+        Me.Label403.Name = "Label403"
+        Me.Label403.Size = New System.Drawing.Size(110, 20)
+        Me.Label403.TabIndex = 1
+        Me.Label403.Text = "CAT"
+        '
         'cbxCAT
         '
         Me.cbxCAT.Items.AddRange(New Object() {"VFR", "MVFR", "IFR", "LIFR", "ILS CAT I", "ILS CAT II", "ILS CAT III A", "ILS CAT III B", "ILS CAT III C"})
-        Me.cbxCAT.Location = New System.Drawing.Point(180, 6)
+        Me.cbxCAT.Location = New System.Drawing.Point(294, 6)
         Me.cbxCAT.Name = "cbxCAT"
         Me.cbxCAT.Size = New System.Drawing.Size(140, 21)
-        Me.cbxCAT.TabIndex = 1
+        Me.cbxCAT.TabIndex = 2
         '
         'Button126
         '
-        Me.Button126.Location = New System.Drawing.Point(328, 6)
+        Me.Button126.Location = New System.Drawing.Point(442, 6)
         Me.Button126.Name = "Button126"
         Me.Button126.Size = New System.Drawing.Size(150, 26)
-        Me.Button126.TabIndex = 2
+        Me.Button126.TabIndex = 3
         Me.Button126.Text = "RESET ENTRIES"
         '
         'Panel11
         '
-        Me.Panel11.Location = New System.Drawing.Point(486, 6)
+        Me.Panel11.Location = New System.Drawing.Point(600, 6)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Size = New System.Drawing.Size(60, 14)
-        Me.Panel11.TabIndex = 3
-        '
-        'Label403
-        '
-        Me.Label403.Location = New System.Drawing.Point(554, 6)
-        Me.Label403.Name = "Label403"
-        Me.Label403.Size = New System.Drawing.Size(150, 20)
-        Me.Label403.TabIndex = 4
-        Me.Label403.Text = "---"
-        '
-        'Label404
-        '
-        Me.Label404.Location = New System.Drawing.Point(712, 6)
-        Me.Label404.Name = "Label404"
-        Me.Label404.Size = New System.Drawing.Size(150, 20)
-        Me.Label404.TabIndex = 5
-        Me.Label404.Text = "---"
-        '
-        'Label405
-        '
-        Me.Label405.Location = New System.Drawing.Point(870, 6)
-        Me.Label405.Name = "Label405"
-        Me.Label405.Size = New System.Drawing.Size(150, 20)
-        Me.Label405.TabIndex = 6
-        Me.Label405.Text = "---"
-        '
-        'Label406
-        '
-        Me.Label406.Location = New System.Drawing.Point(6, 162)
-        Me.Label406.Name = "Label406"
-        Me.Label406.Size = New System.Drawing.Size(150, 20)
-        Me.Label406.TabIndex = 7
-        Me.Label406.Text = "---"
+        Me.Panel11.TabIndex = 4
         '
         'Button118
         '
-        Me.Button118.Location = New System.Drawing.Point(164, 162)
+        Me.Button118.Location = New System.Drawing.Point(668, 6)
         Me.Button118.Name = "Button118"
         Me.Button118.Size = New System.Drawing.Size(150, 26)
-        Me.Button118.TabIndex = 8
+        Me.Button118.TabIndex = 5
         Me.Button118.Text = "Button 118"
         '
         'TabPage47
         '
         Me.TabPage47.Controls.Add(Me.gbx6)
         Me.TabPage47.Controls.Add(Me.cbxCAT)
+        Me.TabPage47.Controls.Add(Me.Label403)
         Me.TabPage47.Controls.Add(Me.Button126)
         Me.TabPage47.Controls.Add(Me.Panel11)
-        Me.TabPage47.Controls.Add(Me.Label403)
-        Me.TabPage47.Controls.Add(Me.Label404)
-        Me.TabPage47.Controls.Add(Me.Label405)
-        Me.TabPage47.Controls.Add(Me.Label406)
         Me.TabPage47.Controls.Add(Me.Button118)
         Me.TabPage47.AutoScroll = True
         Me.TabPage47.Location = New System.Drawing.Point(4, 22)
         Me.TabPage47.Name = "TabPage47"
-        Me.TabPage47.Size = New System.Drawing.Size(1180, 297)
+        Me.TabPage47.Size = New System.Drawing.Size(1180, 538)
         Me.TabPage47.TabIndex = 2
         Me.TabPage47.Text = "PRESETS"
         '
@@ -8413,7 +8694,7 @@ Partial Class Main
         Me.TabPage48.AutoScroll = True
         Me.TabPage48.Location = New System.Drawing.Point(4, 22)
         Me.TabPage48.Name = "TabPage48"
-        Me.TabPage48.Size = New System.Drawing.Size(1180, 297)
+        Me.TabPage48.Size = New System.Drawing.Size(1180, 538)
         Me.TabPage48.TabIndex = 3
         Me.TabPage48.Text = "RUNWAY STATE"
         '
@@ -8424,9 +8705,10 @@ Partial Class Main
         Me.TabControl13.Controls.Add(Me.TabPage47)
         Me.TabControl13.Controls.Add(Me.TabPage48)
         Me.TabControl13.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl13.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl13.Location = New System.Drawing.Point(6, 6)
         Me.TabControl13.Name = "TabControl13"
-        Me.TabControl13.Size = New System.Drawing.Size(1188, 323)
+        Me.TabControl13.Size = New System.Drawing.Size(1188, 564)
         Me.TabControl13.TabIndex = 0
         '
         'TabPage55
@@ -8435,109 +8717,111 @@ Partial Class Main
         Me.TabPage55.AutoScroll = True
         Me.TabPage55.Location = New System.Drawing.Point(4, 22)
         Me.TabPage55.Name = "TabPage55"
-        Me.TabPage55.Size = New System.Drawing.Size(1208, 741)
+        Me.TabPage55.Size = New System.Drawing.Size(1208, 681)
         Me.TabPage55.TabIndex = 1
         Me.TabPage55.Text = "WEATHER"
         '
+        'Label371
+        '
+        Me.Label371.Location = New System.Drawing.Point(8, 23)
+        Me.Label371.Name = "Label371"
+        Me.Label371.Size = New System.Drawing.Size(110, 20)
+        Me.Label371.TabIndex = 0
+        Me.Label371.Text = "Text Box 88"
+        '
         'TextBox88
         '
-        Me.TextBox88.Location = New System.Drawing.Point(8, 20)
+        Me.TextBox88.Location = New System.Drawing.Point(122, 20)
         Me.TextBox88.Name = "TextBox88"
         Me.TextBox88.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox88.TabIndex = 0
+        Me.TextBox88.TabIndex = 1
         '
         'Button173
         '
-        Me.Button173.Location = New System.Drawing.Point(126, 20)
+        Me.Button173.Location = New System.Drawing.Point(240, 20)
         Me.Button173.Name = "Button173"
         Me.Button173.Size = New System.Drawing.Size(150, 26)
-        Me.Button173.TabIndex = 1
+        Me.Button173.TabIndex = 2
         Me.Button173.Text = "GET"
+        '
+        'Label416
+        '
+        Me.Label416.Location = New System.Drawing.Point(398, 23)
+        Me.Label416.Name = "Label416"
+        Me.Label416.Size = New System.Drawing.Size(110, 20)
+        Me.Label416.TabIndex = 3
+        Me.Label416.Text = "Combo Box 14"
         '
         'ComboBox14
         '
         Me.ComboBox14.Items.AddRange(New Object() {"10", "25", "50", "75", "100", "150", "200"})
-        Me.ComboBox14.Location = New System.Drawing.Point(284, 20)
+        Me.ComboBox14.Location = New System.Drawing.Point(512, 20)
         Me.ComboBox14.Name = "ComboBox14"
         Me.ComboBox14.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox14.TabIndex = 2
+        Me.ComboBox14.TabIndex = 4
         '
         'Button179
         '
-        Me.Button179.Location = New System.Drawing.Point(432, 20)
+        Me.Button179.Location = New System.Drawing.Point(660, 20)
         Me.Button179.Name = "Button179"
         Me.Button179.Size = New System.Drawing.Size(150, 26)
-        Me.Button179.TabIndex = 3
+        Me.Button179.TabIndex = 5
         Me.Button179.Text = "GET NEARBY"
         '
         'ProgressBar2
         '
-        Me.ProgressBar2.Location = New System.Drawing.Point(590, 20)
+        Me.ProgressBar2.Location = New System.Drawing.Point(818, 20)
         Me.ProgressBar2.Name = "ProgressBar2"
         Me.ProgressBar2.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar2.TabIndex = 4
+        Me.ProgressBar2.TabIndex = 6
         '
         'lbMETARS
         '
-        Me.lbMETARS.Location = New System.Drawing.Point(748, 20)
+        Me.lbMETARS.Location = New System.Drawing.Point(8, 52)
         Me.lbMETARS.Name = "lbMETARS"
         Me.lbMETARS.Size = New System.Drawing.Size(300, 120)
-        Me.lbMETARS.TabIndex = 5
+        Me.lbMETARS.TabIndex = 7
         '
         'lbMETARSl
         '
         Me.lbMETARSl.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
         Me.lbMETARSl.View = System.Windows.Forms.View.Details
         Me.lbMETARSl.FullRowSelect = True
-        Me.lbMETARSl.Location = New System.Drawing.Point(8, 146)
+        Me.lbMETARSl.Location = New System.Drawing.Point(316, 52)
         Me.lbMETARSl.Name = "lbMETARSl"
         Me.lbMETARSl.Size = New System.Drawing.Size(700, 200)
-        Me.lbMETARSl.TabIndex = 6
+        Me.lbMETARSl.TabIndex = 8
         '
         'Label313
         '
-        Me.Label313.Location = New System.Drawing.Point(716, 146)
+        Me.Label313.Location = New System.Drawing.Point(1024, 52)
         Me.Label313.Name = "Label313"
         Me.Label313.Size = New System.Drawing.Size(150, 20)
-        Me.Label313.TabIndex = 7
+        Me.Label313.TabIndex = 9
         Me.Label313.Text = "---"
         '
         'Label325
         '
-        Me.Label325.Location = New System.Drawing.Point(874, 146)
+        Me.Label325.Location = New System.Drawing.Point(8, 258)
         Me.Label325.Name = "Label325"
         Me.Label325.Size = New System.Drawing.Size(150, 20)
-        Me.Label325.TabIndex = 8
+        Me.Label325.TabIndex = 10
         Me.Label325.Text = "---"
         '
         'PictureBox64
         '
-        Me.PictureBox64.Location = New System.Drawing.Point(1032, 146)
+        Me.PictureBox64.Location = New System.Drawing.Point(166, 258)
         Me.PictureBox64.Name = "PictureBox64"
         Me.PictureBox64.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox64.TabIndex = 9
-        '
-        'Label371
-        '
-        Me.Label371.Location = New System.Drawing.Point(8, 352)
-        Me.Label371.Name = "Label371"
-        Me.Label371.Size = New System.Drawing.Size(150, 20)
-        Me.Label371.TabIndex = 10
-        Me.Label371.Text = "---"
-        '
-        'Label416
-        '
-        Me.Label416.Location = New System.Drawing.Point(166, 352)
-        Me.Label416.Name = "Label416"
-        Me.Label416.Size = New System.Drawing.Size(150, 20)
-        Me.Label416.TabIndex = 11
-        Me.Label416.Text = "---"
+        Me.PictureBox64.TabIndex = 11
         '
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.TextBox88)
+        Me.GroupBox3.Controls.Add(Me.Label371)
         Me.GroupBox3.Controls.Add(Me.Button173)
         Me.GroupBox3.Controls.Add(Me.ComboBox14)
+        Me.GroupBox3.Controls.Add(Me.Label416)
         Me.GroupBox3.Controls.Add(Me.Button179)
         Me.GroupBox3.Controls.Add(Me.ProgressBar2)
         Me.GroupBox3.Controls.Add(Me.lbMETARS)
@@ -8545,11 +8829,9 @@ Partial Class Main
         Me.GroupBox3.Controls.Add(Me.Label313)
         Me.GroupBox3.Controls.Add(Me.Label325)
         Me.GroupBox3.Controls.Add(Me.PictureBox64)
-        Me.GroupBox3.Controls.Add(Me.Label371)
-        Me.GroupBox3.Controls.Add(Me.Label416)
         Me.GroupBox3.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(1088, 380)
+        Me.GroupBox3.Size = New System.Drawing.Size(1182, 314)
         Me.GroupBox3.TabIndex = 0
         Me.GroupBox3.Text = "METAR DOWNLOAD"
         '
@@ -8569,225 +8851,225 @@ Partial Class Main
         Me.Label332.TabIndex = 1
         Me.Label332.Text = "---"
         '
+        'Label324
+        '
+        Me.Label324.Location = New System.Drawing.Point(716, 69)
+        Me.Label324.Name = "Label324"
+        Me.Label324.Size = New System.Drawing.Size(110, 20)
+        Me.Label324.TabIndex = 2
+        Me.Label324.Text = "Label 323"
+        '
         'Label323
         '
-        Me.Label323.Location = New System.Drawing.Point(716, 66)
+        Me.Label323.Location = New System.Drawing.Point(830, 66)
         Me.Label323.Name = "Label323"
         Me.Label323.Size = New System.Drawing.Size(150, 20)
-        Me.Label323.TabIndex = 2
+        Me.Label323.TabIndex = 3
         Me.Label323.Text = "---"
+        '
+        'Label317
+        '
+        Me.Label317.Location = New System.Drawing.Point(8, 115)
+        Me.Label317.Name = "Label317"
+        Me.Label317.Size = New System.Drawing.Size(110, 20)
+        Me.Label317.TabIndex = 4
+        Me.Label317.Text = "Text Box 110"
         '
         'TextBox110
         '
-        Me.TextBox110.Location = New System.Drawing.Point(874, 66)
+        Me.TextBox110.Location = New System.Drawing.Point(122, 112)
         Me.TextBox110.Name = "TextBox110"
         Me.TextBox110.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox110.TabIndex = 3
+        Me.TextBox110.TabIndex = 5
+        '
+        'Label380
+        '
+        Me.Label380.Location = New System.Drawing.Point(240, 115)
+        Me.Label380.Name = "Label380"
+        Me.Label380.Size = New System.Drawing.Size(110, 20)
+        Me.Label380.TabIndex = 6
+        Me.Label380.Text = "Text Box 111"
         '
         'TextBox111
         '
-        Me.TextBox111.Location = New System.Drawing.Point(992, 66)
+        Me.TextBox111.Location = New System.Drawing.Point(354, 112)
         Me.TextBox111.Name = "TextBox111"
         Me.TextBox111.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox111.TabIndex = 4
+        Me.TextBox111.TabIndex = 7
         '
         'Button177
         '
-        Me.Button177.Location = New System.Drawing.Point(8, 112)
+        Me.Button177.Location = New System.Drawing.Point(472, 112)
         Me.Button177.Name = "Button177"
         Me.Button177.Size = New System.Drawing.Size(150, 26)
-        Me.Button177.TabIndex = 5
+        Me.Button177.TabIndex = 8
         Me.Button177.Text = "USE METAR"
         '
         'TextBox91
         '
-        Me.TextBox91.Location = New System.Drawing.Point(166, 112)
+        Me.TextBox91.Location = New System.Drawing.Point(630, 112)
         Me.TextBox91.Name = "TextBox91"
         Me.TextBox91.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox91.TabIndex = 6
+        Me.TextBox91.TabIndex = 9
         '
         'TextBox92
         '
-        Me.TextBox92.Location = New System.Drawing.Point(284, 112)
+        Me.TextBox92.Location = New System.Drawing.Point(748, 112)
         Me.TextBox92.Name = "TextBox92"
         Me.TextBox92.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox92.TabIndex = 7
-        '
-        'Label324
-        '
-        Me.Label324.Location = New System.Drawing.Point(402, 112)
-        Me.Label324.Name = "Label324"
-        Me.Label324.Size = New System.Drawing.Size(150, 20)
-        Me.Label324.TabIndex = 8
-        Me.Label324.Text = "---"
-        '
-        'Label317
-        '
-        Me.Label317.Location = New System.Drawing.Point(560, 112)
-        Me.Label317.Name = "Label317"
-        Me.Label317.Size = New System.Drawing.Size(150, 20)
-        Me.Label317.TabIndex = 9
-        Me.Label317.Text = "---"
-        '
-        'Label380
-        '
-        Me.Label380.Location = New System.Drawing.Point(718, 112)
-        Me.Label380.Name = "Label380"
-        Me.Label380.Size = New System.Drawing.Size(150, 20)
-        Me.Label380.TabIndex = 10
-        Me.Label380.Text = "---"
+        Me.TextBox92.TabIndex = 10
         '
         'GroupBox31
         '
         Me.GroupBox31.Controls.Add(Me.lblMETAR)
         Me.GroupBox31.Controls.Add(Me.Label332)
         Me.GroupBox31.Controls.Add(Me.Label323)
+        Me.GroupBox31.Controls.Add(Me.Label324)
         Me.GroupBox31.Controls.Add(Me.TextBox110)
+        Me.GroupBox31.Controls.Add(Me.Label317)
         Me.GroupBox31.Controls.Add(Me.TextBox111)
+        Me.GroupBox31.Controls.Add(Me.Label380)
         Me.GroupBox31.Controls.Add(Me.Button177)
         Me.GroupBox31.Controls.Add(Me.TextBox91)
         Me.GroupBox31.Controls.Add(Me.TextBox92)
-        Me.GroupBox31.Controls.Add(Me.Label324)
-        Me.GroupBox31.Controls.Add(Me.Label317)
-        Me.GroupBox31.Controls.Add(Me.Label380)
-        Me.GroupBox31.Location = New System.Drawing.Point(6, 392)
+        Me.GroupBox31.Location = New System.Drawing.Point(6, 326)
         Me.GroupBox31.Name = "GroupBox31"
-        Me.GroupBox31.Size = New System.Drawing.Size(1110, 146)
+        Me.GroupBox31.Size = New System.Drawing.Size(988, 146)
         Me.GroupBox31.TabIndex = 1
         Me.GroupBox31.Text = "SELECTED METAR"
         '
+        'Label316
+        '
+        Me.Label316.Location = New System.Drawing.Point(8, 23)
+        Me.Label316.Name = "Label316"
+        Me.Label316.Size = New System.Drawing.Size(110, 20)
+        Me.Label316.TabIndex = 0
+        Me.Label316.Text = "Text Box 90"
+        '
         'TextBox90
         '
-        Me.TextBox90.Location = New System.Drawing.Point(8, 20)
+        Me.TextBox90.Location = New System.Drawing.Point(122, 20)
         Me.TextBox90.Name = "TextBox90"
         Me.TextBox90.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox90.TabIndex = 0
+        Me.TextBox90.TabIndex = 1
         '
         'CheckBox130
         '
-        Me.CheckBox130.Location = New System.Drawing.Point(126, 20)
+        Me.CheckBox130.Location = New System.Drawing.Point(240, 20)
         Me.CheckBox130.Name = "CheckBox130"
         Me.CheckBox130.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox130.TabIndex = 1
+        Me.CheckBox130.TabIndex = 2
         Me.CheckBox130.Text = "SEND TO SIM"
         '
         'CheckBox131
         '
-        Me.CheckBox131.Location = New System.Drawing.Point(324, 20)
+        Me.CheckBox131.Location = New System.Drawing.Point(438, 20)
         Me.CheckBox131.Name = "CheckBox131"
         Me.CheckBox131.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox131.TabIndex = 2
+        Me.CheckBox131.TabIndex = 3
         Me.CheckBox131.Text = "SPEAK"
         '
         'Button178
         '
-        Me.Button178.Location = New System.Drawing.Point(522, 20)
+        Me.Button178.Location = New System.Drawing.Point(636, 20)
         Me.Button178.Name = "Button178"
         Me.Button178.Size = New System.Drawing.Size(150, 26)
-        Me.Button178.TabIndex = 3
+        Me.Button178.TabIndex = 4
         Me.Button178.Text = "BRIEFING"
+        '
+        'Label319
+        '
+        Me.Label319.Location = New System.Drawing.Point(794, 23)
+        Me.Label319.Name = "Label319"
+        Me.Label319.Size = New System.Drawing.Size(110, 20)
+        Me.Label319.TabIndex = 5
+        Me.Label319.Text = "Installed"
         '
         'cmbInstalled
         '
-        Me.cmbInstalled.Location = New System.Drawing.Point(680, 20)
+        Me.cmbInstalled.Location = New System.Drawing.Point(908, 20)
         Me.cmbInstalled.Name = "cmbInstalled"
         Me.cmbInstalled.Size = New System.Drawing.Size(140, 21)
-        Me.cmbInstalled.TabIndex = 4
+        Me.cmbInstalled.TabIndex = 6
+        '
+        'Label320
+        '
+        Me.Label320.Location = New System.Drawing.Point(8, 55)
+        Me.Label320.Name = "Label320"
+        Me.Label320.Size = New System.Drawing.Size(110, 20)
+        Me.Label320.TabIndex = 7
+        Me.Label320.Text = "Volume"
         '
         'btnVolume
         '
         Me.btnVolume.Maximum = 100
         Me.btnVolume.TickFrequency = 10
-        Me.btnVolume.Location = New System.Drawing.Point(828, 20)
+        Me.btnVolume.Location = New System.Drawing.Point(122, 52)
         Me.btnVolume.Name = "btnVolume"
         Me.btnVolume.Size = New System.Drawing.Size(150, 45)
-        Me.btnVolume.TabIndex = 5
+        Me.btnVolume.TabIndex = 8
+        '
+        'Label321
+        '
+        Me.Label321.Location = New System.Drawing.Point(280, 55)
+        Me.Label321.Name = "Label321"
+        Me.Label321.Size = New System.Drawing.Size(110, 20)
+        Me.Label321.TabIndex = 9
+        Me.Label321.Text = "Rate"
         '
         'btnRate
         '
         Me.btnRate.Minimum = -10
         Me.btnRate.TickFrequency = 2
-        Me.btnRate.Location = New System.Drawing.Point(8, 71)
+        Me.btnRate.Location = New System.Drawing.Point(394, 52)
         Me.btnRate.Name = "btnRate"
         Me.btnRate.Size = New System.Drawing.Size(150, 45)
-        Me.btnRate.TabIndex = 6
+        Me.btnRate.TabIndex = 10
         '
         'btnEnd
         '
-        Me.btnEnd.Location = New System.Drawing.Point(166, 71)
+        Me.btnEnd.Location = New System.Drawing.Point(552, 52)
         Me.btnEnd.Name = "btnEnd"
         Me.btnEnd.Size = New System.Drawing.Size(150, 26)
-        Me.btnEnd.TabIndex = 7
+        Me.btnEnd.TabIndex = 11
         Me.btnEnd.Text = "STOP SPEECH"
+        '
+        'Label322
+        '
+        Me.Label322.Location = New System.Drawing.Point(8, 106)
+        Me.Label322.Name = "Label322"
+        Me.Label322.Size = New System.Drawing.Size(110, 20)
+        Me.Label322.TabIndex = 12
+        Me.Label322.Text = "Voice Text 2"
         '
         'txtVoiceText2
         '
         Me.txtVoiceText2.Multiline = True
         Me.txtVoiceText2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtVoiceText2.Location = New System.Drawing.Point(324, 71)
+        Me.txtVoiceText2.Location = New System.Drawing.Point(122, 103)
         Me.txtVoiceText2.Name = "txtVoiceText2"
         Me.txtVoiceText2.Size = New System.Drawing.Size(500, 80)
-        Me.txtVoiceText2.TabIndex = 8
-        '
-        'Label316
-        '
-        Me.Label316.Location = New System.Drawing.Point(832, 71)
-        Me.Label316.Name = "Label316"
-        Me.Label316.Size = New System.Drawing.Size(150, 20)
-        Me.Label316.TabIndex = 9
-        Me.Label316.Text = "---"
-        '
-        'Label319
-        '
-        Me.Label319.Location = New System.Drawing.Point(8, 157)
-        Me.Label319.Name = "Label319"
-        Me.Label319.Size = New System.Drawing.Size(150, 20)
-        Me.Label319.TabIndex = 10
-        Me.Label319.Text = "---"
-        '
-        'Label320
-        '
-        Me.Label320.Location = New System.Drawing.Point(166, 157)
-        Me.Label320.Name = "Label320"
-        Me.Label320.Size = New System.Drawing.Size(150, 20)
-        Me.Label320.TabIndex = 11
-        Me.Label320.Text = "---"
-        '
-        'Label321
-        '
-        Me.Label321.Location = New System.Drawing.Point(324, 157)
-        Me.Label321.Name = "Label321"
-        Me.Label321.Size = New System.Drawing.Size(150, 20)
-        Me.Label321.TabIndex = 12
-        Me.Label321.Text = "---"
-        '
-        'Label322
-        '
-        Me.Label322.Location = New System.Drawing.Point(482, 157)
-        Me.Label322.Name = "Label322"
-        Me.Label322.Size = New System.Drawing.Size(150, 20)
-        Me.Label322.TabIndex = 13
-        Me.Label322.Text = "---"
+        Me.txtVoiceText2.TabIndex = 13
         '
         'GroupBox18
         '
         Me.GroupBox18.Controls.Add(Me.TextBox90)
+        Me.GroupBox18.Controls.Add(Me.Label316)
         Me.GroupBox18.Controls.Add(Me.CheckBox130)
         Me.GroupBox18.Controls.Add(Me.CheckBox131)
         Me.GroupBox18.Controls.Add(Me.Button178)
         Me.GroupBox18.Controls.Add(Me.cmbInstalled)
+        Me.GroupBox18.Controls.Add(Me.Label319)
         Me.GroupBox18.Controls.Add(Me.btnVolume)
+        Me.GroupBox18.Controls.Add(Me.Label320)
         Me.GroupBox18.Controls.Add(Me.btnRate)
+        Me.GroupBox18.Controls.Add(Me.Label321)
         Me.GroupBox18.Controls.Add(Me.btnEnd)
         Me.GroupBox18.Controls.Add(Me.txtVoiceText2)
-        Me.GroupBox18.Controls.Add(Me.Label316)
-        Me.GroupBox18.Controls.Add(Me.Label319)
-        Me.GroupBox18.Controls.Add(Me.Label320)
-        Me.GroupBox18.Controls.Add(Me.Label321)
         Me.GroupBox18.Controls.Add(Me.Label322)
-        Me.GroupBox18.Location = New System.Drawing.Point(6, 544)
+        Me.GroupBox18.Location = New System.Drawing.Point(6, 478)
         Me.GroupBox18.Name = "GroupBox18"
-        Me.GroupBox18.Size = New System.Drawing.Size(990, 185)
+        Me.GroupBox18.Size = New System.Drawing.Size(1056, 191)
         Me.GroupBox18.TabIndex = 2
         Me.GroupBox18.Text = "ATIS VOICE"
         '
@@ -8799,7 +9081,7 @@ Partial Class Main
         Me.TabPage56.AutoScroll = True
         Me.TabPage56.Location = New System.Drawing.Point(4, 22)
         Me.TabPage56.Name = "TabPage56"
-        Me.TabPage56.Size = New System.Drawing.Size(1208, 741)
+        Me.TabPage56.Size = New System.Drawing.Size(1208, 681)
         Me.TabPage56.TabIndex = 2
         Me.TabPage56.Text = "METAR / ATIS"
         '
@@ -8809,10 +9091,11 @@ Partial Class Main
         Me.TabControl15.Controls.Add(Me.TabPage55)
         Me.TabControl15.Controls.Add(Me.TabPage56)
         Me.TabControl15.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
-        Me.TabControl15.Location = New System.Drawing.Point(6, 92)
+        Me.TabControl15.ItemSize = New System.Drawing.Size(0, 22)
+        Me.TabControl15.Location = New System.Drawing.Point(6, 86)
         Me.TabControl15.Name = "TabControl15"
-        Me.TabControl15.Size = New System.Drawing.Size(1216, 767)
-        Me.TabControl15.TabIndex = 12
+        Me.TabControl15.Size = New System.Drawing.Size(1216, 707)
+        Me.TabControl15.TabIndex = 13
         '
         'ENVIRONMENT
         '
@@ -8822,6 +9105,7 @@ Partial Class Main
         Me.ENVIRONMENT.Controls.Add(Me.RadioButton5)
         Me.ENVIRONMENT.Controls.Add(Me.RadioButton6)
         Me.ENVIRONMENT.Controls.Add(Me.txtICAO)
+        Me.ENVIRONMENT.Controls.Add(Me.Label328)
         Me.ENVIRONMENT.Controls.Add(Me.Button37)
         Me.ENVIRONMENT.Controls.Add(Me.Button38)
         Me.ENVIRONMENT.Controls.Add(Me.Button36)
@@ -8859,363 +9143,379 @@ Partial Class Main
         Me.RadioButton16.TabIndex = 2
         Me.RadioButton16.Text = "GAL"
         '
+        'Label276
+        '
+        Me.Label276.Location = New System.Drawing.Point(600, 9)
+        Me.Label276.Name = "Label276"
+        Me.Label276.Size = New System.Drawing.Size(110, 20)
+        Me.Label276.TabIndex = 3
+        Me.Label276.Text = "Text Box 55"
+        '
         'TextBox55
         '
-        Me.TextBox55.Location = New System.Drawing.Point(600, 6)
+        Me.TextBox55.Location = New System.Drawing.Point(714, 6)
         Me.TextBox55.Name = "TextBox55"
         Me.TextBox55.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox55.TabIndex = 3
+        Me.TextBox55.TabIndex = 4
         Me.TextBox55.Text = "6.7"
+        '
+        'Label259
+        '
+        Me.Label259.Location = New System.Drawing.Point(6, 9)
+        Me.Label259.Name = "Label259"
+        Me.Label259.Size = New System.Drawing.Size(110, 20)
+        Me.Label259.TabIndex = 0
+        Me.Label259.Text = "OUTLcap"
         '
         'txtOUTLcap
         '
-        Me.txtOUTLcap.Location = New System.Drawing.Point(6, 6)
+        Me.txtOUTLcap.Location = New System.Drawing.Point(120, 6)
         Me.txtOUTLcap.Name = "txtOUTLcap"
         Me.txtOUTLcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLcap.TabIndex = 0
+        Me.txtOUTLcap.TabIndex = 1
+        '
+        'Label260
+        '
+        Me.Label260.Location = New System.Drawing.Point(238, 9)
+        Me.Label260.Name = "Label260"
+        Me.Label260.Size = New System.Drawing.Size(110, 20)
+        Me.Label260.TabIndex = 2
+        Me.Label260.Text = "INLcap"
         '
         'txtINLcap
         '
-        Me.txtINLcap.Location = New System.Drawing.Point(124, 6)
+        Me.txtINLcap.Location = New System.Drawing.Point(352, 6)
         Me.txtINLcap.Name = "txtINLcap"
         Me.txtINLcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLcap.TabIndex = 1
+        Me.txtINLcap.TabIndex = 3
         '
         'txtCTRcap
         '
-        Me.txtCTRcap.Location = New System.Drawing.Point(242, 6)
+        Me.txtCTRcap.Location = New System.Drawing.Point(470, 6)
         Me.txtCTRcap.Name = "txtCTRcap"
         Me.txtCTRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRcap.TabIndex = 2
+        Me.txtCTRcap.TabIndex = 4
         '
         'txtINRcap
         '
-        Me.txtINRcap.Location = New System.Drawing.Point(360, 6)
+        Me.txtINRcap.Location = New System.Drawing.Point(588, 6)
         Me.txtINRcap.Name = "txtINRcap"
         Me.txtINRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRcap.TabIndex = 3
+        Me.txtINRcap.TabIndex = 5
         '
         'txtOUTRcap
         '
-        Me.txtOUTRcap.Location = New System.Drawing.Point(478, 6)
+        Me.txtOUTRcap.Location = New System.Drawing.Point(706, 6)
         Me.txtOUTRcap.Name = "txtOUTRcap"
         Me.txtOUTRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRcap.TabIndex = 4
+        Me.txtOUTRcap.TabIndex = 6
         '
         'txtOUTL
         '
-        Me.txtOUTL.Location = New System.Drawing.Point(596, 6)
+        Me.txtOUTL.Location = New System.Drawing.Point(824, 6)
         Me.txtOUTL.Name = "txtOUTL"
         Me.txtOUTL.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTL.TabIndex = 5
+        Me.txtOUTL.TabIndex = 7
         '
         'txtINL
         '
-        Me.txtINL.Location = New System.Drawing.Point(714, 6)
+        Me.txtINL.Location = New System.Drawing.Point(942, 6)
         Me.txtINL.Name = "txtINL"
         Me.txtINL.Size = New System.Drawing.Size(110, 20)
-        Me.txtINL.TabIndex = 6
+        Me.txtINL.TabIndex = 8
         '
         'txtCTR
         '
-        Me.txtCTR.Location = New System.Drawing.Point(832, 6)
+        Me.txtCTR.Location = New System.Drawing.Point(1060, 6)
         Me.txtCTR.Name = "txtCTR"
         Me.txtCTR.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTR.TabIndex = 7
+        Me.txtCTR.TabIndex = 9
         '
         'txtINR
         '
-        Me.txtINR.Location = New System.Drawing.Point(950, 6)
+        Me.txtINR.Location = New System.Drawing.Point(6, 32)
         Me.txtINR.Name = "txtINR"
         Me.txtINR.Size = New System.Drawing.Size(110, 20)
-        Me.txtINR.TabIndex = 8
+        Me.txtINR.TabIndex = 10
         '
         'txtOUTR
         '
-        Me.txtOUTR.Location = New System.Drawing.Point(1068, 6)
+        Me.txtOUTR.Location = New System.Drawing.Point(124, 32)
         Me.txtOUTR.Name = "txtOUTR"
         Me.txtOUTR.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTR.TabIndex = 9
+        Me.txtOUTR.TabIndex = 11
         '
         'txtOUTLinput
         '
-        Me.txtOUTLinput.Location = New System.Drawing.Point(6, 32)
+        Me.txtOUTLinput.Location = New System.Drawing.Point(242, 32)
         Me.txtOUTLinput.Name = "txtOUTLinput"
         Me.txtOUTLinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLinput.TabIndex = 10
+        Me.txtOUTLinput.TabIndex = 12
         '
         'txtINLinput
         '
-        Me.txtINLinput.Location = New System.Drawing.Point(124, 32)
+        Me.txtINLinput.Location = New System.Drawing.Point(360, 32)
         Me.txtINLinput.Name = "txtINLinput"
         Me.txtINLinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLinput.TabIndex = 11
+        Me.txtINLinput.TabIndex = 13
         '
         'txtCTRinput
         '
-        Me.txtCTRinput.Location = New System.Drawing.Point(242, 32)
+        Me.txtCTRinput.Location = New System.Drawing.Point(478, 32)
         Me.txtCTRinput.Name = "txtCTRinput"
         Me.txtCTRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRinput.TabIndex = 12
+        Me.txtCTRinput.TabIndex = 14
         '
         'txtINRinput
         '
-        Me.txtINRinput.Location = New System.Drawing.Point(360, 32)
+        Me.txtINRinput.Location = New System.Drawing.Point(596, 32)
         Me.txtINRinput.Name = "txtINRinput"
         Me.txtINRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRinput.TabIndex = 13
+        Me.txtINRinput.TabIndex = 15
         '
         'txtOUTRinput
         '
-        Me.txtOUTRinput.Location = New System.Drawing.Point(478, 32)
+        Me.txtOUTRinput.Location = New System.Drawing.Point(714, 32)
         Me.txtOUTRinput.Name = "txtOUTRinput"
         Me.txtOUTRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRinput.TabIndex = 14
+        Me.txtOUTRinput.TabIndex = 16
         '
         'txtINLK
         '
-        Me.txtINLK.Location = New System.Drawing.Point(596, 32)
+        Me.txtINLK.Location = New System.Drawing.Point(832, 32)
         Me.txtINLK.Name = "txtINLK"
         Me.txtINLK.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLK.TabIndex = 15
+        Me.txtINLK.TabIndex = 17
         '
         'txtCTRK
         '
-        Me.txtCTRK.Location = New System.Drawing.Point(714, 32)
+        Me.txtCTRK.Location = New System.Drawing.Point(950, 32)
         Me.txtCTRK.Name = "txtCTRK"
         Me.txtCTRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRK.TabIndex = 16
+        Me.txtCTRK.TabIndex = 18
         '
         'txtINRK
         '
-        Me.txtINRK.Location = New System.Drawing.Point(832, 32)
+        Me.txtINRK.Location = New System.Drawing.Point(1068, 32)
         Me.txtINRK.Name = "txtINRK"
         Me.txtINRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRK.TabIndex = 17
+        Me.txtINRK.TabIndex = 19
         '
         'txtOUTRK
         '
-        Me.txtOUTRK.Location = New System.Drawing.Point(950, 32)
+        Me.txtOUTRK.Location = New System.Drawing.Point(6, 58)
         Me.txtOUTRK.Name = "txtOUTRK"
         Me.txtOUTRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRK.TabIndex = 18
+        Me.txtOUTRK.TabIndex = 20
         '
         'txtTOTALinput
         '
-        Me.txtTOTALinput.Location = New System.Drawing.Point(1068, 32)
+        Me.txtTOTALinput.Location = New System.Drawing.Point(124, 58)
         Me.txtTOTALinput.Name = "txtTOTALinput"
         Me.txtTOTALinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtTOTALinput.TabIndex = 19
+        Me.txtTOTALinput.TabIndex = 21
         '
         'Button40
         '
-        Me.Button40.Location = New System.Drawing.Point(6, 58)
+        Me.Button40.Location = New System.Drawing.Point(242, 58)
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(150, 26)
-        Me.Button40.TabIndex = 20
+        Me.Button40.TabIndex = 22
         Me.Button40.Text = "LOAD FUEL"
         '
         'Button42
         '
-        Me.Button42.Location = New System.Drawing.Point(164, 58)
+        Me.Button42.Location = New System.Drawing.Point(400, 58)
         Me.Button42.Name = "Button42"
         Me.Button42.Size = New System.Drawing.Size(150, 26)
-        Me.Button42.TabIndex = 21
+        Me.Button42.TabIndex = 23
         Me.Button42.Text = "SPLIT TOTAL"
         '
         'Button121
         '
-        Me.Button121.Location = New System.Drawing.Point(322, 58)
+        Me.Button121.Location = New System.Drawing.Point(558, 58)
         Me.Button121.Name = "Button121"
         Me.Button121.Size = New System.Drawing.Size(150, 26)
-        Me.Button121.TabIndex = 22
+        Me.Button121.TabIndex = 24
         Me.Button121.Text = "LOAD TOTAL"
         '
         'Button148
         '
-        Me.Button148.Location = New System.Drawing.Point(480, 58)
+        Me.Button148.Location = New System.Drawing.Point(716, 58)
         Me.Button148.Name = "Button148"
         Me.Button148.Size = New System.Drawing.Size(150, 26)
-        Me.Button148.TabIndex = 23
+        Me.Button148.TabIndex = 25
         Me.Button148.Text = "LOAD PLANNED"
         '
         'Button43
         '
-        Me.Button43.Location = New System.Drawing.Point(638, 58)
+        Me.Button43.Location = New System.Drawing.Point(874, 58)
         Me.Button43.Name = "Button43"
         Me.Button43.Size = New System.Drawing.Size(150, 26)
-        Me.Button43.TabIndex = 24
+        Me.Button43.TabIndex = 26
         Me.Button43.Text = "FULL TANKS"
         '
         'Button44
         '
-        Me.Button44.Location = New System.Drawing.Point(796, 58)
+        Me.Button44.Location = New System.Drawing.Point(1032, 58)
         Me.Button44.Name = "Button44"
         Me.Button44.Size = New System.Drawing.Size(150, 26)
-        Me.Button44.TabIndex = 25
+        Me.Button44.TabIndex = 27
         Me.Button44.Text = "EMPTY TANKS"
         '
         'Button197
         '
-        Me.Button197.Location = New System.Drawing.Point(954, 58)
+        Me.Button197.Location = New System.Drawing.Point(6, 90)
         Me.Button197.Name = "Button197"
         Me.Button197.Size = New System.Drawing.Size(150, 26)
-        Me.Button197.TabIndex = 26
+        Me.Button197.TabIndex = 28
         Me.Button197.Text = "FUEL 75%"
         '
         'Button198
         '
-        Me.Button198.Location = New System.Drawing.Point(6, 90)
+        Me.Button198.Location = New System.Drawing.Point(164, 90)
         Me.Button198.Name = "Button198"
         Me.Button198.Size = New System.Drawing.Size(150, 26)
-        Me.Button198.TabIndex = 27
+        Me.Button198.TabIndex = 29
         Me.Button198.Text = "FUEL 25%"
         '
         'Button199
         '
-        Me.Button199.Location = New System.Drawing.Point(164, 90)
+        Me.Button199.Location = New System.Drawing.Point(322, 90)
         Me.Button199.Name = "Button199"
         Me.Button199.Size = New System.Drawing.Size(150, 26)
-        Me.Button199.TabIndex = 28
+        Me.Button199.TabIndex = 30
         Me.Button199.Text = "FUEL 50%"
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(322, 90)
+        Me.Label100.Location = New System.Drawing.Point(480, 90)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(150, 20)
-        Me.Label100.TabIndex = 29
+        Me.Label100.TabIndex = 31
         Me.Label100.Text = "---"
         '
         'Label187
         '
-        Me.Label187.Location = New System.Drawing.Point(480, 90)
+        Me.Label187.Location = New System.Drawing.Point(638, 90)
         Me.Label187.Name = "Label187"
         Me.Label187.Size = New System.Drawing.Size(150, 20)
-        Me.Label187.TabIndex = 30
+        Me.Label187.TabIndex = 32
         Me.Label187.Text = "---"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(638, 90)
+        Me.Label191.Location = New System.Drawing.Point(796, 90)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(150, 20)
-        Me.Label191.TabIndex = 31
+        Me.Label191.TabIndex = 33
         Me.Label191.Text = "---"
         '
         'Label194
         '
-        Me.Label194.Location = New System.Drawing.Point(796, 90)
+        Me.Label194.Location = New System.Drawing.Point(954, 90)
         Me.Label194.Name = "Label194"
         Me.Label194.Size = New System.Drawing.Size(150, 20)
-        Me.Label194.TabIndex = 32
+        Me.Label194.TabIndex = 34
         Me.Label194.Text = "---"
         '
         'Label305
         '
-        Me.Label305.Location = New System.Drawing.Point(954, 90)
+        Me.Label305.Location = New System.Drawing.Point(6, 122)
         Me.Label305.Name = "Label305"
         Me.Label305.Size = New System.Drawing.Size(150, 20)
-        Me.Label305.TabIndex = 33
+        Me.Label305.TabIndex = 35
         Me.Label305.Text = "---"
         '
         'Label153
         '
-        Me.Label153.Location = New System.Drawing.Point(6, 122)
+        Me.Label153.Location = New System.Drawing.Point(164, 122)
         Me.Label153.Name = "Label153"
         Me.Label153.Size = New System.Drawing.Size(150, 20)
-        Me.Label153.TabIndex = 34
+        Me.Label153.TabIndex = 36
         Me.Label153.Text = "---"
         '
         'Label154
         '
-        Me.Label154.Location = New System.Drawing.Point(164, 122)
+        Me.Label154.Location = New System.Drawing.Point(322, 122)
         Me.Label154.Name = "Label154"
         Me.Label154.Size = New System.Drawing.Size(150, 20)
-        Me.Label154.TabIndex = 35
+        Me.Label154.TabIndex = 37
         Me.Label154.Text = "---"
         '
         'Label150
         '
-        Me.Label150.Location = New System.Drawing.Point(322, 122)
+        Me.Label150.Location = New System.Drawing.Point(480, 122)
         Me.Label150.Name = "Label150"
         Me.Label150.Size = New System.Drawing.Size(150, 20)
-        Me.Label150.TabIndex = 36
+        Me.Label150.TabIndex = 38
         Me.Label150.Text = "---"
         '
         'Label151
         '
-        Me.Label151.Location = New System.Drawing.Point(480, 122)
+        Me.Label151.Location = New System.Drawing.Point(638, 122)
         Me.Label151.Name = "Label151"
         Me.Label151.Size = New System.Drawing.Size(150, 20)
-        Me.Label151.TabIndex = 37
+        Me.Label151.TabIndex = 39
         Me.Label151.Text = "---"
         '
         'Label152
         '
-        Me.Label152.Location = New System.Drawing.Point(638, 122)
+        Me.Label152.Location = New System.Drawing.Point(796, 122)
         Me.Label152.Name = "Label152"
         Me.Label152.Size = New System.Drawing.Size(150, 20)
-        Me.Label152.TabIndex = 38
+        Me.Label152.TabIndex = 40
         Me.Label152.Text = "---"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(796, 122)
+        Me.Label185.Location = New System.Drawing.Point(954, 122)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(150, 20)
-        Me.Label185.TabIndex = 39
+        Me.Label185.TabIndex = 41
         Me.Label185.Text = "---"
-        '
-        'Label259
-        '
-        Me.Label259.Location = New System.Drawing.Point(954, 122)
-        Me.Label259.Name = "Label259"
-        Me.Label259.Size = New System.Drawing.Size(150, 20)
-        Me.Label259.TabIndex = 40
-        Me.Label259.Text = "---"
         '
         'TextBox47
         '
         Me.TextBox47.Location = New System.Drawing.Point(6, 148)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox47.TabIndex = 41
+        Me.TextBox47.TabIndex = 42
         '
         'TextBox46
         '
         Me.TextBox46.Location = New System.Drawing.Point(124, 148)
         Me.TextBox46.Name = "TextBox46"
         Me.TextBox46.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox46.TabIndex = 42
+        Me.TextBox46.TabIndex = 43
         '
         'TextBox45
         '
         Me.TextBox45.Location = New System.Drawing.Point(242, 148)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox45.TabIndex = 43
+        Me.TextBox45.TabIndex = 44
         '
         'TextBox44
         '
         Me.TextBox44.Location = New System.Drawing.Point(360, 148)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox44.TabIndex = 44
+        Me.TextBox44.TabIndex = 45
         '
         'TextBox43
         '
         Me.TextBox43.Location = New System.Drawing.Point(478, 148)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox43.TabIndex = 45
+        Me.TextBox43.TabIndex = 46
         '
         'Label148
         '
         Me.Label148.Location = New System.Drawing.Point(596, 148)
         Me.Label148.Name = "Label148"
         Me.Label148.Size = New System.Drawing.Size(150, 20)
-        Me.Label148.TabIndex = 46
+        Me.Label148.TabIndex = 47
         Me.Label148.Text = "---"
         '
         'Label92
@@ -9223,7 +9523,7 @@ Partial Class Main
         Me.Label92.Location = New System.Drawing.Point(754, 148)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(150, 20)
-        Me.Label92.TabIndex = 47
+        Me.Label92.TabIndex = 48
         Me.Label92.Text = "---"
         '
         'Label84
@@ -9231,7 +9531,7 @@ Partial Class Main
         Me.Label84.Location = New System.Drawing.Point(912, 148)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(150, 20)
-        Me.Label84.TabIndex = 48
+        Me.Label84.TabIndex = 49
         Me.Label84.Text = "---"
         '
         'Label101
@@ -9239,7 +9539,7 @@ Partial Class Main
         Me.Label101.Location = New System.Drawing.Point(6, 174)
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(150, 20)
-        Me.Label101.TabIndex = 49
+        Me.Label101.TabIndex = 50
         Me.Label101.Text = "---"
         '
         'PictureBox23
@@ -9247,47 +9547,39 @@ Partial Class Main
         Me.PictureBox23.Location = New System.Drawing.Point(164, 174)
         Me.PictureBox23.Name = "PictureBox23"
         Me.PictureBox23.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox23.TabIndex = 50
-        '
-        'Label260
-        '
-        Me.Label260.Location = New System.Drawing.Point(220, 174)
-        Me.Label260.Name = "Label260"
-        Me.Label260.Size = New System.Drawing.Size(150, 20)
-        Me.Label260.TabIndex = 51
-        Me.Label260.Text = "---"
+        Me.PictureBox23.TabIndex = 51
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(378, 174)
+        Me.TextBox42.Location = New System.Drawing.Point(220, 174)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(110, 20)
         Me.TextBox42.TabIndex = 52
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(496, 174)
+        Me.TextBox40.Location = New System.Drawing.Point(338, 174)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(110, 20)
         Me.TextBox40.TabIndex = 53
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(614, 174)
+        Me.TextBox38.Location = New System.Drawing.Point(456, 174)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(110, 20)
         Me.TextBox38.TabIndex = 54
         '
         'TextBox36
         '
-        Me.TextBox36.Location = New System.Drawing.Point(732, 174)
+        Me.TextBox36.Location = New System.Drawing.Point(574, 174)
         Me.TextBox36.Name = "TextBox36"
         Me.TextBox36.Size = New System.Drawing.Size(110, 20)
         Me.TextBox36.TabIndex = 55
         '
         'TextBox31
         '
-        Me.TextBox31.Location = New System.Drawing.Point(850, 174)
+        Me.TextBox31.Location = New System.Drawing.Point(692, 174)
         Me.TextBox31.Name = "TextBox31"
         Me.TextBox31.Size = New System.Drawing.Size(110, 20)
         Me.TextBox31.TabIndex = 56
@@ -9295,7 +9587,9 @@ Partial Class Main
         'TabPage1
         '
         Me.TabPage1.Controls.Add(Me.txtOUTLcap)
+        Me.TabPage1.Controls.Add(Me.Label259)
         Me.TabPage1.Controls.Add(Me.txtINLcap)
+        Me.TabPage1.Controls.Add(Me.Label260)
         Me.TabPage1.Controls.Add(Me.txtCTRcap)
         Me.TabPage1.Controls.Add(Me.txtINRcap)
         Me.TabPage1.Controls.Add(Me.txtOUTRcap)
@@ -9334,7 +9628,6 @@ Partial Class Main
         Me.TabPage1.Controls.Add(Me.Label151)
         Me.TabPage1.Controls.Add(Me.Label152)
         Me.TabPage1.Controls.Add(Me.Label185)
-        Me.TabPage1.Controls.Add(Me.Label259)
         Me.TabPage1.Controls.Add(Me.TextBox47)
         Me.TabPage1.Controls.Add(Me.TextBox46)
         Me.TabPage1.Controls.Add(Me.TextBox45)
@@ -9345,7 +9638,6 @@ Partial Class Main
         Me.TabPage1.Controls.Add(Me.Label84)
         Me.TabPage1.Controls.Add(Me.Label101)
         Me.TabPage1.Controls.Add(Me.PictureBox23)
-        Me.TabPage1.Controls.Add(Me.Label260)
         Me.TabPage1.Controls.Add(Me.TextBox42)
         Me.TabPage1.Controls.Add(Me.TextBox40)
         Me.TabPage1.Controls.Add(Me.TextBox38)
@@ -9382,226 +9674,218 @@ Partial Class Main
         Me.radFUEL321.TabIndex = 2
         Me.radFUEL321.Text = "A321"
         '
+        'Label162
+        '
+        Me.Label162.Location = New System.Drawing.Point(8, 49)
+        Me.Label162.Name = "Label162"
+        Me.Label162.Size = New System.Drawing.Size(110, 20)
+        Me.Label162.TabIndex = 3
+        Me.Label162.Text = "FUEL"
+        '
         'cbxFUEL
         '
         Me.cbxFUEL.Items.AddRange(New Object() {"H", "T"})
-        Me.cbxFUEL.Location = New System.Drawing.Point(602, 20)
+        Me.cbxFUEL.Location = New System.Drawing.Point(122, 46)
         Me.cbxFUEL.Name = "cbxFUEL"
         Me.cbxFUEL.Size = New System.Drawing.Size(140, 21)
-        Me.cbxFUEL.TabIndex = 3
-        '
-        'txtFUEL1
-        '
-        Me.txtFUEL1.Location = New System.Drawing.Point(8, 47)
-        Me.txtFUEL1.Name = "txtFUEL1"
-        Me.txtFUEL1.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL1.TabIndex = 4
-        '
-        'txtFUEL2
-        '
-        Me.txtFUEL2.Location = New System.Drawing.Point(126, 47)
-        Me.txtFUEL2.Name = "txtFUEL2"
-        Me.txtFUEL2.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL2.TabIndex = 5
-        '
-        'txtFUEL3
-        '
-        Me.txtFUEL3.Location = New System.Drawing.Point(244, 47)
-        Me.txtFUEL3.Name = "txtFUEL3"
-        Me.txtFUEL3.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL3.TabIndex = 6
-        '
-        'txtFUEL4
-        '
-        Me.txtFUEL4.Location = New System.Drawing.Point(362, 47)
-        Me.txtFUEL4.Name = "txtFUEL4"
-        Me.txtFUEL4.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL4.TabIndex = 7
-        '
-        'txtFUEL5
-        '
-        Me.txtFUEL5.Location = New System.Drawing.Point(480, 47)
-        Me.txtFUEL5.Name = "txtFUEL5"
-        Me.txtFUEL5.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL5.TabIndex = 8
-        '
-        'txtFUEL6
-        '
-        Me.txtFUEL6.Location = New System.Drawing.Point(598, 47)
-        Me.txtFUEL6.Name = "txtFUEL6"
-        Me.txtFUEL6.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL6.TabIndex = 9
-        '
-        'txtFUEL7
-        '
-        Me.txtFUEL7.Location = New System.Drawing.Point(8, 73)
-        Me.txtFUEL7.Name = "txtFUEL7"
-        Me.txtFUEL7.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL7.TabIndex = 10
-        '
-        'txtFUEL8
-        '
-        Me.txtFUEL8.Location = New System.Drawing.Point(126, 73)
-        Me.txtFUEL8.Name = "txtFUEL8"
-        Me.txtFUEL8.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL8.TabIndex = 11
-        '
-        'txtFUEL9
-        '
-        Me.txtFUEL9.Location = New System.Drawing.Point(244, 73)
-        Me.txtFUEL9.Name = "txtFUEL9"
-        Me.txtFUEL9.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL9.TabIndex = 12
-        '
-        'txtFUEL10
-        '
-        Me.txtFUEL10.Location = New System.Drawing.Point(362, 73)
-        Me.txtFUEL10.Name = "txtFUEL10"
-        Me.txtFUEL10.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL10.TabIndex = 13
-        '
-        'txtFUEL11
-        '
-        Me.txtFUEL11.Location = New System.Drawing.Point(480, 73)
-        Me.txtFUEL11.Name = "txtFUEL11"
-        Me.txtFUEL11.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL11.TabIndex = 14
-        '
-        'txtTOTALFUEL
-        '
-        Me.txtTOTALFUEL.Location = New System.Drawing.Point(598, 73)
-        Me.txtTOTALFUEL.Name = "txtTOTALFUEL"
-        Me.txtTOTALFUEL.Size = New System.Drawing.Size(150, 20)
-        Me.txtTOTALFUEL.TabIndex = 15
-        Me.txtTOTALFUEL.Text = "---"
-        '
-        'txtBLOCKFUEL
-        '
-        Me.txtBLOCKFUEL.Location = New System.Drawing.Point(8, 99)
-        Me.txtBLOCKFUEL.Name = "txtBLOCKFUEL"
-        Me.txtBLOCKFUEL.Size = New System.Drawing.Size(150, 20)
-        Me.txtBLOCKFUEL.TabIndex = 16
-        Me.txtBLOCKFUEL.Text = "---"
-        '
-        'Label162
-        '
-        Me.Label162.Location = New System.Drawing.Point(166, 99)
-        Me.Label162.Name = "Label162"
-        Me.Label162.Size = New System.Drawing.Size(150, 20)
-        Me.Label162.TabIndex = 17
-        Me.Label162.Text = "---"
+        Me.cbxFUEL.TabIndex = 4
         '
         'Label161
         '
-        Me.Label161.Location = New System.Drawing.Point(324, 99)
+        Me.Label161.Location = New System.Drawing.Point(270, 49)
         Me.Label161.Name = "Label161"
-        Me.Label161.Size = New System.Drawing.Size(150, 20)
-        Me.Label161.TabIndex = 18
-        Me.Label161.Text = "---"
+        Me.Label161.Size = New System.Drawing.Size(110, 20)
+        Me.Label161.TabIndex = 5
+        Me.Label161.Text = "FUEL1"
+        '
+        'txtFUEL1
+        '
+        Me.txtFUEL1.Location = New System.Drawing.Point(384, 46)
+        Me.txtFUEL1.Name = "txtFUEL1"
+        Me.txtFUEL1.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL1.TabIndex = 6
         '
         'Label160
         '
-        Me.Label160.Location = New System.Drawing.Point(482, 99)
+        Me.Label160.Location = New System.Drawing.Point(502, 49)
         Me.Label160.Name = "Label160"
-        Me.Label160.Size = New System.Drawing.Size(150, 20)
-        Me.Label160.TabIndex = 19
-        Me.Label160.Text = "---"
+        Me.Label160.Size = New System.Drawing.Size(110, 20)
+        Me.Label160.TabIndex = 7
+        Me.Label160.Text = "FUEL2"
+        '
+        'txtFUEL2
+        '
+        Me.txtFUEL2.Location = New System.Drawing.Point(616, 46)
+        Me.txtFUEL2.Name = "txtFUEL2"
+        Me.txtFUEL2.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL2.TabIndex = 8
         '
         'Label159
         '
-        Me.Label159.Location = New System.Drawing.Point(640, 99)
+        Me.Label159.Location = New System.Drawing.Point(8, 76)
         Me.Label159.Name = "Label159"
-        Me.Label159.Size = New System.Drawing.Size(150, 20)
-        Me.Label159.TabIndex = 20
-        Me.Label159.Text = "---"
+        Me.Label159.Size = New System.Drawing.Size(110, 20)
+        Me.Label159.TabIndex = 9
+        Me.Label159.Text = "FUEL3"
+        '
+        'txtFUEL3
+        '
+        Me.txtFUEL3.Location = New System.Drawing.Point(122, 73)
+        Me.txtFUEL3.Name = "txtFUEL3"
+        Me.txtFUEL3.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL3.TabIndex = 10
         '
         'Label158
         '
-        Me.Label158.Location = New System.Drawing.Point(8, 125)
+        Me.Label158.Location = New System.Drawing.Point(240, 76)
         Me.Label158.Name = "Label158"
-        Me.Label158.Size = New System.Drawing.Size(150, 20)
-        Me.Label158.TabIndex = 21
-        Me.Label158.Text = "---"
+        Me.Label158.Size = New System.Drawing.Size(110, 20)
+        Me.Label158.TabIndex = 11
+        Me.Label158.Text = "FUEL4"
+        '
+        'txtFUEL4
+        '
+        Me.txtFUEL4.Location = New System.Drawing.Point(354, 73)
+        Me.txtFUEL4.Name = "txtFUEL4"
+        Me.txtFUEL4.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL4.TabIndex = 12
         '
         'Label157
         '
-        Me.Label157.Location = New System.Drawing.Point(166, 125)
+        Me.Label157.Location = New System.Drawing.Point(472, 76)
         Me.Label157.Name = "Label157"
-        Me.Label157.Size = New System.Drawing.Size(150, 20)
-        Me.Label157.TabIndex = 22
-        Me.Label157.Text = "---"
+        Me.Label157.Size = New System.Drawing.Size(110, 20)
+        Me.Label157.TabIndex = 13
+        Me.Label157.Text = "FUEL5"
+        '
+        'txtFUEL5
+        '
+        Me.txtFUEL5.Location = New System.Drawing.Point(586, 73)
+        Me.txtFUEL5.Name = "txtFUEL5"
+        Me.txtFUEL5.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL5.TabIndex = 14
         '
         'Label156
         '
-        Me.Label156.Location = New System.Drawing.Point(324, 125)
+        Me.Label156.Location = New System.Drawing.Point(8, 102)
         Me.Label156.Name = "Label156"
-        Me.Label156.Size = New System.Drawing.Size(150, 20)
-        Me.Label156.TabIndex = 23
-        Me.Label156.Text = "---"
+        Me.Label156.Size = New System.Drawing.Size(110, 20)
+        Me.Label156.TabIndex = 15
+        Me.Label156.Text = "FUEL6"
+        '
+        'txtFUEL6
+        '
+        Me.txtFUEL6.Location = New System.Drawing.Point(122, 99)
+        Me.txtFUEL6.Name = "txtFUEL6"
+        Me.txtFUEL6.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL6.TabIndex = 16
         '
         'Label169
         '
-        Me.Label169.Location = New System.Drawing.Point(482, 125)
+        Me.Label169.Location = New System.Drawing.Point(240, 102)
         Me.Label169.Name = "Label169"
-        Me.Label169.Size = New System.Drawing.Size(150, 20)
-        Me.Label169.TabIndex = 24
-        Me.Label169.Text = "---"
+        Me.Label169.Size = New System.Drawing.Size(110, 20)
+        Me.Label169.TabIndex = 17
+        Me.Label169.Text = "FUEL7"
+        '
+        'txtFUEL7
+        '
+        Me.txtFUEL7.Location = New System.Drawing.Point(354, 99)
+        Me.txtFUEL7.Name = "txtFUEL7"
+        Me.txtFUEL7.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL7.TabIndex = 18
         '
         'Label167
         '
-        Me.Label167.Location = New System.Drawing.Point(640, 125)
+        Me.Label167.Location = New System.Drawing.Point(472, 102)
         Me.Label167.Name = "Label167"
-        Me.Label167.Size = New System.Drawing.Size(150, 20)
-        Me.Label167.TabIndex = 25
-        Me.Label167.Text = "---"
+        Me.Label167.Size = New System.Drawing.Size(110, 20)
+        Me.Label167.TabIndex = 19
+        Me.Label167.Text = "FUEL8"
+        '
+        'txtFUEL8
+        '
+        Me.txtFUEL8.Location = New System.Drawing.Point(586, 99)
+        Me.txtFUEL8.Name = "txtFUEL8"
+        Me.txtFUEL8.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL8.TabIndex = 20
         '
         'Label166
         '
-        Me.Label166.Location = New System.Drawing.Point(8, 151)
+        Me.Label166.Location = New System.Drawing.Point(8, 128)
         Me.Label166.Name = "Label166"
-        Me.Label166.Size = New System.Drawing.Size(150, 20)
-        Me.Label166.TabIndex = 26
-        Me.Label166.Text = "---"
+        Me.Label166.Size = New System.Drawing.Size(110, 20)
+        Me.Label166.TabIndex = 21
+        Me.Label166.Text = "FUEL9"
+        '
+        'txtFUEL9
+        '
+        Me.txtFUEL9.Location = New System.Drawing.Point(122, 125)
+        Me.txtFUEL9.Name = "txtFUEL9"
+        Me.txtFUEL9.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL9.TabIndex = 22
         '
         'Label165
         '
-        Me.Label165.Location = New System.Drawing.Point(166, 151)
+        Me.Label165.Location = New System.Drawing.Point(240, 128)
         Me.Label165.Name = "Label165"
-        Me.Label165.Size = New System.Drawing.Size(150, 20)
-        Me.Label165.TabIndex = 27
-        Me.Label165.Text = "---"
+        Me.Label165.Size = New System.Drawing.Size(110, 20)
+        Me.Label165.TabIndex = 23
+        Me.Label165.Text = "FUEL10"
+        '
+        'txtFUEL10
+        '
+        Me.txtFUEL10.Location = New System.Drawing.Point(354, 125)
+        Me.txtFUEL10.Name = "txtFUEL10"
+        Me.txtFUEL10.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL10.TabIndex = 24
         '
         'Label164
         '
-        Me.Label164.Location = New System.Drawing.Point(324, 151)
+        Me.Label164.Location = New System.Drawing.Point(472, 128)
         Me.Label164.Name = "Label164"
-        Me.Label164.Size = New System.Drawing.Size(150, 20)
-        Me.Label164.TabIndex = 28
-        Me.Label164.Text = "---"
+        Me.Label164.Size = New System.Drawing.Size(110, 20)
+        Me.Label164.TabIndex = 25
+        Me.Label164.Text = "FUEL11"
+        '
+        'txtFUEL11
+        '
+        Me.txtFUEL11.Location = New System.Drawing.Point(586, 125)
+        Me.txtFUEL11.Name = "txtFUEL11"
+        Me.txtFUEL11.Size = New System.Drawing.Size(110, 20)
+        Me.txtFUEL11.TabIndex = 26
         '
         'Label163
         '
-        Me.Label163.Location = New System.Drawing.Point(482, 151)
+        Me.Label163.Location = New System.Drawing.Point(8, 154)
         Me.Label163.Name = "Label163"
-        Me.Label163.Size = New System.Drawing.Size(150, 20)
-        Me.Label163.TabIndex = 29
-        Me.Label163.Text = "---"
+        Me.Label163.Size = New System.Drawing.Size(110, 20)
+        Me.Label163.TabIndex = 27
+        Me.Label163.Text = "TOTALFUEL"
+        '
+        'txtTOTALFUEL
+        '
+        Me.txtTOTALFUEL.Location = New System.Drawing.Point(122, 151)
+        Me.txtTOTALFUEL.Name = "txtTOTALFUEL"
+        Me.txtTOTALFUEL.Size = New System.Drawing.Size(150, 20)
+        Me.txtTOTALFUEL.TabIndex = 28
+        Me.txtTOTALFUEL.Text = "---"
         '
         'Label170
         '
-        Me.Label170.Location = New System.Drawing.Point(640, 151)
+        Me.Label170.Location = New System.Drawing.Point(280, 154)
         Me.Label170.Name = "Label170"
-        Me.Label170.Size = New System.Drawing.Size(150, 20)
-        Me.Label170.TabIndex = 30
-        Me.Label170.Text = "---"
+        Me.Label170.Size = New System.Drawing.Size(110, 20)
+        Me.Label170.TabIndex = 29
+        Me.Label170.Text = "BLOCKFUEL"
         '
-        'Label172
+        'txtBLOCKFUEL
         '
-        Me.Label172.Location = New System.Drawing.Point(8, 177)
-        Me.Label172.Name = "Label172"
-        Me.Label172.Size = New System.Drawing.Size(150, 20)
-        Me.Label172.TabIndex = 31
-        Me.Label172.Text = "---"
+        Me.txtBLOCKFUEL.Location = New System.Drawing.Point(394, 151)
+        Me.txtBLOCKFUEL.Name = "txtBLOCKFUEL"
+        Me.txtBLOCKFUEL.Size = New System.Drawing.Size(150, 20)
+        Me.txtBLOCKFUEL.TabIndex = 30
+        Me.txtBLOCKFUEL.Text = "---"
         '
         'GroupBox10
         '
@@ -9609,38 +9893,37 @@ Partial Class Main
         Me.GroupBox10.Controls.Add(Me.radFUEL320)
         Me.GroupBox10.Controls.Add(Me.radFUEL321)
         Me.GroupBox10.Controls.Add(Me.cbxFUEL)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL1)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL2)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL3)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL4)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL5)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL6)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL7)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL8)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL9)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL10)
-        Me.GroupBox10.Controls.Add(Me.txtFUEL11)
-        Me.GroupBox10.Controls.Add(Me.txtTOTALFUEL)
-        Me.GroupBox10.Controls.Add(Me.txtBLOCKFUEL)
         Me.GroupBox10.Controls.Add(Me.Label162)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL1)
         Me.GroupBox10.Controls.Add(Me.Label161)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL2)
         Me.GroupBox10.Controls.Add(Me.Label160)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL3)
         Me.GroupBox10.Controls.Add(Me.Label159)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL4)
         Me.GroupBox10.Controls.Add(Me.Label158)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL5)
         Me.GroupBox10.Controls.Add(Me.Label157)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL6)
         Me.GroupBox10.Controls.Add(Me.Label156)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL7)
         Me.GroupBox10.Controls.Add(Me.Label169)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL8)
         Me.GroupBox10.Controls.Add(Me.Label167)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL9)
         Me.GroupBox10.Controls.Add(Me.Label166)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL10)
         Me.GroupBox10.Controls.Add(Me.Label165)
+        Me.GroupBox10.Controls.Add(Me.txtFUEL11)
         Me.GroupBox10.Controls.Add(Me.Label164)
+        Me.GroupBox10.Controls.Add(Me.txtTOTALFUEL)
         Me.GroupBox10.Controls.Add(Me.Label163)
+        Me.GroupBox10.Controls.Add(Me.txtBLOCKFUEL)
         Me.GroupBox10.Controls.Add(Me.Label170)
-        Me.GroupBox10.Controls.Add(Me.Label172)
         Me.GroupBox10.Enabled = False
         Me.GroupBox10.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(798, 205)
+        Me.GroupBox10.Size = New System.Drawing.Size(734, 179)
         Me.GroupBox10.TabIndex = 0
         Me.GroupBox10.Text = "A32X FUEL"
         '
@@ -9753,25 +10036,16 @@ Partial Class Main
         Me.GroupBox19.Controls.Add(Me.txtSAT)
         Me.GroupBox19.Controls.Add(Me.Button41)
         Me.GroupBox19.Enabled = False
-        Me.GroupBox19.Location = New System.Drawing.Point(812, 6)
+        Me.GroupBox19.Location = New System.Drawing.Point(748, 6)
         Me.GroupBox19.Name = "GroupBox19"
         Me.GroupBox19.Size = New System.Drawing.Size(274, 211)
         Me.GroupBox19.TabIndex = 1
         Me.GroupBox19.Text = "A32X WEIGHTS"
         '
-        'Label155
-        '
-        Me.Label155.Location = New System.Drawing.Point(6, 223)
-        Me.Label155.Name = "Label155"
-        Me.Label155.Size = New System.Drawing.Size(150, 20)
-        Me.Label155.TabIndex = 2
-        Me.Label155.Text = "---"
-        '
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.GroupBox10)
         Me.TabPage2.Controls.Add(Me.GroupBox19)
-        Me.TabPage2.Controls.Add(Me.Label155)
         Me.TabPage2.AutoScroll = True
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
@@ -9779,249 +10053,393 @@ Partial Class Main
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "A32X PLANNER"
         '
+        'Label176
+        '
+        Me.Label176.Location = New System.Drawing.Point(6, 9)
+        Me.Label176.Name = "Label176"
+        Me.Label176.Size = New System.Drawing.Size(110, 20)
+        Me.Label176.TabIndex = 0
+        Me.Label176.Text = "Combo Box 9"
+        '
         'ComboBox9
         '
         Me.ComboBox9.Items.AddRange(New Object() {"H", "T"})
-        Me.ComboBox9.Location = New System.Drawing.Point(6, 6)
+        Me.ComboBox9.Location = New System.Drawing.Point(120, 6)
         Me.ComboBox9.Name = "ComboBox9"
         Me.ComboBox9.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox9.TabIndex = 0
+        Me.ComboBox9.TabIndex = 1
+        '
+        'Label168
+        '
+        Me.Label168.Location = New System.Drawing.Point(268, 9)
+        Me.Label168.Name = "Label168"
+        Me.Label168.Size = New System.Drawing.Size(110, 20)
+        Me.Label168.TabIndex = 2
+        Me.Label168.Text = "Combo Box 10"
         '
         'ComboBox10
         '
         Me.ComboBox10.Items.AddRange(New Object() {"250", "280", "300", "320", "350"})
-        Me.ComboBox10.Location = New System.Drawing.Point(154, 6)
+        Me.ComboBox10.Location = New System.Drawing.Point(382, 6)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox10.TabIndex = 1
+        Me.ComboBox10.TabIndex = 3
+        '
+        'Label273
+        '
+        Me.Label273.Location = New System.Drawing.Point(530, 9)
+        Me.Label273.Name = "Label273"
+        Me.Label273.Size = New System.Drawing.Size(110, 20)
+        Me.Label273.TabIndex = 4
+        Me.Label273.Text = "Text Box 58"
         '
         'TextBox58
         '
-        Me.TextBox58.Location = New System.Drawing.Point(302, 6)
+        Me.TextBox58.Location = New System.Drawing.Point(644, 6)
         Me.TextBox58.Name = "TextBox58"
         Me.TextBox58.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox58.TabIndex = 2
+        Me.TextBox58.TabIndex = 5
+        '
+        'Label272
+        '
+        Me.Label272.Location = New System.Drawing.Point(762, 9)
+        Me.Label272.Name = "Label272"
+        Me.Label272.Size = New System.Drawing.Size(110, 20)
+        Me.Label272.TabIndex = 6
+        Me.Label272.Text = "Text Box 60"
         '
         'TextBox60
         '
-        Me.TextBox60.Location = New System.Drawing.Point(420, 6)
+        Me.TextBox60.Location = New System.Drawing.Point(876, 6)
         Me.TextBox60.Name = "TextBox60"
         Me.TextBox60.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox60.TabIndex = 3
+        Me.TextBox60.TabIndex = 7
+        '
+        'Label271
+        '
+        Me.Label271.Location = New System.Drawing.Point(6, 36)
+        Me.Label271.Name = "Label271"
+        Me.Label271.Size = New System.Drawing.Size(110, 20)
+        Me.Label271.TabIndex = 8
+        Me.Label271.Text = "Text Box 63"
         '
         'TextBox63
         '
-        Me.TextBox63.Location = New System.Drawing.Point(538, 6)
+        Me.TextBox63.Location = New System.Drawing.Point(120, 33)
         Me.TextBox63.Name = "TextBox63"
         Me.TextBox63.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox63.TabIndex = 4
+        Me.TextBox63.TabIndex = 9
+        '
+        'Label270
+        '
+        Me.Label270.Location = New System.Drawing.Point(238, 36)
+        Me.Label270.Name = "Label270"
+        Me.Label270.Size = New System.Drawing.Size(110, 20)
+        Me.Label270.TabIndex = 10
+        Me.Label270.Text = "Text Box 64"
         '
         'TextBox64
         '
-        Me.TextBox64.Location = New System.Drawing.Point(656, 6)
+        Me.TextBox64.Location = New System.Drawing.Point(352, 33)
         Me.TextBox64.Name = "TextBox64"
         Me.TextBox64.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox64.TabIndex = 5
+        Me.TextBox64.TabIndex = 11
+        '
+        'Label261
+        '
+        Me.Label261.Location = New System.Drawing.Point(470, 36)
+        Me.Label261.Name = "Label261"
+        Me.Label261.Size = New System.Drawing.Size(110, 20)
+        Me.Label261.TabIndex = 12
+        Me.Label261.Text = "Text Box 65"
         '
         'TextBox65
         '
-        Me.TextBox65.Location = New System.Drawing.Point(774, 6)
+        Me.TextBox65.Location = New System.Drawing.Point(584, 33)
         Me.TextBox65.Name = "TextBox65"
         Me.TextBox65.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox65.TabIndex = 6
+        Me.TextBox65.TabIndex = 13
+        '
+        'Label263
+        '
+        Me.Label263.Location = New System.Drawing.Point(702, 36)
+        Me.Label263.Name = "Label263"
+        Me.Label263.Size = New System.Drawing.Size(110, 20)
+        Me.Label263.TabIndex = 14
+        Me.Label263.Text = "Text Box 66"
         '
         'TextBox66
         '
-        Me.TextBox66.Location = New System.Drawing.Point(892, 6)
+        Me.TextBox66.Location = New System.Drawing.Point(816, 33)
         Me.TextBox66.Name = "TextBox66"
         Me.TextBox66.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox66.TabIndex = 7
+        Me.TextBox66.TabIndex = 15
+        '
+        'Label264
+        '
+        Me.Label264.Location = New System.Drawing.Point(934, 36)
+        Me.Label264.Name = "Label264"
+        Me.Label264.Size = New System.Drawing.Size(110, 20)
+        Me.Label264.TabIndex = 16
+        Me.Label264.Text = "Text Box 67"
         '
         'TextBox67
         '
-        Me.TextBox67.Location = New System.Drawing.Point(1010, 6)
+        Me.TextBox67.Location = New System.Drawing.Point(1048, 33)
         Me.TextBox67.Name = "TextBox67"
         Me.TextBox67.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox67.TabIndex = 8
+        Me.TextBox67.TabIndex = 17
+        '
+        'Label265
+        '
+        Me.Label265.Location = New System.Drawing.Point(6, 62)
+        Me.Label265.Name = "Label265"
+        Me.Label265.Size = New System.Drawing.Size(110, 20)
+        Me.Label265.TabIndex = 18
+        Me.Label265.Text = "Text Box 68"
         '
         'TextBox68
         '
-        Me.TextBox68.Location = New System.Drawing.Point(6, 33)
+        Me.TextBox68.Location = New System.Drawing.Point(120, 59)
         Me.TextBox68.Name = "TextBox68"
         Me.TextBox68.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox68.TabIndex = 9
+        Me.TextBox68.TabIndex = 19
+        '
+        'Label266
+        '
+        Me.Label266.Location = New System.Drawing.Point(238, 62)
+        Me.Label266.Name = "Label266"
+        Me.Label266.Size = New System.Drawing.Size(110, 20)
+        Me.Label266.TabIndex = 20
+        Me.Label266.Text = "Text Box 69"
         '
         'TextBox69
         '
-        Me.TextBox69.Location = New System.Drawing.Point(124, 33)
+        Me.TextBox69.Location = New System.Drawing.Point(352, 59)
         Me.TextBox69.Name = "TextBox69"
         Me.TextBox69.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox69.TabIndex = 10
+        Me.TextBox69.TabIndex = 21
+        '
+        'Label267
+        '
+        Me.Label267.Location = New System.Drawing.Point(470, 62)
+        Me.Label267.Name = "Label267"
+        Me.Label267.Size = New System.Drawing.Size(110, 20)
+        Me.Label267.TabIndex = 22
+        Me.Label267.Text = "Text Box 70"
         '
         'TextBox70
         '
-        Me.TextBox70.Location = New System.Drawing.Point(242, 33)
+        Me.TextBox70.Location = New System.Drawing.Point(584, 59)
         Me.TextBox70.Name = "TextBox70"
         Me.TextBox70.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox70.TabIndex = 11
+        Me.TextBox70.TabIndex = 23
+        '
+        'Label268
+        '
+        Me.Label268.Location = New System.Drawing.Point(702, 62)
+        Me.Label268.Name = "Label268"
+        Me.Label268.Size = New System.Drawing.Size(110, 20)
+        Me.Label268.TabIndex = 24
+        Me.Label268.Text = "Text Box 71"
         '
         'TextBox71
         '
-        Me.TextBox71.Location = New System.Drawing.Point(360, 33)
+        Me.TextBox71.Location = New System.Drawing.Point(816, 59)
         Me.TextBox71.Name = "TextBox71"
         Me.TextBox71.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox71.TabIndex = 12
+        Me.TextBox71.TabIndex = 25
+        '
+        'Label269
+        '
+        Me.Label269.Location = New System.Drawing.Point(934, 62)
+        Me.Label269.Name = "Label269"
+        Me.Label269.Size = New System.Drawing.Size(110, 20)
+        Me.Label269.TabIndex = 26
+        Me.Label269.Text = "Text Box 72"
         '
         'TextBox72
         '
-        Me.TextBox72.Location = New System.Drawing.Point(478, 33)
+        Me.TextBox72.Location = New System.Drawing.Point(1048, 59)
         Me.TextBox72.Name = "TextBox72"
         Me.TextBox72.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox72.TabIndex = 13
+        Me.TextBox72.TabIndex = 27
+        '
+        'Label279
+        '
+        Me.Label279.Location = New System.Drawing.Point(6, 88)
+        Me.Label279.Name = "Label279"
+        Me.Label279.Size = New System.Drawing.Size(110, 20)
+        Me.Label279.TabIndex = 28
+        Me.Label279.Text = "Text Box 73"
         '
         'TextBox73
         '
-        Me.TextBox73.Location = New System.Drawing.Point(596, 33)
+        Me.TextBox73.Location = New System.Drawing.Point(120, 85)
         Me.TextBox73.Name = "TextBox73"
         Me.TextBox73.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox73.TabIndex = 14
+        Me.TextBox73.TabIndex = 29
+        '
+        'Label278
+        '
+        Me.Label278.Location = New System.Drawing.Point(238, 88)
+        Me.Label278.Name = "Label278"
+        Me.Label278.Size = New System.Drawing.Size(110, 20)
+        Me.Label278.TabIndex = 30
+        Me.Label278.Text = "Text Box 74"
         '
         'TextBox74
         '
-        Me.TextBox74.Location = New System.Drawing.Point(714, 33)
+        Me.TextBox74.Location = New System.Drawing.Point(352, 85)
         Me.TextBox74.Name = "TextBox74"
         Me.TextBox74.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox74.TabIndex = 15
+        Me.TextBox74.TabIndex = 31
+        '
+        'Label277
+        '
+        Me.Label277.Location = New System.Drawing.Point(470, 88)
+        Me.Label277.Name = "Label277"
+        Me.Label277.Size = New System.Drawing.Size(110, 20)
+        Me.Label277.TabIndex = 32
+        Me.Label277.Text = "Text Box 75"
         '
         'TextBox75
         '
-        Me.TextBox75.Location = New System.Drawing.Point(832, 33)
+        Me.TextBox75.Location = New System.Drawing.Point(584, 85)
         Me.TextBox75.Name = "TextBox75"
         Me.TextBox75.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox75.TabIndex = 16
+        Me.TextBox75.TabIndex = 33
+        '
+        'Label280
+        '
+        Me.Label280.Location = New System.Drawing.Point(702, 88)
+        Me.Label280.Name = "Label280"
+        Me.Label280.Size = New System.Drawing.Size(110, 20)
+        Me.Label280.TabIndex = 34
+        Me.Label280.Text = "Text Box 76"
         '
         'TextBox76
         '
-        Me.TextBox76.Location = New System.Drawing.Point(950, 33)
+        Me.TextBox76.Location = New System.Drawing.Point(816, 85)
         Me.TextBox76.Name = "TextBox76"
         Me.TextBox76.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox76.TabIndex = 17
+        Me.TextBox76.TabIndex = 35
         '
         'TextBox77
         '
-        Me.TextBox77.Location = New System.Drawing.Point(1068, 33)
+        Me.TextBox77.Location = New System.Drawing.Point(934, 85)
         Me.TextBox77.Name = "TextBox77"
         Me.TextBox77.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox77.TabIndex = 18
+        Me.TextBox77.TabIndex = 36
         '
         'Button147
         '
-        Me.Button147.Location = New System.Drawing.Point(6, 59)
+        Me.Button147.Location = New System.Drawing.Point(6, 111)
         Me.Button147.Name = "Button147"
         Me.Button147.Size = New System.Drawing.Size(150, 26)
-        Me.Button147.TabIndex = 19
+        Me.Button147.TabIndex = 37
         Me.Button147.Text = "PLAN"
         '
         'Label262
         '
-        Me.Label262.Location = New System.Drawing.Point(164, 59)
+        Me.Label262.Location = New System.Drawing.Point(164, 111)
         Me.Label262.Name = "Label262"
         Me.Label262.Size = New System.Drawing.Size(150, 20)
-        Me.Label262.TabIndex = 20
+        Me.Label262.TabIndex = 38
         Me.Label262.Text = "---"
         '
         'lblTaxiW
         '
-        Me.lblTaxiW.Location = New System.Drawing.Point(322, 59)
+        Me.lblTaxiW.Location = New System.Drawing.Point(322, 111)
         Me.lblTaxiW.Name = "lblTaxiW"
         Me.lblTaxiW.Size = New System.Drawing.Size(150, 20)
-        Me.lblTaxiW.TabIndex = 21
+        Me.lblTaxiW.TabIndex = 39
         Me.lblTaxiW.Text = "---"
         '
         'TAXIW
         '
         Me.TAXIW.Visible = False
-        Me.TAXIW.Location = New System.Drawing.Point(480, 59)
+        Me.TAXIW.Location = New System.Drawing.Point(480, 111)
         Me.TAXIW.Name = "TAXIW"
         Me.TAXIW.Size = New System.Drawing.Size(150, 20)
-        Me.TAXIW.TabIndex = 22
+        Me.TAXIW.TabIndex = 40
         Me.TAXIW.Text = "---"
         '
         'lblTOW
         '
-        Me.lblTOW.Location = New System.Drawing.Point(638, 59)
+        Me.lblTOW.Location = New System.Drawing.Point(638, 111)
         Me.lblTOW.Name = "lblTOW"
         Me.lblTOW.Size = New System.Drawing.Size(150, 20)
-        Me.lblTOW.TabIndex = 23
+        Me.lblTOW.TabIndex = 41
         Me.lblTOW.Text = "---"
         '
         'TOW
         '
         Me.TOW.Visible = False
-        Me.TOW.Location = New System.Drawing.Point(796, 59)
+        Me.TOW.Location = New System.Drawing.Point(796, 111)
         Me.TOW.Name = "TOW"
         Me.TOW.Size = New System.Drawing.Size(150, 20)
-        Me.TOW.TabIndex = 24
+        Me.TOW.TabIndex = 42
         Me.TOW.Text = "---"
         '
         'lblLW
         '
-        Me.lblLW.Location = New System.Drawing.Point(954, 59)
+        Me.lblLW.Location = New System.Drawing.Point(954, 111)
         Me.lblLW.Name = "lblLW"
         Me.lblLW.Size = New System.Drawing.Size(150, 20)
-        Me.lblLW.TabIndex = 25
+        Me.lblLW.TabIndex = 43
         Me.lblLW.Text = "---"
         '
         'LW
         '
         Me.LW.Visible = False
-        Me.LW.Location = New System.Drawing.Point(6, 91)
+        Me.LW.Location = New System.Drawing.Point(6, 143)
         Me.LW.Name = "LW"
         Me.LW.Size = New System.Drawing.Size(150, 20)
-        Me.LW.TabIndex = 26
+        Me.LW.TabIndex = 44
         Me.LW.Text = "---"
-        '
-        'lblZFW
-        '
-        Me.lblZFW.Location = New System.Drawing.Point(8, 20)
-        Me.lblZFW.Name = "lblZFW"
-        Me.lblZFW.Size = New System.Drawing.Size(150, 20)
-        Me.lblZFW.TabIndex = 0
-        Me.lblZFW.Text = "---"
-        '
-        'txtCG
-        '
-        Me.txtCG.Location = New System.Drawing.Point(8, 46)
-        Me.txtCG.Name = "txtCG"
-        Me.txtCG.Size = New System.Drawing.Size(110, 20)
-        Me.txtCG.TabIndex = 1
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(8, 72)
+        Me.Label70.Location = New System.Drawing.Point(8, 23)
         Me.Label70.Name = "Label70"
-        Me.Label70.Size = New System.Drawing.Size(150, 20)
-        Me.Label70.TabIndex = 2
-        Me.Label70.Text = "---"
+        Me.Label70.Size = New System.Drawing.Size(110, 20)
+        Me.Label70.TabIndex = 0
+        Me.Label70.Text = "ZFW"
+        '
+        'lblZFW
+        '
+        Me.lblZFW.Location = New System.Drawing.Point(122, 20)
+        Me.lblZFW.Name = "lblZFW"
+        Me.lblZFW.Size = New System.Drawing.Size(150, 20)
+        Me.lblZFW.TabIndex = 1
+        Me.lblZFW.Text = "---"
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(8, 98)
+        Me.Label95.Location = New System.Drawing.Point(8, 49)
         Me.Label95.Name = "Label95"
-        Me.Label95.Size = New System.Drawing.Size(150, 20)
-        Me.Label95.TabIndex = 3
-        Me.Label95.Text = "---"
+        Me.Label95.Size = New System.Drawing.Size(110, 20)
+        Me.Label95.TabIndex = 2
+        Me.Label95.Text = "CG"
+        '
+        'txtCG
+        '
+        Me.txtCG.Location = New System.Drawing.Point(122, 46)
+        Me.txtCG.Name = "txtCG"
+        Me.txtCG.Size = New System.Drawing.Size(110, 20)
+        Me.txtCG.TabIndex = 3
         '
         'GroupBox8
         '
         Me.GroupBox8.Controls.Add(Me.lblZFW)
-        Me.GroupBox8.Controls.Add(Me.txtCG)
         Me.GroupBox8.Controls.Add(Me.Label70)
+        Me.GroupBox8.Controls.Add(Me.txtCG)
         Me.GroupBox8.Controls.Add(Me.Label95)
-        Me.GroupBox8.Location = New System.Drawing.Point(164, 91)
+        Me.GroupBox8.Location = New System.Drawing.Point(164, 143)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(166, 126)
-        Me.GroupBox8.TabIndex = 27
+        Me.GroupBox8.Size = New System.Drawing.Size(280, 74)
+        Me.GroupBox8.TabIndex = 45
         Me.GroupBox8.Text = "ZFW / CG"
         '
         'rd600
@@ -10212,192 +10630,66 @@ Partial Class Main
         Me.GroupBox30.Controls.Add(Me.Label186)
         Me.GroupBox30.Controls.Add(Me.Button92)
         Me.GroupBox30.Enabled = False
-        Me.GroupBox30.Location = New System.Drawing.Point(338, 91)
+        Me.GroupBox30.Location = New System.Drawing.Point(452, 143)
         Me.GroupBox30.Name = "GroupBox30"
         Me.GroupBox30.Size = New System.Drawing.Size(602, 191)
-        Me.GroupBox30.TabIndex = 28
+        Me.GroupBox30.TabIndex = 46
         Me.GroupBox30.Text = "TURBOPROP PLANNER"
         '
         'Label178
         '
-        Me.Label178.Location = New System.Drawing.Point(948, 91)
+        Me.Label178.Location = New System.Drawing.Point(6, 340)
         Me.Label178.Name = "Label178"
         Me.Label178.Size = New System.Drawing.Size(150, 20)
-        Me.Label178.TabIndex = 29
+        Me.Label178.TabIndex = 47
         Me.Label178.Text = "---"
         '
         'Label177
         '
-        Me.Label177.Location = New System.Drawing.Point(6, 288)
+        Me.Label177.Location = New System.Drawing.Point(164, 340)
         Me.Label177.Name = "Label177"
         Me.Label177.Size = New System.Drawing.Size(150, 20)
-        Me.Label177.TabIndex = 30
+        Me.Label177.TabIndex = 48
         Me.Label177.Text = "---"
-        '
-        'Label176
-        '
-        Me.Label176.Location = New System.Drawing.Point(164, 288)
-        Me.Label176.Name = "Label176"
-        Me.Label176.Size = New System.Drawing.Size(150, 20)
-        Me.Label176.TabIndex = 31
-        Me.Label176.Text = "---"
-        '
-        'Label168
-        '
-        Me.Label168.Location = New System.Drawing.Point(322, 288)
-        Me.Label168.Name = "Label168"
-        Me.Label168.Size = New System.Drawing.Size(150, 20)
-        Me.Label168.TabIndex = 32
-        Me.Label168.Text = "---"
-        '
-        'Label273
-        '
-        Me.Label273.Location = New System.Drawing.Point(480, 288)
-        Me.Label273.Name = "Label273"
-        Me.Label273.Size = New System.Drawing.Size(150, 20)
-        Me.Label273.TabIndex = 33
-        Me.Label273.Text = "---"
-        '
-        'Label272
-        '
-        Me.Label272.Location = New System.Drawing.Point(638, 288)
-        Me.Label272.Name = "Label272"
-        Me.Label272.Size = New System.Drawing.Size(150, 20)
-        Me.Label272.TabIndex = 34
-        Me.Label272.Text = "---"
-        '
-        'Label271
-        '
-        Me.Label271.Location = New System.Drawing.Point(796, 288)
-        Me.Label271.Name = "Label271"
-        Me.Label271.Size = New System.Drawing.Size(150, 20)
-        Me.Label271.TabIndex = 35
-        Me.Label271.Text = "---"
-        '
-        'Label270
-        '
-        Me.Label270.Location = New System.Drawing.Point(954, 288)
-        Me.Label270.Name = "Label270"
-        Me.Label270.Size = New System.Drawing.Size(150, 20)
-        Me.Label270.TabIndex = 36
-        Me.Label270.Text = "---"
-        '
-        'Label261
-        '
-        Me.Label261.Location = New System.Drawing.Point(6, 314)
-        Me.Label261.Name = "Label261"
-        Me.Label261.Size = New System.Drawing.Size(150, 20)
-        Me.Label261.TabIndex = 37
-        Me.Label261.Text = "---"
-        '
-        'Label263
-        '
-        Me.Label263.Location = New System.Drawing.Point(164, 314)
-        Me.Label263.Name = "Label263"
-        Me.Label263.Size = New System.Drawing.Size(150, 20)
-        Me.Label263.TabIndex = 38
-        Me.Label263.Text = "---"
-        '
-        'Label264
-        '
-        Me.Label264.Location = New System.Drawing.Point(322, 314)
-        Me.Label264.Name = "Label264"
-        Me.Label264.Size = New System.Drawing.Size(150, 20)
-        Me.Label264.TabIndex = 39
-        Me.Label264.Text = "---"
-        '
-        'Label265
-        '
-        Me.Label265.Location = New System.Drawing.Point(480, 314)
-        Me.Label265.Name = "Label265"
-        Me.Label265.Size = New System.Drawing.Size(150, 20)
-        Me.Label265.TabIndex = 40
-        Me.Label265.Text = "---"
-        '
-        'Label266
-        '
-        Me.Label266.Location = New System.Drawing.Point(638, 314)
-        Me.Label266.Name = "Label266"
-        Me.Label266.Size = New System.Drawing.Size(150, 20)
-        Me.Label266.TabIndex = 41
-        Me.Label266.Text = "---"
-        '
-        'Label267
-        '
-        Me.Label267.Location = New System.Drawing.Point(796, 314)
-        Me.Label267.Name = "Label267"
-        Me.Label267.Size = New System.Drawing.Size(150, 20)
-        Me.Label267.TabIndex = 42
-        Me.Label267.Text = "---"
-        '
-        'Label268
-        '
-        Me.Label268.Location = New System.Drawing.Point(954, 314)
-        Me.Label268.Name = "Label268"
-        Me.Label268.Size = New System.Drawing.Size(150, 20)
-        Me.Label268.TabIndex = 43
-        Me.Label268.Text = "---"
-        '
-        'Label269
-        '
-        Me.Label269.Location = New System.Drawing.Point(6, 340)
-        Me.Label269.Name = "Label269"
-        Me.Label269.Size = New System.Drawing.Size(150, 20)
-        Me.Label269.TabIndex = 44
-        Me.Label269.Text = "---"
-        '
-        'Label279
-        '
-        Me.Label279.Location = New System.Drawing.Point(164, 340)
-        Me.Label279.Name = "Label279"
-        Me.Label279.Size = New System.Drawing.Size(150, 20)
-        Me.Label279.TabIndex = 45
-        Me.Label279.Text = "---"
-        '
-        'Label278
-        '
-        Me.Label278.Location = New System.Drawing.Point(322, 340)
-        Me.Label278.Name = "Label278"
-        Me.Label278.Size = New System.Drawing.Size(150, 20)
-        Me.Label278.TabIndex = 46
-        Me.Label278.Text = "---"
-        '
-        'Label277
-        '
-        Me.Label277.Location = New System.Drawing.Point(480, 340)
-        Me.Label277.Name = "Label277"
-        Me.Label277.Size = New System.Drawing.Size(150, 20)
-        Me.Label277.TabIndex = 47
-        Me.Label277.Text = "---"
-        '
-        'Label280
-        '
-        Me.Label280.Location = New System.Drawing.Point(638, 340)
-        Me.Label280.Name = "Label280"
-        Me.Label280.Size = New System.Drawing.Size(150, 20)
-        Me.Label280.TabIndex = 48
-        Me.Label280.Text = "---"
         '
         'TabPage10
         '
         Me.TabPage10.Controls.Add(Me.ComboBox9)
+        Me.TabPage10.Controls.Add(Me.Label176)
         Me.TabPage10.Controls.Add(Me.ComboBox10)
+        Me.TabPage10.Controls.Add(Me.Label168)
         Me.TabPage10.Controls.Add(Me.TextBox58)
+        Me.TabPage10.Controls.Add(Me.Label273)
         Me.TabPage10.Controls.Add(Me.TextBox60)
+        Me.TabPage10.Controls.Add(Me.Label272)
         Me.TabPage10.Controls.Add(Me.TextBox63)
+        Me.TabPage10.Controls.Add(Me.Label271)
         Me.TabPage10.Controls.Add(Me.TextBox64)
+        Me.TabPage10.Controls.Add(Me.Label270)
         Me.TabPage10.Controls.Add(Me.TextBox65)
+        Me.TabPage10.Controls.Add(Me.Label261)
         Me.TabPage10.Controls.Add(Me.TextBox66)
+        Me.TabPage10.Controls.Add(Me.Label263)
         Me.TabPage10.Controls.Add(Me.TextBox67)
+        Me.TabPage10.Controls.Add(Me.Label264)
         Me.TabPage10.Controls.Add(Me.TextBox68)
+        Me.TabPage10.Controls.Add(Me.Label265)
         Me.TabPage10.Controls.Add(Me.TextBox69)
+        Me.TabPage10.Controls.Add(Me.Label266)
         Me.TabPage10.Controls.Add(Me.TextBox70)
+        Me.TabPage10.Controls.Add(Me.Label267)
         Me.TabPage10.Controls.Add(Me.TextBox71)
+        Me.TabPage10.Controls.Add(Me.Label268)
         Me.TabPage10.Controls.Add(Me.TextBox72)
+        Me.TabPage10.Controls.Add(Me.Label269)
         Me.TabPage10.Controls.Add(Me.TextBox73)
+        Me.TabPage10.Controls.Add(Me.Label279)
         Me.TabPage10.Controls.Add(Me.TextBox74)
+        Me.TabPage10.Controls.Add(Me.Label278)
         Me.TabPage10.Controls.Add(Me.TextBox75)
+        Me.TabPage10.Controls.Add(Me.Label277)
         Me.TabPage10.Controls.Add(Me.TextBox76)
+        Me.TabPage10.Controls.Add(Me.Label280)
         Me.TabPage10.Controls.Add(Me.TextBox77)
         Me.TabPage10.Controls.Add(Me.Button147)
         Me.TabPage10.Controls.Add(Me.Label262)
@@ -10411,24 +10703,6 @@ Partial Class Main
         Me.TabPage10.Controls.Add(Me.GroupBox30)
         Me.TabPage10.Controls.Add(Me.Label178)
         Me.TabPage10.Controls.Add(Me.Label177)
-        Me.TabPage10.Controls.Add(Me.Label176)
-        Me.TabPage10.Controls.Add(Me.Label168)
-        Me.TabPage10.Controls.Add(Me.Label273)
-        Me.TabPage10.Controls.Add(Me.Label272)
-        Me.TabPage10.Controls.Add(Me.Label271)
-        Me.TabPage10.Controls.Add(Me.Label270)
-        Me.TabPage10.Controls.Add(Me.Label261)
-        Me.TabPage10.Controls.Add(Me.Label263)
-        Me.TabPage10.Controls.Add(Me.Label264)
-        Me.TabPage10.Controls.Add(Me.Label265)
-        Me.TabPage10.Controls.Add(Me.Label266)
-        Me.TabPage10.Controls.Add(Me.Label267)
-        Me.TabPage10.Controls.Add(Me.Label268)
-        Me.TabPage10.Controls.Add(Me.Label269)
-        Me.TabPage10.Controls.Add(Me.Label279)
-        Me.TabPage10.Controls.Add(Me.Label278)
-        Me.TabPage10.Controls.Add(Me.Label277)
-        Me.TabPage10.Controls.Add(Me.Label280)
         Me.TabPage10.AutoScroll = True
         Me.TabPage10.Location = New System.Drawing.Point(4, 22)
         Me.TabPage10.Name = "TabPage10"
@@ -10436,468 +10710,468 @@ Partial Class Main
         Me.TabPage10.TabIndex = 2
         Me.TabPage10.Text = "FUEL PLAN"
         '
+        'Label304
+        '
+        Me.Label304.Location = New System.Drawing.Point(6, 9)
+        Me.Label304.Name = "Label304"
+        Me.Label304.Size = New System.Drawing.Size(110, 20)
+        Me.Label304.TabIndex = 0
+        Me.Label304.Text = "PLstations"
+        '
         'txtPLstations
         '
-        Me.txtPLstations.Location = New System.Drawing.Point(6, 6)
+        Me.txtPLstations.Location = New System.Drawing.Point(120, 6)
         Me.txtPLstations.Name = "txtPLstations"
         Me.txtPLstations.Size = New System.Drawing.Size(150, 20)
-        Me.txtPLstations.TabIndex = 0
+        Me.txtPLstations.TabIndex = 1
         Me.txtPLstations.Text = "---"
+        '
+        'Label302
+        '
+        Me.Label302.Location = New System.Drawing.Point(278, 9)
+        Me.Label302.Name = "Label302"
+        Me.Label302.Size = New System.Drawing.Size(110, 20)
+        Me.Label302.TabIndex = 2
+        Me.Label302.Text = "loadunits"
         '
         'loadunits
         '
-        Me.loadunits.Location = New System.Drawing.Point(164, 6)
+        Me.loadunits.Location = New System.Drawing.Point(392, 6)
         Me.loadunits.Name = "loadunits"
         Me.loadunits.Size = New System.Drawing.Size(150, 20)
-        Me.loadunits.TabIndex = 1
+        Me.loadunits.TabIndex = 3
         Me.loadunits.Text = "---"
+        '
+        'Label306
+        '
+        Me.Label306.Location = New System.Drawing.Point(550, 9)
+        Me.Label306.Name = "Label306"
+        Me.Label306.Size = New System.Drawing.Size(110, 20)
+        Me.Label306.TabIndex = 4
+        Me.Label306.Text = "STN1"
         '
         'lblSTN1
         '
-        Me.lblSTN1.Location = New System.Drawing.Point(322, 6)
+        Me.lblSTN1.Location = New System.Drawing.Point(664, 6)
         Me.lblSTN1.Name = "lblSTN1"
         Me.lblSTN1.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN1.TabIndex = 2
+        Me.lblSTN1.TabIndex = 5
         Me.lblSTN1.Text = "---"
+        '
+        'Label303
+        '
+        Me.Label303.Location = New System.Drawing.Point(822, 9)
+        Me.Label303.Name = "Label303"
+        Me.Label303.Size = New System.Drawing.Size(110, 20)
+        Me.Label303.TabIndex = 6
+        Me.Label303.Text = "STNwt 1"
         '
         'lblSTNwt1
         '
-        Me.lblSTNwt1.Location = New System.Drawing.Point(480, 6)
+        Me.lblSTNwt1.Location = New System.Drawing.Point(936, 6)
         Me.lblSTNwt1.Name = "lblSTNwt1"
         Me.lblSTNwt1.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt1.TabIndex = 3
+        Me.lblSTNwt1.TabIndex = 7
         Me.lblSTNwt1.Text = "---"
+        '
+        'lblSTN20
+        '
+        Me.lblSTN20.Location = New System.Drawing.Point(6, 35)
+        Me.lblSTN20.Name = "lblSTN20"
+        Me.lblSTN20.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTN20.TabIndex = 8
+        Me.lblSTN20.Text = "STNwt SET1"
         '
         'lblSTNwtSET1
         '
-        Me.lblSTNwtSET1.Location = New System.Drawing.Point(638, 6)
+        Me.lblSTNwtSET1.Location = New System.Drawing.Point(120, 32)
         Me.lblSTNwtSET1.Name = "lblSTNwtSET1"
         Me.lblSTNwtSET1.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET1.TabIndex = 4
+        Me.lblSTNwtSET1.TabIndex = 9
+        '
+        'lblSTN19
+        '
+        Me.lblSTN19.Location = New System.Drawing.Point(238, 35)
+        Me.lblSTN19.Name = "lblSTN19"
+        Me.lblSTN19.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTN19.TabIndex = 10
+        Me.lblSTN19.Text = "arm 1"
         '
         'arm1
         '
-        Me.arm1.Location = New System.Drawing.Point(756, 6)
+        Me.arm1.Location = New System.Drawing.Point(352, 32)
         Me.arm1.Name = "arm1"
         Me.arm1.Size = New System.Drawing.Size(110, 20)
-        Me.arm1.TabIndex = 5
+        Me.arm1.TabIndex = 11
         '
         'mom1
         '
-        Me.mom1.Location = New System.Drawing.Point(874, 6)
+        Me.mom1.Location = New System.Drawing.Point(470, 32)
         Me.mom1.Name = "mom1"
         Me.mom1.Size = New System.Drawing.Size(110, 20)
-        Me.mom1.TabIndex = 6
+        Me.mom1.TabIndex = 12
         '
         'Button169
         '
-        Me.Button169.Location = New System.Drawing.Point(992, 6)
+        Me.Button169.Location = New System.Drawing.Point(588, 32)
         Me.Button169.Name = "Button169"
         Me.Button169.Size = New System.Drawing.Size(150, 26)
-        Me.Button169.TabIndex = 7
+        Me.Button169.TabIndex = 13
         Me.Button169.Text = "SET PAYLOAD"
         '
         'Button170
         '
-        Me.Button170.Location = New System.Drawing.Point(6, 38)
+        Me.Button170.Location = New System.Drawing.Point(746, 32)
         Me.Button170.Name = "Button170"
         Me.Button170.Size = New System.Drawing.Size(150, 26)
-        Me.Button170.TabIndex = 8
+        Me.Button170.TabIndex = 14
         Me.Button170.Text = "CALC CG"
         '
         'emptyWT
         '
-        Me.emptyWT.Location = New System.Drawing.Point(164, 38)
+        Me.emptyWT.Location = New System.Drawing.Point(904, 32)
         Me.emptyWT.Name = "emptyWT"
         Me.emptyWT.Size = New System.Drawing.Size(150, 20)
-        Me.emptyWT.TabIndex = 9
+        Me.emptyWT.TabIndex = 15
         Me.emptyWT.Text = "---"
         '
         'armEmpty
         '
-        Me.armEmpty.Location = New System.Drawing.Point(322, 38)
+        Me.armEmpty.Location = New System.Drawing.Point(1062, 32)
         Me.armEmpty.Name = "armEmpty"
         Me.armEmpty.Size = New System.Drawing.Size(110, 20)
-        Me.armEmpty.TabIndex = 10
+        Me.armEmpty.TabIndex = 16
         '
         'momEmpty
         '
-        Me.momEmpty.Location = New System.Drawing.Point(440, 38)
+        Me.momEmpty.Location = New System.Drawing.Point(6, 64)
         Me.momEmpty.Name = "momEmpty"
         Me.momEmpty.Size = New System.Drawing.Size(110, 20)
-        Me.momEmpty.TabIndex = 11
+        Me.momEmpty.TabIndex = 17
         '
         'FuelWT
         '
-        Me.FuelWT.Location = New System.Drawing.Point(558, 38)
+        Me.FuelWT.Location = New System.Drawing.Point(124, 64)
         Me.FuelWT.Name = "FuelWT"
         Me.FuelWT.Size = New System.Drawing.Size(150, 20)
-        Me.FuelWT.TabIndex = 12
+        Me.FuelWT.TabIndex = 18
         Me.FuelWT.Text = "---"
         '
         'armFuel
         '
-        Me.armFuel.Location = New System.Drawing.Point(716, 38)
+        Me.armFuel.Location = New System.Drawing.Point(282, 64)
         Me.armFuel.Name = "armFuel"
         Me.armFuel.Size = New System.Drawing.Size(110, 20)
-        Me.armFuel.TabIndex = 13
+        Me.armFuel.TabIndex = 19
         '
         'momFuel
         '
-        Me.momFuel.Location = New System.Drawing.Point(834, 38)
+        Me.momFuel.Location = New System.Drawing.Point(400, 64)
         Me.momFuel.Name = "momFuel"
         Me.momFuel.Size = New System.Drawing.Size(110, 20)
-        Me.momFuel.TabIndex = 14
+        Me.momFuel.TabIndex = 20
         '
         'Label308
         '
-        Me.Label308.Location = New System.Drawing.Point(952, 38)
+        Me.Label308.Location = New System.Drawing.Point(518, 64)
         Me.Label308.Name = "Label308"
         Me.Label308.Size = New System.Drawing.Size(150, 20)
-        Me.Label308.TabIndex = 15
+        Me.Label308.TabIndex = 21
         Me.Label308.Text = "---"
         '
         'lblSTNwtSET18
         '
-        Me.lblSTNwtSET18.Location = New System.Drawing.Point(6, 70)
+        Me.lblSTNwtSET18.Location = New System.Drawing.Point(676, 64)
         Me.lblSTNwtSET18.Name = "lblSTNwtSET18"
         Me.lblSTNwtSET18.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET18.TabIndex = 16
+        Me.lblSTNwtSET18.TabIndex = 22
         '
         'lblSTNwtSET17
         '
-        Me.lblSTNwtSET17.Location = New System.Drawing.Point(124, 70)
+        Me.lblSTNwtSET17.Location = New System.Drawing.Point(794, 64)
         Me.lblSTNwtSET17.Name = "lblSTNwtSET17"
         Me.lblSTNwtSET17.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET17.TabIndex = 17
+        Me.lblSTNwtSET17.TabIndex = 23
         '
         'lblSTNwtSET16
         '
-        Me.lblSTNwtSET16.Location = New System.Drawing.Point(242, 70)
+        Me.lblSTNwtSET16.Location = New System.Drawing.Point(912, 64)
         Me.lblSTNwtSET16.Name = "lblSTNwtSET16"
         Me.lblSTNwtSET16.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET16.TabIndex = 18
+        Me.lblSTNwtSET16.TabIndex = 24
         '
         'lblSTNwtSET15
         '
-        Me.lblSTNwtSET15.Location = New System.Drawing.Point(360, 70)
+        Me.lblSTNwtSET15.Location = New System.Drawing.Point(1030, 64)
         Me.lblSTNwtSET15.Name = "lblSTNwtSET15"
         Me.lblSTNwtSET15.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET15.TabIndex = 19
+        Me.lblSTNwtSET15.TabIndex = 25
         '
         'lblSTNwtSET14
         '
-        Me.lblSTNwtSET14.Location = New System.Drawing.Point(478, 70)
+        Me.lblSTNwtSET14.Location = New System.Drawing.Point(6, 90)
         Me.lblSTNwtSET14.Name = "lblSTNwtSET14"
         Me.lblSTNwtSET14.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET14.TabIndex = 20
+        Me.lblSTNwtSET14.TabIndex = 26
         '
         'lblSTNwtSET13
         '
-        Me.lblSTNwtSET13.Location = New System.Drawing.Point(596, 70)
+        Me.lblSTNwtSET13.Location = New System.Drawing.Point(124, 90)
         Me.lblSTNwtSET13.Name = "lblSTNwtSET13"
         Me.lblSTNwtSET13.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET13.TabIndex = 21
+        Me.lblSTNwtSET13.TabIndex = 27
         '
         'lblSTNwtSET12
         '
-        Me.lblSTNwtSET12.Location = New System.Drawing.Point(714, 70)
+        Me.lblSTNwtSET12.Location = New System.Drawing.Point(242, 90)
         Me.lblSTNwtSET12.Name = "lblSTNwtSET12"
         Me.lblSTNwtSET12.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET12.TabIndex = 22
+        Me.lblSTNwtSET12.TabIndex = 28
         '
         'lblSTNwtSET11
         '
-        Me.lblSTNwtSET11.Location = New System.Drawing.Point(832, 70)
+        Me.lblSTNwtSET11.Location = New System.Drawing.Point(360, 90)
         Me.lblSTNwtSET11.Name = "lblSTNwtSET11"
         Me.lblSTNwtSET11.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET11.TabIndex = 23
+        Me.lblSTNwtSET11.TabIndex = 29
         '
         'lblSTNwtSET10
         '
-        Me.lblSTNwtSET10.Location = New System.Drawing.Point(950, 70)
+        Me.lblSTNwtSET10.Location = New System.Drawing.Point(478, 90)
         Me.lblSTNwtSET10.Name = "lblSTNwtSET10"
         Me.lblSTNwtSET10.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET10.TabIndex = 24
+        Me.lblSTNwtSET10.TabIndex = 30
         '
         'lblSTNwtSET9
         '
-        Me.lblSTNwtSET9.Location = New System.Drawing.Point(1068, 70)
+        Me.lblSTNwtSET9.Location = New System.Drawing.Point(596, 90)
         Me.lblSTNwtSET9.Name = "lblSTNwtSET9"
         Me.lblSTNwtSET9.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET9.TabIndex = 25
+        Me.lblSTNwtSET9.TabIndex = 31
         '
         'lblSTNwtSET8
         '
-        Me.lblSTNwtSET8.Location = New System.Drawing.Point(6, 96)
+        Me.lblSTNwtSET8.Location = New System.Drawing.Point(714, 90)
         Me.lblSTNwtSET8.Name = "lblSTNwtSET8"
         Me.lblSTNwtSET8.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET8.TabIndex = 26
+        Me.lblSTNwtSET8.TabIndex = 32
         '
         'lblSTNwtSET7
         '
-        Me.lblSTNwtSET7.Location = New System.Drawing.Point(124, 96)
+        Me.lblSTNwtSET7.Location = New System.Drawing.Point(832, 90)
         Me.lblSTNwtSET7.Name = "lblSTNwtSET7"
         Me.lblSTNwtSET7.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET7.TabIndex = 27
+        Me.lblSTNwtSET7.TabIndex = 33
         '
         'lblSTNwtSET6
         '
-        Me.lblSTNwtSET6.Location = New System.Drawing.Point(242, 96)
+        Me.lblSTNwtSET6.Location = New System.Drawing.Point(950, 90)
         Me.lblSTNwtSET6.Name = "lblSTNwtSET6"
         Me.lblSTNwtSET6.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET6.TabIndex = 28
+        Me.lblSTNwtSET6.TabIndex = 34
         '
         'lblSTNwtSET5
         '
-        Me.lblSTNwtSET5.Location = New System.Drawing.Point(360, 96)
+        Me.lblSTNwtSET5.Location = New System.Drawing.Point(1068, 90)
         Me.lblSTNwtSET5.Name = "lblSTNwtSET5"
         Me.lblSTNwtSET5.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET5.TabIndex = 29
+        Me.lblSTNwtSET5.TabIndex = 35
         '
         'lblSTNwtSET4
         '
-        Me.lblSTNwtSET4.Location = New System.Drawing.Point(478, 96)
+        Me.lblSTNwtSET4.Location = New System.Drawing.Point(6, 116)
         Me.lblSTNwtSET4.Name = "lblSTNwtSET4"
         Me.lblSTNwtSET4.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET4.TabIndex = 30
+        Me.lblSTNwtSET4.TabIndex = 36
         '
         'lblSTNwtSET3
         '
-        Me.lblSTNwtSET3.Location = New System.Drawing.Point(596, 96)
+        Me.lblSTNwtSET3.Location = New System.Drawing.Point(124, 116)
         Me.lblSTNwtSET3.Name = "lblSTNwtSET3"
         Me.lblSTNwtSET3.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET3.TabIndex = 31
+        Me.lblSTNwtSET3.TabIndex = 37
         '
         'lblSTNwtSET2
         '
-        Me.lblSTNwtSET2.Location = New System.Drawing.Point(714, 96)
+        Me.lblSTNwtSET2.Location = New System.Drawing.Point(242, 116)
         Me.lblSTNwtSET2.Name = "lblSTNwtSET2"
         Me.lblSTNwtSET2.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET2.TabIndex = 32
+        Me.lblSTNwtSET2.TabIndex = 38
         '
         'arm18
         '
-        Me.arm18.Location = New System.Drawing.Point(832, 96)
+        Me.arm18.Location = New System.Drawing.Point(360, 116)
         Me.arm18.Name = "arm18"
         Me.arm18.Size = New System.Drawing.Size(110, 20)
-        Me.arm18.TabIndex = 33
+        Me.arm18.TabIndex = 39
         '
         'arm17
         '
-        Me.arm17.Location = New System.Drawing.Point(950, 96)
+        Me.arm17.Location = New System.Drawing.Point(478, 116)
         Me.arm17.Name = "arm17"
         Me.arm17.Size = New System.Drawing.Size(110, 20)
-        Me.arm17.TabIndex = 34
+        Me.arm17.TabIndex = 40
         '
         'arm16
         '
-        Me.arm16.Location = New System.Drawing.Point(1068, 96)
+        Me.arm16.Location = New System.Drawing.Point(596, 116)
         Me.arm16.Name = "arm16"
         Me.arm16.Size = New System.Drawing.Size(110, 20)
-        Me.arm16.TabIndex = 35
+        Me.arm16.TabIndex = 41
         '
         'arm15
         '
-        Me.arm15.Location = New System.Drawing.Point(6, 122)
+        Me.arm15.Location = New System.Drawing.Point(714, 116)
         Me.arm15.Name = "arm15"
         Me.arm15.Size = New System.Drawing.Size(110, 20)
-        Me.arm15.TabIndex = 36
+        Me.arm15.TabIndex = 42
         '
         'arm14
         '
-        Me.arm14.Location = New System.Drawing.Point(124, 122)
+        Me.arm14.Location = New System.Drawing.Point(832, 116)
         Me.arm14.Name = "arm14"
         Me.arm14.Size = New System.Drawing.Size(110, 20)
-        Me.arm14.TabIndex = 37
+        Me.arm14.TabIndex = 43
         '
         'arm13
         '
-        Me.arm13.Location = New System.Drawing.Point(242, 122)
+        Me.arm13.Location = New System.Drawing.Point(950, 116)
         Me.arm13.Name = "arm13"
         Me.arm13.Size = New System.Drawing.Size(110, 20)
-        Me.arm13.TabIndex = 38
+        Me.arm13.TabIndex = 44
         '
         'arm12
         '
-        Me.arm12.Location = New System.Drawing.Point(360, 122)
+        Me.arm12.Location = New System.Drawing.Point(1068, 116)
         Me.arm12.Name = "arm12"
         Me.arm12.Size = New System.Drawing.Size(110, 20)
-        Me.arm12.TabIndex = 39
+        Me.arm12.TabIndex = 45
         '
         'arm11
         '
-        Me.arm11.Location = New System.Drawing.Point(478, 122)
+        Me.arm11.Location = New System.Drawing.Point(6, 142)
         Me.arm11.Name = "arm11"
         Me.arm11.Size = New System.Drawing.Size(110, 20)
-        Me.arm11.TabIndex = 40
+        Me.arm11.TabIndex = 46
         '
         'arm10
         '
-        Me.arm10.Location = New System.Drawing.Point(596, 122)
+        Me.arm10.Location = New System.Drawing.Point(124, 142)
         Me.arm10.Name = "arm10"
         Me.arm10.Size = New System.Drawing.Size(110, 20)
-        Me.arm10.TabIndex = 41
+        Me.arm10.TabIndex = 47
         '
         'arm9
         '
-        Me.arm9.Location = New System.Drawing.Point(714, 122)
+        Me.arm9.Location = New System.Drawing.Point(242, 142)
         Me.arm9.Name = "arm9"
         Me.arm9.Size = New System.Drawing.Size(110, 20)
-        Me.arm9.TabIndex = 42
+        Me.arm9.TabIndex = 48
         '
         'arm8
         '
-        Me.arm8.Location = New System.Drawing.Point(832, 122)
+        Me.arm8.Location = New System.Drawing.Point(360, 142)
         Me.arm8.Name = "arm8"
         Me.arm8.Size = New System.Drawing.Size(110, 20)
-        Me.arm8.TabIndex = 43
+        Me.arm8.TabIndex = 49
         '
         'arm7
         '
-        Me.arm7.Location = New System.Drawing.Point(950, 122)
+        Me.arm7.Location = New System.Drawing.Point(478, 142)
         Me.arm7.Name = "arm7"
         Me.arm7.Size = New System.Drawing.Size(110, 20)
-        Me.arm7.TabIndex = 44
+        Me.arm7.TabIndex = 50
         '
         'arm6
         '
-        Me.arm6.Location = New System.Drawing.Point(1068, 122)
+        Me.arm6.Location = New System.Drawing.Point(596, 142)
         Me.arm6.Name = "arm6"
         Me.arm6.Size = New System.Drawing.Size(110, 20)
-        Me.arm6.TabIndex = 45
+        Me.arm6.TabIndex = 51
         '
         'arm5
         '
-        Me.arm5.Location = New System.Drawing.Point(6, 148)
+        Me.arm5.Location = New System.Drawing.Point(714, 142)
         Me.arm5.Name = "arm5"
         Me.arm5.Size = New System.Drawing.Size(110, 20)
-        Me.arm5.TabIndex = 46
+        Me.arm5.TabIndex = 52
         '
         'arm4
         '
-        Me.arm4.Location = New System.Drawing.Point(124, 148)
+        Me.arm4.Location = New System.Drawing.Point(832, 142)
         Me.arm4.Name = "arm4"
         Me.arm4.Size = New System.Drawing.Size(110, 20)
-        Me.arm4.TabIndex = 47
+        Me.arm4.TabIndex = 53
         '
         'arm3
         '
-        Me.arm3.Location = New System.Drawing.Point(242, 148)
+        Me.arm3.Location = New System.Drawing.Point(950, 142)
         Me.arm3.Name = "arm3"
         Me.arm3.Size = New System.Drawing.Size(110, 20)
-        Me.arm3.TabIndex = 48
+        Me.arm3.TabIndex = 54
         '
         'arm2
         '
-        Me.arm2.Location = New System.Drawing.Point(360, 148)
+        Me.arm2.Location = New System.Drawing.Point(1068, 142)
         Me.arm2.Name = "arm2"
         Me.arm2.Size = New System.Drawing.Size(110, 20)
-        Me.arm2.TabIndex = 49
-        '
-        'Label304
-        '
-        Me.Label304.Location = New System.Drawing.Point(478, 148)
-        Me.Label304.Name = "Label304"
-        Me.Label304.Size = New System.Drawing.Size(150, 20)
-        Me.Label304.TabIndex = 50
-        Me.Label304.Text = "---"
-        '
-        'Label302
-        '
-        Me.Label302.Location = New System.Drawing.Point(636, 148)
-        Me.Label302.Name = "Label302"
-        Me.Label302.Size = New System.Drawing.Size(150, 20)
-        Me.Label302.TabIndex = 51
-        Me.Label302.Text = "---"
-        '
-        'Label306
-        '
-        Me.Label306.Location = New System.Drawing.Point(794, 148)
-        Me.Label306.Name = "Label306"
-        Me.Label306.Size = New System.Drawing.Size(150, 20)
-        Me.Label306.TabIndex = 52
-        Me.Label306.Text = "---"
+        Me.arm2.TabIndex = 55
         '
         'mom18
         '
-        Me.mom18.Location = New System.Drawing.Point(952, 148)
+        Me.mom18.Location = New System.Drawing.Point(6, 168)
         Me.mom18.Name = "mom18"
         Me.mom18.Size = New System.Drawing.Size(110, 20)
-        Me.mom18.TabIndex = 53
+        Me.mom18.TabIndex = 56
         '
         'mom17
         '
-        Me.mom17.Location = New System.Drawing.Point(1070, 148)
+        Me.mom17.Location = New System.Drawing.Point(124, 168)
         Me.mom17.Name = "mom17"
         Me.mom17.Size = New System.Drawing.Size(110, 20)
-        Me.mom17.TabIndex = 54
+        Me.mom17.TabIndex = 57
         '
         'mom16
         '
-        Me.mom16.Location = New System.Drawing.Point(6, 174)
+        Me.mom16.Location = New System.Drawing.Point(242, 168)
         Me.mom16.Name = "mom16"
         Me.mom16.Size = New System.Drawing.Size(110, 20)
-        Me.mom16.TabIndex = 55
+        Me.mom16.TabIndex = 58
         '
         'mom15
         '
-        Me.mom15.Location = New System.Drawing.Point(124, 174)
+        Me.mom15.Location = New System.Drawing.Point(360, 168)
         Me.mom15.Name = "mom15"
         Me.mom15.Size = New System.Drawing.Size(110, 20)
-        Me.mom15.TabIndex = 56
+        Me.mom15.TabIndex = 59
         '
         'Label309
         '
-        Me.Label309.Location = New System.Drawing.Point(242, 174)
+        Me.Label309.Location = New System.Drawing.Point(478, 168)
         Me.Label309.Name = "Label309"
         Me.Label309.Size = New System.Drawing.Size(150, 20)
-        Me.Label309.TabIndex = 57
+        Me.Label309.TabIndex = 60
         Me.Label309.Text = "---"
         '
         'Label307
         '
-        Me.Label307.Location = New System.Drawing.Point(400, 174)
+        Me.Label307.Location = New System.Drawing.Point(636, 168)
         Me.Label307.Name = "Label307"
         Me.Label307.Size = New System.Drawing.Size(150, 20)
-        Me.Label307.TabIndex = 58
+        Me.Label307.TabIndex = 61
         Me.Label307.Text = "---"
         '
         'Label310
         '
-        Me.Label310.Location = New System.Drawing.Point(558, 174)
+        Me.Label310.Location = New System.Drawing.Point(794, 168)
         Me.Label310.Name = "Label310"
         Me.Label310.Size = New System.Drawing.Size(150, 20)
-        Me.Label310.TabIndex = 59
+        Me.Label310.TabIndex = 62
         Me.Label310.Text = "---"
-        '
-        'Label303
-        '
-        Me.Label303.Location = New System.Drawing.Point(716, 174)
-        Me.Label303.Name = "Label303"
-        Me.Label303.Size = New System.Drawing.Size(150, 20)
-        Me.Label303.TabIndex = 60
-        Me.Label303.Text = "---"
-        '
-        'lblSTN20
-        '
-        Me.lblSTN20.Location = New System.Drawing.Point(874, 174)
-        Me.lblSTN20.Name = "lblSTN20"
-        Me.lblSTN20.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN20.TabIndex = 61
-        Me.lblSTN20.Text = "---"
-        '
-        'lblSTN19
-        '
-        Me.lblSTN19.Location = New System.Drawing.Point(1032, 174)
-        Me.lblSTN19.Name = "lblSTN19"
-        Me.lblSTN19.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN19.TabIndex = 62
-        Me.lblSTN19.Text = "---"
         '
         'lblSTNwt18
         '
-        Me.lblSTNwt18.Location = New System.Drawing.Point(6, 200)
+        Me.lblSTNwt18.Location = New System.Drawing.Point(952, 168)
         Me.lblSTNwt18.Name = "lblSTNwt18"
         Me.lblSTNwt18.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt18.TabIndex = 63
@@ -10905,7 +11179,7 @@ Partial Class Main
         '
         'lblSTN18
         '
-        Me.lblSTN18.Location = New System.Drawing.Point(164, 200)
+        Me.lblSTN18.Location = New System.Drawing.Point(6, 194)
         Me.lblSTN18.Name = "lblSTN18"
         Me.lblSTN18.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN18.TabIndex = 64
@@ -10913,7 +11187,7 @@ Partial Class Main
         '
         'lblSTNwt17
         '
-        Me.lblSTNwt17.Location = New System.Drawing.Point(322, 200)
+        Me.lblSTNwt17.Location = New System.Drawing.Point(164, 194)
         Me.lblSTNwt17.Name = "lblSTNwt17"
         Me.lblSTNwt17.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt17.TabIndex = 65
@@ -10922,11 +11196,17 @@ Partial Class Main
         'TabPage15
         '
         Me.TabPage15.Controls.Add(Me.txtPLstations)
+        Me.TabPage15.Controls.Add(Me.Label304)
         Me.TabPage15.Controls.Add(Me.loadunits)
+        Me.TabPage15.Controls.Add(Me.Label302)
         Me.TabPage15.Controls.Add(Me.lblSTN1)
+        Me.TabPage15.Controls.Add(Me.Label306)
         Me.TabPage15.Controls.Add(Me.lblSTNwt1)
+        Me.TabPage15.Controls.Add(Me.Label303)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET1)
+        Me.TabPage15.Controls.Add(Me.lblSTN20)
         Me.TabPage15.Controls.Add(Me.arm1)
+        Me.TabPage15.Controls.Add(Me.lblSTN19)
         Me.TabPage15.Controls.Add(Me.mom1)
         Me.TabPage15.Controls.Add(Me.Button169)
         Me.TabPage15.Controls.Add(Me.Button170)
@@ -10971,9 +11251,6 @@ Partial Class Main
         Me.TabPage15.Controls.Add(Me.arm4)
         Me.TabPage15.Controls.Add(Me.arm3)
         Me.TabPage15.Controls.Add(Me.arm2)
-        Me.TabPage15.Controls.Add(Me.Label304)
-        Me.TabPage15.Controls.Add(Me.Label302)
-        Me.TabPage15.Controls.Add(Me.Label306)
         Me.TabPage15.Controls.Add(Me.mom18)
         Me.TabPage15.Controls.Add(Me.mom17)
         Me.TabPage15.Controls.Add(Me.mom16)
@@ -10981,9 +11258,6 @@ Partial Class Main
         Me.TabPage15.Controls.Add(Me.Label309)
         Me.TabPage15.Controls.Add(Me.Label307)
         Me.TabPage15.Controls.Add(Me.Label310)
-        Me.TabPage15.Controls.Add(Me.Label303)
-        Me.TabPage15.Controls.Add(Me.lblSTN20)
-        Me.TabPage15.Controls.Add(Me.lblSTN19)
         Me.TabPage15.Controls.Add(Me.lblSTNwt18)
         Me.TabPage15.Controls.Add(Me.lblSTN18)
         Me.TabPage15.Controls.Add(Me.lblSTNwt17)
@@ -11001,34 +11275,11 @@ Partial Class Main
         Me.TabControl2.Controls.Add(Me.TabPage10)
         Me.TabControl2.Controls.Add(Me.TabPage15)
         Me.TabControl2.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl2.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl2.Location = New System.Drawing.Point(6, 32)
         Me.TabControl2.Name = "TabControl2"
         Me.TabControl2.Size = New System.Drawing.Size(1216, 398)
-        Me.TabControl2.TabIndex = 4
-        '
-        'Label276
-        '
-        Me.Label276.Location = New System.Drawing.Point(6, 436)
-        Me.Label276.Name = "Label276"
-        Me.Label276.Size = New System.Drawing.Size(150, 20)
-        Me.Label276.TabIndex = 5
-        Me.Label276.Text = "---"
-        '
-        'Label275
-        '
-        Me.Label275.Location = New System.Drawing.Point(164, 436)
-        Me.Label275.Name = "Label275"
-        Me.Label275.Size = New System.Drawing.Size(150, 20)
-        Me.Label275.TabIndex = 6
-        Me.Label275.Text = "---"
-        '
-        'Label274
-        '
-        Me.Label274.Location = New System.Drawing.Point(322, 436)
-        Me.Label274.Name = "Label274"
-        Me.Label274.Size = New System.Drawing.Size(150, 20)
-        Me.Label274.TabIndex = 7
-        Me.Label274.Text = "---"
+        Me.TabControl2.TabIndex = 5
         '
         'FUELLOAD
         '
@@ -11036,10 +11287,8 @@ Partial Class Main
         Me.FUELLOAD.Controls.Add(Me.RadioButton15)
         Me.FUELLOAD.Controls.Add(Me.RadioButton16)
         Me.FUELLOAD.Controls.Add(Me.TextBox55)
-        Me.FUELLOAD.Controls.Add(Me.TabControl2)
         Me.FUELLOAD.Controls.Add(Me.Label276)
-        Me.FUELLOAD.Controls.Add(Me.Label275)
-        Me.FUELLOAD.Controls.Add(Me.Label274)
+        Me.FUELLOAD.Controls.Add(Me.TabControl2)
         Me.FUELLOAD.AutoScroll = True
         Me.FUELLOAD.Location = New System.Drawing.Point(4, 22)
         Me.FUELLOAD.Name = "FUELLOAD"
@@ -11054,190 +11303,213 @@ Partial Class Main
         Me.lblDATA.TabIndex = 0
         Me.lblDATA.Text = "No data available."
         '
+        'Label86
+        '
+        Me.Label86.Location = New System.Drawing.Point(164, 9)
+        Me.Label86.Name = "Label86"
+        Me.Label86.Size = New System.Drawing.Size(110, 20)
+        Me.Label86.TabIndex = 1
+        Me.Label86.Text = "logtime"
+        '
         'lbllogtime
         '
-        Me.lbllogtime.Location = New System.Drawing.Point(164, 6)
+        Me.lbllogtime.Location = New System.Drawing.Point(278, 6)
         Me.lbllogtime.Name = "lbllogtime"
         Me.lbllogtime.Size = New System.Drawing.Size(150, 20)
-        Me.lbllogtime.TabIndex = 1
+        Me.lbllogtime.TabIndex = 2
         Me.lbllogtime.Text = "00:00:00"
+        '
+        'Label97
+        '
+        Me.Label97.Location = New System.Drawing.Point(436, 9)
+        Me.Label97.Name = "Label97"
+        Me.Label97.Size = New System.Drawing.Size(110, 20)
+        Me.Label97.TabIndex = 3
+        Me.Label97.Text = "DATANAME"
         '
         'txtDATANAME
         '
-        Me.txtDATANAME.Location = New System.Drawing.Point(322, 6)
+        Me.txtDATANAME.Location = New System.Drawing.Point(550, 6)
         Me.txtDATANAME.Name = "txtDATANAME"
         Me.txtDATANAME.Size = New System.Drawing.Size(110, 20)
-        Me.txtDATANAME.TabIndex = 2
+        Me.txtDATANAME.TabIndex = 4
+        '
+        'Label99
+        '
+        Me.Label99.Location = New System.Drawing.Point(668, 9)
+        Me.Label99.Name = "Label99"
+        Me.Label99.Size = New System.Drawing.Size(110, 20)
+        Me.Label99.TabIndex = 5
+        Me.Label99.Text = "DATE"
         '
         'txtDATE
         '
-        Me.txtDATE.Location = New System.Drawing.Point(440, 6)
+        Me.txtDATE.Location = New System.Drawing.Point(782, 6)
         Me.txtDATE.Name = "txtDATE"
         Me.txtDATE.Size = New System.Drawing.Size(110, 20)
-        Me.txtDATE.TabIndex = 3
+        Me.txtDATE.TabIndex = 6
         '
         'Button26
         '
         Me.Button26.Enabled = False
-        Me.Button26.Location = New System.Drawing.Point(558, 6)
+        Me.Button26.Location = New System.Drawing.Point(900, 6)
         Me.Button26.Name = "Button26"
         Me.Button26.Size = New System.Drawing.Size(150, 26)
-        Me.Button26.TabIndex = 4
+        Me.Button26.TabIndex = 7
         Me.Button26.Text = "START LOG"
         '
         'Button25
         '
         Me.Button25.Enabled = False
-        Me.Button25.Location = New System.Drawing.Point(716, 6)
+        Me.Button25.Location = New System.Drawing.Point(1058, 6)
         Me.Button25.Name = "Button25"
         Me.Button25.Size = New System.Drawing.Size(150, 26)
-        Me.Button25.TabIndex = 5
+        Me.Button25.TabIndex = 8
         Me.Button25.Text = "STOP LOG"
         '
         'Button29
         '
-        Me.Button29.Location = New System.Drawing.Point(874, 6)
+        Me.Button29.Location = New System.Drawing.Point(6, 38)
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New System.Drawing.Size(150, 26)
-        Me.Button29.TabIndex = 6
+        Me.Button29.TabIndex = 9
         Me.Button29.Text = "LOAD DATA"
         '
         'Button28
         '
-        Me.Button28.Location = New System.Drawing.Point(1032, 6)
+        Me.Button28.Location = New System.Drawing.Point(164, 38)
         Me.Button28.Name = "Button28"
         Me.Button28.Size = New System.Drawing.Size(150, 26)
-        Me.Button28.TabIndex = 7
+        Me.Button28.TabIndex = 10
         Me.Button28.Text = "SAVE DATA"
         '
         'Button27
         '
-        Me.Button27.Location = New System.Drawing.Point(6, 38)
+        Me.Button27.Location = New System.Drawing.Point(322, 38)
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(150, 26)
-        Me.Button27.TabIndex = 8
+        Me.Button27.TabIndex = 11
         Me.Button27.Text = "PLOT (TIME)"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(164, 38)
+        Me.Button6.Location = New System.Drawing.Point(480, 38)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(150, 26)
-        Me.Button6.TabIndex = 9
-        Me.Button6.Text = "REPLAY ON/OFF"
+        Me.Button6.TabIndex = 12
+        Me.Button6.Text = "PLOT (DISTANCE)"
         '
         'Button30
         '
-        Me.Button30.Location = New System.Drawing.Point(322, 38)
+        Me.Button30.Location = New System.Drawing.Point(638, 38)
         Me.Button30.Name = "Button30"
         Me.Button30.Size = New System.Drawing.Size(150, 26)
-        Me.Button30.TabIndex = 10
-        Me.Button30.Text = "PLOT 2"
+        Me.Button30.TabIndex = 13
+        Me.Button30.Text = "PLOT (ONE PANE)"
         '
         'Button113
         '
-        Me.Button113.Location = New System.Drawing.Point(480, 38)
+        Me.Button113.Location = New System.Drawing.Point(796, 38)
         Me.Button113.Name = "Button113"
         Me.Button113.Size = New System.Drawing.Size(150, 26)
-        Me.Button113.TabIndex = 11
-        Me.Button113.Text = "PLOT (FORM 5)"
+        Me.Button113.TabIndex = 14
+        Me.Button113.Text = "LIVE PLOT"
         '
         'Button114
         '
-        Me.Button114.Location = New System.Drawing.Point(638, 38)
+        Me.Button114.Location = New System.Drawing.Point(954, 38)
         Me.Button114.Name = "Button114"
         Me.Button114.Size = New System.Drawing.Size(150, 26)
-        Me.Button114.TabIndex = 12
-        Me.Button114.Text = "PLOT VS TIME"
+        Me.Button114.TabIndex = 15
+        Me.Button114.Text = "LIVE ALT PLOT (TIME)"
         '
         'Button115
         '
-        Me.Button115.Location = New System.Drawing.Point(796, 38)
+        Me.Button115.Location = New System.Drawing.Point(6, 70)
         Me.Button115.Name = "Button115"
         Me.Button115.Size = New System.Drawing.Size(150, 26)
-        Me.Button115.TabIndex = 13
-        Me.Button115.Text = "PLOT VS DISTANCE"
+        Me.Button115.TabIndex = 16
+        Me.Button115.Text = "LIVE ALT PLOT (DIST)"
         '
         'Button117
         '
-        Me.Button117.Location = New System.Drawing.Point(954, 38)
+        Me.Button117.Location = New System.Drawing.Point(164, 70)
         Me.Button117.Name = "Button117"
         Me.Button117.Size = New System.Drawing.Size(150, 26)
-        Me.Button117.TabIndex = 14
+        Me.Button117.TabIndex = 17
         Me.Button117.Text = "EXPORT KML"
         '
         'PictureBox34
         '
-        Me.PictureBox34.Location = New System.Drawing.Point(1112, 38)
+        Me.PictureBox34.Location = New System.Drawing.Point(322, 70)
         Me.PictureBox34.Name = "PictureBox34"
         Me.PictureBox34.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox34.TabIndex = 15
+        Me.PictureBox34.TabIndex = 18
         '
         'Button171
         '
-        Me.Button171.Location = New System.Drawing.Point(6, 92)
+        Me.Button171.Location = New System.Drawing.Point(378, 70)
         Me.Button171.Name = "Button171"
         Me.Button171.Size = New System.Drawing.Size(150, 26)
-        Me.Button171.TabIndex = 16
+        Me.Button171.TabIndex = 19
         Me.Button171.Text = "FLIGHT DATA RECORDER"
         '
         'Button172
         '
-        Me.Button172.Location = New System.Drawing.Point(164, 92)
+        Me.Button172.Location = New System.Drawing.Point(536, 70)
         Me.Button172.Name = "Button172"
         Me.Button172.Size = New System.Drawing.Size(150, 26)
-        Me.Button172.TabIndex = 17
+        Me.Button172.TabIndex = 20
         Me.Button172.Text = "RWY REFERENCE"
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(322, 92)
+        Me.PictureBox9.Location = New System.Drawing.Point(694, 70)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox9.TabIndex = 18
+        Me.PictureBox9.TabIndex = 21
         '
         'PictureBox10
         '
-        Me.PictureBox10.Location = New System.Drawing.Point(378, 92)
+        Me.PictureBox10.Location = New System.Drawing.Point(750, 70)
         Me.PictureBox10.Name = "PictureBox10"
         Me.PictureBox10.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox10.TabIndex = 19
+        Me.PictureBox10.TabIndex = 22
         '
         'cbWARNSOUND
         '
-        Me.cbWARNSOUND.Location = New System.Drawing.Point(434, 92)
+        Me.cbWARNSOUND.Location = New System.Drawing.Point(806, 70)
         Me.cbWARNSOUND.Name = "cbWARNSOUND"
         Me.cbWARNSOUND.Size = New System.Drawing.Size(190, 20)
-        Me.cbWARNSOUND.TabIndex = 20
+        Me.cbWARNSOUND.TabIndex = 23
         Me.cbWARNSOUND.Text = "WARNING SOUND"
         '
         'clbVARS
         '
         Me.clbVARS.Items.AddRange(New Object() {"IAS", "TAS", "GS", "VS", "ALT", "AGL", "PITCH", "BANK", "TRUE HDG", "MAG HDG", "STALL SPEED", "ENG1 N1", "ENG2 N1", "ELEV TRIM", "LATITUDE", "LONGITUDE", "DIST TO THR (NM)", "G FORCE", "ENG1 N2", "ENG2 N2", "FULL FLAP STALL", "CLEAN STALL", "ENG1 RPM", "ENG2 RPM", "ENG1 MANIFOLD", "ENG2 MANIFOLD"})
         Me.clbVARS.CheckOnClick = True
-        Me.clbVARS.Location = New System.Drawing.Point(632, 92)
+        Me.clbVARS.Location = New System.Drawing.Point(1004, 70)
         Me.clbVARS.Name = "clbVARS"
         Me.clbVARS.Size = New System.Drawing.Size(200, 400)
-        Me.clbVARS.TabIndex = 21
+        Me.clbVARS.TabIndex = 24
         '
         'Button34
         '
-        Me.Button34.Location = New System.Drawing.Point(840, 92)
+        Me.Button34.Location = New System.Drawing.Point(6, 476)
         Me.Button34.Name = "Button34"
         Me.Button34.Size = New System.Drawing.Size(150, 26)
-        Me.Button34.TabIndex = 22
+        Me.Button34.TabIndex = 25
         Me.Button34.Text = "ALL / NONE"
         '
         'lbWARNINGS
         '
-        Me.lbWARNINGS.Location = New System.Drawing.Point(6, 498)
+        Me.lbWARNINGS.Location = New System.Drawing.Point(164, 476)
         Me.lbWARNINGS.Name = "lbWARNINGS"
         Me.lbWARNINGS.Size = New System.Drawing.Size(600, 220)
-        Me.lbWARNINGS.TabIndex = 23
+        Me.lbWARNINGS.TabIndex = 26
         '
         'playbtn
         '
-        Me.playbtn.Enabled = False
         Me.playbtn.Location = New System.Drawing.Point(8, 20)
         Me.playbtn.Name = "playbtn"
         Me.playbtn.Size = New System.Drawing.Size(150, 26)
@@ -11246,7 +11518,7 @@ Partial Class Main
         '
         'pausebtn
         '
-        Me.pausebtn.Enabled = False
+        Me.pausebtn.Visible = False
         Me.pausebtn.Location = New System.Drawing.Point(166, 20)
         Me.pausebtn.Name = "pausebtn"
         Me.pausebtn.Size = New System.Drawing.Size(150, 26)
@@ -11255,94 +11527,90 @@ Partial Class Main
         '
         'Button146
         '
-        Me.Button146.Enabled = False
         Me.Button146.Location = New System.Drawing.Point(324, 20)
         Me.Button146.Name = "Button146"
         Me.Button146.Size = New System.Drawing.Size(150, 26)
         Me.Button146.TabIndex = 2
         Me.Button146.Text = "STOP"
         '
+        'Label258
+        '
+        Me.Label258.Location = New System.Drawing.Point(482, 23)
+        Me.Label258.Name = "Label258"
+        Me.Label258.Size = New System.Drawing.Size(110, 20)
+        Me.Label258.TabIndex = 3
+        Me.Label258.Text = "playback Slide"
+        '
         'playbackSlide
         '
-        Me.playbackSlide.Location = New System.Drawing.Point(8, 52)
+        Me.playbackSlide.Location = New System.Drawing.Point(596, 20)
         Me.playbackSlide.Name = "playbackSlide"
         Me.playbackSlide.Size = New System.Drawing.Size(400, 45)
-        Me.playbackSlide.TabIndex = 3
+        Me.playbackSlide.TabIndex = 4
         '
         'playbackTime
         '
-        Me.playbackTime.Location = New System.Drawing.Point(416, 52)
+        Me.playbackTime.Location = New System.Drawing.Point(8, 71)
         Me.playbackTime.Name = "playbackTime"
         Me.playbackTime.Size = New System.Drawing.Size(150, 20)
-        Me.playbackTime.TabIndex = 4
+        Me.playbackTime.TabIndex = 5
         Me.playbackTime.Text = "00:00:00"
         '
         'Label379
         '
-        Me.Label379.Location = New System.Drawing.Point(574, 52)
+        Me.Label379.Location = New System.Drawing.Point(166, 71)
         Me.Label379.Name = "Label379"
         Me.Label379.Size = New System.Drawing.Size(150, 20)
-        Me.Label379.TabIndex = 5
+        Me.Label379.TabIndex = 6
         Me.Label379.Text = "00:00:00"
         '
         'Button144
         '
-        Me.Button144.Enabled = False
-        Me.Button144.Location = New System.Drawing.Point(8, 103)
+        Me.Button144.Location = New System.Drawing.Point(324, 71)
         Me.Button144.Name = "Button144"
         Me.Button144.Size = New System.Drawing.Size(150, 26)
-        Me.Button144.TabIndex = 6
+        Me.Button144.TabIndex = 7
         Me.Button144.Text = "A (START)"
         '
         'Button143
         '
-        Me.Button143.Enabled = False
-        Me.Button143.Location = New System.Drawing.Point(166, 103)
+        Me.Button143.Location = New System.Drawing.Point(482, 71)
         Me.Button143.Name = "Button143"
         Me.Button143.Size = New System.Drawing.Size(150, 26)
-        Me.Button143.TabIndex = 7
+        Me.Button143.TabIndex = 8
         Me.Button143.Text = "B (END)"
         '
         'Button145
         '
-        Me.Button145.Enabled = False
-        Me.Button145.Location = New System.Drawing.Point(324, 103)
+        Me.Button145.Location = New System.Drawing.Point(640, 71)
         Me.Button145.Name = "Button145"
         Me.Button145.Size = New System.Drawing.Size(150, 26)
-        Me.Button145.TabIndex = 8
+        Me.Button145.TabIndex = 9
         Me.Button145.Text = "POSITION HERE"
         '
         'lblAUDIO
         '
-        Me.lblAUDIO.Location = New System.Drawing.Point(482, 103)
+        Me.lblAUDIO.Location = New System.Drawing.Point(798, 71)
         Me.lblAUDIO.Name = "lblAUDIO"
         Me.lblAUDIO.Size = New System.Drawing.Size(150, 20)
-        Me.lblAUDIO.TabIndex = 9
+        Me.lblAUDIO.TabIndex = 10
         Me.lblAUDIO.Text = "No AUDIO available"
         '
         'AxWindowsMediaPlayer1
         '
         Me.AxWindowsMediaPlayer1.Visible = False
-        Me.AxWindowsMediaPlayer1.Location = New System.Drawing.Point(8, 135)
+        Me.AxWindowsMediaPlayer1.Location = New System.Drawing.Point(8, 103)
         Me.AxWindowsMediaPlayer1.Name = "AxWindowsMediaPlayer1"
         Me.AxWindowsMediaPlayer1.Size = New System.Drawing.Size(300, 45)
-        Me.AxWindowsMediaPlayer1.TabIndex = 10
+        Me.AxWindowsMediaPlayer1.TabIndex = 11
         '
         'CheckBox129
         '
-        Me.CheckBox129.Location = New System.Drawing.Point(316, 135)
+        Me.CheckBox129.Location = New System.Drawing.Point(316, 103)
         Me.CheckBox129.Name = "CheckBox129"
         Me.CheckBox129.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox129.TabIndex = 11
+        Me.CheckBox129.TabIndex = 12
         Me.CheckBox129.Text = "AUDIO WITH PLAYBACK"
-        '
-        'Label258
-        '
-        Me.Label258.Location = New System.Drawing.Point(514, 135)
-        Me.Label258.Name = "Label258"
-        Me.Label258.Size = New System.Drawing.Size(150, 20)
-        Me.Label258.TabIndex = 12
-        Me.Label258.Text = "---"
         '
         'playback
         '
@@ -11350,6 +11618,7 @@ Partial Class Main
         Me.playback.Controls.Add(Me.pausebtn)
         Me.playback.Controls.Add(Me.Button146)
         Me.playback.Controls.Add(Me.playbackSlide)
+        Me.playback.Controls.Add(Me.Label258)
         Me.playback.Controls.Add(Me.playbackTime)
         Me.playback.Controls.Add(Me.Label379)
         Me.playback.Controls.Add(Me.Button144)
@@ -11358,11 +11627,11 @@ Partial Class Main
         Me.playback.Controls.Add(Me.lblAUDIO)
         Me.playback.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.playback.Controls.Add(Me.CheckBox129)
-        Me.playback.Controls.Add(Me.Label258)
-        Me.playback.Location = New System.Drawing.Point(6, 724)
+        Me.playback.Enabled = False
+        Me.playback.Location = New System.Drawing.Point(6, 702)
         Me.playback.Name = "playback"
-        Me.playback.Size = New System.Drawing.Size(732, 188)
-        Me.playback.TabIndex = 24
+        Me.playback.Size = New System.Drawing.Size(1004, 156)
+        Me.playback.TabIndex = 27
         Me.playback.Text = "PLAYBACK"
         '
         'Button123
@@ -11394,57 +11663,65 @@ Partial Class Main
         Me.GroupBox32.Controls.Add(Me.Button123)
         Me.GroupBox32.Controls.Add(Me.CheckBox111)
         Me.GroupBox32.Controls.Add(Me.Button31)
-        Me.GroupBox32.Location = New System.Drawing.Point(746, 724)
+        Me.GroupBox32.Location = New System.Drawing.Point(1018, 702)
         Me.GroupBox32.Name = "GroupBox32"
         Me.GroupBox32.Size = New System.Drawing.Size(206, 112)
-        Me.GroupBox32.TabIndex = 25
+        Me.GroupBox32.TabIndex = 28
         Me.GroupBox32.Text = "PLOTS / GOOGLE EARTH"
+        '
+        'Label327
+        '
+        Me.Label327.Location = New System.Drawing.Point(6, 9)
+        Me.Label327.Name = "Label327"
+        Me.Label327.Size = New System.Drawing.Size(110, 20)
+        Me.Label327.TabIndex = 0
+        Me.Label327.Text = "Text Box 93"
         '
         'TextBox93
         '
-        Me.TextBox93.Location = New System.Drawing.Point(6, 6)
+        Me.TextBox93.Location = New System.Drawing.Point(120, 6)
         Me.TextBox93.Name = "TextBox93"
         Me.TextBox93.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox93.TabIndex = 0
+        Me.TextBox93.TabIndex = 1
         '
         'Button181
         '
-        Me.Button181.Location = New System.Drawing.Point(124, 6)
+        Me.Button181.Location = New System.Drawing.Point(238, 6)
         Me.Button181.Name = "Button181"
         Me.Button181.Size = New System.Drawing.Size(150, 26)
-        Me.Button181.TabIndex = 1
+        Me.Button181.TabIndex = 2
         Me.Button181.Text = "FIND PHASES"
         '
         'Button182
         '
-        Me.Button182.Location = New System.Drawing.Point(282, 6)
+        Me.Button182.Location = New System.Drawing.Point(396, 6)
         Me.Button182.Name = "Button182"
         Me.Button182.Size = New System.Drawing.Size(150, 26)
-        Me.Button182.TabIndex = 2
+        Me.Button182.TabIndex = 3
         Me.Button182.Text = "ALL / NONE"
         '
         'CheckedListBox1
         '
         Me.CheckedListBox1.CheckOnClick = True
-        Me.CheckedListBox1.Location = New System.Drawing.Point(440, 6)
+        Me.CheckedListBox1.Location = New System.Drawing.Point(554, 6)
         Me.CheckedListBox1.Name = "CheckedListBox1"
         Me.CheckedListBox1.Size = New System.Drawing.Size(300, 160)
-        Me.CheckedListBox1.TabIndex = 3
+        Me.CheckedListBox1.TabIndex = 4
         '
         'Label340
         '
-        Me.Label340.Location = New System.Drawing.Point(748, 6)
+        Me.Label340.Location = New System.Drawing.Point(862, 6)
         Me.Label340.Name = "Label340"
         Me.Label340.Size = New System.Drawing.Size(150, 20)
-        Me.Label340.TabIndex = 4
+        Me.Label340.TabIndex = 5
         Me.Label340.Text = "---"
         '
         'Label341
         '
-        Me.Label341.Location = New System.Drawing.Point(906, 6)
+        Me.Label341.Location = New System.Drawing.Point(1020, 6)
         Me.Label341.Name = "Label341"
         Me.Label341.Size = New System.Drawing.Size(150, 20)
-        Me.Label341.TabIndex = 5
+        Me.Label341.TabIndex = 6
         Me.Label341.Text = "---"
         '
         'Label342
@@ -11452,7 +11729,7 @@ Partial Class Main
         Me.Label342.Location = New System.Drawing.Point(6, 172)
         Me.Label342.Name = "Label342"
         Me.Label342.Size = New System.Drawing.Size(150, 20)
-        Me.Label342.TabIndex = 6
+        Me.Label342.TabIndex = 7
         Me.Label342.Text = "---"
         '
         'Label343
@@ -11460,7 +11737,7 @@ Partial Class Main
         Me.Label343.Location = New System.Drawing.Point(164, 172)
         Me.Label343.Name = "Label343"
         Me.Label343.Size = New System.Drawing.Size(150, 20)
-        Me.Label343.TabIndex = 7
+        Me.Label343.TabIndex = 8
         Me.Label343.Text = "---"
         '
         'Label344
@@ -11468,7 +11745,7 @@ Partial Class Main
         Me.Label344.Location = New System.Drawing.Point(322, 172)
         Me.Label344.Name = "Label344"
         Me.Label344.Size = New System.Drawing.Size(150, 20)
-        Me.Label344.TabIndex = 8
+        Me.Label344.TabIndex = 9
         Me.Label344.Text = "---"
         '
         'Label429
@@ -11476,20 +11753,13 @@ Partial Class Main
         Me.Label429.Location = New System.Drawing.Point(480, 172)
         Me.Label429.Name = "Label429"
         Me.Label429.Size = New System.Drawing.Size(150, 20)
-        Me.Label429.TabIndex = 9
+        Me.Label429.TabIndex = 10
         Me.Label429.Text = "---"
-        '
-        'Label327
-        '
-        Me.Label327.Location = New System.Drawing.Point(638, 172)
-        Me.Label327.Name = "Label327"
-        Me.Label327.Size = New System.Drawing.Size(150, 20)
-        Me.Label327.TabIndex = 10
-        Me.Label327.Text = "---"
         '
         'TabPage35
         '
         Me.TabPage35.Controls.Add(Me.TextBox93)
+        Me.TabPage35.Controls.Add(Me.Label327)
         Me.TabPage35.Controls.Add(Me.Button181)
         Me.TabPage35.Controls.Add(Me.Button182)
         Me.TabPage35.Controls.Add(Me.CheckedListBox1)
@@ -11499,7 +11769,6 @@ Partial Class Main
         Me.TabPage35.Controls.Add(Me.Label343)
         Me.TabPage35.Controls.Add(Me.Label344)
         Me.TabPage35.Controls.Add(Me.Label429)
-        Me.TabPage35.Controls.Add(Me.Label327)
         Me.TabPage35.AutoScroll = True
         Me.TabPage35.Location = New System.Drawing.Point(4, 22)
         Me.TabPage35.Name = "TabPage35"
@@ -11507,20 +11776,20 @@ Partial Class Main
         Me.TabPage35.TabIndex = 0
         Me.TabPage35.Text = "TAXI"
         '
-        'TextBox95
-        '
-        Me.TextBox95.Location = New System.Drawing.Point(6, 6)
-        Me.TextBox95.Name = "TextBox95"
-        Me.TextBox95.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox95.TabIndex = 0
-        '
         'Label329
         '
-        Me.Label329.Location = New System.Drawing.Point(124, 6)
+        Me.Label329.Location = New System.Drawing.Point(6, 9)
         Me.Label329.Name = "Label329"
-        Me.Label329.Size = New System.Drawing.Size(150, 20)
-        Me.Label329.TabIndex = 1
-        Me.Label329.Text = "---"
+        Me.Label329.Size = New System.Drawing.Size(110, 20)
+        Me.Label329.TabIndex = 0
+        Me.Label329.Text = "Text Box 95"
+        '
+        'TextBox95
+        '
+        Me.TextBox95.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox95.Name = "TextBox95"
+        Me.TextBox95.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox95.TabIndex = 1
         '
         'TabPage36
         '
@@ -11533,20 +11802,20 @@ Partial Class Main
         Me.TabPage36.TabIndex = 1
         Me.TabPage36.Text = "CLIMB"
         '
-        'TextBox97
-        '
-        Me.TextBox97.Location = New System.Drawing.Point(6, 6)
-        Me.TextBox97.Name = "TextBox97"
-        Me.TextBox97.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox97.TabIndex = 0
-        '
         'Label331
         '
-        Me.Label331.Location = New System.Drawing.Point(124, 6)
+        Me.Label331.Location = New System.Drawing.Point(6, 9)
         Me.Label331.Name = "Label331"
-        Me.Label331.Size = New System.Drawing.Size(150, 20)
-        Me.Label331.TabIndex = 1
-        Me.Label331.Text = "---"
+        Me.Label331.Size = New System.Drawing.Size(110, 20)
+        Me.Label331.TabIndex = 0
+        Me.Label331.Text = "Text Box 97"
+        '
+        'TextBox97
+        '
+        Me.TextBox97.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox97.Name = "TextBox97"
+        Me.TextBox97.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox97.TabIndex = 1
         '
         'TabPage37
         '
@@ -11559,34 +11828,25 @@ Partial Class Main
         Me.TabPage37.TabIndex = 2
         Me.TabPage37.Text = "CRUISE"
         '
-        'TextBox100
-        '
-        Me.TextBox100.Location = New System.Drawing.Point(6, 6)
-        Me.TextBox100.Name = "TextBox100"
-        Me.TextBox100.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox100.TabIndex = 0
-        '
         'Label334
         '
-        Me.Label334.Location = New System.Drawing.Point(124, 6)
+        Me.Label334.Location = New System.Drawing.Point(6, 9)
         Me.Label334.Name = "Label334"
-        Me.Label334.Size = New System.Drawing.Size(150, 20)
-        Me.Label334.TabIndex = 1
-        Me.Label334.Text = "---"
+        Me.Label334.Size = New System.Drawing.Size(110, 20)
+        Me.Label334.TabIndex = 0
+        Me.Label334.Text = "Text Box 100"
         '
-        'Label326
+        'TextBox100
         '
-        Me.Label326.Location = New System.Drawing.Point(282, 6)
-        Me.Label326.Name = "Label326"
-        Me.Label326.Size = New System.Drawing.Size(150, 20)
-        Me.Label326.TabIndex = 2
-        Me.Label326.Text = "---"
+        Me.TextBox100.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox100.Name = "TextBox100"
+        Me.TextBox100.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox100.TabIndex = 1
         '
         'TabPage38
         '
         Me.TabPage38.Controls.Add(Me.TextBox100)
         Me.TabPage38.Controls.Add(Me.Label334)
-        Me.TabPage38.Controls.Add(Me.Label326)
         Me.TabPage38.AutoScroll = True
         Me.TabPage38.Location = New System.Drawing.Point(4, 22)
         Me.TabPage38.Name = "TabPage38"
@@ -11600,128 +11860,27 @@ Partial Class Main
         Me.TabControl11.Controls.Add(Me.TabPage36)
         Me.TabControl11.Controls.Add(Me.TabPage37)
         Me.TabControl11.Controls.Add(Me.TabPage38)
-        Me.TabControl11.Location = New System.Drawing.Point(6, 918)
+        Me.TabControl11.Location = New System.Drawing.Point(6, 864)
         Me.TabControl11.Name = "TabControl11"
         Me.TabControl11.Size = New System.Drawing.Size(1216, 230)
-        Me.TabControl11.TabIndex = 26
+        Me.TabControl11.TabIndex = 29
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(6, 1154)
+        Me.PictureBox3.Location = New System.Drawing.Point(6, 1100)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox3.TabIndex = 27
-        '
-        'Label86
-        '
-        Me.Label86.Location = New System.Drawing.Point(62, 1154)
-        Me.Label86.Name = "Label86"
-        Me.Label86.Size = New System.Drawing.Size(150, 20)
-        Me.Label86.TabIndex = 28
-        Me.Label86.Text = "---"
-        '
-        'Label97
-        '
-        Me.Label97.Location = New System.Drawing.Point(220, 1154)
-        Me.Label97.Name = "Label97"
-        Me.Label97.Size = New System.Drawing.Size(150, 20)
-        Me.Label97.TabIndex = 29
-        Me.Label97.Text = "---"
-        '
-        'Label99
-        '
-        Me.Label99.Location = New System.Drawing.Point(378, 1154)
-        Me.Label99.Name = "Label99"
-        Me.Label99.Size = New System.Drawing.Size(150, 20)
-        Me.Label99.TabIndex = 30
-        Me.Label99.Text = "---"
-        '
-        'Label98
-        '
-        Me.Label98.Location = New System.Drawing.Point(536, 1154)
-        Me.Label98.Name = "Label98"
-        Me.Label98.Size = New System.Drawing.Size(150, 20)
-        Me.Label98.TabIndex = 31
-        Me.Label98.Text = "---"
-        '
-        'Label102
-        '
-        Me.Label102.Location = New System.Drawing.Point(694, 1154)
-        Me.Label102.Name = "Label102"
-        Me.Label102.Size = New System.Drawing.Size(150, 20)
-        Me.Label102.TabIndex = 32
-        Me.Label102.Text = "---"
-        '
-        'Label106
-        '
-        Me.Label106.Location = New System.Drawing.Point(852, 1154)
-        Me.Label106.Name = "Label106"
-        Me.Label106.Size = New System.Drawing.Size(150, 20)
-        Me.Label106.TabIndex = 33
-        Me.Label106.Text = "---"
-        '
-        'Label105
-        '
-        Me.Label105.Location = New System.Drawing.Point(1010, 1154)
-        Me.Label105.Name = "Label105"
-        Me.Label105.Size = New System.Drawing.Size(150, 20)
-        Me.Label105.TabIndex = 34
-        Me.Label105.Text = "---"
-        '
-        'Label104
-        '
-        Me.Label104.Location = New System.Drawing.Point(6, 1208)
-        Me.Label104.Name = "Label104"
-        Me.Label104.Size = New System.Drawing.Size(150, 20)
-        Me.Label104.TabIndex = 35
-        Me.Label104.Text = "---"
-        '
-        'Label103
-        '
-        Me.Label103.Location = New System.Drawing.Point(164, 1208)
-        Me.Label103.Name = "Label103"
-        Me.Label103.Size = New System.Drawing.Size(150, 20)
-        Me.Label103.TabIndex = 36
-        Me.Label103.Text = "---"
-        '
-        'Label107
-        '
-        Me.Label107.Location = New System.Drawing.Point(322, 1208)
-        Me.Label107.Name = "Label107"
-        Me.Label107.Size = New System.Drawing.Size(150, 20)
-        Me.Label107.TabIndex = 37
-        Me.Label107.Text = "---"
-        '
-        'Label108
-        '
-        Me.Label108.Location = New System.Drawing.Point(480, 1208)
-        Me.Label108.Name = "Label108"
-        Me.Label108.Size = New System.Drawing.Size(150, 20)
-        Me.Label108.TabIndex = 38
-        Me.Label108.Text = "---"
-        '
-        'Label200
-        '
-        Me.Label200.Location = New System.Drawing.Point(638, 1208)
-        Me.Label200.Name = "Label200"
-        Me.Label200.Size = New System.Drawing.Size(150, 20)
-        Me.Label200.TabIndex = 39
-        Me.Label200.Text = "---"
-        '
-        'Label201
-        '
-        Me.Label201.Location = New System.Drawing.Point(796, 1208)
-        Me.Label201.Name = "Label201"
-        Me.Label201.Size = New System.Drawing.Size(150, 20)
-        Me.Label201.TabIndex = 40
-        Me.Label201.Text = "---"
+        Me.PictureBox3.TabIndex = 30
         '
         'DATA_RECORDER
         '
         Me.DATA_RECORDER.Controls.Add(Me.lblDATA)
         Me.DATA_RECORDER.Controls.Add(Me.lbllogtime)
+        Me.DATA_RECORDER.Controls.Add(Me.Label86)
         Me.DATA_RECORDER.Controls.Add(Me.txtDATANAME)
+        Me.DATA_RECORDER.Controls.Add(Me.Label97)
         Me.DATA_RECORDER.Controls.Add(Me.txtDATE)
+        Me.DATA_RECORDER.Controls.Add(Me.Label99)
         Me.DATA_RECORDER.Controls.Add(Me.Button26)
         Me.DATA_RECORDER.Controls.Add(Me.Button25)
         Me.DATA_RECORDER.Controls.Add(Me.Button29)
@@ -11746,19 +11905,6 @@ Partial Class Main
         Me.DATA_RECORDER.Controls.Add(Me.GroupBox32)
         Me.DATA_RECORDER.Controls.Add(Me.TabControl11)
         Me.DATA_RECORDER.Controls.Add(Me.PictureBox3)
-        Me.DATA_RECORDER.Controls.Add(Me.Label86)
-        Me.DATA_RECORDER.Controls.Add(Me.Label97)
-        Me.DATA_RECORDER.Controls.Add(Me.Label99)
-        Me.DATA_RECORDER.Controls.Add(Me.Label98)
-        Me.DATA_RECORDER.Controls.Add(Me.Label102)
-        Me.DATA_RECORDER.Controls.Add(Me.Label106)
-        Me.DATA_RECORDER.Controls.Add(Me.Label105)
-        Me.DATA_RECORDER.Controls.Add(Me.Label104)
-        Me.DATA_RECORDER.Controls.Add(Me.Label103)
-        Me.DATA_RECORDER.Controls.Add(Me.Label107)
-        Me.DATA_RECORDER.Controls.Add(Me.Label108)
-        Me.DATA_RECORDER.Controls.Add(Me.Label200)
-        Me.DATA_RECORDER.Controls.Add(Me.Label201)
         Me.DATA_RECORDER.AutoScroll = True
         Me.DATA_RECORDER.Location = New System.Drawing.Point(4, 22)
         Me.DATA_RECORDER.Name = "DATA_RECORDER"
@@ -11814,13 +11960,21 @@ Partial Class Main
         Me.RadioButton9.TabIndex = 1
         Me.RadioButton9.Text = "TIMER"
         '
+        'Label180
+        '
+        Me.Label180.Location = New System.Drawing.Point(8, 75)
+        Me.Label180.Name = "Label180"
+        Me.Label180.Size = New System.Drawing.Size(110, 20)
+        Me.Label180.TabIndex = 2
+        Me.Label180.Text = "FAIL IN (s)"
+        '
         'cbxTIMER
         '
         Me.cbxTIMER.Items.AddRange(New Object() {"30", "60", "120", "180", "300", "600", "900"})
-        Me.cbxTIMER.Location = New System.Drawing.Point(8, 72)
+        Me.cbxTIMER.Location = New System.Drawing.Point(122, 72)
         Me.cbxTIMER.Name = "cbxTIMER"
         Me.cbxTIMER.Size = New System.Drawing.Size(140, 21)
-        Me.cbxTIMER.TabIndex = 2
+        Me.cbxTIMER.TabIndex = 3
         Me.cbxTIMER.Text = "60"
         '
         'txtTIMER
@@ -11828,7 +11982,7 @@ Partial Class Main
         Me.txtTIMER.Location = New System.Drawing.Point(8, 99)
         Me.txtTIMER.Name = "txtTIMER"
         Me.txtTIMER.Size = New System.Drawing.Size(110, 20)
-        Me.txtTIMER.TabIndex = 3
+        Me.txtTIMER.TabIndex = 4
         Me.txtTIMER.Text = "00:00"
         '
         'btnSTARTTIMER
@@ -11836,7 +11990,7 @@ Partial Class Main
         Me.btnSTARTTIMER.Location = New System.Drawing.Point(8, 125)
         Me.btnSTARTTIMER.Name = "btnSTARTTIMER"
         Me.btnSTARTTIMER.Size = New System.Drawing.Size(150, 26)
-        Me.btnSTARTTIMER.TabIndex = 4
+        Me.btnSTARTTIMER.TabIndex = 5
         Me.btnSTARTTIMER.Text = "START TIMER"
         '
         'Button46
@@ -11844,7 +11998,7 @@ Partial Class Main
         Me.Button46.Location = New System.Drawing.Point(8, 157)
         Me.Button46.Name = "Button46"
         Me.Button46.Size = New System.Drawing.Size(150, 26)
-        Me.Button46.TabIndex = 5
+        Me.Button46.TabIndex = 6
         Me.Button46.Text = "STOP TIMER"
         '
         'GroupBox25
@@ -11852,12 +12006,13 @@ Partial Class Main
         Me.GroupBox25.Controls.Add(Me.RadioButton8)
         Me.GroupBox25.Controls.Add(Me.RadioButton9)
         Me.GroupBox25.Controls.Add(Me.cbxTIMER)
+        Me.GroupBox25.Controls.Add(Me.Label180)
         Me.GroupBox25.Controls.Add(Me.txtTIMER)
         Me.GroupBox25.Controls.Add(Me.btnSTARTTIMER)
         Me.GroupBox25.Controls.Add(Me.Button46)
         Me.GroupBox25.Location = New System.Drawing.Point(868, 6)
         Me.GroupBox25.Name = "GroupBox25"
-        Me.GroupBox25.Size = New System.Drawing.Size(206, 191)
+        Me.GroupBox25.Size = New System.Drawing.Size(270, 191)
         Me.GroupBox25.TabIndex = 4
         Me.GroupBox25.Text = "TIMED FAILURE"
         '
@@ -11871,117 +12026,72 @@ Partial Class Main
         '
         'RadioButton11
         '
-        Me.RadioButton11.Location = New System.Drawing.Point(206, 20)
+        Me.RadioButton11.Location = New System.Drawing.Point(8, 46)
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton11.TabIndex = 1
         Me.RadioButton11.Text = "KTS"
         '
+        'Label214
+        '
+        Me.Label214.Location = New System.Drawing.Point(8, 75)
+        Me.Label214.Name = "Label214"
+        Me.Label214.Size = New System.Drawing.Size(110, 20)
+        Me.Label214.TabIndex = 2
+        Me.Label214.Text = "Text Box 33"
+        '
         'TextBox33
         '
-        Me.TextBox33.Location = New System.Drawing.Point(8, 46)
+        Me.TextBox33.Location = New System.Drawing.Point(122, 72)
         Me.TextBox33.Name = "TextBox33"
         Me.TextBox33.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox33.TabIndex = 2
+        Me.TextBox33.TabIndex = 3
+        '
+        'Label215
+        '
+        Me.Label215.Location = New System.Drawing.Point(8, 101)
+        Me.Label215.Name = "Label215"
+        Me.Label215.Size = New System.Drawing.Size(110, 20)
+        Me.Label215.TabIndex = 4
+        Me.Label215.Text = "units"
         '
         'lblunits
         '
-        Me.lblunits.Location = New System.Drawing.Point(126, 46)
+        Me.lblunits.Location = New System.Drawing.Point(122, 98)
         Me.lblunits.Name = "lblunits"
         Me.lblunits.Size = New System.Drawing.Size(150, 20)
-        Me.lblunits.TabIndex = 3
+        Me.lblunits.TabIndex = 5
         Me.lblunits.Text = "---"
         '
         'CheckBox113
         '
-        Me.CheckBox113.Location = New System.Drawing.Point(8, 72)
+        Me.CheckBox113.Location = New System.Drawing.Point(8, 124)
         Me.CheckBox113.Name = "CheckBox113"
         Me.CheckBox113.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox113.TabIndex = 4
+        Me.CheckBox113.TabIndex = 6
         Me.CheckBox113.Text = "@ or ABOVE"
         '
         'CheckBox124
         '
-        Me.CheckBox124.Location = New System.Drawing.Point(206, 72)
+        Me.CheckBox124.Location = New System.Drawing.Point(8, 150)
         Me.CheckBox124.Name = "CheckBox124"
         Me.CheckBox124.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox124.TabIndex = 5
+        Me.CheckBox124.TabIndex = 7
         Me.CheckBox124.Text = "ARMED"
-        '
-        'Label180
-        '
-        Me.Label180.Location = New System.Drawing.Point(8, 98)
-        Me.Label180.Name = "Label180"
-        Me.Label180.Size = New System.Drawing.Size(150, 20)
-        Me.Label180.TabIndex = 6
-        Me.Label180.Text = "---"
-        '
-        'Label214
-        '
-        Me.Label214.Location = New System.Drawing.Point(166, 98)
-        Me.Label214.Name = "Label214"
-        Me.Label214.Size = New System.Drawing.Size(150, 20)
-        Me.Label214.TabIndex = 7
-        Me.Label214.Text = "---"
-        '
-        'Label215
-        '
-        Me.Label215.Location = New System.Drawing.Point(8, 124)
-        Me.Label215.Name = "Label215"
-        Me.Label215.Size = New System.Drawing.Size(150, 20)
-        Me.Label215.TabIndex = 8
-        Me.Label215.Text = "---"
-        '
-        'Label218
-        '
-        Me.Label218.Location = New System.Drawing.Point(166, 124)
-        Me.Label218.Name = "Label218"
-        Me.Label218.Size = New System.Drawing.Size(150, 20)
-        Me.Label218.TabIndex = 9
-        Me.Label218.Text = "---"
-        '
-        'Label219
-        '
-        Me.Label219.Location = New System.Drawing.Point(8, 150)
-        Me.Label219.Name = "Label219"
-        Me.Label219.Size = New System.Drawing.Size(150, 20)
-        Me.Label219.TabIndex = 10
-        Me.Label219.Text = "---"
-        '
-        'Label216
-        '
-        Me.Label216.Location = New System.Drawing.Point(166, 150)
-        Me.Label216.Name = "Label216"
-        Me.Label216.Size = New System.Drawing.Size(150, 20)
-        Me.Label216.TabIndex = 11
-        Me.Label216.Text = "---"
-        '
-        'Label217
-        '
-        Me.Label217.Location = New System.Drawing.Point(8, 176)
-        Me.Label217.Name = "Label217"
-        Me.Label217.Size = New System.Drawing.Size(150, 20)
-        Me.Label217.TabIndex = 12
-        Me.Label217.Text = "---"
         '
         'GroupBox26
         '
         Me.GroupBox26.Controls.Add(Me.RadioButton10)
         Me.GroupBox26.Controls.Add(Me.RadioButton11)
         Me.GroupBox26.Controls.Add(Me.TextBox33)
+        Me.GroupBox26.Controls.Add(Me.Label214)
         Me.GroupBox26.Controls.Add(Me.lblunits)
+        Me.GroupBox26.Controls.Add(Me.Label215)
         Me.GroupBox26.Controls.Add(Me.CheckBox113)
         Me.GroupBox26.Controls.Add(Me.CheckBox124)
-        Me.GroupBox26.Controls.Add(Me.Label180)
-        Me.GroupBox26.Controls.Add(Me.Label214)
-        Me.GroupBox26.Controls.Add(Me.Label215)
-        Me.GroupBox26.Controls.Add(Me.Label218)
-        Me.GroupBox26.Controls.Add(Me.Label219)
-        Me.GroupBox26.Controls.Add(Me.Label216)
-        Me.GroupBox26.Controls.Add(Me.Label217)
         Me.GroupBox26.Location = New System.Drawing.Point(6, 203)
         Me.GroupBox26.Name = "GroupBox26"
-        Me.GroupBox26.Size = New System.Drawing.Size(404, 204)
+        Me.GroupBox26.Size = New System.Drawing.Size(280, 178)
         Me.GroupBox26.TabIndex = 5
         Me.GroupBox26.Text = "SPEED / ALTITUDE TRIGGER"
         '
@@ -11991,7 +12101,7 @@ Partial Class Main
         Me.CheckBox52.Name = "CheckBox52"
         Me.CheckBox52.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox52.TabIndex = 0
-        Me.CheckBox52.Text = "FAIL 52"
+        Me.CheckBox52.Text = "FAIL PACK2"
         '
         'CheckBox53
         '
@@ -11999,7 +12109,7 @@ Partial Class Main
         Me.CheckBox53.Name = "CheckBox53"
         Me.CheckBox53.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox53.TabIndex = 1
-        Me.CheckBox53.Text = "FAIL 53"
+        Me.CheckBox53.Text = "FAIL PACK1"
         '
         'Button62
         '
@@ -12014,7 +12124,7 @@ Partial Class Main
         Me.GroupBox27.Controls.Add(Me.CheckBox52)
         Me.GroupBox27.Controls.Add(Me.CheckBox53)
         Me.GroupBox27.Controls.Add(Me.Button62)
-        Me.GroupBox27.Location = New System.Drawing.Point(418, 203)
+        Me.GroupBox27.Location = New System.Drawing.Point(294, 203)
         Me.GroupBox27.Name = "GroupBox27"
         Me.GroupBox27.Size = New System.Drawing.Size(206, 106)
         Me.GroupBox27.TabIndex = 6
@@ -12026,7 +12136,7 @@ Partial Class Main
         Me.CheckBox105.Name = "CheckBox105"
         Me.CheckBox105.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox105.TabIndex = 0
-        Me.CheckBox105.Text = "FAIL 105"
+        Me.CheckBox105.Text = "FAIL GEN2"
         '
         'CheckBox106
         '
@@ -12034,7 +12144,7 @@ Partial Class Main
         Me.CheckBox106.Name = "CheckBox106"
         Me.CheckBox106.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox106.TabIndex = 1
-        Me.CheckBox106.Text = "FAIL 106"
+        Me.CheckBox106.Text = "FAIL GEN1"
         '
         'CheckBox108
         '
@@ -12042,7 +12152,7 @@ Partial Class Main
         Me.CheckBox108.Name = "CheckBox108"
         Me.CheckBox108.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox108.TabIndex = 2
-        Me.CheckBox108.Text = "FAIL 108"
+        Me.CheckBox108.Text = "FAIL BATTS 0"
         '
         'Button88
         '
@@ -12058,7 +12168,7 @@ Partial Class Main
         Me.CheckBox112.Name = "CheckBox112"
         Me.CheckBox112.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox112.TabIndex = 4
-        Me.CheckBox112.Text = "FAIL 112"
+        Me.CheckBox112.Text = "FAIL HYDPUMPS 5"
         '
         'CheckBox114
         '
@@ -12066,7 +12176,7 @@ Partial Class Main
         Me.CheckBox114.Name = "CheckBox114"
         Me.CheckBox114.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox114.TabIndex = 5
-        Me.CheckBox114.Text = "FAIL 114"
+        Me.CheckBox114.Text = "FAIL HYDPUMPS 4"
         '
         'CheckBox115
         '
@@ -12074,7 +12184,7 @@ Partial Class Main
         Me.CheckBox115.Name = "CheckBox115"
         Me.CheckBox115.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox115.TabIndex = 6
-        Me.CheckBox115.Text = "FAIL 115"
+        Me.CheckBox115.Text = "FAIL HYDPUMPS 1"
         '
         'CheckBox116
         '
@@ -12082,7 +12192,7 @@ Partial Class Main
         Me.CheckBox116.Name = "CheckBox116"
         Me.CheckBox116.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox116.TabIndex = 7
-        Me.CheckBox116.Text = "FAIL 116"
+        Me.CheckBox116.Text = "FAIL HYDPUMPS 0"
         '
         'Button89
         '
@@ -12103,7 +12213,7 @@ Partial Class Main
         Me.GroupBox28.Controls.Add(Me.CheckBox115)
         Me.GroupBox28.Controls.Add(Me.CheckBox116)
         Me.GroupBox28.Controls.Add(Me.Button89)
-        Me.GroupBox28.Location = New System.Drawing.Point(632, 203)
+        Me.GroupBox28.Location = New System.Drawing.Point(508, 203)
         Me.GroupBox28.Name = "GroupBox28"
         Me.GroupBox28.Size = New System.Drawing.Size(404, 164)
         Me.GroupBox28.TabIndex = 7
@@ -12115,7 +12225,7 @@ Partial Class Main
         Me.CheckBox19.Name = "CheckBox19"
         Me.CheckBox19.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox19.TabIndex = 0
-        Me.CheckBox19.Text = "FAIL 19"
+        Me.CheckBox19.Text = "FAIL FSFAILURES 0"
         '
         'CheckBox20
         '
@@ -12123,7 +12233,7 @@ Partial Class Main
         Me.CheckBox20.Name = "CheckBox20"
         Me.CheckBox20.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox20.TabIndex = 1
-        Me.CheckBox20.Text = "FAIL 20"
+        Me.CheckBox20.Text = "FAIL FSFAILURES 1"
         '
         'CheckBox21
         '
@@ -12131,7 +12241,7 @@ Partial Class Main
         Me.CheckBox21.Name = "CheckBox21"
         Me.CheckBox21.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox21.TabIndex = 2
-        Me.CheckBox21.Text = "FAIL 21"
+        Me.CheckBox21.Text = "FAIL FSFAILURES 2"
         '
         'CheckBox23
         '
@@ -12139,7 +12249,7 @@ Partial Class Main
         Me.CheckBox23.Name = "CheckBox23"
         Me.CheckBox23.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox23.TabIndex = 3
-        Me.CheckBox23.Text = "FAIL 23"
+        Me.CheckBox23.Text = "FAIL FSFAILURES 4"
         '
         'CheckBox24
         '
@@ -12147,7 +12257,7 @@ Partial Class Main
         Me.CheckBox24.Name = "CheckBox24"
         Me.CheckBox24.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox24.TabIndex = 4
-        Me.CheckBox24.Text = "FAIL 24"
+        Me.CheckBox24.Text = "FAIL FSFAILURES 5"
         '
         'CheckBox25
         '
@@ -12222,7 +12332,7 @@ Partial Class Main
         Me.gbxCTRL.Controls.Add(Me.tbALIERONS)
         Me.gbxCTRL.Controls.Add(Me.tbRUDDER)
         Me.gbxCTRL.Controls.Add(Me.Button45)
-        Me.gbxCTRL.Location = New System.Drawing.Point(6, 413)
+        Me.gbxCTRL.Location = New System.Drawing.Point(6, 387)
         Me.gbxCTRL.Name = "gbxCTRL"
         Me.gbxCTRL.Size = New System.Drawing.Size(404, 228)
         Me.gbxCTRL.TabIndex = 8
@@ -12234,7 +12344,7 @@ Partial Class Main
         Me.CheckBox45.Name = "CheckBox45"
         Me.CheckBox45.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox45.TabIndex = 0
-        Me.CheckBox45.Text = "FAIL 45"
+        Me.CheckBox45.Text = "FAIL ENG1VALVE"
         '
         'CheckBox46
         '
@@ -12242,7 +12352,7 @@ Partial Class Main
         Me.CheckBox46.Name = "CheckBox46"
         Me.CheckBox46.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox46.TabIndex = 1
-        Me.CheckBox46.Text = "FAIL 46"
+        Me.CheckBox46.Text = "FAIL ENG2VALVE"
         '
         'CheckBox117
         '
@@ -12274,7 +12384,7 @@ Partial Class Main
         Me.CheckBox120.Name = "CheckBox120"
         Me.CheckBox120.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox120.TabIndex = 5
-        Me.CheckBox120.Text = "FAIL 120"
+        Me.CheckBox120.Text = "FAIL AXISFAIL 6"
         '
         'CheckBox121
         '
@@ -12282,7 +12392,7 @@ Partial Class Main
         Me.CheckBox121.Name = "CheckBox121"
         Me.CheckBox121.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox121.TabIndex = 6
-        Me.CheckBox121.Text = "FAIL 121"
+        Me.CheckBox121.Text = "FAIL AXISFAIL 7"
         '
         'CheckBox122
         '
@@ -12290,7 +12400,7 @@ Partial Class Main
         Me.CheckBox122.Name = "CheckBox122"
         Me.CheckBox122.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox122.TabIndex = 7
-        Me.CheckBox122.Text = "FAIL 122"
+        Me.CheckBox122.Text = "FAIL ENGFIRE 0"
         '
         'CheckBox123
         '
@@ -12298,7 +12408,7 @@ Partial Class Main
         Me.CheckBox123.Name = "CheckBox123"
         Me.CheckBox123.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox123.TabIndex = 8
-        Me.CheckBox123.Text = "FAIL 123"
+        Me.CheckBox123.Text = "FAIL ENGFIRE 1"
         '
         'Button47
         '
@@ -12307,22 +12417,6 @@ Partial Class Main
         Me.Button47.Size = New System.Drawing.Size(150, 26)
         Me.Button47.TabIndex = 9
         Me.Button47.Text = "RESET"
-        '
-        'Label212
-        '
-        Me.Label212.Location = New System.Drawing.Point(8, 156)
-        Me.Label212.Name = "Label212"
-        Me.Label212.Size = New System.Drawing.Size(150, 20)
-        Me.Label212.TabIndex = 10
-        Me.Label212.Text = "---"
-        '
-        'Label213
-        '
-        Me.Label213.Location = New System.Drawing.Point(166, 156)
-        Me.Label213.Name = "Label213"
-        Me.Label213.Size = New System.Drawing.Size(150, 20)
-        Me.Label213.TabIndex = 11
-        Me.Label213.Text = "---"
         '
         'gbxCONTROL
         '
@@ -12336,11 +12430,9 @@ Partial Class Main
         Me.gbxCONTROL.Controls.Add(Me.CheckBox122)
         Me.gbxCONTROL.Controls.Add(Me.CheckBox123)
         Me.gbxCONTROL.Controls.Add(Me.Button47)
-        Me.gbxCONTROL.Controls.Add(Me.Label212)
-        Me.gbxCONTROL.Controls.Add(Me.Label213)
-        Me.gbxCONTROL.Location = New System.Drawing.Point(418, 413)
+        Me.gbxCONTROL.Location = New System.Drawing.Point(418, 387)
         Me.gbxCONTROL.Name = "gbxCONTROL"
-        Me.gbxCONTROL.Size = New System.Drawing.Size(404, 184)
+        Me.gbxCONTROL.Size = New System.Drawing.Size(404, 158)
         Me.gbxCONTROL.TabIndex = 9
         Me.gbxCONTROL.Text = "FUEL VALVES / THROTTLE / FIRE"
         '
@@ -12350,7 +12442,7 @@ Partial Class Main
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox4.TabIndex = 0
-        Me.CheckBox4.Text = "Check Box 4"
+        Me.CheckBox4.Text = "FAIL ELECSYSINOP 0"
         '
         'CheckBox5
         '
@@ -12358,7 +12450,7 @@ Partial Class Main
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox5.TabIndex = 1
-        Me.CheckBox5.Text = "Check Box 5"
+        Me.CheckBox5.Text = "FAIL ELECSYSINOP 1"
         '
         'CheckBox6
         '
@@ -12366,7 +12458,7 @@ Partial Class Main
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox6.TabIndex = 2
-        Me.CheckBox6.Text = "Check Box 6"
+        Me.CheckBox6.Text = "FAIL ELECSYSINOP 2"
         '
         'CheckBox7
         '
@@ -12374,7 +12466,7 @@ Partial Class Main
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox7.TabIndex = 3
-        Me.CheckBox7.Text = "Check Box 7"
+        Me.CheckBox7.Text = "FAIL ELECSYSINOP 3"
         '
         'CheckBox8
         '
@@ -12382,7 +12474,7 @@ Partial Class Main
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox8.TabIndex = 4
-        Me.CheckBox8.Text = "Check Box 8"
+        Me.CheckBox8.Text = "FAIL ELECSYSINOP 9"
         '
         'CheckBox9
         '
@@ -12390,7 +12482,7 @@ Partial Class Main
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox9.TabIndex = 5
-        Me.CheckBox9.Text = "Check Box 9"
+        Me.CheckBox9.Text = "FAIL ELECSYSINOP 8"
         '
         'CheckBox10
         '
@@ -12398,7 +12490,7 @@ Partial Class Main
         Me.CheckBox10.Name = "CheckBox10"
         Me.CheckBox10.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox10.TabIndex = 6
-        Me.CheckBox10.Text = "Check Box 10"
+        Me.CheckBox10.Text = "FAIL ELECSYSINOP 6"
         '
         'CheckBox11
         '
@@ -12406,7 +12498,7 @@ Partial Class Main
         Me.CheckBox11.Name = "CheckBox11"
         Me.CheckBox11.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox11.TabIndex = 7
-        Me.CheckBox11.Text = "Check Box 11"
+        Me.CheckBox11.Text = "FAIL ELECSYSINOP 5"
         '
         'CheckBox12
         '
@@ -12414,7 +12506,7 @@ Partial Class Main
         Me.CheckBox12.Name = "CheckBox12"
         Me.CheckBox12.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox12.TabIndex = 8
-        Me.CheckBox12.Text = "Check Box 12"
+        Me.CheckBox12.Text = "FAIL ELECSYSINOP 4"
         '
         'CheckBox13
         '
@@ -12422,7 +12514,7 @@ Partial Class Main
         Me.CheckBox13.Name = "CheckBox13"
         Me.CheckBox13.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox13.TabIndex = 9
-        Me.CheckBox13.Text = "Check Box 13"
+        Me.CheckBox13.Text = "FAIL ELECSYSINOP 10"
         '
         'CheckBox14
         '
@@ -12430,7 +12522,7 @@ Partial Class Main
         Me.CheckBox14.Name = "CheckBox14"
         Me.CheckBox14.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox14.TabIndex = 10
-        Me.CheckBox14.Text = "Check Box 14"
+        Me.CheckBox14.Text = "FAIL ELECSYSINOP 11"
         '
         'Button49
         '
@@ -12463,7 +12555,7 @@ Partial Class Main
         Me.gbxELEC.Controls.Add(Me.CheckBox14)
         Me.gbxELEC.Controls.Add(Me.Button49)
         Me.gbxELEC.Controls.Add(Me.Button53)
-        Me.gbxELEC.Location = New System.Drawing.Point(6, 647)
+        Me.gbxELEC.Location = New System.Drawing.Point(6, 621)
         Me.gbxELEC.Name = "gbxELEC"
         Me.gbxELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxELEC.TabIndex = 10
@@ -12475,7 +12567,7 @@ Partial Class Main
         Me.CheckBox50.Name = "CheckBox50"
         Me.CheckBox50.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox50.TabIndex = 0
-        Me.CheckBox50.Text = "FAIL 50"
+        Me.CheckBox50.Text = "FAIL NAV2"
         '
         'CheckBox51
         '
@@ -12483,7 +12575,7 @@ Partial Class Main
         Me.CheckBox51.Name = "CheckBox51"
         Me.CheckBox51.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox51.TabIndex = 1
-        Me.CheckBox51.Text = "FAIL 51"
+        Me.CheckBox51.Text = "FAIL NAV1"
         '
         'CheckBox54
         '
@@ -12491,7 +12583,7 @@ Partial Class Main
         Me.CheckBox54.Name = "CheckBox54"
         Me.CheckBox54.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox54.TabIndex = 2
-        Me.CheckBox54.Text = "FAIL 54"
+        Me.CheckBox54.Text = "FAIL COMM1"
         '
         'CheckBox55
         '
@@ -12499,7 +12591,7 @@ Partial Class Main
         Me.CheckBox55.Name = "CheckBox55"
         Me.CheckBox55.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox55.TabIndex = 3
-        Me.CheckBox55.Text = "FAIL 55"
+        Me.CheckBox55.Text = "FAIL COMM2"
         '
         'CheckBox56
         '
@@ -12507,7 +12599,7 @@ Partial Class Main
         Me.CheckBox56.Name = "CheckBox56"
         Me.CheckBox56.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox56.TabIndex = 4
-        Me.CheckBox56.Text = "FAIL 56"
+        Me.CheckBox56.Text = "FAIL COMPASSS"
         '
         'CheckBox57
         '
@@ -12515,7 +12607,7 @@ Partial Class Main
         Me.CheckBox57.Name = "CheckBox57"
         Me.CheckBox57.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox57.TabIndex = 5
-        Me.CheckBox57.Text = "FAIL 57"
+        Me.CheckBox57.Text = "FAIL FUELINDICATOR"
         '
         'CheckBox58
         '
@@ -12523,7 +12615,7 @@ Partial Class Main
         Me.CheckBox58.Name = "CheckBox58"
         Me.CheckBox58.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox58.TabIndex = 6
-        Me.CheckBox58.Text = "FAIL 58"
+        Me.CheckBox58.Text = "FAIL HDGINDICATOR"
         '
         'CheckBox59
         '
@@ -12531,7 +12623,7 @@ Partial Class Main
         Me.CheckBox59.Name = "CheckBox59"
         Me.CheckBox59.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox59.TabIndex = 7
-        Me.CheckBox59.Text = "FAIL 59"
+        Me.CheckBox59.Text = "FAIL ATTIND"
         '
         'CheckBox60
         '
@@ -12539,7 +12631,7 @@ Partial Class Main
         Me.CheckBox60.Name = "CheckBox60"
         Me.CheckBox60.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox60.TabIndex = 8
-        Me.CheckBox60.Text = "FAIL 60"
+        Me.CheckBox60.Text = "FAIL ALTIMETER"
         '
         'CheckBox61
         '
@@ -12547,7 +12639,7 @@ Partial Class Main
         Me.CheckBox61.Name = "CheckBox61"
         Me.CheckBox61.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox61.TabIndex = 9
-        Me.CheckBox61.Text = "FAIL 61"
+        Me.CheckBox61.Text = "FAIL ASI"
         '
         'CheckBox62
         '
@@ -12555,7 +12647,7 @@ Partial Class Main
         Me.CheckBox62.Name = "CheckBox62"
         Me.CheckBox62.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox62.TabIndex = 10
-        Me.CheckBox62.Text = "FAIL 62"
+        Me.CheckBox62.Text = "FAIL ADF"
         '
         'CheckBox63
         '
@@ -12563,7 +12655,7 @@ Partial Class Main
         Me.CheckBox63.Name = "CheckBox63"
         Me.CheckBox63.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox63.TabIndex = 11
-        Me.CheckBox63.Text = "FAIL 63"
+        Me.CheckBox63.Text = "FAIL VSI"
         '
         'CheckBox64
         '
@@ -12571,7 +12663,7 @@ Partial Class Main
         Me.CheckBox64.Name = "CheckBox64"
         Me.CheckBox64.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox64.TabIndex = 12
-        Me.CheckBox64.Text = "FAIL 64"
+        Me.CheckBox64.Text = "FAIL VACUUM"
         '
         'CheckBox65
         '
@@ -12579,7 +12671,7 @@ Partial Class Main
         Me.CheckBox65.Name = "CheckBox65"
         Me.CheckBox65.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox65.TabIndex = 13
-        Me.CheckBox65.Text = "FAIL 65"
+        Me.CheckBox65.Text = "FAIL TURNCOORD"
         '
         'CheckBox66
         '
@@ -12587,7 +12679,7 @@ Partial Class Main
         Me.CheckBox66.Name = "CheckBox66"
         Me.CheckBox66.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox66.TabIndex = 14
-        Me.CheckBox66.Text = "FAIL 66"
+        Me.CheckBox66.Text = "FAIL XPNDR"
         '
         'CheckBox67
         '
@@ -12595,7 +12687,7 @@ Partial Class Main
         Me.CheckBox67.Name = "CheckBox67"
         Me.CheckBox67.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox67.TabIndex = 15
-        Me.CheckBox67.Text = "FAIL 67"
+        Me.CheckBox67.Text = "FAIL PITOTHEAT"
         '
         'Button63
         '
@@ -12632,7 +12724,7 @@ Partial Class Main
         Me.gbxPANELFAIL.Controls.Add(Me.CheckBox67)
         Me.gbxPANELFAIL.Controls.Add(Me.Button63)
         Me.gbxPANELFAIL.Controls.Add(Me.txtOUTLK)
-        Me.gbxPANELFAIL.Location = New System.Drawing.Point(418, 647)
+        Me.gbxPANELFAIL.Location = New System.Drawing.Point(418, 621)
         Me.gbxPANELFAIL.Name = "gbxPANELFAIL"
         Me.gbxPANELFAIL.Size = New System.Drawing.Size(602, 184)
         Me.gbxPANELFAIL.TabIndex = 11
@@ -12644,7 +12736,7 @@ Partial Class Main
         Me.CheckBox27.Name = "CheckBox27"
         Me.CheckBox27.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox27.TabIndex = 0
-        Me.CheckBox27.Text = "Check Box 27"
+        Me.CheckBox27.Text = "FAIL HYDPUMPS 0"
         '
         'CheckBox28
         '
@@ -12652,7 +12744,7 @@ Partial Class Main
         Me.CheckBox28.Name = "CheckBox28"
         Me.CheckBox28.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox28.TabIndex = 1
-        Me.CheckBox28.Text = "FAIL 28"
+        Me.CheckBox28.Text = "FAIL HYDPUMPS 1"
         '
         'CheckBox29
         '
@@ -12660,7 +12752,7 @@ Partial Class Main
         Me.CheckBox29.Name = "CheckBox29"
         Me.CheckBox29.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox29.TabIndex = 2
-        Me.CheckBox29.Text = "FAIL 29"
+        Me.CheckBox29.Text = "FAIL HYDPUMPS 4"
         '
         'CheckBox30
         '
@@ -12668,7 +12760,7 @@ Partial Class Main
         Me.CheckBox30.Name = "CheckBox30"
         Me.CheckBox30.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox30.TabIndex = 3
-        Me.CheckBox30.Text = "Check Box 30"
+        Me.CheckBox30.Text = "FAIL HYDPUMPS 6"
         '
         'CheckBox31
         '
@@ -12676,7 +12768,7 @@ Partial Class Main
         Me.CheckBox31.Name = "CheckBox31"
         Me.CheckBox31.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox31.TabIndex = 4
-        Me.CheckBox31.Text = "FAIL 31"
+        Me.CheckBox31.Text = "FAIL HYDPUMPS 5"
         '
         'CheckBox41
         '
@@ -12684,7 +12776,7 @@ Partial Class Main
         Me.CheckBox41.Name = "CheckBox41"
         Me.CheckBox41.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox41.TabIndex = 5
-        Me.CheckBox41.Text = "Check Box 41"
+        Me.CheckBox41.Text = "FAIL GREENHYD"
         '
         'CheckBox42
         '
@@ -12692,7 +12784,7 @@ Partial Class Main
         Me.CheckBox42.Name = "CheckBox42"
         Me.CheckBox42.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox42.TabIndex = 6
-        Me.CheckBox42.Text = "Check Box 42"
+        Me.CheckBox42.Text = "FAIL BLUEHYD"
         '
         'CheckBox43
         '
@@ -12700,7 +12792,7 @@ Partial Class Main
         Me.CheckBox43.Name = "CheckBox43"
         Me.CheckBox43.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox43.TabIndex = 7
-        Me.CheckBox43.Text = "FAIL 43"
+        Me.CheckBox43.Text = "FAIL YELLOWHYD"
         '
         'Button50
         '
@@ -12721,7 +12813,7 @@ Partial Class Main
         Me.gbxHYD.Controls.Add(Me.CheckBox42)
         Me.gbxHYD.Controls.Add(Me.CheckBox43)
         Me.gbxHYD.Controls.Add(Me.Button50)
-        Me.gbxHYD.Location = New System.Drawing.Point(6, 869)
+        Me.gbxHYD.Location = New System.Drawing.Point(6, 843)
         Me.gbxHYD.Name = "gbxHYD"
         Me.gbxHYD.Size = New System.Drawing.Size(404, 158)
         Me.gbxHYD.TabIndex = 12
@@ -12733,7 +12825,7 @@ Partial Class Main
         Me.CheckBox32.Name = "CheckBox32"
         Me.CheckBox32.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox32.TabIndex = 0
-        Me.CheckBox32.Text = "FAIL 32"
+        Me.CheckBox32.Text = "FAIL FUELPUMPS 0"
         '
         'CheckBox33
         '
@@ -12741,7 +12833,7 @@ Partial Class Main
         Me.CheckBox33.Name = "CheckBox33"
         Me.CheckBox33.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox33.TabIndex = 1
-        Me.CheckBox33.Text = "FAIL 33"
+        Me.CheckBox33.Text = "FAIL FUELPUMPS 1"
         '
         'CheckBox34
         '
@@ -12749,7 +12841,7 @@ Partial Class Main
         Me.CheckBox34.Name = "CheckBox34"
         Me.CheckBox34.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox34.TabIndex = 2
-        Me.CheckBox34.Text = "FAIL 34"
+        Me.CheckBox34.Text = "FAIL FUELPUMPS 3"
         '
         'CheckBox35
         '
@@ -12757,7 +12849,7 @@ Partial Class Main
         Me.CheckBox35.Name = "CheckBox35"
         Me.CheckBox35.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox35.TabIndex = 3
-        Me.CheckBox35.Text = "FAIL 35"
+        Me.CheckBox35.Text = "FAIL FUELPUMPS 2"
         '
         'CheckBox36
         '
@@ -12765,7 +12857,7 @@ Partial Class Main
         Me.CheckBox36.Name = "CheckBox36"
         Me.CheckBox36.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox36.TabIndex = 4
-        Me.CheckBox36.Text = "FAIL 36"
+        Me.CheckBox36.Text = "FAIL FUELPUMPS 4"
         '
         'CheckBox37
         '
@@ -12773,7 +12865,7 @@ Partial Class Main
         Me.CheckBox37.Name = "CheckBox37"
         Me.CheckBox37.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox37.TabIndex = 5
-        Me.CheckBox37.Text = "FAIL 37"
+        Me.CheckBox37.Text = "FAIL FUELPUMPS 5"
         '
         'CheckBox47
         '
@@ -12819,7 +12911,7 @@ Partial Class Main
         Me.gbxFUEL.Controls.Add(Me.CheckBox48)
         Me.gbxFUEL.Controls.Add(Me.CheckBox49)
         Me.gbxFUEL.Controls.Add(Me.Button51)
-        Me.gbxFUEL.Location = New System.Drawing.Point(418, 869)
+        Me.gbxFUEL.Location = New System.Drawing.Point(418, 843)
         Me.gbxFUEL.Name = "gbxFUEL"
         Me.gbxFUEL.Size = New System.Drawing.Size(404, 158)
         Me.gbxFUEL.TabIndex = 13
@@ -12831,7 +12923,7 @@ Partial Class Main
         Me.CheckBox38.Name = "CheckBox38"
         Me.CheckBox38.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox38.TabIndex = 0
-        Me.CheckBox38.Text = "FAIL 38"
+        Me.CheckBox38.Text = "FAIL GEN2"
         '
         'CheckBox39
         '
@@ -12839,7 +12931,7 @@ Partial Class Main
         Me.CheckBox39.Name = "CheckBox39"
         Me.CheckBox39.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox39.TabIndex = 1
-        Me.CheckBox39.Text = "FAIL 39"
+        Me.CheckBox39.Text = "FAIL BATTS 0"
         '
         'CheckBox40
         '
@@ -12847,7 +12939,7 @@ Partial Class Main
         Me.CheckBox40.Name = "CheckBox40"
         Me.CheckBox40.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox40.TabIndex = 2
-        Me.CheckBox40.Text = "FAIL 40"
+        Me.CheckBox40.Text = "FAIL BATTS 1"
         '
         'CheckBox44
         '
@@ -12855,7 +12947,7 @@ Partial Class Main
         Me.CheckBox44.Name = "CheckBox44"
         Me.CheckBox44.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox44.TabIndex = 3
-        Me.CheckBox44.Text = "FAIL 44"
+        Me.CheckBox44.Text = "FAIL GEN1"
         '
         'Button52
         '
@@ -12872,7 +12964,7 @@ Partial Class Main
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox40)
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox44)
         Me.gbxAIRCOND.Controls.Add(Me.Button52)
-        Me.gbxAIRCOND.Location = New System.Drawing.Point(830, 869)
+        Me.gbxAIRCOND.Location = New System.Drawing.Point(830, 843)
         Me.gbxAIRCOND.Name = "gbxAIRCOND"
         Me.gbxAIRCOND.Size = New System.Drawing.Size(206, 158)
         Me.gbxAIRCOND.TabIndex = 14
@@ -12884,7 +12976,7 @@ Partial Class Main
         Me.CheckBox94.Name = "CheckBox94"
         Me.CheckBox94.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox94.TabIndex = 0
-        Me.CheckBox94.Text = "FAIL 94"
+        Me.CheckBox94.Text = "FAIL PACK2"
         '
         'CheckBox95
         '
@@ -12892,7 +12984,7 @@ Partial Class Main
         Me.CheckBox95.Name = "CheckBox95"
         Me.CheckBox95.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox95.TabIndex = 1
-        Me.CheckBox95.Text = "FAIL 95"
+        Me.CheckBox95.Text = "FAIL PACK1"
         '
         'Button86
         '
@@ -12916,7 +13008,7 @@ Partial Class Main
         Me.CheckBox97.Name = "CheckBox97"
         Me.CheckBox97.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox97.TabIndex = 4
-        Me.CheckBox97.Text = "FAIL 97"
+        Me.CheckBox97.Text = "FAIL FUELPUMPS 2"
         '
         'CheckBox98
         '
@@ -12932,7 +13024,7 @@ Partial Class Main
         Me.CheckBox99.Name = "CheckBox99"
         Me.CheckBox99.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox99.TabIndex = 6
-        Me.CheckBox99.Text = "FAIL 99"
+        Me.CheckBox99.Text = "FAIL FUELPUMPS 0"
         '
         'CheckBox100
         '
@@ -12948,7 +13040,7 @@ Partial Class Main
         Me.CheckBox101.Name = "CheckBox101"
         Me.CheckBox101.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox101.TabIndex = 8
-        Me.CheckBox101.Text = "FAIL 101"
+        Me.CheckBox101.Text = "FAIL FUELPUMPS 3"
         '
         'CheckBox102
         '
@@ -12956,7 +13048,7 @@ Partial Class Main
         Me.CheckBox102.Name = "CheckBox102"
         Me.CheckBox102.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox102.TabIndex = 9
-        Me.CheckBox102.Text = "FAIL 102"
+        Me.CheckBox102.Text = "FAIL FUELPUMPS 1"
         '
         'CheckBox103
         '
@@ -12964,7 +13056,7 @@ Partial Class Main
         Me.CheckBox103.Name = "CheckBox103"
         Me.CheckBox103.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox103.TabIndex = 10
-        Me.CheckBox103.Text = "FAIL 103"
+        Me.CheckBox103.Text = "FAIL FUELPUMPS 4"
         '
         'CheckBox104
         '
@@ -12972,7 +13064,7 @@ Partial Class Main
         Me.CheckBox104.Name = "CheckBox104"
         Me.CheckBox104.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox104.TabIndex = 11
-        Me.CheckBox104.Text = "FAIL 104"
+        Me.CheckBox104.Text = "FAIL FUELPUMPS 5"
         '
         'Button87
         '
@@ -12997,7 +13089,7 @@ Partial Class Main
         Me.gbxPMELEC.Controls.Add(Me.CheckBox103)
         Me.gbxPMELEC.Controls.Add(Me.CheckBox104)
         Me.gbxPMELEC.Controls.Add(Me.Button87)
-        Me.gbxPMELEC.Location = New System.Drawing.Point(6, 1033)
+        Me.gbxPMELEC.Location = New System.Drawing.Point(6, 1007)
         Me.gbxPMELEC.Name = "gbxPMELEC"
         Me.gbxPMELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxPMELEC.TabIndex = 15
@@ -13089,7 +13181,8 @@ Partial Class Main
         '
         Me.TabControl3.Controls.Add(Me.TabPage6)
         Me.TabControl3.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
-        Me.TabControl3.Location = New System.Drawing.Point(6, 1255)
+        Me.TabControl3.ItemSize = New System.Drawing.Size(0, 22)
+        Me.TabControl3.Location = New System.Drawing.Point(6, 1229)
         Me.TabControl3.Name = "TabControl3"
         Me.TabControl3.Size = New System.Drawing.Size(1216, 1102)
         Me.TabControl3.TabIndex = 16
@@ -13699,107 +13792,67 @@ Partial Class Main
         '
         'Label335
         '
-        Me.Label335.Location = New System.Drawing.Point(480, 134)
+        Me.Label335.Location = New System.Drawing.Point(480, 137)
         Me.Label335.Name = "Label335"
-        Me.Label335.Size = New System.Drawing.Size(150, 20)
+        Me.Label335.Size = New System.Drawing.Size(110, 20)
         Me.Label335.TabIndex = 31
-        Me.Label335.Text = "---"
-        '
-        'Label336
-        '
-        Me.Label336.Location = New System.Drawing.Point(638, 134)
-        Me.Label336.Name = "Label336"
-        Me.Label336.Size = New System.Drawing.Size(150, 20)
-        Me.Label336.TabIndex = 32
-        Me.Label336.Text = "---"
-        '
-        'Label337
-        '
-        Me.Label337.Location = New System.Drawing.Point(796, 134)
-        Me.Label337.Name = "Label337"
-        Me.Label337.Size = New System.Drawing.Size(150, 20)
-        Me.Label337.TabIndex = 33
-        Me.Label337.Text = "---"
-        '
-        'Label338
-        '
-        Me.Label338.Location = New System.Drawing.Point(954, 134)
-        Me.Label338.Name = "Label338"
-        Me.Label338.Size = New System.Drawing.Size(150, 20)
-        Me.Label338.TabIndex = 34
-        Me.Label338.Text = "---"
+        Me.Label335.Text = "Label 432"
         '
         'Label432
         '
-        Me.Label432.Location = New System.Drawing.Point(6, 166)
+        Me.Label432.Location = New System.Drawing.Point(594, 134)
         Me.Label432.Name = "Label432"
         Me.Label432.Size = New System.Drawing.Size(150, 20)
-        Me.Label432.TabIndex = 35
+        Me.Label432.TabIndex = 32
         Me.Label432.Text = "---"
+        '
+        'Label336
+        '
+        Me.Label336.Location = New System.Drawing.Point(752, 137)
+        Me.Label336.Name = "Label336"
+        Me.Label336.Size = New System.Drawing.Size(110, 20)
+        Me.Label336.TabIndex = 33
+        Me.Label336.Text = "Label 339"
         '
         'Label339
         '
-        Me.Label339.Location = New System.Drawing.Point(164, 166)
+        Me.Label339.Location = New System.Drawing.Point(866, 134)
         Me.Label339.Name = "Label339"
         Me.Label339.Size = New System.Drawing.Size(150, 20)
-        Me.Label339.TabIndex = 36
+        Me.Label339.TabIndex = 34
         Me.Label339.Text = "---"
+        '
+        'Label337
+        '
+        Me.Label337.Location = New System.Drawing.Point(6, 169)
+        Me.Label337.Name = "Label337"
+        Me.Label337.Size = New System.Drawing.Size(110, 20)
+        Me.Label337.TabIndex = 35
+        Me.Label337.Text = "Label 433"
         '
         'Label433
         '
-        Me.Label433.Location = New System.Drawing.Point(322, 166)
+        Me.Label433.Location = New System.Drawing.Point(120, 166)
         Me.Label433.Name = "Label433"
         Me.Label433.Size = New System.Drawing.Size(150, 20)
-        Me.Label433.TabIndex = 37
+        Me.Label433.TabIndex = 36
         Me.Label433.Text = "---"
+        '
+        'Label338
+        '
+        Me.Label338.Location = New System.Drawing.Point(278, 169)
+        Me.Label338.Name = "Label338"
+        Me.Label338.Size = New System.Drawing.Size(110, 20)
+        Me.Label338.TabIndex = 37
+        Me.Label338.Text = "Label 434"
         '
         'Label434
         '
-        Me.Label434.Location = New System.Drawing.Point(480, 166)
+        Me.Label434.Location = New System.Drawing.Point(392, 166)
         Me.Label434.Name = "Label434"
         Me.Label434.Size = New System.Drawing.Size(150, 20)
         Me.Label434.TabIndex = 38
         Me.Label434.Text = "---"
-        '
-        'Label435
-        '
-        Me.Label435.Location = New System.Drawing.Point(638, 166)
-        Me.Label435.Name = "Label435"
-        Me.Label435.Size = New System.Drawing.Size(150, 20)
-        Me.Label435.TabIndex = 39
-        Me.Label435.Text = "---"
-        '
-        'Label301
-        '
-        Me.Label301.Location = New System.Drawing.Point(796, 166)
-        Me.Label301.Name = "Label301"
-        Me.Label301.Size = New System.Drawing.Size(150, 20)
-        Me.Label301.TabIndex = 40
-        Me.Label301.Text = "---"
-        '
-        'Label300
-        '
-        Me.Label300.Location = New System.Drawing.Point(954, 166)
-        Me.Label300.Name = "Label300"
-        Me.Label300.Size = New System.Drawing.Size(150, 20)
-        Me.Label300.TabIndex = 41
-        Me.Label300.Text = "---"
-        '
-        'Label299
-        '
-        Me.Label299.Location = New System.Drawing.Point(6, 192)
-        Me.Label299.Name = "Label299"
-        Me.Label299.Size = New System.Drawing.Size(150, 20)
-        Me.Label299.TabIndex = 42
-        Me.Label299.Text = "---"
-        '
-        'Label113
-        '
-        Me.Label113.Location = New System.Drawing.Point(164, 192)
-        Me.Label113.Name = "Label113"
-        Me.Label113.Size = New System.Drawing.Size(150, 20)
-        Me.Label113.TabIndex = 43
-        Me.Label113.Text = "---"
         '
         'TabPage13
         '
@@ -13834,23 +13887,18 @@ Partial Class Main
         Me.TabPage13.Controls.Add(Me.Button221)
         Me.TabPage13.Controls.Add(Me.Button222)
         Me.TabPage13.Controls.Add(Me.Button223)
-        Me.TabPage13.Controls.Add(Me.Label335)
-        Me.TabPage13.Controls.Add(Me.Label336)
-        Me.TabPage13.Controls.Add(Me.Label337)
-        Me.TabPage13.Controls.Add(Me.Label338)
         Me.TabPage13.Controls.Add(Me.Label432)
+        Me.TabPage13.Controls.Add(Me.Label335)
         Me.TabPage13.Controls.Add(Me.Label339)
+        Me.TabPage13.Controls.Add(Me.Label336)
         Me.TabPage13.Controls.Add(Me.Label433)
+        Me.TabPage13.Controls.Add(Me.Label337)
         Me.TabPage13.Controls.Add(Me.Label434)
-        Me.TabPage13.Controls.Add(Me.Label435)
-        Me.TabPage13.Controls.Add(Me.Label301)
-        Me.TabPage13.Controls.Add(Me.Label300)
-        Me.TabPage13.Controls.Add(Me.Label299)
-        Me.TabPage13.Controls.Add(Me.Label113)
+        Me.TabPage13.Controls.Add(Me.Label338)
         Me.TabPage13.AutoScroll = True
         Me.TabPage13.Location = New System.Drawing.Point(4, 22)
         Me.TabPage13.Name = "TabPage13"
-        Me.TabPage13.Size = New System.Drawing.Size(1208, 224)
+        Me.TabPage13.Size = New System.Drawing.Size(1208, 198)
         Me.TabPage13.TabIndex = 0
         Me.TabPage13.Text = "KEYS"
         '
@@ -13859,7 +13907,7 @@ Partial Class Main
         Me.TabControl5.Controls.Add(Me.TabPage13)
         Me.TabControl5.Location = New System.Drawing.Point(6, 414)
         Me.TabControl5.Name = "TabControl5"
-        Me.TabControl5.Size = New System.Drawing.Size(1216, 250)
+        Me.TabControl5.Size = New System.Drawing.Size(1216, 224)
         Me.TabControl5.TabIndex = 8
         '
         'TabPage27
@@ -13879,249 +13927,249 @@ Partial Class Main
         Me.TabPage27.TabIndex = 7
         Me.TabPage27.Text = "SIM CONTROL"
         '
+        'Label248
+        '
+        Me.Label248.Location = New System.Drawing.Point(8, 23)
+        Me.Label248.Name = "Label248"
+        Me.Label248.Size = New System.Drawing.Size(110, 20)
+        Me.Label248.TabIndex = 0
+        Me.Label248.Text = "NAV1"
+        '
         'lblNAV1
         '
-        Me.lblNAV1.Location = New System.Drawing.Point(8, 20)
+        Me.lblNAV1.Location = New System.Drawing.Point(122, 20)
         Me.lblNAV1.Name = "lblNAV1"
         Me.lblNAV1.Size = New System.Drawing.Size(150, 20)
-        Me.lblNAV1.TabIndex = 0
+        Me.lblNAV1.TabIndex = 1
         Me.lblNAV1.Text = "---"
+        '
+        'Label247
+        '
+        Me.Label247.Location = New System.Drawing.Point(8, 49)
+        Me.Label247.Name = "Label247"
+        Me.Label247.Size = New System.Drawing.Size(110, 20)
+        Me.Label247.TabIndex = 2
+        Me.Label247.Text = "Text Box 35"
         '
         'TextBox35
         '
-        Me.TextBox35.Location = New System.Drawing.Point(166, 20)
+        Me.TextBox35.Location = New System.Drawing.Point(122, 46)
         Me.TextBox35.Name = "TextBox35"
         Me.TextBox35.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox35.TabIndex = 1
+        Me.TextBox35.TabIndex = 3
         '
         'Button129
         '
-        Me.Button129.Location = New System.Drawing.Point(8, 46)
+        Me.Button129.Location = New System.Drawing.Point(8, 72)
         Me.Button129.Name = "Button129"
         Me.Button129.Size = New System.Drawing.Size(150, 26)
-        Me.Button129.TabIndex = 2
+        Me.Button129.TabIndex = 4
         Me.Button129.Text = "SET NAV1 STBY"
         '
         'Button136
         '
-        Me.Button136.Location = New System.Drawing.Point(166, 46)
+        Me.Button136.Location = New System.Drawing.Point(8, 104)
         Me.Button136.Name = "Button136"
         Me.Button136.Size = New System.Drawing.Size(150, 26)
-        Me.Button136.TabIndex = 3
+        Me.Button136.TabIndex = 5
         Me.Button136.Text = "SET NAV1"
         '
         'Button135
         '
-        Me.Button135.Location = New System.Drawing.Point(8, 78)
+        Me.Button135.Location = New System.Drawing.Point(8, 136)
         Me.Button135.Name = "Button135"
         Me.Button135.Size = New System.Drawing.Size(150, 26)
-        Me.Button135.TabIndex = 4
+        Me.Button135.TabIndex = 6
         Me.Button135.Text = "SWAP NAV1"
-        '
-        'Label246
-        '
-        Me.Label246.Location = New System.Drawing.Point(166, 78)
-        Me.Label246.Name = "Label246"
-        Me.Label246.Size = New System.Drawing.Size(150, 20)
-        Me.Label246.TabIndex = 5
-        Me.Label246.Text = "---"
-        '
-        'Label248
-        '
-        Me.Label248.Location = New System.Drawing.Point(8, 110)
-        Me.Label248.Name = "Label248"
-        Me.Label248.Size = New System.Drawing.Size(150, 20)
-        Me.Label248.TabIndex = 6
-        Me.Label248.Text = "---"
-        '
-        'Label247
-        '
-        Me.Label247.Location = New System.Drawing.Point(166, 110)
-        Me.Label247.Name = "Label247"
-        Me.Label247.Size = New System.Drawing.Size(150, 20)
-        Me.Label247.TabIndex = 7
-        Me.Label247.Text = "---"
         '
         'Label252
         '
-        Me.Label252.Location = New System.Drawing.Point(8, 136)
+        Me.Label252.Location = New System.Drawing.Point(8, 171)
         Me.Label252.Name = "Label252"
-        Me.Label252.Size = New System.Drawing.Size(150, 20)
-        Me.Label252.TabIndex = 8
-        Me.Label252.Text = "---"
+        Me.Label252.Size = New System.Drawing.Size(110, 20)
+        Me.Label252.TabIndex = 7
+        Me.Label252.Text = "Label 246"
+        '
+        'Label246
+        '
+        Me.Label246.Location = New System.Drawing.Point(122, 168)
+        Me.Label246.Name = "Label246"
+        Me.Label246.Size = New System.Drawing.Size(150, 20)
+        Me.Label246.TabIndex = 8
+        Me.Label246.Text = "---"
         '
         'GroupBox33
         '
         Me.GroupBox33.Controls.Add(Me.lblNAV1)
+        Me.GroupBox33.Controls.Add(Me.Label248)
         Me.GroupBox33.Controls.Add(Me.TextBox35)
+        Me.GroupBox33.Controls.Add(Me.Label247)
         Me.GroupBox33.Controls.Add(Me.Button129)
         Me.GroupBox33.Controls.Add(Me.Button136)
         Me.GroupBox33.Controls.Add(Me.Button135)
         Me.GroupBox33.Controls.Add(Me.Label246)
-        Me.GroupBox33.Controls.Add(Me.Label248)
-        Me.GroupBox33.Controls.Add(Me.Label247)
         Me.GroupBox33.Controls.Add(Me.Label252)
         Me.GroupBox33.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox33.Name = "GroupBox33"
-        Me.GroupBox33.Size = New System.Drawing.Size(324, 164)
+        Me.GroupBox33.Size = New System.Drawing.Size(280, 196)
         Me.GroupBox33.TabIndex = 0
         Me.GroupBox33.Text = "NAV1"
         '
+        'Label250
+        '
+        Me.Label250.Location = New System.Drawing.Point(8, 23)
+        Me.Label250.Name = "Label250"
+        Me.Label250.Size = New System.Drawing.Size(110, 20)
+        Me.Label250.TabIndex = 0
+        Me.Label250.Text = "NAV2"
+        '
         'lblNAV2
         '
-        Me.lblNAV2.Location = New System.Drawing.Point(8, 20)
+        Me.lblNAV2.Location = New System.Drawing.Point(122, 20)
         Me.lblNAV2.Name = "lblNAV2"
         Me.lblNAV2.Size = New System.Drawing.Size(150, 20)
-        Me.lblNAV2.TabIndex = 0
+        Me.lblNAV2.TabIndex = 1
         Me.lblNAV2.Text = "---"
+        '
+        'Label255
+        '
+        Me.Label255.Location = New System.Drawing.Point(8, 49)
+        Me.Label255.Name = "Label255"
+        Me.Label255.Size = New System.Drawing.Size(110, 20)
+        Me.Label255.TabIndex = 2
+        Me.Label255.Text = "Text Box 39"
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(166, 20)
+        Me.TextBox39.Location = New System.Drawing.Point(122, 46)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox39.TabIndex = 1
+        Me.TextBox39.TabIndex = 3
         '
         'Button130
         '
-        Me.Button130.Location = New System.Drawing.Point(8, 46)
+        Me.Button130.Location = New System.Drawing.Point(8, 72)
         Me.Button130.Name = "Button130"
         Me.Button130.Size = New System.Drawing.Size(150, 26)
-        Me.Button130.TabIndex = 2
+        Me.Button130.TabIndex = 4
         Me.Button130.Text = "SET NAV2 STBY"
         '
         'Button137
         '
-        Me.Button137.Location = New System.Drawing.Point(166, 46)
+        Me.Button137.Location = New System.Drawing.Point(8, 104)
         Me.Button137.Name = "Button137"
         Me.Button137.Size = New System.Drawing.Size(150, 26)
-        Me.Button137.TabIndex = 3
+        Me.Button137.TabIndex = 5
         Me.Button137.Text = "SET NAV2"
         '
         'Button138
         '
-        Me.Button138.Location = New System.Drawing.Point(8, 78)
+        Me.Button138.Location = New System.Drawing.Point(8, 136)
         Me.Button138.Name = "Button138"
         Me.Button138.Size = New System.Drawing.Size(150, 26)
-        Me.Button138.TabIndex = 4
+        Me.Button138.TabIndex = 6
         Me.Button138.Text = "SWAP NAV2"
-        '
-        'Label250
-        '
-        Me.Label250.Location = New System.Drawing.Point(166, 78)
-        Me.Label250.Name = "Label250"
-        Me.Label250.Size = New System.Drawing.Size(150, 20)
-        Me.Label250.TabIndex = 5
-        Me.Label250.Text = "---"
         '
         'Label251
         '
-        Me.Label251.Location = New System.Drawing.Point(8, 110)
+        Me.Label251.Location = New System.Drawing.Point(8, 168)
         Me.Label251.Name = "Label251"
         Me.Label251.Size = New System.Drawing.Size(150, 20)
-        Me.Label251.TabIndex = 6
+        Me.Label251.TabIndex = 7
         Me.Label251.Text = "---"
-        '
-        'Label255
-        '
-        Me.Label255.Location = New System.Drawing.Point(166, 110)
-        Me.Label255.Name = "Label255"
-        Me.Label255.Size = New System.Drawing.Size(150, 20)
-        Me.Label255.TabIndex = 7
-        Me.Label255.Text = "---"
         '
         'GroupBox34
         '
         Me.GroupBox34.Controls.Add(Me.lblNAV2)
+        Me.GroupBox34.Controls.Add(Me.Label250)
         Me.GroupBox34.Controls.Add(Me.TextBox39)
+        Me.GroupBox34.Controls.Add(Me.Label255)
         Me.GroupBox34.Controls.Add(Me.Button130)
         Me.GroupBox34.Controls.Add(Me.Button137)
         Me.GroupBox34.Controls.Add(Me.Button138)
-        Me.GroupBox34.Controls.Add(Me.Label250)
         Me.GroupBox34.Controls.Add(Me.Label251)
-        Me.GroupBox34.Controls.Add(Me.Label255)
-        Me.GroupBox34.Location = New System.Drawing.Point(338, 6)
+        Me.GroupBox34.Location = New System.Drawing.Point(294, 6)
         Me.GroupBox34.Name = "GroupBox34"
-        Me.GroupBox34.Size = New System.Drawing.Size(324, 138)
+        Me.GroupBox34.Size = New System.Drawing.Size(280, 196)
         Me.GroupBox34.TabIndex = 1
         Me.GroupBox34.Text = "NAV2"
         '
+        'Label253
+        '
+        Me.Label253.Location = New System.Drawing.Point(8, 23)
+        Me.Label253.Name = "Label253"
+        Me.Label253.Size = New System.Drawing.Size(110, 20)
+        Me.Label253.TabIndex = 0
+        Me.Label253.Text = "COM1"
+        '
         'lblCOM1
         '
-        Me.lblCOM1.Location = New System.Drawing.Point(8, 20)
+        Me.lblCOM1.Location = New System.Drawing.Point(122, 20)
         Me.lblCOM1.Name = "lblCOM1"
         Me.lblCOM1.Size = New System.Drawing.Size(150, 20)
-        Me.lblCOM1.TabIndex = 0
+        Me.lblCOM1.TabIndex = 1
         Me.lblCOM1.Text = "---"
+        '
+        'Label249
+        '
+        Me.Label249.Location = New System.Drawing.Point(8, 49)
+        Me.Label249.Name = "Label249"
+        Me.Label249.Size = New System.Drawing.Size(110, 20)
+        Me.Label249.TabIndex = 2
+        Me.Label249.Text = "Text Box 50"
         '
         'TextBox50
         '
-        Me.TextBox50.Location = New System.Drawing.Point(166, 20)
+        Me.TextBox50.Location = New System.Drawing.Point(122, 46)
         Me.TextBox50.Name = "TextBox50"
         Me.TextBox50.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox50.TabIndex = 1
+        Me.TextBox50.TabIndex = 3
         '
         'Button139
         '
-        Me.Button139.Location = New System.Drawing.Point(8, 46)
+        Me.Button139.Location = New System.Drawing.Point(8, 72)
         Me.Button139.Name = "Button139"
         Me.Button139.Size = New System.Drawing.Size(150, 26)
-        Me.Button139.TabIndex = 2
+        Me.Button139.TabIndex = 4
         Me.Button139.Text = "SET COM1 STBY"
         '
         'Button132
         '
-        Me.Button132.Location = New System.Drawing.Point(166, 46)
+        Me.Button132.Location = New System.Drawing.Point(8, 104)
         Me.Button132.Name = "Button132"
         Me.Button132.Size = New System.Drawing.Size(150, 26)
-        Me.Button132.TabIndex = 3
+        Me.Button132.TabIndex = 5
         Me.Button132.Text = "SET COM1"
         '
         'Button140
         '
-        Me.Button140.Location = New System.Drawing.Point(8, 78)
+        Me.Button140.Location = New System.Drawing.Point(8, 136)
         Me.Button140.Name = "Button140"
         Me.Button140.Size = New System.Drawing.Size(150, 26)
-        Me.Button140.TabIndex = 4
+        Me.Button140.TabIndex = 6
         Me.Button140.Text = "SWAP COM1"
-        '
-        'Label253
-        '
-        Me.Label253.Location = New System.Drawing.Point(166, 78)
-        Me.Label253.Name = "Label253"
-        Me.Label253.Size = New System.Drawing.Size(150, 20)
-        Me.Label253.TabIndex = 5
-        Me.Label253.Text = "---"
         '
         'Label254
         '
-        Me.Label254.Location = New System.Drawing.Point(8, 110)
+        Me.Label254.Location = New System.Drawing.Point(8, 168)
         Me.Label254.Name = "Label254"
         Me.Label254.Size = New System.Drawing.Size(150, 20)
-        Me.Label254.TabIndex = 6
+        Me.Label254.TabIndex = 7
         Me.Label254.Text = "---"
-        '
-        'Label249
-        '
-        Me.Label249.Location = New System.Drawing.Point(166, 110)
-        Me.Label249.Name = "Label249"
-        Me.Label249.Size = New System.Drawing.Size(150, 20)
-        Me.Label249.TabIndex = 7
-        Me.Label249.Text = "---"
         '
         'GroupBox35
         '
         Me.GroupBox35.Controls.Add(Me.lblCOM1)
+        Me.GroupBox35.Controls.Add(Me.Label253)
         Me.GroupBox35.Controls.Add(Me.TextBox50)
+        Me.GroupBox35.Controls.Add(Me.Label249)
         Me.GroupBox35.Controls.Add(Me.Button139)
         Me.GroupBox35.Controls.Add(Me.Button132)
         Me.GroupBox35.Controls.Add(Me.Button140)
-        Me.GroupBox35.Controls.Add(Me.Label253)
         Me.GroupBox35.Controls.Add(Me.Label254)
-        Me.GroupBox35.Controls.Add(Me.Label249)
-        Me.GroupBox35.Location = New System.Drawing.Point(670, 6)
+        Me.GroupBox35.Location = New System.Drawing.Point(582, 6)
         Me.GroupBox35.Name = "GroupBox35"
-        Me.GroupBox35.Size = New System.Drawing.Size(324, 138)
+        Me.GroupBox35.Size = New System.Drawing.Size(280, 196)
         Me.GroupBox35.TabIndex = 2
         Me.GroupBox35.Text = "COM1"
         '
@@ -14153,7 +14201,7 @@ Partial Class Main
         Me.GroupBox36.Controls.Add(Me.lblADF1)
         Me.GroupBox36.Controls.Add(Me.TextBox49)
         Me.GroupBox36.Controls.Add(Me.Button131)
-        Me.GroupBox36.Location = New System.Drawing.Point(1002, 6)
+        Me.GroupBox36.Location = New System.Drawing.Point(870, 6)
         Me.GroupBox36.Name = "GroupBox36"
         Me.GroupBox36.Size = New System.Drawing.Size(166, 106)
         Me.GroupBox36.TabIndex = 3
@@ -14196,7 +14244,7 @@ Partial Class Main
         Me.GroupBox37.Controls.Add(Me.TextBox51)
         Me.GroupBox37.Controls.Add(Me.ComboBox8)
         Me.GroupBox37.Controls.Add(Me.Button134)
-        Me.GroupBox37.Location = New System.Drawing.Point(6, 176)
+        Me.GroupBox37.Location = New System.Drawing.Point(6, 208)
         Me.GroupBox37.Name = "GroupBox37"
         Me.GroupBox37.Size = New System.Drawing.Size(166, 133)
         Me.GroupBox37.TabIndex = 4
@@ -14268,98 +14316,90 @@ Partial Class Main
         Me.GroupBox38.Controls.Add(Me.Button35)
         Me.GroupBox38.Controls.Add(Me.Button119)
         Me.GroupBox38.Controls.Add(Me.Button24)
-        Me.GroupBox38.Location = New System.Drawing.Point(180, 176)
+        Me.GroupBox38.Location = New System.Drawing.Point(180, 208)
         Me.GroupBox38.Name = "GroupBox38"
         Me.GroupBox38.Size = New System.Drawing.Size(364, 150)
         Me.GroupBox38.TabIndex = 5
         Me.GroupBox38.Text = "WINDOWS"
         '
+        'Label314
+        '
+        Me.Label314.Location = New System.Drawing.Point(8, 23)
+        Me.Label314.Name = "Label314"
+        Me.Label314.Size = New System.Drawing.Size(110, 20)
+        Me.Label314.TabIndex = 0
+        Me.Label314.Text = "COM2"
+        '
         'lblCOM2
         '
-        Me.lblCOM2.Location = New System.Drawing.Point(8, 20)
+        Me.lblCOM2.Location = New System.Drawing.Point(122, 20)
         Me.lblCOM2.Name = "lblCOM2"
         Me.lblCOM2.Size = New System.Drawing.Size(150, 20)
-        Me.lblCOM2.TabIndex = 0
+        Me.lblCOM2.TabIndex = 1
         Me.lblCOM2.Text = "---"
+        '
+        'Label318
+        '
+        Me.Label318.Location = New System.Drawing.Point(8, 49)
+        Me.Label318.Name = "Label318"
+        Me.Label318.Size = New System.Drawing.Size(110, 20)
+        Me.Label318.TabIndex = 2
+        Me.Label318.Text = "Text Box 89"
         '
         'TextBox89
         '
-        Me.TextBox89.Location = New System.Drawing.Point(166, 20)
+        Me.TextBox89.Location = New System.Drawing.Point(122, 46)
         Me.TextBox89.Name = "TextBox89"
         Me.TextBox89.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox89.TabIndex = 1
+        Me.TextBox89.TabIndex = 3
         '
         'Button175
         '
-        Me.Button175.Location = New System.Drawing.Point(8, 46)
+        Me.Button175.Location = New System.Drawing.Point(8, 72)
         Me.Button175.Name = "Button175"
         Me.Button175.Size = New System.Drawing.Size(150, 26)
-        Me.Button175.TabIndex = 2
+        Me.Button175.TabIndex = 4
         Me.Button175.Text = "SET COM2"
         '
         'Button174
         '
-        Me.Button174.Location = New System.Drawing.Point(166, 46)
+        Me.Button174.Location = New System.Drawing.Point(8, 104)
         Me.Button174.Name = "Button174"
         Me.Button174.Size = New System.Drawing.Size(150, 26)
-        Me.Button174.TabIndex = 3
+        Me.Button174.TabIndex = 5
         Me.Button174.Text = "SET COM2 STBY"
         '
         'Button176
         '
-        Me.Button176.Location = New System.Drawing.Point(8, 78)
+        Me.Button176.Location = New System.Drawing.Point(8, 136)
         Me.Button176.Name = "Button176"
         Me.Button176.Size = New System.Drawing.Size(150, 26)
-        Me.Button176.TabIndex = 4
+        Me.Button176.TabIndex = 6
         Me.Button176.Text = "SWAP COM2"
-        '
-        'Label314
-        '
-        Me.Label314.Location = New System.Drawing.Point(166, 78)
-        Me.Label314.Name = "Label314"
-        Me.Label314.Size = New System.Drawing.Size(150, 20)
-        Me.Label314.TabIndex = 5
-        Me.Label314.Text = "---"
         '
         'Label315
         '
-        Me.Label315.Location = New System.Drawing.Point(8, 110)
+        Me.Label315.Location = New System.Drawing.Point(8, 168)
         Me.Label315.Name = "Label315"
         Me.Label315.Size = New System.Drawing.Size(150, 20)
-        Me.Label315.TabIndex = 6
+        Me.Label315.TabIndex = 7
         Me.Label315.Text = "---"
-        '
-        'Label318
-        '
-        Me.Label318.Location = New System.Drawing.Point(166, 110)
-        Me.Label318.Name = "Label318"
-        Me.Label318.Size = New System.Drawing.Size(150, 20)
-        Me.Label318.TabIndex = 7
-        Me.Label318.Text = "---"
         '
         'GroupBox4
         '
         Me.GroupBox4.Controls.Add(Me.lblCOM2)
+        Me.GroupBox4.Controls.Add(Me.Label314)
         Me.GroupBox4.Controls.Add(Me.TextBox89)
+        Me.GroupBox4.Controls.Add(Me.Label318)
         Me.GroupBox4.Controls.Add(Me.Button175)
         Me.GroupBox4.Controls.Add(Me.Button174)
         Me.GroupBox4.Controls.Add(Me.Button176)
-        Me.GroupBox4.Controls.Add(Me.Label314)
         Me.GroupBox4.Controls.Add(Me.Label315)
-        Me.GroupBox4.Controls.Add(Me.Label318)
-        Me.GroupBox4.Location = New System.Drawing.Point(552, 176)
+        Me.GroupBox4.Location = New System.Drawing.Point(552, 208)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(324, 138)
+        Me.GroupBox4.Size = New System.Drawing.Size(280, 196)
         Me.GroupBox4.TabIndex = 6
         Me.GroupBox4.Text = "COM2"
-        '
-        'Label312
-        '
-        Me.Label312.Location = New System.Drawing.Point(884, 176)
-        Me.Label312.Name = "Label312"
-        Me.Label312.Size = New System.Drawing.Size(150, 20)
-        Me.Label312.TabIndex = 7
-        Me.Label312.Text = "---"
         '
         'TabPage20
         '
@@ -14370,11 +14410,10 @@ Partial Class Main
         Me.TabPage20.Controls.Add(Me.GroupBox37)
         Me.TabPage20.Controls.Add(Me.GroupBox38)
         Me.TabPage20.Controls.Add(Me.GroupBox4)
-        Me.TabPage20.Controls.Add(Me.Label312)
         Me.TabPage20.AutoScroll = True
         Me.TabPage20.Location = New System.Drawing.Point(4, 22)
         Me.TabPage20.Name = "TabPage20"
-        Me.TabPage20.Size = New System.Drawing.Size(1208, 338)
+        Me.TabPage20.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage20.TabIndex = 0
         Me.TabPage20.Text = "RADIOS"
         '
@@ -14386,389 +14425,389 @@ Partial Class Main
         Me.chkNAV.TabIndex = 0
         Me.chkNAV.Text = "NAV DATABASE"
         '
+        'Label393
+        '
+        Me.Label393.Location = New System.Drawing.Point(204, 9)
+        Me.Label393.Name = "Label393"
+        Me.Label393.Size = New System.Drawing.Size(110, 20)
+        Me.Label393.TabIndex = 1
+        Me.Label393.Text = "Combo Box 6"
+        '
         'ComboBox6
         '
         Me.ComboBox6.Items.AddRange(New Object() {"select...", "NDB", "VOR", "LOC", "Glideslope", "INTERSECTION or FIX"})
-        Me.ComboBox6.Location = New System.Drawing.Point(204, 6)
+        Me.ComboBox6.Location = New System.Drawing.Point(318, 6)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox6.TabIndex = 1
+        Me.ComboBox6.TabIndex = 2
+        '
+        'Label228
+        '
+        Me.Label228.Location = New System.Drawing.Point(466, 9)
+        Me.Label228.Name = "Label228"
+        Me.Label228.Size = New System.Drawing.Size(110, 20)
+        Me.Label228.TabIndex = 3
+        Me.Label228.Text = "ID"
         '
         'ID
         '
-        Me.ID.Location = New System.Drawing.Point(352, 6)
+        Me.ID.Location = New System.Drawing.Point(580, 6)
         Me.ID.Name = "ID"
         Me.ID.Size = New System.Drawing.Size(140, 21)
-        Me.ID.TabIndex = 2
+        Me.ID.TabIndex = 4
+        '
+        'Label227
+        '
+        Me.Label227.Location = New System.Drawing.Point(728, 9)
+        Me.Label227.Name = "Label227"
+        Me.Label227.Size = New System.Drawing.Size(110, 20)
+        Me.Label227.TabIndex = 5
+        Me.Label227.Text = "Combo Box 7"
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(500, 6)
+        Me.ComboBox7.Location = New System.Drawing.Point(842, 6)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox7.TabIndex = 3
+        Me.ComboBox7.TabIndex = 6
         '
         'Button127
         '
-        Me.Button127.Location = New System.Drawing.Point(648, 6)
+        Me.Button127.Location = New System.Drawing.Point(990, 6)
         Me.Button127.Name = "Button127"
         Me.Button127.Size = New System.Drawing.Size(150, 26)
-        Me.Button127.TabIndex = 4
+        Me.Button127.TabIndex = 7
         Me.Button127.Text = "CLEAR"
+        '
+        'Label233
+        '
+        Me.Label233.Location = New System.Drawing.Point(6, 41)
+        Me.Label233.Name = "Label233"
+        Me.Label233.Size = New System.Drawing.Size(110, 20)
+        Me.Label233.TabIndex = 8
+        Me.Label233.Text = "Name"
         '
         'lblName
         '
-        Me.lblName.Location = New System.Drawing.Point(806, 6)
+        Me.lblName.Location = New System.Drawing.Point(120, 38)
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(150, 20)
-        Me.lblName.TabIndex = 5
+        Me.lblName.TabIndex = 9
         Me.lblName.Text = "---"
+        '
+        'Label234
+        '
+        Me.Label234.Location = New System.Drawing.Point(278, 41)
+        Me.Label234.Name = "Label234"
+        Me.Label234.Size = New System.Drawing.Size(110, 20)
+        Me.Label234.TabIndex = 10
+        Me.Label234.Text = "FREQ"
         '
         'lblFREQ
         '
-        Me.lblFREQ.Location = New System.Drawing.Point(964, 6)
+        Me.lblFREQ.Location = New System.Drawing.Point(392, 38)
         Me.lblFREQ.Name = "lblFREQ"
         Me.lblFREQ.Size = New System.Drawing.Size(150, 20)
-        Me.lblFREQ.TabIndex = 6
+        Me.lblFREQ.TabIndex = 11
         Me.lblFREQ.Text = "---"
+        '
+        'Label236
+        '
+        Me.Label236.Location = New System.Drawing.Point(550, 41)
+        Me.Label236.Name = "Label236"
+        Me.Label236.Size = New System.Drawing.Size(110, 20)
+        Me.Label236.TabIndex = 12
+        Me.Label236.Text = "DIST"
         '
         'lblDIST
         '
-        Me.lblDIST.Location = New System.Drawing.Point(6, 38)
+        Me.lblDIST.Location = New System.Drawing.Point(664, 38)
         Me.lblDIST.Name = "lblDIST"
         Me.lblDIST.Size = New System.Drawing.Size(150, 20)
-        Me.lblDIST.TabIndex = 7
+        Me.lblDIST.TabIndex = 13
         Me.lblDIST.Text = "---"
+        '
+        'Label237
+        '
+        Me.Label237.Location = New System.Drawing.Point(822, 41)
+        Me.Label237.Name = "Label237"
+        Me.Label237.Size = New System.Drawing.Size(110, 20)
+        Me.Label237.TabIndex = 14
+        Me.Label237.Text = "RANGE"
         '
         'lblRANGE
         '
-        Me.lblRANGE.Location = New System.Drawing.Point(164, 38)
+        Me.lblRANGE.Location = New System.Drawing.Point(936, 38)
         Me.lblRANGE.Name = "lblRANGE"
         Me.lblRANGE.Size = New System.Drawing.Size(150, 20)
-        Me.lblRANGE.TabIndex = 8
+        Me.lblRANGE.TabIndex = 15
         Me.lblRANGE.Text = "---"
+        '
+        'Label225
+        '
+        Me.Label225.Location = New System.Drawing.Point(6, 67)
+        Me.Label225.Name = "Label225"
+        Me.Label225.Size = New System.Drawing.Size(110, 20)
+        Me.Label225.TabIndex = 16
+        Me.Label225.Text = "ELEV"
         '
         'lblELEV
         '
-        Me.lblELEV.Location = New System.Drawing.Point(322, 38)
+        Me.lblELEV.Location = New System.Drawing.Point(120, 64)
         Me.lblELEV.Name = "lblELEV"
         Me.lblELEV.Size = New System.Drawing.Size(150, 20)
-        Me.lblELEV.TabIndex = 9
+        Me.lblELEV.TabIndex = 17
         Me.lblELEV.Text = "---"
+        '
+        'Label229
+        '
+        Me.Label229.Location = New System.Drawing.Point(278, 67)
+        Me.Label229.Name = "Label229"
+        Me.Label229.Size = New System.Drawing.Size(110, 20)
+        Me.Label229.TabIndex = 18
+        Me.Label229.Text = "BEAR"
         '
         'lblBEAR
         '
-        Me.lblBEAR.Location = New System.Drawing.Point(480, 38)
+        Me.lblBEAR.Location = New System.Drawing.Point(392, 64)
         Me.lblBEAR.Name = "lblBEAR"
         Me.lblBEAR.Size = New System.Drawing.Size(150, 20)
-        Me.lblBEAR.TabIndex = 10
+        Me.lblBEAR.TabIndex = 19
         Me.lblBEAR.Text = "---"
+        '
+        'Label226
+        '
+        Me.Label226.Location = New System.Drawing.Point(550, 67)
+        Me.Label226.Name = "Label226"
+        Me.Label226.Size = New System.Drawing.Size(110, 20)
+        Me.Label226.TabIndex = 20
+        Me.Label226.Text = "RWY"
         '
         'lblRWY
         '
-        Me.lblRWY.Location = New System.Drawing.Point(638, 38)
+        Me.lblRWY.Location = New System.Drawing.Point(664, 64)
         Me.lblRWY.Name = "lblRWY"
         Me.lblRWY.Size = New System.Drawing.Size(150, 20)
-        Me.lblRWY.TabIndex = 11
+        Me.lblRWY.TabIndex = 21
         Me.lblRWY.Text = "---"
+        '
+        'Label231
+        '
+        Me.Label231.Location = New System.Drawing.Point(822, 67)
+        Me.Label231.Name = "Label231"
+        Me.Label231.Size = New System.Drawing.Size(110, 20)
+        Me.Label231.TabIndex = 22
+        Me.Label231.Text = "SLOPE"
         '
         'lblSLOPE
         '
-        Me.lblSLOPE.Location = New System.Drawing.Point(796, 38)
+        Me.lblSLOPE.Location = New System.Drawing.Point(936, 64)
         Me.lblSLOPE.Name = "lblSLOPE"
         Me.lblSLOPE.Size = New System.Drawing.Size(150, 20)
-        Me.lblSLOPE.TabIndex = 12
+        Me.lblSLOPE.TabIndex = 23
         Me.lblSLOPE.Text = "---"
+        '
+        'Label232
+        '
+        Me.Label232.Location = New System.Drawing.Point(6, 93)
+        Me.Label232.Name = "Label232"
+        Me.Label232.Size = New System.Drawing.Size(110, 20)
+        Me.Label232.TabIndex = 24
+        Me.Label232.Text = "Label 240"
         '
         'Label240
         '
-        Me.Label240.Location = New System.Drawing.Point(954, 38)
+        Me.Label240.Location = New System.Drawing.Point(120, 90)
         Me.Label240.Name = "Label240"
         Me.Label240.Size = New System.Drawing.Size(150, 20)
-        Me.Label240.TabIndex = 13
+        Me.Label240.TabIndex = 25
         Me.Label240.Text = "---"
+        '
+        'Label243
+        '
+        Me.Label243.Location = New System.Drawing.Point(278, 93)
+        Me.Label243.Name = "Label243"
+        Me.Label243.Size = New System.Drawing.Size(110, 20)
+        Me.Label243.TabIndex = 26
+        Me.Label243.Text = "Label 242"
         '
         'Label242
         '
-        Me.Label242.Location = New System.Drawing.Point(6, 64)
+        Me.Label242.Location = New System.Drawing.Point(392, 90)
         Me.Label242.Name = "Label242"
         Me.Label242.Size = New System.Drawing.Size(150, 20)
-        Me.Label242.TabIndex = 14
+        Me.Label242.TabIndex = 27
         Me.Label242.Text = "---"
+        '
+        'Label241
+        '
+        Me.Label241.Location = New System.Drawing.Point(550, 93)
+        Me.Label241.Name = "Label241"
+        Me.Label241.Size = New System.Drawing.Size(110, 20)
+        Me.Label241.TabIndex = 28
+        Me.Label241.Text = "Label 244"
         '
         'Label244
         '
-        Me.Label244.Location = New System.Drawing.Point(164, 64)
+        Me.Label244.Location = New System.Drawing.Point(664, 90)
         Me.Label244.Name = "Label244"
         Me.Label244.Size = New System.Drawing.Size(150, 20)
-        Me.Label244.TabIndex = 15
+        Me.Label244.TabIndex = 29
         Me.Label244.Text = "---"
+        '
+        'Label238
+        '
+        Me.Label238.Location = New System.Drawing.Point(822, 93)
+        Me.Label238.Name = "Label238"
+        Me.Label238.Size = New System.Drawing.Size(110, 20)
+        Me.Label238.TabIndex = 30
+        Me.Label238.Text = "Label 245"
         '
         'Label245
         '
-        Me.Label245.Location = New System.Drawing.Point(322, 64)
+        Me.Label245.Location = New System.Drawing.Point(936, 90)
         Me.Label245.Name = "Label245"
         Me.Label245.Size = New System.Drawing.Size(150, 20)
-        Me.Label245.TabIndex = 16
+        Me.Label245.TabIndex = 31
         Me.Label245.Text = "---"
+        '
+        'Label235
+        '
+        Me.Label235.Location = New System.Drawing.Point(6, 119)
+        Me.Label235.Name = "Label235"
+        Me.Label235.Size = New System.Drawing.Size(110, 20)
+        Me.Label235.TabIndex = 32
+        Me.Label235.Text = "Label 431"
         '
         'Label431
         '
-        Me.Label431.Location = New System.Drawing.Point(480, 64)
+        Me.Label431.Location = New System.Drawing.Point(120, 116)
         Me.Label431.Name = "Label431"
         Me.Label431.Size = New System.Drawing.Size(150, 20)
-        Me.Label431.TabIndex = 17
+        Me.Label431.TabIndex = 33
         Me.Label431.Text = "---"
         '
         'Button128
         '
-        Me.Button128.Location = New System.Drawing.Point(638, 64)
+        Me.Button128.Location = New System.Drawing.Point(278, 116)
         Me.Button128.Name = "Button128"
         Me.Button128.Size = New System.Drawing.Size(150, 26)
-        Me.Button128.TabIndex = 18
+        Me.Button128.TabIndex = 34
         Me.Button128.Text = "SEND TO NAV1"
         '
         'RadioButton12
         '
-        Me.RadioButton12.Location = New System.Drawing.Point(796, 64)
+        Me.RadioButton12.Location = New System.Drawing.Point(436, 116)
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(190, 20)
-        Me.RadioButton12.TabIndex = 19
+        Me.RadioButton12.TabIndex = 35
         Me.RadioButton12.Text = "NAV1"
         '
         'RadioButton13
         '
-        Me.RadioButton13.Location = New System.Drawing.Point(994, 64)
+        Me.RadioButton13.Location = New System.Drawing.Point(634, 116)
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(190, 20)
-        Me.RadioButton13.TabIndex = 20
+        Me.RadioButton13.TabIndex = 36
         Me.RadioButton13.Text = "NAV2"
         '
         'Button133
         '
-        Me.Button133.Location = New System.Drawing.Point(6, 96)
+        Me.Button133.Location = New System.Drawing.Point(832, 116)
         Me.Button133.Name = "Button133"
         Me.Button133.Size = New System.Drawing.Size(150, 26)
-        Me.Button133.TabIndex = 21
+        Me.Button133.TabIndex = 37
         Me.Button133.Text = "USE AS POSITION"
         '
-        'Label393
+        'Label239
         '
-        Me.Label393.Location = New System.Drawing.Point(164, 96)
-        Me.Label393.Name = "Label393"
-        Me.Label393.Size = New System.Drawing.Size(150, 20)
-        Me.Label393.TabIndex = 22
-        Me.Label393.Text = "---"
-        '
-        'Label228
-        '
-        Me.Label228.Location = New System.Drawing.Point(322, 96)
-        Me.Label228.Name = "Label228"
-        Me.Label228.Size = New System.Drawing.Size(150, 20)
-        Me.Label228.TabIndex = 23
-        Me.Label228.Text = "---"
-        '
-        'Label227
-        '
-        Me.Label227.Location = New System.Drawing.Point(480, 96)
-        Me.Label227.Name = "Label227"
-        Me.Label227.Size = New System.Drawing.Size(150, 20)
-        Me.Label227.TabIndex = 24
-        Me.Label227.Text = "---"
+        Me.Label239.Location = New System.Drawing.Point(6, 151)
+        Me.Label239.Name = "Label239"
+        Me.Label239.Size = New System.Drawing.Size(110, 20)
+        Me.Label239.TabIndex = 38
+        Me.Label239.Text = "Label 230"
         '
         'Label230
         '
-        Me.Label230.Location = New System.Drawing.Point(638, 96)
+        Me.Label230.Location = New System.Drawing.Point(120, 148)
         Me.Label230.Name = "Label230"
         Me.Label230.Size = New System.Drawing.Size(150, 20)
-        Me.Label230.TabIndex = 25
+        Me.Label230.TabIndex = 39
         Me.Label230.Text = "---"
         '
-        'Label233
+        'Label222
         '
-        Me.Label233.Location = New System.Drawing.Point(796, 96)
-        Me.Label233.Name = "Label233"
-        Me.Label233.Size = New System.Drawing.Size(150, 20)
-        Me.Label233.TabIndex = 26
-        Me.Label233.Text = "---"
-        '
-        'Label234
-        '
-        Me.Label234.Location = New System.Drawing.Point(954, 96)
-        Me.Label234.Name = "Label234"
-        Me.Label234.Size = New System.Drawing.Size(150, 20)
-        Me.Label234.TabIndex = 27
-        Me.Label234.Text = "---"
-        '
-        'Label236
-        '
-        Me.Label236.Location = New System.Drawing.Point(6, 128)
-        Me.Label236.Name = "Label236"
-        Me.Label236.Size = New System.Drawing.Size(150, 20)
-        Me.Label236.TabIndex = 28
-        Me.Label236.Text = "---"
-        '
-        'Label237
-        '
-        Me.Label237.Location = New System.Drawing.Point(164, 128)
-        Me.Label237.Name = "Label237"
-        Me.Label237.Size = New System.Drawing.Size(150, 20)
-        Me.Label237.TabIndex = 29
-        Me.Label237.Text = "---"
+        Me.Label222.Location = New System.Drawing.Point(278, 151)
+        Me.Label222.Name = "Label222"
+        Me.Label222.Size = New System.Drawing.Size(110, 20)
+        Me.Label222.TabIndex = 40
+        Me.Label222.Text = "Label 294"
         '
         'Label294
         '
-        Me.Label294.Location = New System.Drawing.Point(322, 128)
+        Me.Label294.Location = New System.Drawing.Point(392, 148)
         Me.Label294.Name = "Label294"
         Me.Label294.Size = New System.Drawing.Size(150, 20)
-        Me.Label294.TabIndex = 30
+        Me.Label294.TabIndex = 41
         Me.Label294.Text = "---"
         '
         'Label298
         '
-        Me.Label298.Location = New System.Drawing.Point(480, 128)
+        Me.Label298.Location = New System.Drawing.Point(550, 148)
         Me.Label298.Name = "Label298"
         Me.Label298.Size = New System.Drawing.Size(150, 20)
-        Me.Label298.TabIndex = 31
+        Me.Label298.TabIndex = 42
         Me.Label298.Text = "---"
-        '
-        'Label225
-        '
-        Me.Label225.Location = New System.Drawing.Point(638, 128)
-        Me.Label225.Name = "Label225"
-        Me.Label225.Size = New System.Drawing.Size(150, 20)
-        Me.Label225.TabIndex = 32
-        Me.Label225.Text = "---"
-        '
-        'Label229
-        '
-        Me.Label229.Location = New System.Drawing.Point(796, 128)
-        Me.Label229.Name = "Label229"
-        Me.Label229.Size = New System.Drawing.Size(150, 20)
-        Me.Label229.TabIndex = 33
-        Me.Label229.Text = "---"
-        '
-        'Label226
-        '
-        Me.Label226.Location = New System.Drawing.Point(954, 128)
-        Me.Label226.Name = "Label226"
-        Me.Label226.Size = New System.Drawing.Size(150, 20)
-        Me.Label226.TabIndex = 34
-        Me.Label226.Text = "---"
-        '
-        'Label231
-        '
-        Me.Label231.Location = New System.Drawing.Point(6, 154)
-        Me.Label231.Name = "Label231"
-        Me.Label231.Size = New System.Drawing.Size(150, 20)
-        Me.Label231.TabIndex = 35
-        Me.Label231.Text = "---"
-        '
-        'Label232
-        '
-        Me.Label232.Location = New System.Drawing.Point(164, 154)
-        Me.Label232.Name = "Label232"
-        Me.Label232.Size = New System.Drawing.Size(150, 20)
-        Me.Label232.TabIndex = 36
-        Me.Label232.Text = "---"
-        '
-        'Label243
-        '
-        Me.Label243.Location = New System.Drawing.Point(322, 154)
-        Me.Label243.Name = "Label243"
-        Me.Label243.Size = New System.Drawing.Size(150, 20)
-        Me.Label243.TabIndex = 37
-        Me.Label243.Text = "---"
-        '
-        'Label241
-        '
-        Me.Label241.Location = New System.Drawing.Point(480, 154)
-        Me.Label241.Name = "Label241"
-        Me.Label241.Size = New System.Drawing.Size(150, 20)
-        Me.Label241.TabIndex = 38
-        Me.Label241.Text = "---"
-        '
-        'Label238
-        '
-        Me.Label238.Location = New System.Drawing.Point(638, 154)
-        Me.Label238.Name = "Label238"
-        Me.Label238.Size = New System.Drawing.Size(150, 20)
-        Me.Label238.TabIndex = 39
-        Me.Label238.Text = "---"
-        '
-        'Label235
-        '
-        Me.Label235.Location = New System.Drawing.Point(796, 154)
-        Me.Label235.Name = "Label235"
-        Me.Label235.Size = New System.Drawing.Size(150, 20)
-        Me.Label235.TabIndex = 40
-        Me.Label235.Text = "---"
-        '
-        'Label239
-        '
-        Me.Label239.Location = New System.Drawing.Point(954, 154)
-        Me.Label239.Name = "Label239"
-        Me.Label239.Size = New System.Drawing.Size(150, 20)
-        Me.Label239.TabIndex = 41
-        Me.Label239.Text = "---"
-        '
-        'Label222
-        '
-        Me.Label222.Location = New System.Drawing.Point(6, 180)
-        Me.Label222.Name = "Label222"
-        Me.Label222.Size = New System.Drawing.Size(150, 20)
-        Me.Label222.TabIndex = 42
-        Me.Label222.Text = "---"
         '
         'TabPage11
         '
         Me.TabPage11.Controls.Add(Me.chkNAV)
         Me.TabPage11.Controls.Add(Me.ComboBox6)
+        Me.TabPage11.Controls.Add(Me.Label393)
         Me.TabPage11.Controls.Add(Me.ID)
+        Me.TabPage11.Controls.Add(Me.Label228)
         Me.TabPage11.Controls.Add(Me.ComboBox7)
+        Me.TabPage11.Controls.Add(Me.Label227)
         Me.TabPage11.Controls.Add(Me.Button127)
         Me.TabPage11.Controls.Add(Me.lblName)
+        Me.TabPage11.Controls.Add(Me.Label233)
         Me.TabPage11.Controls.Add(Me.lblFREQ)
+        Me.TabPage11.Controls.Add(Me.Label234)
         Me.TabPage11.Controls.Add(Me.lblDIST)
+        Me.TabPage11.Controls.Add(Me.Label236)
         Me.TabPage11.Controls.Add(Me.lblRANGE)
+        Me.TabPage11.Controls.Add(Me.Label237)
         Me.TabPage11.Controls.Add(Me.lblELEV)
+        Me.TabPage11.Controls.Add(Me.Label225)
         Me.TabPage11.Controls.Add(Me.lblBEAR)
+        Me.TabPage11.Controls.Add(Me.Label229)
         Me.TabPage11.Controls.Add(Me.lblRWY)
+        Me.TabPage11.Controls.Add(Me.Label226)
         Me.TabPage11.Controls.Add(Me.lblSLOPE)
+        Me.TabPage11.Controls.Add(Me.Label231)
         Me.TabPage11.Controls.Add(Me.Label240)
+        Me.TabPage11.Controls.Add(Me.Label232)
         Me.TabPage11.Controls.Add(Me.Label242)
+        Me.TabPage11.Controls.Add(Me.Label243)
         Me.TabPage11.Controls.Add(Me.Label244)
+        Me.TabPage11.Controls.Add(Me.Label241)
         Me.TabPage11.Controls.Add(Me.Label245)
+        Me.TabPage11.Controls.Add(Me.Label238)
         Me.TabPage11.Controls.Add(Me.Label431)
+        Me.TabPage11.Controls.Add(Me.Label235)
         Me.TabPage11.Controls.Add(Me.Button128)
         Me.TabPage11.Controls.Add(Me.RadioButton12)
         Me.TabPage11.Controls.Add(Me.RadioButton13)
         Me.TabPage11.Controls.Add(Me.Button133)
-        Me.TabPage11.Controls.Add(Me.Label393)
-        Me.TabPage11.Controls.Add(Me.Label228)
-        Me.TabPage11.Controls.Add(Me.Label227)
         Me.TabPage11.Controls.Add(Me.Label230)
-        Me.TabPage11.Controls.Add(Me.Label233)
-        Me.TabPage11.Controls.Add(Me.Label234)
-        Me.TabPage11.Controls.Add(Me.Label236)
-        Me.TabPage11.Controls.Add(Me.Label237)
-        Me.TabPage11.Controls.Add(Me.Label294)
-        Me.TabPage11.Controls.Add(Me.Label298)
-        Me.TabPage11.Controls.Add(Me.Label225)
-        Me.TabPage11.Controls.Add(Me.Label229)
-        Me.TabPage11.Controls.Add(Me.Label226)
-        Me.TabPage11.Controls.Add(Me.Label231)
-        Me.TabPage11.Controls.Add(Me.Label232)
-        Me.TabPage11.Controls.Add(Me.Label243)
-        Me.TabPage11.Controls.Add(Me.Label241)
-        Me.TabPage11.Controls.Add(Me.Label238)
-        Me.TabPage11.Controls.Add(Me.Label235)
         Me.TabPage11.Controls.Add(Me.Label239)
+        Me.TabPage11.Controls.Add(Me.Label294)
         Me.TabPage11.Controls.Add(Me.Label222)
+        Me.TabPage11.Controls.Add(Me.Label298)
         Me.TabPage11.AutoScroll = True
         Me.TabPage11.Location = New System.Drawing.Point(4, 22)
         Me.TabPage11.Name = "TabPage11"
-        Me.TabPage11.Size = New System.Drawing.Size(1208, 338)
+        Me.TabPage11.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage11.TabIndex = 1
         Me.TabPage11.Text = "NAVAIDS"
         '
@@ -14869,57 +14908,57 @@ Partial Class Main
         Me.CheckBox143.TabIndex = 0
         Me.CheckBox143.Text = "AUDIO OPTIONS"
         '
+        'Label407
+        '
+        Me.Label407.Location = New System.Drawing.Point(8, 49)
+        Me.Label407.Name = "Label407"
+        Me.Label407.Size = New System.Drawing.Size(110, 20)
+        Me.Label407.TabIndex = 1
+        Me.Label407.Text = "Combo Box 12"
+        '
         'ComboBox12
         '
         Me.ComboBox12.Items.AddRange(New Object() {"COM1", "COM2", "COM BOTH"})
-        Me.ComboBox12.Location = New System.Drawing.Point(8, 46)
+        Me.ComboBox12.Location = New System.Drawing.Point(122, 46)
         Me.ComboBox12.Name = "ComboBox12"
         Me.ComboBox12.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox12.TabIndex = 1
+        Me.ComboBox12.TabIndex = 2
+        '
+        'Label408
+        '
+        Me.Label408.Location = New System.Drawing.Point(8, 76)
+        Me.Label408.Name = "Label408"
+        Me.Label408.Size = New System.Drawing.Size(110, 20)
+        Me.Label408.TabIndex = 3
+        Me.Label408.Text = "Combo Box 13"
         '
         'ComboBox13
         '
         Me.ComboBox13.Items.AddRange(New Object() {"NAV1", "NAV2", "ADF", "DME"})
-        Me.ComboBox13.Location = New System.Drawing.Point(8, 73)
+        Me.ComboBox13.Location = New System.Drawing.Point(122, 73)
         Me.ComboBox13.Name = "ComboBox13"
         Me.ComboBox13.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox13.TabIndex = 2
+        Me.ComboBox13.TabIndex = 4
         '
         'PictureBox63
         '
-        Me.PictureBox63.Location = New System.Drawing.Point(156, 73)
+        Me.PictureBox63.Location = New System.Drawing.Point(8, 100)
         Me.PictureBox63.Name = "PictureBox63"
         Me.PictureBox63.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox63.TabIndex = 3
-        '
-        'Label407
-        '
-        Me.Label407.Location = New System.Drawing.Point(8, 127)
-        Me.Label407.Name = "Label407"
-        Me.Label407.Size = New System.Drawing.Size(150, 20)
-        Me.Label407.TabIndex = 4
-        Me.Label407.Text = "---"
-        '
-        'Label408
-        '
-        Me.Label408.Location = New System.Drawing.Point(8, 153)
-        Me.Label408.Name = "Label408"
-        Me.Label408.Size = New System.Drawing.Size(150, 20)
-        Me.Label408.TabIndex = 5
-        Me.Label408.Text = "---"
+        Me.PictureBox63.TabIndex = 5
         '
         'GroupBox47
         '
         Me.GroupBox47.Controls.Add(Me.CheckBox143)
         Me.GroupBox47.Controls.Add(Me.ComboBox12)
-        Me.GroupBox47.Controls.Add(Me.ComboBox13)
-        Me.GroupBox47.Controls.Add(Me.PictureBox63)
         Me.GroupBox47.Controls.Add(Me.Label407)
+        Me.GroupBox47.Controls.Add(Me.ComboBox13)
         Me.GroupBox47.Controls.Add(Me.Label408)
+        Me.GroupBox47.Controls.Add(Me.PictureBox63)
         Me.GroupBox47.Enabled = False
         Me.GroupBox47.Location = New System.Drawing.Point(418, 6)
         Me.GroupBox47.Name = "GroupBox47"
-        Me.GroupBox47.Size = New System.Drawing.Size(212, 181)
+        Me.GroupBox47.Size = New System.Drawing.Size(270, 156)
         Me.GroupBox47.TabIndex = 1
         Me.GroupBox47.Text = "AUDIO OPTIONS"
         '
@@ -14930,7 +14969,7 @@ Partial Class Main
         Me.TabPage21.AutoScroll = True
         Me.TabPage21.Location = New System.Drawing.Point(4, 22)
         Me.TabPage21.Name = "TabPage21"
-        Me.TabPage21.Size = New System.Drawing.Size(1208, 338)
+        Me.TabPage21.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage21.TabIndex = 2
         Me.TabPage21.Text = "AUDIO PANEL"
         '
@@ -14948,7 +14987,7 @@ Partial Class Main
         Me.TabPage22.AutoScroll = True
         Me.TabPage22.Location = New System.Drawing.Point(4, 22)
         Me.TabPage22.Name = "TabPage22"
-        Me.TabPage22.Size = New System.Drawing.Size(1208, 338)
+        Me.TabPage22.Size = New System.Drawing.Size(1208, 416)
         Me.TabPage22.TabIndex = 3
         Me.TabPage22.Text = "LIST"
         '
@@ -14959,9 +14998,10 @@ Partial Class Main
         Me.TabControl7.Controls.Add(Me.TabPage21)
         Me.TabControl7.Controls.Add(Me.TabPage22)
         Me.TabControl7.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl7.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl7.Location = New System.Drawing.Point(6, 6)
         Me.TabControl7.Name = "TabControl7"
-        Me.TabControl7.Size = New System.Drawing.Size(1216, 364)
+        Me.TabControl7.Size = New System.Drawing.Size(1216, 442)
         Me.TabControl7.TabIndex = 0
         '
         'NAVCOM
@@ -14997,20 +15037,36 @@ Partial Class Main
         Me.chkShowGroundAI.TabIndex = 2
         Me.chkShowGroundAI.Text = "GROUND"
         '
+        'Label394
+        '
+        Me.Label394.Location = New System.Drawing.Point(600, 9)
+        Me.Label394.Name = "Label394"
+        Me.Label394.Size = New System.Drawing.Size(110, 20)
+        Me.Label394.TabIndex = 3
+        Me.Label394.Text = "Radar Range"
+        '
         'cbxRadarRange
         '
         Me.cbxRadarRange.Items.AddRange(New Object() {"1", "5", "10", "20", "30", "40", "50"})
-        Me.cbxRadarRange.Location = New System.Drawing.Point(600, 6)
+        Me.cbxRadarRange.Location = New System.Drawing.Point(714, 6)
         Me.cbxRadarRange.Name = "cbxRadarRange"
         Me.cbxRadarRange.Size = New System.Drawing.Size(140, 21)
-        Me.cbxRadarRange.TabIndex = 3
+        Me.cbxRadarRange.TabIndex = 4
+        '
+        'Label289
+        '
+        Me.Label289.Location = New System.Drawing.Point(862, 9)
+        Me.Label289.Name = "Label289"
+        Me.Label289.Size = New System.Drawing.Size(110, 20)
+        Me.Label289.TabIndex = 5
+        Me.Label289.Text = "Label 297"
         '
         'Label297
         '
-        Me.Label297.Location = New System.Drawing.Point(748, 6)
+        Me.Label297.Location = New System.Drawing.Point(976, 6)
         Me.Label297.Name = "Label297"
         Me.Label297.Size = New System.Drawing.Size(150, 20)
-        Me.Label297.TabIndex = 4
+        Me.Label297.TabIndex = 6
         Me.Label297.Text = "---"
         '
         'pnlAIRadar
@@ -15018,147 +15074,147 @@ Partial Class Main
         Me.pnlAIRadar.Location = New System.Drawing.Point(6, 33)
         Me.pnlAIRadar.Name = "pnlAIRadar"
         Me.pnlAIRadar.Size = New System.Drawing.Size(420, 420)
-        Me.pnlAIRadar.TabIndex = 5
-        '
-        'TextBox82
-        '
-        Me.TextBox82.Location = New System.Drawing.Point(8, 20)
-        Me.TextBox82.Name = "TextBox82"
-        Me.TextBox82.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox82.TabIndex = 0
-        '
-        'TextBox83
-        '
-        Me.TextBox83.Location = New System.Drawing.Point(126, 20)
-        Me.TextBox83.Name = "TextBox83"
-        Me.TextBox83.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox83.TabIndex = 1
-        '
-        'TextBox84
-        '
-        Me.TextBox84.Location = New System.Drawing.Point(244, 20)
-        Me.TextBox84.Name = "TextBox84"
-        Me.TextBox84.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox84.TabIndex = 2
-        '
-        'TextBox78
-        '
-        Me.TextBox78.Location = New System.Drawing.Point(362, 20)
-        Me.TextBox78.Name = "TextBox78"
-        Me.TextBox78.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox78.TabIndex = 3
-        '
-        'TextBox79
-        '
-        Me.TextBox79.Location = New System.Drawing.Point(480, 20)
-        Me.TextBox79.Name = "TextBox79"
-        Me.TextBox79.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox79.TabIndex = 4
-        '
-        'TextBox80
-        '
-        Me.TextBox80.Location = New System.Drawing.Point(8, 46)
-        Me.TextBox80.Name = "TextBox80"
-        Me.TextBox80.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox80.TabIndex = 5
-        '
-        'TextBox81
-        '
-        Me.TextBox81.Location = New System.Drawing.Point(126, 46)
-        Me.TextBox81.Name = "TextBox81"
-        Me.TextBox81.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox81.TabIndex = 6
-        '
-        'CheckBox126
-        '
-        Me.CheckBox126.Location = New System.Drawing.Point(244, 46)
-        Me.CheckBox126.Name = "CheckBox126"
-        Me.CheckBox126.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox126.TabIndex = 7
-        Me.CheckBox126.Text = "TCAS TARGET OFF"
+        Me.pnlAIRadar.TabIndex = 7
         '
         'Label296
         '
-        Me.Label296.Location = New System.Drawing.Point(442, 46)
+        Me.Label296.Location = New System.Drawing.Point(8, 23)
         Me.Label296.Name = "Label296"
-        Me.Label296.Size = New System.Drawing.Size(150, 20)
-        Me.Label296.TabIndex = 8
-        Me.Label296.Text = "---"
+        Me.Label296.Size = New System.Drawing.Size(110, 20)
+        Me.Label296.TabIndex = 0
+        Me.Label296.Text = "Text Box 82"
+        '
+        'TextBox82
+        '
+        Me.TextBox82.Location = New System.Drawing.Point(122, 20)
+        Me.TextBox82.Name = "TextBox82"
+        Me.TextBox82.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox82.TabIndex = 1
         '
         'Label283
         '
-        Me.Label283.Location = New System.Drawing.Point(8, 72)
+        Me.Label283.Location = New System.Drawing.Point(240, 23)
         Me.Label283.Name = "Label283"
-        Me.Label283.Size = New System.Drawing.Size(150, 20)
-        Me.Label283.TabIndex = 9
-        Me.Label283.Text = "---"
+        Me.Label283.Size = New System.Drawing.Size(110, 20)
+        Me.Label283.TabIndex = 2
+        Me.Label283.Text = "Text Box 83"
+        '
+        'TextBox83
+        '
+        Me.TextBox83.Location = New System.Drawing.Point(354, 20)
+        Me.TextBox83.Name = "TextBox83"
+        Me.TextBox83.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox83.TabIndex = 3
         '
         'Label282
         '
-        Me.Label282.Location = New System.Drawing.Point(166, 72)
+        Me.Label282.Location = New System.Drawing.Point(8, 49)
         Me.Label282.Name = "Label282"
-        Me.Label282.Size = New System.Drawing.Size(150, 20)
-        Me.Label282.TabIndex = 10
-        Me.Label282.Text = "---"
+        Me.Label282.Size = New System.Drawing.Size(110, 20)
+        Me.Label282.TabIndex = 4
+        Me.Label282.Text = "Text Box 84"
+        '
+        'TextBox84
+        '
+        Me.TextBox84.Location = New System.Drawing.Point(122, 46)
+        Me.TextBox84.Name = "TextBox84"
+        Me.TextBox84.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox84.TabIndex = 5
         '
         'Label286
         '
-        Me.Label286.Location = New System.Drawing.Point(324, 72)
+        Me.Label286.Location = New System.Drawing.Point(240, 49)
         Me.Label286.Name = "Label286"
-        Me.Label286.Size = New System.Drawing.Size(150, 20)
-        Me.Label286.TabIndex = 11
-        Me.Label286.Text = "---"
+        Me.Label286.Size = New System.Drawing.Size(110, 20)
+        Me.Label286.TabIndex = 6
+        Me.Label286.Text = "Text Box 78"
+        '
+        'TextBox78
+        '
+        Me.TextBox78.Location = New System.Drawing.Point(354, 46)
+        Me.TextBox78.Name = "TextBox78"
+        Me.TextBox78.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox78.TabIndex = 7
         '
         'Label285
         '
-        Me.Label285.Location = New System.Drawing.Point(8, 98)
+        Me.Label285.Location = New System.Drawing.Point(8, 75)
         Me.Label285.Name = "Label285"
-        Me.Label285.Size = New System.Drawing.Size(150, 20)
-        Me.Label285.TabIndex = 12
-        Me.Label285.Text = "---"
+        Me.Label285.Size = New System.Drawing.Size(110, 20)
+        Me.Label285.TabIndex = 8
+        Me.Label285.Text = "Text Box 79"
+        '
+        'TextBox79
+        '
+        Me.TextBox79.Location = New System.Drawing.Point(122, 72)
+        Me.TextBox79.Name = "TextBox79"
+        Me.TextBox79.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox79.TabIndex = 9
         '
         'Label288
         '
-        Me.Label288.Location = New System.Drawing.Point(166, 98)
+        Me.Label288.Location = New System.Drawing.Point(240, 75)
         Me.Label288.Name = "Label288"
-        Me.Label288.Size = New System.Drawing.Size(150, 20)
-        Me.Label288.TabIndex = 13
-        Me.Label288.Text = "---"
+        Me.Label288.Size = New System.Drawing.Size(110, 20)
+        Me.Label288.TabIndex = 10
+        Me.Label288.Text = "Text Box 80"
+        '
+        'TextBox80
+        '
+        Me.TextBox80.Location = New System.Drawing.Point(354, 72)
+        Me.TextBox80.Name = "TextBox80"
+        Me.TextBox80.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox80.TabIndex = 11
         '
         'Label287
         '
-        Me.Label287.Location = New System.Drawing.Point(324, 98)
+        Me.Label287.Location = New System.Drawing.Point(8, 101)
         Me.Label287.Name = "Label287"
-        Me.Label287.Size = New System.Drawing.Size(150, 20)
-        Me.Label287.TabIndex = 14
-        Me.Label287.Text = "---"
+        Me.Label287.Size = New System.Drawing.Size(110, 20)
+        Me.Label287.TabIndex = 12
+        Me.Label287.Text = "Text Box 81"
+        '
+        'TextBox81
+        '
+        Me.TextBox81.Location = New System.Drawing.Point(122, 98)
+        Me.TextBox81.Name = "TextBox81"
+        Me.TextBox81.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox81.TabIndex = 13
+        '
+        'CheckBox126
+        '
+        Me.CheckBox126.Location = New System.Drawing.Point(240, 98)
+        Me.CheckBox126.Name = "CheckBox126"
+        Me.CheckBox126.Size = New System.Drawing.Size(190, 20)
+        Me.CheckBox126.TabIndex = 14
+        Me.CheckBox126.Text = "TCAS TARGET OFF"
         '
         'GroupBox39
         '
         Me.GroupBox39.Controls.Add(Me.TextBox82)
-        Me.GroupBox39.Controls.Add(Me.TextBox83)
-        Me.GroupBox39.Controls.Add(Me.TextBox84)
-        Me.GroupBox39.Controls.Add(Me.TextBox78)
-        Me.GroupBox39.Controls.Add(Me.TextBox79)
-        Me.GroupBox39.Controls.Add(Me.TextBox80)
-        Me.GroupBox39.Controls.Add(Me.TextBox81)
-        Me.GroupBox39.Controls.Add(Me.CheckBox126)
         Me.GroupBox39.Controls.Add(Me.Label296)
+        Me.GroupBox39.Controls.Add(Me.TextBox83)
         Me.GroupBox39.Controls.Add(Me.Label283)
+        Me.GroupBox39.Controls.Add(Me.TextBox84)
         Me.GroupBox39.Controls.Add(Me.Label282)
+        Me.GroupBox39.Controls.Add(Me.TextBox78)
         Me.GroupBox39.Controls.Add(Me.Label286)
+        Me.GroupBox39.Controls.Add(Me.TextBox79)
         Me.GroupBox39.Controls.Add(Me.Label285)
+        Me.GroupBox39.Controls.Add(Me.TextBox80)
         Me.GroupBox39.Controls.Add(Me.Label288)
+        Me.GroupBox39.Controls.Add(Me.TextBox81)
         Me.GroupBox39.Controls.Add(Me.Label287)
+        Me.GroupBox39.Controls.Add(Me.CheckBox126)
         Me.GroupBox39.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox39.Name = "GroupBox39"
-        Me.GroupBox39.Size = New System.Drawing.Size(600, 126)
+        Me.GroupBox39.Size = New System.Drawing.Size(472, 126)
         Me.GroupBox39.TabIndex = 0
         Me.GroupBox39.Text = "TCAS TARGET"
         '
         'RadioButton21
         '
-        Me.RadioButton21.Location = New System.Drawing.Point(614, 6)
+        Me.RadioButton21.Location = New System.Drawing.Point(486, 6)
         Me.RadioButton21.Name = "RadioButton21"
         Me.RadioButton21.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton21.TabIndex = 1
@@ -15166,7 +15222,7 @@ Partial Class Main
         '
         'RadioButton22
         '
-        Me.RadioButton22.Location = New System.Drawing.Point(812, 6)
+        Me.RadioButton22.Location = New System.Drawing.Point(684, 6)
         Me.RadioButton22.Name = "RadioButton22"
         Me.RadioButton22.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton22.TabIndex = 2
@@ -15174,50 +15230,74 @@ Partial Class Main
         '
         'RadioButton23
         '
-        Me.RadioButton23.Location = New System.Drawing.Point(6, 138)
+        Me.RadioButton23.Location = New System.Drawing.Point(882, 6)
         Me.RadioButton23.Name = "RadioButton23"
         Me.RadioButton23.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton23.TabIndex = 3
         Me.RadioButton23.Text = "DESCEND"
         '
+        'Label374
+        '
+        Me.Label374.Location = New System.Drawing.Point(6, 141)
+        Me.Label374.Name = "Label374"
+        Me.Label374.Size = New System.Drawing.Size(110, 20)
+        Me.Label374.TabIndex = 4
+        Me.Label374.Text = "Text Box 105"
+        '
         'TextBox105
         '
-        Me.TextBox105.Location = New System.Drawing.Point(204, 138)
+        Me.TextBox105.Location = New System.Drawing.Point(120, 138)
         Me.TextBox105.Name = "TextBox105"
         Me.TextBox105.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox105.TabIndex = 4
+        Me.TextBox105.TabIndex = 5
+        '
+        'Label284
+        '
+        Me.Label284.Location = New System.Drawing.Point(238, 141)
+        Me.Label284.Name = "Label284"
+        Me.Label284.Size = New System.Drawing.Size(110, 20)
+        Me.Label284.TabIndex = 6
+        Me.Label284.Text = "Track Bar 6"
         '
         'TrackBar6
         '
         Me.TrackBar6.Maximum = 40
-        Me.TrackBar6.Location = New System.Drawing.Point(322, 138)
+        Me.TrackBar6.Location = New System.Drawing.Point(352, 138)
         Me.TrackBar6.Name = "TrackBar6"
         Me.TrackBar6.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar6.TabIndex = 5
+        Me.TrackBar6.TabIndex = 7
+        '
+        'Label377
+        '
+        Me.Label377.Location = New System.Drawing.Point(510, 141)
+        Me.Label377.Name = "Label377"
+        Me.Label377.Size = New System.Drawing.Size(110, 20)
+        Me.Label377.TabIndex = 8
+        Me.Label377.Text = "Label 376"
         '
         'Label376
         '
-        Me.Label376.Location = New System.Drawing.Point(480, 138)
+        Me.Label376.Location = New System.Drawing.Point(624, 138)
         Me.Label376.Name = "Label376"
         Me.Label376.Size = New System.Drawing.Size(150, 20)
-        Me.Label376.TabIndex = 6
-        Me.Label376.Text = "---"
+        Me.Label376.TabIndex = 9
+        Me.Label376.Text = "0 nm"
         '
         'TrackBar7
         '
         Me.TrackBar7.Maximum = 20
-        Me.TrackBar7.Location = New System.Drawing.Point(638, 138)
+        Me.TrackBar7.Location = New System.Drawing.Point(782, 138)
         Me.TrackBar7.Name = "TrackBar7"
         Me.TrackBar7.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar7.TabIndex = 7
+        Me.TrackBar7.TabIndex = 10
         '
         'Label378
         '
-        Me.Label378.Location = New System.Drawing.Point(796, 138)
+        Me.Label378.Location = New System.Drawing.Point(940, 138)
         Me.Label378.Name = "Label378"
         Me.Label378.Size = New System.Drawing.Size(150, 20)
-        Me.Label378.TabIndex = 8
-        Me.Label378.Text = "---"
+        Me.Label378.TabIndex = 11
+        Me.Label378.Text = "0 min"
         '
         'PictureBox50
         '
@@ -15325,42 +15405,18 @@ Partial Class Main
         Me.Panel9.Controls.Add(Me.PictureBox60)
         Me.Panel9.Controls.Add(Me.PictureBox61)
         Me.Panel9.Controls.Add(Me.PictureBox62)
-        Me.Panel9.Location = New System.Drawing.Point(954, 138)
+        Me.Panel9.Location = New System.Drawing.Point(6, 189)
         Me.Panel9.Name = "Panel9"
         Me.Panel9.Size = New System.Drawing.Size(228, 224)
-        Me.Panel9.TabIndex = 9
+        Me.Panel9.TabIndex = 12
         '
         'CheckBox133
         '
-        Me.CheckBox133.Location = New System.Drawing.Point(6, 368)
+        Me.CheckBox133.Location = New System.Drawing.Point(242, 189)
         Me.CheckBox133.Name = "CheckBox133"
         Me.CheckBox133.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox133.TabIndex = 10
+        Me.CheckBox133.TabIndex = 13
         Me.CheckBox133.Text = "COMPUTE TARGET"
-        '
-        'Label374
-        '
-        Me.Label374.Location = New System.Drawing.Point(204, 368)
-        Me.Label374.Name = "Label374"
-        Me.Label374.Size = New System.Drawing.Size(150, 20)
-        Me.Label374.TabIndex = 11
-        Me.Label374.Text = "---"
-        '
-        'Label284
-        '
-        Me.Label284.Location = New System.Drawing.Point(362, 368)
-        Me.Label284.Name = "Label284"
-        Me.Label284.Size = New System.Drawing.Size(150, 20)
-        Me.Label284.TabIndex = 12
-        Me.Label284.Text = "---"
-        '
-        'Label377
-        '
-        Me.Label377.Location = New System.Drawing.Point(520, 368)
-        Me.Label377.Name = "Label377"
-        Me.Label377.Size = New System.Drawing.Size(150, 20)
-        Me.Label377.TabIndex = 13
-        Me.Label377.Text = "---"
         '
         'TabPage24
         '
@@ -15369,19 +15425,19 @@ Partial Class Main
         Me.TabPage24.Controls.Add(Me.RadioButton22)
         Me.TabPage24.Controls.Add(Me.RadioButton23)
         Me.TabPage24.Controls.Add(Me.TextBox105)
+        Me.TabPage24.Controls.Add(Me.Label374)
         Me.TabPage24.Controls.Add(Me.TrackBar6)
+        Me.TabPage24.Controls.Add(Me.Label284)
         Me.TabPage24.Controls.Add(Me.Label376)
+        Me.TabPage24.Controls.Add(Me.Label377)
         Me.TabPage24.Controls.Add(Me.TrackBar7)
         Me.TabPage24.Controls.Add(Me.Label378)
         Me.TabPage24.Controls.Add(Me.Panel9)
         Me.TabPage24.Controls.Add(Me.CheckBox133)
-        Me.TabPage24.Controls.Add(Me.Label374)
-        Me.TabPage24.Controls.Add(Me.Label284)
-        Me.TabPage24.Controls.Add(Me.Label377)
         Me.TabPage24.AutoScroll = True
         Me.TabPage24.Location = New System.Drawing.Point(4, 22)
         Me.TabPage24.Name = "TabPage24"
-        Me.TabPage24.Size = New System.Drawing.Size(1208, 400)
+        Me.TabPage24.Size = New System.Drawing.Size(1208, 425)
         Me.TabPage24.TabIndex = 0
         Me.TabPage24.Text = "TCAS TARGET"
         '
@@ -15409,24 +15465,15 @@ Partial Class Main
         Me.GroupBox45.TabIndex = 2
         Me.GroupBox45.Text = ""
         '
-        'Label381
-        '
-        Me.Label381.Location = New System.Drawing.Point(210, 6)
-        Me.Label381.Name = "Label381"
-        Me.Label381.Size = New System.Drawing.Size(150, 20)
-        Me.Label381.TabIndex = 3
-        Me.Label381.Text = "---"
-        '
         'TabPage25
         '
         Me.TabPage25.Controls.Add(Me.GroupBox41)
         Me.TabPage25.Controls.Add(Me.GroupBox44)
         Me.TabPage25.Controls.Add(Me.GroupBox45)
-        Me.TabPage25.Controls.Add(Me.Label381)
         Me.TabPage25.AutoScroll = True
         Me.TabPage25.Location = New System.Drawing.Point(4, 22)
         Me.TabPage25.Name = "TabPage25"
-        Me.TabPage25.Size = New System.Drawing.Size(1208, 400)
+        Me.TabPage25.Size = New System.Drawing.Size(1208, 425)
         Me.TabPage25.TabIndex = 1
         Me.TabPage25.Text = "MORE"
         '
@@ -15436,71 +15483,39 @@ Partial Class Main
         Me.TabControl8.Controls.Add(Me.TabPage25)
         Me.TabControl8.Location = New System.Drawing.Point(6, 459)
         Me.TabControl8.Name = "TabControl8"
-        Me.TabControl8.Size = New System.Drawing.Size(1216, 426)
-        Me.TabControl8.TabIndex = 6
-        '
-        'Label394
-        '
-        Me.Label394.Location = New System.Drawing.Point(6, 891)
-        Me.Label394.Name = "Label394"
-        Me.Label394.Size = New System.Drawing.Size(150, 20)
-        Me.Label394.TabIndex = 7
-        Me.Label394.Text = "---"
-        '
-        'Label289
-        '
-        Me.Label289.Location = New System.Drawing.Point(164, 891)
-        Me.Label289.Name = "Label289"
-        Me.Label289.Size = New System.Drawing.Size(150, 20)
-        Me.Label289.TabIndex = 8
-        Me.Label289.Text = "---"
-        '
-        'Label295
-        '
-        Me.Label295.Location = New System.Drawing.Point(322, 891)
-        Me.Label295.Name = "Label295"
-        Me.Label295.Size = New System.Drawing.Size(150, 20)
-        Me.Label295.TabIndex = 9
-        Me.Label295.Text = "---"
+        Me.TabControl8.Size = New System.Drawing.Size(1216, 451)
+        Me.TabControl8.TabIndex = 8
         '
         'Label395
         '
-        Me.Label395.Location = New System.Drawing.Point(480, 891)
+        Me.Label395.Location = New System.Drawing.Point(6, 919)
         Me.Label395.Name = "Label395"
-        Me.Label395.Size = New System.Drawing.Size(150, 20)
-        Me.Label395.TabIndex = 10
-        Me.Label395.Text = "---"
+        Me.Label395.Size = New System.Drawing.Size(110, 20)
+        Me.Label395.TabIndex = 9
+        Me.Label395.Text = "Label 295"
         '
-        'TextBox113
+        'Label295
         '
-        Me.TextBox113.Location = New System.Drawing.Point(638, 891)
-        Me.TextBox113.Name = "TextBox113"
-        Me.TextBox113.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox113.TabIndex = 11
+        Me.Label295.Location = New System.Drawing.Point(120, 916)
+        Me.Label295.Name = "Label295"
+        Me.Label295.Size = New System.Drawing.Size(150, 20)
+        Me.Label295.TabIndex = 10
+        Me.Label295.Text = "---"
         '
         'Label396
         '
-        Me.Label396.Location = New System.Drawing.Point(756, 891)
+        Me.Label396.Location = New System.Drawing.Point(278, 919)
         Me.Label396.Name = "Label396"
-        Me.Label396.Size = New System.Drawing.Size(150, 20)
-        Me.Label396.TabIndex = 12
-        Me.Label396.Text = "---"
+        Me.Label396.Size = New System.Drawing.Size(110, 20)
+        Me.Label396.TabIndex = 11
+        Me.Label396.Text = "Text Box 113"
         '
-        'Label281
+        'TextBox113
         '
-        Me.Label281.Location = New System.Drawing.Point(914, 891)
-        Me.Label281.Name = "Label281"
-        Me.Label281.Size = New System.Drawing.Size(150, 20)
-        Me.Label281.TabIndex = 13
-        Me.Label281.Text = "---"
-        '
-        'Label375
-        '
-        Me.Label375.Location = New System.Drawing.Point(1072, 891)
-        Me.Label375.Name = "Label375"
-        Me.Label375.Size = New System.Drawing.Size(150, 20)
-        Me.Label375.TabIndex = 14
-        Me.Label375.Text = "---"
+        Me.TextBox113.Location = New System.Drawing.Point(392, 916)
+        Me.TextBox113.Name = "TextBox113"
+        Me.TextBox113.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox113.TabIndex = 12
         '
         'TabPage12
         '
@@ -15508,17 +15523,15 @@ Partial Class Main
         Me.TabPage12.Controls.Add(Me.chkShowAirborneAI)
         Me.TabPage12.Controls.Add(Me.chkShowGroundAI)
         Me.TabPage12.Controls.Add(Me.cbxRadarRange)
+        Me.TabPage12.Controls.Add(Me.Label394)
         Me.TabPage12.Controls.Add(Me.Label297)
+        Me.TabPage12.Controls.Add(Me.Label289)
         Me.TabPage12.Controls.Add(Me.pnlAIRadar)
         Me.TabPage12.Controls.Add(Me.TabControl8)
-        Me.TabPage12.Controls.Add(Me.Label394)
-        Me.TabPage12.Controls.Add(Me.Label289)
         Me.TabPage12.Controls.Add(Me.Label295)
         Me.TabPage12.Controls.Add(Me.Label395)
         Me.TabPage12.Controls.Add(Me.TextBox113)
         Me.TabPage12.Controls.Add(Me.Label396)
-        Me.TabPage12.Controls.Add(Me.Label281)
-        Me.TabPage12.Controls.Add(Me.Label375)
         Me.TabPage12.AutoScroll = True
         Me.TabPage12.Location = New System.Drawing.Point(4, 22)
         Me.TabPage12.Name = "TabPage12"
@@ -15581,14 +15594,6 @@ Partial Class Main
         Me.Button196.TabIndex = 6
         Me.Button196.Text = "WEB: instructorstation.example"
         '
-        'Label402
-        '
-        Me.Label402.Location = New System.Drawing.Point(166, 116)
-        Me.Label402.Name = "Label402"
-        Me.Label402.Size = New System.Drawing.Size(150, 20)
-        Me.Label402.TabIndex = 7
-        Me.Label402.Text = "---"
-        '
         'GroupBox42
         '
         Me.GroupBox42.Controls.Add(Me.Button190)
@@ -15598,7 +15603,6 @@ Partial Class Main
         Me.GroupBox42.Controls.Add(Me.Button194)
         Me.GroupBox42.Controls.Add(Me.Button195)
         Me.GroupBox42.Controls.Add(Me.Button196)
-        Me.GroupBox42.Controls.Add(Me.Label402)
         Me.GroupBox42.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox42.Name = "GroupBox42"
         Me.GroupBox42.Size = New System.Drawing.Size(324, 150)
@@ -15652,66 +15656,70 @@ Partial Class Main
         Me.LogoPictureBox.Size = New System.Drawing.Size(120, 120)
         Me.LogoPictureBox.TabIndex = 0
         '
-        'LabelProductName
-        '
-        Me.LabelProductName.Location = New System.Drawing.Point(134, 6)
-        Me.LabelProductName.Name = "LabelProductName"
-        Me.LabelProductName.Size = New System.Drawing.Size(400, 20)
-        Me.LabelProductName.TabIndex = 1
-        Me.LabelProductName.Text = "---"
-        '
         'LabelVersion
         '
-        Me.LabelVersion.Location = New System.Drawing.Point(542, 6)
+        Me.LabelVersion.Location = New System.Drawing.Point(134, 6)
         Me.LabelVersion.Name = "LabelVersion"
         Me.LabelVersion.Size = New System.Drawing.Size(400, 20)
-        Me.LabelVersion.TabIndex = 2
-        Me.LabelVersion.Text = "---"
+        Me.LabelVersion.TabIndex = 1
+        Me.LabelVersion.Text = ""
         '
         'LabelCopyright
         '
-        Me.LabelCopyright.Location = New System.Drawing.Point(6, 132)
+        Me.LabelCopyright.Location = New System.Drawing.Point(542, 6)
         Me.LabelCopyright.Name = "LabelCopyright"
         Me.LabelCopyright.Size = New System.Drawing.Size(400, 20)
-        Me.LabelCopyright.TabIndex = 3
-        Me.LabelCopyright.Text = "---"
+        Me.LabelCopyright.TabIndex = 2
+        Me.LabelCopyright.Text = ""
+        '
+        'LabelProductName
+        '
+        Me.LabelProductName.Location = New System.Drawing.Point(6, 135)
+        Me.LabelProductName.Name = "LabelProductName"
+        Me.LabelProductName.Size = New System.Drawing.Size(400, 20)
+        Me.LabelProductName.TabIndex = 3
+        Me.LabelProductName.Text = "Text Box Description"
         '
         'TextBoxDescription
         '
         Me.TextBoxDescription.Multiline = True
         Me.TextBoxDescription.ReadOnly = True
         Me.TextBoxDescription.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.TextBoxDescription.Location = New System.Drawing.Point(414, 132)
+        Me.TextBoxDescription.Location = New System.Drawing.Point(410, 132)
         Me.TextBoxDescription.Name = "TextBoxDescription"
         Me.TextBoxDescription.Size = New System.Drawing.Size(500, 120)
         Me.TextBoxDescription.TabIndex = 4
         '
         'Label372
         '
-        Me.Label372.Location = New System.Drawing.Point(6, 258)
+        Me.Label372.ForeColor = System.Drawing.Color.Blue
+        Me.Label372.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label372.Location = New System.Drawing.Point(918, 132)
         Me.Label372.Name = "Label372"
-        Me.Label372.Size = New System.Drawing.Size(150, 20)
+        Me.Label372.Size = New System.Drawing.Size(250, 20)
         Me.Label372.TabIndex = 5
-        Me.Label372.Text = "---"
+        Me.Label372.Text = "www.instructorstation.example"
         '
         'Label373
         '
-        Me.Label373.Location = New System.Drawing.Point(164, 258)
+        Me.Label373.ForeColor = System.Drawing.Color.Blue
+        Me.Label373.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label373.Location = New System.Drawing.Point(6, 258)
         Me.Label373.Name = "Label373"
-        Me.Label373.Size = New System.Drawing.Size(150, 20)
+        Me.Label373.Size = New System.Drawing.Size(250, 20)
         Me.Label373.TabIndex = 6
-        Me.Label373.Text = "---"
+        Me.Label373.Text = "support@instructorstation.example"
         '
         'PictureBox48
         '
-        Me.PictureBox48.Location = New System.Drawing.Point(322, 258)
+        Me.PictureBox48.Location = New System.Drawing.Point(264, 258)
         Me.PictureBox48.Name = "PictureBox48"
         Me.PictureBox48.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox48.TabIndex = 7
         '
         'PictureBox49
         '
-        Me.PictureBox49.Location = New System.Drawing.Point(378, 258)
+        Me.PictureBox49.Location = New System.Drawing.Point(320, 258)
         Me.PictureBox49.Name = "PictureBox49"
         Me.PictureBox49.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox49.TabIndex = 8
@@ -15719,17 +15727,17 @@ Partial Class Main
         'Panel8
         '
         Me.Panel8.Controls.Add(Me.LogoPictureBox)
-        Me.Panel8.Controls.Add(Me.LabelProductName)
         Me.Panel8.Controls.Add(Me.LabelVersion)
         Me.Panel8.Controls.Add(Me.LabelCopyright)
         Me.Panel8.Controls.Add(Me.TextBoxDescription)
+        Me.Panel8.Controls.Add(Me.LabelProductName)
         Me.Panel8.Controls.Add(Me.Label372)
         Me.Panel8.Controls.Add(Me.Label373)
         Me.Panel8.Controls.Add(Me.PictureBox48)
         Me.Panel8.Controls.Add(Me.PictureBox49)
         Me.Panel8.Location = New System.Drawing.Point(6, 6)
         Me.Panel8.Name = "Panel8"
-        Me.Panel8.Size = New System.Drawing.Size(948, 314)
+        Me.Panel8.Size = New System.Drawing.Size(1174, 314)
         Me.Panel8.TabIndex = 0
         '
         'TabPage57
@@ -15776,6 +15784,7 @@ Partial Class Main
         Me.TabControl16.Controls.Add(Me.TabPage16)
         Me.TabControl16.Controls.Add(Me.TabPage33)
         Me.TabControl16.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl16.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl16.Location = New System.Drawing.Point(6, 162)
         Me.TabControl16.Name = "TabControl16"
         Me.TabControl16.Size = New System.Drawing.Size(1216, 358)
@@ -15811,6 +15820,7 @@ Partial Class Main
         Me.TabControl1.Controls.Add(Me.TabPage26)
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.TabControl1.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.TabIndex = 2
         '
@@ -15886,6 +15896,7 @@ Partial Class Main
         'Timer13
         '
         Me.Timer13.Interval = 1000
+        Me.Timer13.Enabled = True
         '
         'Timer5
         '
@@ -15915,7 +15926,8 @@ Partial Class Main
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Main"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Location = New System.Drawing.Point(0, 0)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "INSTRUCTOR STATION"
         CType(Me.PictureBox34, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox16, System.ComponentModel.ISupportInitialize).EndInit()
