@@ -176,8 +176,10 @@ Partial Public Class Main
             ' ProgressBar.Value is an Integer, so each step rounds up to +5. Twenty steps reach
             ' exactly 100, so raising the PC count above 20 would push it past the bar's range.
             ProgressBar1.Value += 4.54
+            If pclist(nR, 0) <> "" Then
             wolcmd(pclist(nR, 1), pclist(nR, 2), pclist(nR, 3), pclist(nR, 4))
             lbxNETWORK.Items.Add(TimeOfDay & " Computer " & pclist(nR, 0) & " started...")
+            End If
         Next
         ProgressBar1.Value = 100
         lbxNETWORK.Items.Add(TimeOfDay & " Simulator started...")

@@ -48,6 +48,7 @@ Partial Public Class Main
             AboutBox1.Close()
             ATC.Close()
             Bluetooth.Close()
+            Me.Enabled = True
             Me.Close()
         End If
     End Sub
