@@ -329,7 +329,7 @@ Partial Public Class Main
                 End If
                 ' These writes replace the heading set from txtHDGin above, so in offset modes the
                 ' entered heading only defines the runway.
-                If headingforapp > 180 And headingforapp <= 360 Then
+                If headingforapp >= 180 And headingforapp <= 360 Then
                     If txtMSFS.Text = "X-PLANE" Or txtMSFS.Text = "FSX" Then
                         initPos.heading = CInt(((headingforapp - 360) * 4294967296.0) / 360)
                     Else
@@ -353,7 +353,7 @@ Partial Public Class Main
                 If headingforapp > 360 Then
                     headingforapp = headingforapp - 360
                 End If
-                If headingforapp > 180 And headingforapp <= 360 Then
+                If headingforapp >= 180 And headingforapp <= 360 Then
                     If txtMSFS.Text = "X-PLANE" Or txtMSFS.Text = "FSX" Then
                         initPos.heading = CInt(((headingforapp - 360) * 4294967296.0) / 360)
                     Else
@@ -377,7 +377,7 @@ Partial Public Class Main
                 If headingforapp < 0 Then
                     headingforapp = headingforapp + 360
                 End If
-                If headingforapp > 180 And headingforapp <= 360 Then
+                If headingforapp >= 180 And headingforapp <= 360 Then
                     If txtMSFS.Text = "X-PLANE" Or txtMSFS.Text = "FSX" Then
                         initPos.heading = CInt(((headingforapp - 360) * 4294967296.0) / 360)
                     Else
@@ -399,7 +399,7 @@ Partial Public Class Main
                 If headingforapp > 360 Then
                     headingforapp = headingforapp - 360
                 End If
-                If headingforapp > 180 And headingforapp <= 360 Then
+                If headingforapp >= 180 And headingforapp <= 360 Then
                     If txtMSFS.Text = "X-PLANE" Or txtMSFS.Text = "FSX" Then
                         initPos.heading = CInt(((headingforapp - 360) * 4294967296.0) / 360)
                     Else
@@ -422,7 +422,7 @@ Partial Public Class Main
                 If headingforapp < 0 Then
                     headingforapp = headingforapp + 360
                 End If
-                If headingforapp > 180 And headingforapp <= 360 Then
+                If headingforapp >= 180 And headingforapp <= 360 Then
                     If txtMSFS.Text = "X-PLANE" Or txtMSFS.Text = "FSX" Then
                         initPos.heading = CInt(((headingforapp - 360) * 4294967296.0) / 360)
                     Else
@@ -445,7 +445,7 @@ Partial Public Class Main
                 If headingforapp > 360 Then
                     headingforapp = headingforapp - 360
                 End If
-                If headingforapp > 180 And headingforapp <= 360 Then
+                If headingforapp >= 180 And headingforapp <= 360 Then
                     If txtMSFS.Text = "X-PLANE" Or txtMSFS.Text = "FSX" Then
                         initPos.heading = CInt(((headingforapp - 360) * 4294967296.0) / 360)
                     Else
