@@ -6,6 +6,7 @@ Public Class FailureFuelTests
             SetSim(Of Integer)(a, 1000)
         Next
         SetSim(Of Short)(&HAF4, 1536)
+        Threading.Thread.Sleep(600)
         Ui(Sub() C("RadioButton16").Checked = True)
         Ui(Sub() C(unit).Checked = True)
         WaitFor(Function() Ui(Function() C("txtINLcap").Text <> "0"))
@@ -17,8 +18,9 @@ Public Class FailureFuelTests
 
     <Fact>
     Public Sub J15_FailuresArmOnTimerFireAndReset()
-        Start()
+        Live()
         Ui(Sub()
+               C("RadioButton8").Checked = True
                C("RadioButton9").Checked = True
                C("CheckBox19").Checked = True
                C("CheckBox25").Checked = True
@@ -30,13 +32,13 @@ Public Class FailureFuelTests
         Assert.False(Failed())
         Ui(Sub()
                C("cbxTIMER").Text = "1"
-               C("btnSTARTTIMER").PerformClick()
+               Press("btnSTARTTIMER")
            End Sub)
         WaitFor(Function() Failed())
         Assert.Equal(16383S, Sim(Of Short)(&HBB2))
         Assert.Equal("FAIL", Ui(Function() C("Label293").Text))
         Ui(Sub() C("RadioButton8").Checked = True)
-        Click("Button48")
+        Press("Button48")
         Assert.False(Ui(Function() C("CheckBox19").Checked))
         Assert.Equal(5, Ui(Function() C("tbELEV").Value))
         WaitFor(Function() Not Failed())
@@ -44,10 +46,10 @@ Public Class FailureFuelTests
     End Sub
 
     <Theory>
-    <InlineData("RadioButton11", &H2BC, 150 * 128, 100 * 128, "100")>
+    <InlineData("RadioButton11", &H2BC, 50 * 128, 150 * 128, "100")>
     <InlineData("RadioButton10", &H574, 3048, 9144, "20000")>
     Public Sub SpeedAndAltitudeTriggersFireOnceWhenCrossed(mode As String, addr As Integer, below As Integer, above As Integer, limit As String)
-        Start()
+        Live()
         SetSim(Of Integer)(addr, below)
         Ui(Sub()
                C("RadioButton8").Checked = True
@@ -61,7 +63,7 @@ Public Class FailureFuelTests
            End Sub)
         Threading.Thread.Sleep(600)
         Assert.False(Failed())
-        SetSim(Of Integer)(addr, above * If(mode = "RadioButton10", 256 * 256, 1))
+        SetSim(Of Integer)(addr, above)
         WaitFor(Function() Failed())
         Assert.False(Ui(Function() C("CheckBox124").Checked))
         Ui(Sub()
@@ -73,8 +75,8 @@ Public Class FailureFuelTests
     End Sub
 
     <Fact>
-    Public Sub FuelLeakDrainsTheTankOnlyWhileArmed()
-        Start()
+    Public Sub FuelLeakDrainsTheTankWhileFailuresRun()
+        Live()
         Tanks("RadioButton14")
         SetSim(Of Integer)(&HB7C, 8388608)
         Ui(Sub()
@@ -91,13 +93,13 @@ Public Class FailureFuelTests
 
     <Fact>
     Public Sub J16_FuelFillEmptyPresetsUnitsAndSplit()
-        Start()
+        Live()
         Tanks("RadioButton15")
         Assert.Equal("6,000", Ui(Function() C("txtINLcap").Text))
         For Each b In {"Button43", "Button44", "Button197", "Button199", "Button198"}
-            Click(b)
+            Press(b)
             Dim v = Array.IndexOf({"Button44", "Button198", "Button199", "Button197", "Button43"}, b) * 2097152
-            WaitFor(Function() Sim(Of Integer)(&HB7C) = v AndAlso Sim(Of Integer)(&HBA0) = v)
+            WaitFor(Function() Sim(Of Integer)(&HB7C) = v AndAlso Sim(Of Integer)(&HB9C) = v)
         Next
         Ui(Sub()
                For Each t In {"txtOUTLinput", "txtCTRinput", "txtINRinput", "txtOUTRinput"}
@@ -105,12 +107,12 @@ Public Class FailureFuelTests
                Next
                C("txtINLinput").Text = "3000"
            End Sub)
-        Click("Button40")
+        Press("Button40")
         WaitFor(Function() Sim(Of Integer)(&HB7C) = 4194304)
         Ui(Sub() C("RadioButton14").Checked = True)
         Assert.Equal("2,722", Ui(Function() C("txtINLcap").Text))
         Ui(Sub() C("txtTOTALinput").Text = "2000")
-        Click("Button121")
+        Press("Button121")
         Assert.Equal("999", Ui(Function() C("txtINLinput").Text))
         WaitFor(Function() Sim(Of Integer)(&HB94) = CInt(999 / 2721.6 * 8388608))
     End Sub
@@ -119,7 +121,7 @@ Public Class FailureFuelTests
     <InlineData("RadioButton14", "3000", "kg")>
     <InlineData("RadioButton15", "7000", "lbs")>
     Public Sub OverfillIsRefusedAndLeavesTheTank(unit As String, amount As String, shown As String)
-        Start()
+        Live()
         Tanks(unit)
         SetSim(Of Integer)(&HB7C, 123)
         SyncLock Messages
@@ -130,7 +132,7 @@ Public Class FailureFuelTests
                    C(t).Text = ""
                Next
                C("txtINLinput").Text = amount
-               C("Button40").PerformClick()
+               Press("Button40")
            End Sub)
         WaitFor(Function() Messages.Any(Function(m) m.Contains("Left Wing Inner") AndAlso m.Contains(" " & shown & ".")))
         Threading.Thread.Sleep(500)
@@ -142,11 +144,11 @@ Public Class FailureFuelTests
     <InlineData("7000", "2720.6", "779.4", "0")>
     <InlineData("13000", "2720.6", "2720.6", "2119.6")>
     Public Sub SplitFillsInnerThenOuterThenCentre(total As String, inner As String, outer As String, centre As String)
-        Start()
+        Live()
         Tanks("RadioButton14")
         Ui(Sub()
                C("txtTOTALinput").Text = total
-               C("Button121").PerformClick()
+               Press("Button121")
            End Sub)
         For Each p In {({"txtINLinput", inner}), ({"txtINRinput", inner}), ({"txtOUTLinput", outer}), ({"txtOUTRinput", outer}), ({"txtCTRinput", centre})}
             Assert.Equal(CDbl(p(1)), Math.Round(CDbl(Ui(Function() C(p(0)).Text)), 1))
@@ -155,19 +157,23 @@ Public Class FailureFuelTests
 
     <Fact>
     Public Sub J17_FuelPlannersGiveTotalsAndLoadThem()
-        Start()
+        Live()
         Tanks("RadioButton14")
         Ui(Sub()
                For i = 1 To 10
                    C("txtFUEL" & i).Text = ""
                Next
                C("cbxFUEL").Text = ""
+               For i = 4 To 9
+                   C("txtFUEL" & i).Text = "0"
+               Next
                C("txtFUEL1").Text = "100"
+               C("txtFUEL2").Text = "100"
                C("radFUEL321").Checked = True
-               C("Button41").PerformClick()
+               Press("Button41")
            End Sub)
         Assert.Equal("1,160", Ui(Function() C("txtTOTALFUEL").Text))
-        Ui(Sub() C("Button42").PerformClick())
+        Ui(Sub() Press("Button42"))
         WaitFor(Function() Sim(Of Integer)(&HB7C) = CInt(579 / 2721.6 * 8388608))
         Ui(Sub()
                C("ComboBox10").Text = "10"
@@ -179,7 +185,7 @@ Public Class FailureFuelTests
                C("TextBox67").Text = "100"
                C("TextBox66").Text = "45"
                C("TextBox65").Text = "30"
-               C("Button147").PerformClick()
+               Press("Button147")
            End Sub)
         Assert.Equal("65.1", Ui(Function() C("Label262").Text))
         Dim base As New List(Of String)
@@ -192,7 +198,7 @@ Public Class FailureFuelTests
                    For Each t In {"TextBox53", "TextBox57", "TextBox56", "TextBox59", "TextBox54"}
                        C(t).Text = "10"
                    Next
-                   C("Button91").PerformClick()
+                   Press("Button91")
                End Sub)
             base.Add(Ui(Function() C("txtBASEFuel").Text))
         Next
@@ -201,22 +207,24 @@ Public Class FailureFuelTests
 
     <Fact>
     Public Sub J18_PayloadStationsAndCentreOfGravity()
-        Start()
+        Live()
         SetSim(Of Integer)(&H13FC, 2)
+        SetSim(Of Double)(&H30C8, 10000 / 32.174049)
+        Threading.Thread.Sleep(600)
         Ui(Sub()
+               C("RadioButton15").Checked = True
                C("lblSTNwtSET1").Text = "170"
                C("lblSTNwtSET2").Text = "2500"
-               C("Button169").PerformClick()
+               Press("Button169")
            End Sub)
         WaitFor(Function() BitConverter.ToDouble(Sim(Of Byte())(&H1430, 48), 0) = 2500)
         Assert.Equal(170.0, BitConverter.ToDouble(Sim(Of Byte())(&H1400, 48), 0))
-        WaitFor(Function() Ui(Function() C("lblSTNwt2").Text = "2,500"))
+        WaitFor(Function() Ui(Function() C("lblSTNwt2").Text = "2500"))
         Ui(Sub()
                C("arm1").Text = "1000"
                C("arm2").Text = "2000"
-               C("Button170").PerformClick()
+               Press("Button170")
            End Sub)
-        Assert.Equal("2,670", Ui(Function() C("Label310").Text))
-        Assert.Equal("5,170.0", Ui(Function() C("Label309").Text))
+        Assert.Equal("2,670|5,170.0|517.0", Ui(Function() C("Label310").Text & "|" & C("Label309").Text & "|" & C("Label308").Text))
     End Sub
 End Class
