@@ -58,7 +58,7 @@ Partial Public Class Main
 
         Return julian_day
     End Function
-    Public Function MoonRiseSet(ByVal yyear, ByVal mmonth, ByVal dday, ByVal gLong, ByVal gLat, ByVal zone, ByVal moonrise, ByVal moonset, ByVal moonstatus) ' Main user funtion, year, month, date, longitude, latitude, GMT difference
+    Public Function MoonRiseSet(ByVal yyear, ByVal mmonth, ByVal dday, ByVal gLong, ByVal gLat, ByVal zone, ByRef moonrise, ByRef moonset, ByRef moonstatus) ' Main user funtion, year, month, date, longitude, latitude, GMT difference
 
         Dim pi, rpd, dpr, year, mjd, clat, slat, hc, rise, set1, ym, yo, yp, xe, ye, nz, z1, z2, utr, uts As Object
         Dim month, day As Object
