@@ -102,6 +102,19 @@ Public Class WeatherTimeTests
     End Sub
 
     <Fact>
+    Public Sub MetarsAroundTheAircraftComeByRadius()
+        Live()
+        SetSim(Of Long)(&H560, CLng(41.2971 / 90.0 * 10001750.0 * 65536.0 * 65536.0))
+        SetSim(Of Long)(&H568, CLng(2.0785 / 360.0 * 18446744073709551616.0))
+        Threading.Thread.Sleep(600)
+        Ui(Sub() C("ComboBox14").SelectedItem = "100")
+        Press("Button179")
+        WaitFor(Function() Ui(Function() C("lbMETARSl").Items.Count = 3))
+        Dim listed = Ui(Function() String.Join(" ", CType(C("lbMETARSl").Items, IEnumerable).Cast(Of Object)()))
+        Assert.Contains("LEBL", listed) : Assert.Contains("LEGE", listed) : Assert.Contains("LERS", listed)
+    End Sub
+
+    <Fact>
     Public Sub J21_SimTimeAndDate()
         Live()
         Press("Button19")
