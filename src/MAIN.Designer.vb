@@ -1721,6 +1721,156 @@ Partial Class Main
         Me.Button120 = New System.Windows.Forms.Button()
         Me.lblAST = New System.Windows.Forms.Label()
         Me.cbxCAT = New System.Windows.Forms.ComboBox()
+        Me.Label1001 = New System.Windows.Forms.Label()
+        Me.Label1002 = New System.Windows.Forms.Label()
+        Me.Label1003 = New System.Windows.Forms.Label()
+        Me.Label1004 = New System.Windows.Forms.Label()
+        Me.Label1005 = New System.Windows.Forms.Label()
+        Me.Label1006 = New System.Windows.Forms.Label()
+        Me.Label1007 = New System.Windows.Forms.Label()
+        Me.Label1008 = New System.Windows.Forms.Label()
+        Me.Label1009 = New System.Windows.Forms.Label()
+        Me.Label1010 = New System.Windows.Forms.Label()
+        Me.Label1011 = New System.Windows.Forms.Label()
+        Me.Label1012 = New System.Windows.Forms.Label()
+        Me.Label1013 = New System.Windows.Forms.Label()
+        Me.Label1014 = New System.Windows.Forms.Label()
+        Me.Label1015 = New System.Windows.Forms.Label()
+        Me.Label1016 = New System.Windows.Forms.Label()
+        Me.Label1017 = New System.Windows.Forms.Label()
+        Me.Label1018 = New System.Windows.Forms.Label()
+        Me.Label1019 = New System.Windows.Forms.Label()
+        Me.Label1020 = New System.Windows.Forms.Label()
+        Me.Label1021 = New System.Windows.Forms.Label()
+        Me.Label1022 = New System.Windows.Forms.Label()
+        Me.Label1023 = New System.Windows.Forms.Label()
+        Me.Label1024 = New System.Windows.Forms.Label()
+        Me.Label1025 = New System.Windows.Forms.Label()
+        Me.Label1026 = New System.Windows.Forms.Label()
+        Me.Label1027 = New System.Windows.Forms.Label()
+        Me.Label1028 = New System.Windows.Forms.Label()
+        Me.Label1029 = New System.Windows.Forms.Label()
+        Me.Label1030 = New System.Windows.Forms.Label()
+        Me.Label1031 = New System.Windows.Forms.Label()
+        Me.Label1032 = New System.Windows.Forms.Label()
+        Me.Label1033 = New System.Windows.Forms.Label()
+        Me.Label1034 = New System.Windows.Forms.Label()
+        Me.Label1035 = New System.Windows.Forms.Label()
+        Me.Label1036 = New System.Windows.Forms.Label()
+        Me.Label1037 = New System.Windows.Forms.Label()
+        Me.Label1038 = New System.Windows.Forms.Label()
+        Me.Label1039 = New System.Windows.Forms.Label()
+        Me.Label1040 = New System.Windows.Forms.Label()
+        Me.Label1041 = New System.Windows.Forms.Label()
+        Me.Label1042 = New System.Windows.Forms.Label()
+        Me.Label1043 = New System.Windows.Forms.Label()
+        Me.Label1044 = New System.Windows.Forms.Label()
+        Me.Label1045 = New System.Windows.Forms.Label()
+        Me.Label1046 = New System.Windows.Forms.Label()
+        Me.Label1047 = New System.Windows.Forms.Label()
+        Me.Label1048 = New System.Windows.Forms.Label()
+        Me.Label1049 = New System.Windows.Forms.Label()
+        Me.Label1050 = New System.Windows.Forms.Label()
+        Me.Label1051 = New System.Windows.Forms.Label()
+        Me.Label1052 = New System.Windows.Forms.Label()
+        Me.Label1053 = New System.Windows.Forms.Label()
+        Me.Label1054 = New System.Windows.Forms.Label()
+        Me.Label1055 = New System.Windows.Forms.Label()
+        Me.Label1056 = New System.Windows.Forms.Label()
+        Me.Label1057 = New System.Windows.Forms.Label()
+        Me.Label1058 = New System.Windows.Forms.Label()
+        Me.Label1059 = New System.Windows.Forms.Label()
+        Me.Label1060 = New System.Windows.Forms.Label()
+        Me.Label1061 = New System.Windows.Forms.Label()
+        Me.Label1062 = New System.Windows.Forms.Label()
+        Me.Label1063 = New System.Windows.Forms.Label()
+        Me.Label1064 = New System.Windows.Forms.Label()
+        Me.Label1065 = New System.Windows.Forms.Label()
+        Me.Label1066 = New System.Windows.Forms.Label()
+        Me.Label1067 = New System.Windows.Forms.Label()
+        Me.Label1068 = New System.Windows.Forms.Label()
+        Me.Label1069 = New System.Windows.Forms.Label()
+        Me.Label1070 = New System.Windows.Forms.Label()
+        Me.Label1071 = New System.Windows.Forms.Label()
+        Me.Label1072 = New System.Windows.Forms.Label()
+        Me.Label1073 = New System.Windows.Forms.Label()
+        Me.Label1074 = New System.Windows.Forms.Label()
+        Me.Label1075 = New System.Windows.Forms.Label()
+        Me.Label1076 = New System.Windows.Forms.Label()
+        Me.Label1077 = New System.Windows.Forms.Label()
+        Me.Label1078 = New System.Windows.Forms.Label()
+        Me.Label1079 = New System.Windows.Forms.Label()
+        Me.Label1080 = New System.Windows.Forms.Label()
+        Me.Label1081 = New System.Windows.Forms.Label()
+        Me.Label1082 = New System.Windows.Forms.Label()
+        Me.Label1083 = New System.Windows.Forms.Label()
+        Me.Label1084 = New System.Windows.Forms.Label()
+        Me.Label1085 = New System.Windows.Forms.Label()
+        Me.Label1086 = New System.Windows.Forms.Label()
+        Me.Label1087 = New System.Windows.Forms.Label()
+        Me.Label1088 = New System.Windows.Forms.Label()
+        Me.Label1089 = New System.Windows.Forms.Label()
+        Me.Label1090 = New System.Windows.Forms.Label()
+        Me.Label1091 = New System.Windows.Forms.Label()
+        Me.Label1092 = New System.Windows.Forms.Label()
+        Me.Label1093 = New System.Windows.Forms.Label()
+        Me.Label1094 = New System.Windows.Forms.Label()
+        Me.Label1095 = New System.Windows.Forms.Label()
+        Me.Label1096 = New System.Windows.Forms.Label()
+        Me.Label1097 = New System.Windows.Forms.Label()
+        Me.Label1098 = New System.Windows.Forms.Label()
+        Me.Label1099 = New System.Windows.Forms.Label()
+        Me.Label1100 = New System.Windows.Forms.Label()
+        Me.Label1101 = New System.Windows.Forms.Label()
+        Me.Label1102 = New System.Windows.Forms.Label()
+        Me.Label1103 = New System.Windows.Forms.Label()
+        Me.Label1104 = New System.Windows.Forms.Label()
+        Me.Label1105 = New System.Windows.Forms.Label()
+        Me.Label1106 = New System.Windows.Forms.Label()
+        Me.Label1107 = New System.Windows.Forms.Label()
+        Me.Label1108 = New System.Windows.Forms.Label()
+        Me.Label1109 = New System.Windows.Forms.Label()
+        Me.Label1110 = New System.Windows.Forms.Label()
+        Me.Label1111 = New System.Windows.Forms.Label()
+        Me.Label1112 = New System.Windows.Forms.Label()
+        Me.Label1113 = New System.Windows.Forms.Label()
+        Me.Label1114 = New System.Windows.Forms.Label()
+        Me.Label1115 = New System.Windows.Forms.Label()
+        Me.Label1116 = New System.Windows.Forms.Label()
+        Me.Label1117 = New System.Windows.Forms.Label()
+        Me.Label1118 = New System.Windows.Forms.Label()
+        Me.Label1119 = New System.Windows.Forms.Label()
+        Me.Label1120 = New System.Windows.Forms.Label()
+        Me.Label1121 = New System.Windows.Forms.Label()
+        Me.Label1122 = New System.Windows.Forms.Label()
+        Me.Label1123 = New System.Windows.Forms.Label()
+        Me.Label1124 = New System.Windows.Forms.Label()
+        Me.Label1125 = New System.Windows.Forms.Label()
+        Me.Label1126 = New System.Windows.Forms.Label()
+        Me.Label1127 = New System.Windows.Forms.Label()
+        Me.Label1128 = New System.Windows.Forms.Label()
+        Me.Label1129 = New System.Windows.Forms.Label()
+        Me.Label1130 = New System.Windows.Forms.Label()
+        Me.Label1131 = New System.Windows.Forms.Label()
+        Me.Label1132 = New System.Windows.Forms.Label()
+        Me.Label1133 = New System.Windows.Forms.Label()
+        Me.Label1134 = New System.Windows.Forms.Label()
+        Me.Label1135 = New System.Windows.Forms.Label()
+        Me.Label1136 = New System.Windows.Forms.Label()
+        Me.Label1137 = New System.Windows.Forms.Label()
+        Me.Label1138 = New System.Windows.Forms.Label()
+        Me.Label1139 = New System.Windows.Forms.Label()
+        Me.Label1140 = New System.Windows.Forms.Label()
+        Me.Label1141 = New System.Windows.Forms.Label()
+        Me.Label1142 = New System.Windows.Forms.Label()
+        Me.Label1143 = New System.Windows.Forms.Label()
+        Me.Label1144 = New System.Windows.Forms.Label()
+        Me.Label1145 = New System.Windows.Forms.Label()
+        Me.Label1146 = New System.Windows.Forms.Label()
+        Me.Label1147 = New System.Windows.Forms.Label()
+        Me.Label1148 = New System.Windows.Forms.Label()
+        Me.Label1149 = New System.Windows.Forms.Label()
+        Me.Label1150 = New System.Windows.Forms.Label()
         Me.GENERAL.SuspendLayout()
         Me.POSITION.SuspendLayout()
         Me.FAILURES.SuspendLayout()
@@ -2344,7 +2494,7 @@ Partial Class Main
         Me.label3.Name = "label3"
         Me.label3.Size = New System.Drawing.Size(110, 20)
         Me.label3.TabIndex = 3
-        Me.label3.Text = "FSDate Time"
+        Me.label3.Text = "SIM DATE/TIME"
         '
         'txtFSDateTime
         '
@@ -2359,7 +2509,7 @@ Partial Class Main
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(110, 20)
         Me.Label8.TabIndex = 5
-        Me.Label8.Text = "SYSDate Time"
+        Me.Label8.Text = "PC DATE/TIME"
         '
         'txtSYSDateTime
         '
@@ -2370,45 +2520,45 @@ Partial Class Main
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(6, 41)
+        Me.Label19.Location = New System.Drawing.Point(1094, 9)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(110, 20)
         Me.Label19.TabIndex = 7
-        Me.Label19.Text = "FSUTCDate Time"
+        Me.Label19.Text = "SIM UTC"
         '
         'txtFSUTCDateTime
         '
-        Me.txtFSUTCDateTime.Location = New System.Drawing.Point(120, 38)
+        Me.txtFSUTCDateTime.Location = New System.Drawing.Point(1208, 6)
         Me.txtFSUTCDateTime.Name = "txtFSUTCDateTime"
         Me.txtFSUTCDateTime.Size = New System.Drawing.Size(110, 20)
         Me.txtFSUTCDateTime.TabIndex = 8
         '
-        'Label94
+        'Label74
         '
-        Me.Label94.Location = New System.Drawing.Point(238, 41)
-        Me.Label94.Name = "Label94"
-        Me.Label94.Size = New System.Drawing.Size(110, 20)
-        Me.Label94.TabIndex = 9
-        Me.Label94.Text = "UTCDate Time"
+        Me.Label74.Location = New System.Drawing.Point(6, 35)
+        Me.Label74.Name = "Label74"
+        Me.Label74.Size = New System.Drawing.Size(110, 20)
+        Me.Label74.TabIndex = 9
+        Me.Label74.Text = "PC UTC"
         '
         'txtUTCDateTime
         '
-        Me.txtUTCDateTime.Location = New System.Drawing.Point(352, 38)
+        Me.txtUTCDateTime.Location = New System.Drawing.Point(120, 32)
         Me.txtUTCDateTime.Name = "txtUTCDateTime"
         Me.txtUTCDateTime.Size = New System.Drawing.Size(110, 20)
         Me.txtUTCDateTime.TabIndex = 10
         '
-        'Label143
+        'Label73
         '
-        Me.Label143.Location = New System.Drawing.Point(470, 41)
-        Me.Label143.Name = "Label143"
-        Me.Label143.Size = New System.Drawing.Size(110, 20)
-        Me.Label143.TabIndex = 11
-        Me.Label143.Text = "FPS"
+        Me.Label73.Location = New System.Drawing.Point(630, 35)
+        Me.Label73.Name = "Label73"
+        Me.Label73.Size = New System.Drawing.Size(118, 20)
+        Me.Label73.TabIndex = 11
+        Me.Label73.Text = "FRAME RATE (FPS)"
         '
         'txtFPS
         '
-        Me.txtFPS.Location = New System.Drawing.Point(584, 38)
+        Me.txtFPS.Location = New System.Drawing.Point(752, 32)
         Me.txtFPS.Name = "txtFPS"
         Me.txtFPS.Size = New System.Drawing.Size(110, 20)
         Me.txtFPS.TabIndex = 12
@@ -2459,7 +2609,7 @@ Partial Class Main
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(110, 20)
         Me.Label207.TabIndex = 5
-        Me.Label207.Text = "Aircraft Type"
+        Me.Label207.Text = "SIM AIRCRAFT"
         '
         'txtAircraftType
         '
@@ -2477,21 +2627,21 @@ Partial Class Main
         '
         'pbA320
         '
-        Me.pbA320.Location = New System.Drawing.Point(136, 98)
+        Me.pbA320.Location = New System.Drawing.Point(8, 98)
         Me.pbA320.Name = "pbA320"
         Me.pbA320.Size = New System.Drawing.Size(120, 60)
         Me.pbA320.TabIndex = 8
         '
         'pbB737
         '
-        Me.pbB737.Location = New System.Drawing.Point(264, 98)
+        Me.pbB737.Location = New System.Drawing.Point(8, 98)
         Me.pbB737.Name = "pbB737"
         Me.pbB737.Size = New System.Drawing.Size(120, 60)
         Me.pbB737.TabIndex = 9
         '
         'Label208
         '
-        Me.Label208.Location = New System.Drawing.Point(8, 164)
+        Me.Label208.Location = New System.Drawing.Point(136, 98)
         Me.Label208.Name = "Label208"
         Me.Label208.Size = New System.Drawing.Size(150, 20)
         Me.Label208.TabIndex = 10
@@ -2499,7 +2649,7 @@ Partial Class Main
         '
         'Label211
         '
-        Me.Label211.Location = New System.Drawing.Point(166, 164)
+        Me.Label211.Location = New System.Drawing.Point(136, 98)
         Me.Label211.Name = "Label211"
         Me.Label211.Size = New System.Drawing.Size(150, 20)
         Me.Label211.TabIndex = 11
@@ -2507,7 +2657,7 @@ Partial Class Main
         '
         'Label210
         '
-        Me.Label210.Location = New System.Drawing.Point(8, 190)
+        Me.Label210.Location = New System.Drawing.Point(136, 98)
         Me.Label210.Name = "Label210"
         Me.Label210.Size = New System.Drawing.Size(150, 20)
         Me.Label210.TabIndex = 12
@@ -2515,7 +2665,7 @@ Partial Class Main
         '
         'Label209
         '
-        Me.Label209.Location = New System.Drawing.Point(166, 190)
+        Me.Label209.Location = New System.Drawing.Point(136, 98)
         Me.Label209.Name = "Label209"
         Me.Label209.Size = New System.Drawing.Size(150, 20)
         Me.Label209.TabIndex = 13
@@ -2523,7 +2673,7 @@ Partial Class Main
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(324, 190)
+        Me.PictureBox4.Location = New System.Drawing.Point(294, 98)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox4.TabIndex = 14
@@ -2545,9 +2695,9 @@ Partial Class Main
         Me.GroupBox17.Controls.Add(Me.Label210)
         Me.GroupBox17.Controls.Add(Me.Label209)
         Me.GroupBox17.Controls.Add(Me.PictureBox4)
-        Me.GroupBox17.Location = New System.Drawing.Point(702, 38)
+        Me.GroupBox17.Location = New System.Drawing.Point(870, 32)
         Me.GroupBox17.Name = "GroupBox17"
-        Me.GroupBox17.Size = New System.Drawing.Size(438, 246)
+        Me.GroupBox17.Size = New System.Drawing.Size(438, 166)
         Me.GroupBox17.TabIndex = 13
         Me.GroupBox17.Text = "AIRCRAFT TYPE"
         '
@@ -2563,7 +2713,7 @@ Partial Class Main
         '
         Me.gbxGENERALSU.Controls.Add(Me.ButtonGeneralSU)
         Me.gbxGENERALSU.Enabled = False
-        Me.gbxGENERALSU.Location = New System.Drawing.Point(6, 290)
+        Me.gbxGENERALSU.Location = New System.Drawing.Point(238, 38)
         Me.gbxGENERALSU.Name = "gbxGENERALSU"
         Me.gbxGENERALSU.Size = New System.Drawing.Size(166, 54)
         Me.gbxGENERALSU.TabIndex = 14
@@ -2617,7 +2767,7 @@ Partial Class Main
         Me.gbxPMSYSTEMSa320.Controls.Add(Me.chkSU)
         Me.gbxPMSYSTEMSa320.Controls.Add(Me.chkENG)
         Me.gbxPMSYSTEMSa320.Enabled = False
-        Me.gbxPMSYSTEMSa320.Location = New System.Drawing.Point(180, 290)
+        Me.gbxPMSYSTEMSa320.Location = New System.Drawing.Point(412, 58)
         Me.gbxPMSYSTEMSa320.Name = "gbxPMSYSTEMSa320"
         Me.gbxPMSYSTEMSa320.Size = New System.Drawing.Size(206, 152)
         Me.gbxPMSYSTEMSa320.TabIndex = 15
@@ -2686,7 +2836,7 @@ Partial Class Main
         Me.start737.Controls.Add(Me.ChkENG737)
         Me.start737.Controls.Add(Me.PictureBox12)
         Me.start737.Controls.Add(Me.PictureBox32)
-        Me.start737.Location = New System.Drawing.Point(394, 290)
+        Me.start737.Location = New System.Drawing.Point(412, 58)
         Me.start737.Name = "start737"
         Me.start737.Size = New System.Drawing.Size(404, 128)
         Me.start737.TabIndex = 16
@@ -2748,7 +2898,7 @@ Partial Class Main
         Me.startAST.Controls.Add(Me.chkSUast)
         Me.startAST.Controls.Add(Me.chkENGast)
         Me.startAST.Controls.Add(Me.Button120)
-        Me.startAST.Location = New System.Drawing.Point(806, 290)
+        Me.startAST.Location = New System.Drawing.Point(412, 58)
         Me.startAST.Name = "startAST"
         Me.startAST.Size = New System.Drawing.Size(206, 184)
         Me.startAST.TabIndex = 17
@@ -2774,7 +2924,7 @@ Partial Class Main
         Me.gbxAP.Controls.Add(Me.Button55)
         Me.gbxAP.Controls.Add(Me.PictureBox2)
         Me.gbxAP.Enabled = False
-        Me.gbxAP.Location = New System.Drawing.Point(1020, 290)
+        Me.gbxAP.Location = New System.Drawing.Point(6, 58)
         Me.gbxAP.Name = "gbxAP"
         Me.gbxAP.Size = New System.Drawing.Size(166, 108)
         Me.gbxAP.TabIndex = 18
@@ -2809,7 +2959,7 @@ Partial Class Main
         Me.gbxMCP.Controls.Add(Me.Button14)
         Me.gbxMCP.Controls.Add(Me.chkfcuAP1)
         Me.gbxMCP.Controls.Add(Me.chkfcufd1)
-        Me.gbxMCP.Location = New System.Drawing.Point(6, 480)
+        Me.gbxMCP.Location = New System.Drawing.Point(6, 58)
         Me.gbxMCP.Name = "gbxMCP"
         Me.gbxMCP.Size = New System.Drawing.Size(206, 106)
         Me.gbxMCP.TabIndex = 19
@@ -2844,7 +2994,7 @@ Partial Class Main
         Me.gbxFCUast.Controls.Add(Me.Button122)
         Me.gbxFCUast.Controls.Add(Me.CheckBox109)
         Me.gbxFCUast.Controls.Add(Me.CheckBox110)
-        Me.gbxFCUast.Location = New System.Drawing.Point(220, 480)
+        Me.gbxFCUast.Location = New System.Drawing.Point(6, 58)
         Me.gbxFCUast.Name = "gbxFCUast"
         Me.gbxFCUast.Size = New System.Drawing.Size(206, 106)
         Me.gbxFCUast.TabIndex = 20
@@ -2889,7 +3039,7 @@ Partial Class Main
         Me.GroupBox6.Controls.Add(Me.CheckBox69)
         Me.GroupBox6.Controls.Add(Me.CheckBox70)
         Me.GroupBox6.Enabled = False
-        Me.GroupBox6.Location = New System.Drawing.Point(434, 480)
+        Me.GroupBox6.Location = New System.Drawing.Point(6, 58)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(206, 132)
         Me.GroupBox6.TabIndex = 21
@@ -2934,7 +3084,7 @@ Partial Class Main
         Me.GroupBox1.Controls.Add(Me.Button125)
         Me.GroupBox1.Controls.Add(Me.Label224)
         Me.GroupBox1.Enabled = False
-        Me.GroupBox1.Location = New System.Drawing.Point(648, 480)
+        Me.GroupBox1.Location = New System.Drawing.Point(220, 98)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(166, 138)
         Me.GroupBox1.TabIndex = 22
@@ -2990,7 +3140,7 @@ Partial Class Main
         Me.GroupBox14.Controls.Add(Me.Label77)
         Me.GroupBox14.Controls.Add(Me.Label2)
         Me.GroupBox14.Enabled = False
-        Me.GroupBox14.Location = New System.Drawing.Point(822, 480)
+        Me.GroupBox14.Location = New System.Drawing.Point(6, 196)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(166, 170)
         Me.GroupBox14.TabIndex = 23
@@ -3014,7 +3164,7 @@ Partial Class Main
         '
         'pbright
         '
-        Me.pbright.Location = New System.Drawing.Point(8, 46)
+        Me.pbright.Location = New System.Drawing.Point(324, 20)
         Me.pbright.Name = "pbright"
         Me.pbright.Size = New System.Drawing.Size(150, 20)
         Me.pbright.TabIndex = 2
@@ -3022,7 +3172,7 @@ Partial Class Main
         '
         'pbleft
         '
-        Me.pbleft.Location = New System.Drawing.Point(166, 46)
+        Me.pbleft.Location = New System.Drawing.Point(482, 20)
         Me.pbleft.Name = "pbleft"
         Me.pbleft.Size = New System.Drawing.Size(150, 20)
         Me.pbleft.TabIndex = 3
@@ -3030,7 +3180,7 @@ Partial Class Main
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(8, 72)
+        Me.Button15.Location = New System.Drawing.Point(640, 20)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(150, 26)
         Me.Button15.TabIndex = 4
@@ -3038,7 +3188,7 @@ Partial Class Main
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(166, 72)
+        Me.Button16.Location = New System.Drawing.Point(798, 20)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(150, 26)
         Me.Button16.TabIndex = 5
@@ -3046,7 +3196,7 @@ Partial Class Main
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(8, 104)
+        Me.Button17.Location = New System.Drawing.Point(956, 20)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(150, 26)
         Me.Button17.TabIndex = 6
@@ -3054,7 +3204,7 @@ Partial Class Main
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(166, 104)
+        Me.Button18.Location = New System.Drawing.Point(1114, 20)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(150, 26)
         Me.Button18.TabIndex = 7
@@ -3062,32 +3212,24 @@ Partial Class Main
         '
         'Panel2
         '
-        Me.Panel2.Location = New System.Drawing.Point(8, 136)
+        Me.Panel2.Location = New System.Drawing.Point(8, 46)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(60, 14)
+        Me.Panel2.Size = New System.Drawing.Size(60, 8)
         Me.Panel2.TabIndex = 8
         '
         'Panel3
         '
-        Me.Panel3.Location = New System.Drawing.Point(76, 136)
+        Me.Panel3.Location = New System.Drawing.Point(76, 46)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(60, 14)
+        Me.Panel3.Size = New System.Drawing.Size(60, 8)
         Me.Panel3.TabIndex = 9
         '
         'Panel4
         '
-        Me.Panel4.Location = New System.Drawing.Point(144, 136)
+        Me.Panel4.Location = New System.Drawing.Point(144, 46)
         Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(60, 14)
+        Me.Panel4.Size = New System.Drawing.Size(60, 8)
         Me.Panel4.TabIndex = 10
-        '
-        'Button19
-        '
-        Me.Button19.Location = New System.Drawing.Point(8, 156)
-        Me.Button19.Name = "Button19"
-        Me.Button19.Size = New System.Drawing.Size(150, 26)
-        Me.Button19.TabIndex = 11
-        Me.Button19.Text = "SYNC TIME (PC UTC)"
         '
         'GroupBox11
         '
@@ -3102,11 +3244,10 @@ Partial Class Main
         Me.GroupBox11.Controls.Add(Me.Panel2)
         Me.GroupBox11.Controls.Add(Me.Panel3)
         Me.GroupBox11.Controls.Add(Me.Panel4)
-        Me.GroupBox11.Controls.Add(Me.Button19)
         Me.GroupBox11.Enabled = False
-        Me.GroupBox11.Location = New System.Drawing.Point(6, 656)
+        Me.GroupBox11.Location = New System.Drawing.Point(6, 372)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(324, 190)
+        Me.GroupBox11.Size = New System.Drawing.Size(1272, 62)
         Me.GroupBox11.TabIndex = 24
         Me.GroupBox11.Text = "PUSHBACK"
         '
@@ -3149,7 +3290,7 @@ Partial Class Main
         Me.Panel1.Controls.Add(Me.lblwxrhdg)
         Me.Panel1.Controls.Add(Me.lblTAT)
         Me.Panel1.Enabled = False
-        Me.Panel1.Location = New System.Drawing.Point(338, 656)
+        Me.Panel1.Location = New System.Drawing.Point(6, 440)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(162, 112)
         Me.Panel1.TabIndex = 25
@@ -3186,7 +3327,7 @@ Partial Class Main
         Me.Label389.Name = "Label389"
         Me.Label389.Size = New System.Drawing.Size(110, 20)
         Me.Label389.TabIndex = 3
-        Me.Label389.Text = "Progress Bar 4"
+        Me.Label389.Text = "L OUTER TANK %"
         '
         'ProgressBar4
         '
@@ -3201,7 +3342,7 @@ Partial Class Main
         Me.Label388.Name = "Label388"
         Me.Label388.Size = New System.Drawing.Size(110, 20)
         Me.Label388.TabIndex = 5
-        Me.Label388.Text = "Progress Bar 5"
+        Me.Label388.Text = "L INNER TANK %"
         '
         'ProgressBar5
         '
@@ -3216,7 +3357,7 @@ Partial Class Main
         Me.Label391.Name = "Label391"
         Me.Label391.Size = New System.Drawing.Size(110, 20)
         Me.Label391.TabIndex = 7
-        Me.Label391.Text = "Progress Bar 6"
+        Me.Label391.Text = "CENTER TANK %"
         '
         'ProgressBar6
         '
@@ -3231,7 +3372,7 @@ Partial Class Main
         Me.Label390.Name = "Label390"
         Me.Label390.Size = New System.Drawing.Size(110, 20)
         Me.Label390.TabIndex = 9
-        Me.Label390.Text = "Progress Bar 7"
+        Me.Label390.Text = "R INNER TANK %"
         '
         'ProgressBar7
         '
@@ -3246,7 +3387,7 @@ Partial Class Main
         Me.Label398.Name = "Label398"
         Me.Label398.Size = New System.Drawing.Size(110, 20)
         Me.Label398.TabIndex = 11
-        Me.Label398.Text = "Progress Bar 8"
+        Me.Label398.Text = "R OUTER TANK %"
         '
         'ProgressBar8
         '
@@ -3270,7 +3411,7 @@ Partial Class Main
         Me.Panel10.Controls.Add(Me.Label390)
         Me.Panel10.Controls.Add(Me.ProgressBar8)
         Me.Panel10.Controls.Add(Me.Label398)
-        Me.Panel10.Location = New System.Drawing.Point(6, 852)
+        Me.Panel10.Location = New System.Drawing.Point(176, 440)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(856, 86)
         Me.Panel10.TabIndex = 26
@@ -3281,7 +3422,7 @@ Partial Class Main
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(110, 20)
         Me.Label55.TabIndex = 0
-        Me.Label55.Text = "IAS"
+        Me.Label55.Text = "IAS (kt)"
         '
         'txtIAS
         '
@@ -3296,7 +3437,7 @@ Partial Class Main
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(110, 20)
         Me.Label56.TabIndex = 2
-        Me.Label56.Text = "TAS"
+        Me.Label56.Text = "TAS (kt)"
         '
         'txtTAS
         '
@@ -3311,7 +3452,7 @@ Partial Class Main
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(110, 20)
         Me.Label61.TabIndex = 4
-        Me.Label61.Text = "GS"
+        Me.Label61.Text = "GS (kt)"
         '
         'txtGS
         '
@@ -3326,7 +3467,7 @@ Partial Class Main
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(110, 20)
         Me.Label60.TabIndex = 6
-        Me.Label60.Text = "ALT"
+        Me.Label60.Text = "ALT (ft)"
         '
         'txtALT
         '
@@ -3341,7 +3482,7 @@ Partial Class Main
         Me.Label221.Name = "Label221"
         Me.Label221.Size = New System.Drawing.Size(110, 20)
         Me.Label221.TabIndex = 8
-        Me.Label221.Text = "AGL"
+        Me.Label221.Text = "AGL (ft)"
         '
         'txtAGL
         '
@@ -3356,7 +3497,7 @@ Partial Class Main
         Me.Label220.Name = "Label220"
         Me.Label220.Size = New System.Drawing.Size(110, 20)
         Me.Label220.TabIndex = 10
-        Me.Label220.Text = "VS"
+        Me.Label220.Text = "V/S (ft/min)"
         '
         'txtVS
         '
@@ -3371,7 +3512,7 @@ Partial Class Main
         Me.Label202.Name = "Label202"
         Me.Label202.Size = New System.Drawing.Size(110, 20)
         Me.Label202.TabIndex = 12
-        Me.Label202.Text = "HDG"
+        Me.Label202.Text = "TRUE HDG"
         '
         'txtHDG
         '
@@ -3386,7 +3527,7 @@ Partial Class Main
         Me.Label204.Name = "Label204"
         Me.Label204.Size = New System.Drawing.Size(110, 20)
         Me.Label204.TabIndex = 14
-        Me.Label204.Text = "MHDG"
+        Me.Label204.Text = "MAG HDG"
         '
         'txtMHDG
         '
@@ -3401,7 +3542,7 @@ Partial Class Main
         Me.Label203.Name = "Label203"
         Me.Label203.Size = New System.Drawing.Size(110, 20)
         Me.Label203.TabIndex = 16
-        Me.Label203.Text = "BANK"
+        Me.Label203.Text = "BANK (deg)"
         '
         'txtBANK
         '
@@ -3416,7 +3557,7 @@ Partial Class Main
         Me.Label205.Name = "Label205"
         Me.Label205.Size = New System.Drawing.Size(110, 20)
         Me.Label205.TabIndex = 18
-        Me.Label205.Text = "PITCH"
+        Me.Label205.Text = "PITCH (deg)"
         '
         'txtPITCH
         '
@@ -3425,13 +3566,13 @@ Partial Class Main
         Me.txtPITCH.Size = New System.Drawing.Size(110, 20)
         Me.txtPITCH.TabIndex = 19
         '
-        'Label147
+        'Label72
         '
-        Me.Label147.Location = New System.Drawing.Point(6, 61)
-        Me.Label147.Name = "Label147"
-        Me.Label147.Size = New System.Drawing.Size(110, 20)
-        Me.Label147.TabIndex = 20
-        Me.Label147.Text = "SS"
+        Me.Label72.Location = New System.Drawing.Point(6, 61)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(110, 20)
+        Me.Label72.TabIndex = 20
+        Me.Label72.Text = "STALL SPEED"
         '
         'txtSS
         '
@@ -3440,13 +3581,13 @@ Partial Class Main
         Me.txtSS.Size = New System.Drawing.Size(110, 20)
         Me.txtSS.TabIndex = 21
         '
-        'Label96
+        'Label71
         '
-        Me.Label96.Location = New System.Drawing.Point(238, 61)
-        Me.Label96.Name = "Label96"
-        Me.Label96.Size = New System.Drawing.Size(110, 20)
-        Me.Label96.TabIndex = 22
-        Me.Label96.Text = "gforce"
+        Me.Label71.Location = New System.Drawing.Point(238, 61)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(110, 20)
+        Me.Label71.TabIndex = 22
+        Me.Label71.Text = "G FORCE"
         '
         'txtgforce
         '
@@ -3455,13 +3596,13 @@ Partial Class Main
         Me.txtgforce.Size = New System.Drawing.Size(110, 20)
         Me.txtgforce.TabIndex = 23
         '
-        'Label63
+        'Label94
         '
-        Me.Label63.Location = New System.Drawing.Point(470, 61)
-        Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(110, 20)
-        Me.Label63.TabIndex = 24
-        Me.Label63.Text = "elevtrim"
+        Me.Label94.Location = New System.Drawing.Point(470, 61)
+        Me.Label94.Name = "Label94"
+        Me.Label94.Size = New System.Drawing.Size(110, 20)
+        Me.Label94.TabIndex = 24
+        Me.Label94.Text = "ELEV TRIM"
         '
         'txtelevtrim
         '
@@ -3470,43 +3611,43 @@ Partial Class Main
         Me.txtelevtrim.Size = New System.Drawing.Size(110, 20)
         Me.txtelevtrim.TabIndex = 25
         '
-        'Label111
+        'Label143
         '
-        Me.Label111.Location = New System.Drawing.Point(702, 61)
-        Me.Label111.Name = "Label111"
-        Me.Label111.Size = New System.Drawing.Size(110, 20)
-        Me.Label111.TabIndex = 26
-        Me.Label111.Text = "FFStll"
+        Me.Label143.Location = New System.Drawing.Point(702, 61)
+        Me.Label143.Name = "Label143"
+        Me.Label143.Size = New System.Drawing.Size(111, 20)
+        Me.Label143.TabIndex = 26
+        Me.Label143.Text = "FULL FLAP STALL"
         '
         'txtFFStll
         '
-        Me.txtFFStll.Location = New System.Drawing.Point(816, 58)
+        Me.txtFFStll.Location = New System.Drawing.Point(817, 58)
         Me.txtFFStll.Name = "txtFFStll"
         Me.txtFFStll.Size = New System.Drawing.Size(110, 20)
         Me.txtFFStll.TabIndex = 27
         '
-        'Label110
+        'Label147
         '
-        Me.Label110.Location = New System.Drawing.Point(934, 61)
-        Me.Label110.Name = "Label110"
-        Me.Label110.Size = New System.Drawing.Size(110, 20)
-        Me.Label110.TabIndex = 28
-        Me.Label110.Text = "Cln Stll"
+        Me.Label147.Location = New System.Drawing.Point(935, 61)
+        Me.Label147.Name = "Label147"
+        Me.Label147.Size = New System.Drawing.Size(110, 20)
+        Me.Label147.TabIndex = 28
+        Me.Label147.Text = "CLEAN STALL"
         '
         'txtClnStll
         '
-        Me.txtClnStll.Location = New System.Drawing.Point(1048, 58)
+        Me.txtClnStll.Location = New System.Drawing.Point(1049, 58)
         Me.txtClnStll.Name = "txtClnStll"
         Me.txtClnStll.Size = New System.Drawing.Size(110, 20)
         Me.txtClnStll.TabIndex = 29
         '
-        'Label109
+        'Label96
         '
-        Me.Label109.Location = New System.Drawing.Point(6, 87)
-        Me.Label109.Name = "Label109"
-        Me.Label109.Size = New System.Drawing.Size(110, 20)
-        Me.Label109.TabIndex = 30
-        Me.Label109.Text = "LAT"
+        Me.Label96.Location = New System.Drawing.Point(6, 87)
+        Me.Label96.Name = "Label96"
+        Me.Label96.Size = New System.Drawing.Size(110, 20)
+        Me.Label96.TabIndex = 30
+        Me.Label96.Text = "LAT (deg)"
         '
         'txtLAT
         '
@@ -3515,13 +3656,13 @@ Partial Class Main
         Me.txtLAT.Size = New System.Drawing.Size(110, 20)
         Me.txtLAT.TabIndex = 31
         '
-        'Label206
+        'Label63
         '
-        Me.Label206.Location = New System.Drawing.Point(238, 87)
-        Me.Label206.Name = "Label206"
-        Me.Label206.Size = New System.Drawing.Size(110, 20)
-        Me.Label206.TabIndex = 32
-        Me.Label206.Text = "LAT1"
+        Me.Label63.Location = New System.Drawing.Point(238, 87)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(110, 20)
+        Me.Label63.TabIndex = 32
+        Me.Label63.Text = "LAT (min)"
         '
         'txtLAT1
         '
@@ -3530,13 +3671,13 @@ Partial Class Main
         Me.txtLAT1.Size = New System.Drawing.Size(110, 20)
         Me.txtLAT1.TabIndex = 33
         '
-        'Label64
+        'Label111
         '
-        Me.Label64.Location = New System.Drawing.Point(470, 87)
-        Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(110, 20)
-        Me.Label64.TabIndex = 34
-        Me.Label64.Text = "LONG"
+        Me.Label111.Location = New System.Drawing.Point(470, 87)
+        Me.Label111.Name = "Label111"
+        Me.Label111.Size = New System.Drawing.Size(110, 20)
+        Me.Label111.TabIndex = 34
+        Me.Label111.Text = "LON (deg)"
         '
         'txtLONG
         '
@@ -3545,13 +3686,13 @@ Partial Class Main
         Me.txtLONG.Size = New System.Drawing.Size(110, 20)
         Me.txtLONG.TabIndex = 35
         '
-        'Label76
+        'Label110
         '
-        Me.Label76.Location = New System.Drawing.Point(702, 87)
-        Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(110, 20)
-        Me.Label76.TabIndex = 36
-        Me.Label76.Text = "LONG1"
+        Me.Label110.Location = New System.Drawing.Point(702, 87)
+        Me.Label110.Name = "Label110"
+        Me.Label110.Size = New System.Drawing.Size(110, 20)
+        Me.Label110.TabIndex = 36
+        Me.Label110.Text = "LON (min)"
         '
         'txtLONG1
         '
@@ -3560,13 +3701,13 @@ Partial Class Main
         Me.txtLONG1.Size = New System.Drawing.Size(110, 20)
         Me.txtLONG1.TabIndex = 37
         '
-        'Label75
+        'Label109
         '
-        Me.Label75.Location = New System.Drawing.Point(934, 87)
-        Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(110, 20)
-        Me.Label75.TabIndex = 38
-        Me.Label75.Text = "SEASON"
+        Me.Label109.Location = New System.Drawing.Point(934, 87)
+        Me.Label109.Name = "Label109"
+        Me.Label109.Size = New System.Drawing.Size(110, 20)
+        Me.Label109.TabIndex = 38
+        Me.Label109.Text = "SEASON"
         '
         'txtSEASON
         '
@@ -3575,13 +3716,13 @@ Partial Class Main
         Me.txtSEASON.Size = New System.Drawing.Size(110, 20)
         Me.txtSEASON.TabIndex = 39
         '
-        'Label74
+        'Label206
         '
-        Me.Label74.Location = New System.Drawing.Point(6, 113)
-        Me.Label74.Name = "Label74"
-        Me.Label74.Size = New System.Drawing.Size(110, 20)
-        Me.Label74.TabIndex = 40
-        Me.Label74.Text = "RWYcond"
+        Me.Label206.Location = New System.Drawing.Point(6, 113)
+        Me.Label206.Name = "Label206"
+        Me.Label206.Size = New System.Drawing.Size(110, 20)
+        Me.Label206.TabIndex = 40
+        Me.Label206.Text = "RUNWAY STATE"
         '
         'txtRWYcond
         '
@@ -3598,13 +3739,13 @@ Partial Class Main
         Me.Button5.TabIndex = 42
         Me.Button5.Text = "Button 5"
         '
-        'Label73
+        'Label64
         '
-        Me.Label73.Location = New System.Drawing.Point(396, 113)
-        Me.Label73.Name = "Label73"
-        Me.Label73.Size = New System.Drawing.Size(110, 20)
-        Me.Label73.TabIndex = 43
-        Me.Label73.Text = "Text Box 28"
+        Me.Label64.Location = New System.Drawing.Point(396, 113)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(110, 20)
+        Me.Label64.TabIndex = 43
+        Me.Label64.Text = "(not used)"
         '
         'TextBox28
         '
@@ -3613,13 +3754,13 @@ Partial Class Main
         Me.TextBox28.Size = New System.Drawing.Size(110, 20)
         Me.TextBox28.TabIndex = 44
         '
-        'Label72
+        'Label76
         '
-        Me.Label72.Location = New System.Drawing.Point(628, 113)
-        Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(110, 20)
-        Me.Label72.TabIndex = 45
-        Me.Label72.Text = "Text Box 29"
+        Me.Label76.Location = New System.Drawing.Point(628, 113)
+        Me.Label76.Name = "Label76"
+        Me.Label76.Size = New System.Drawing.Size(110, 20)
+        Me.Label76.TabIndex = 45
+        Me.Label76.Text = "(not used)"
         '
         'TextBox29
         '
@@ -3628,13 +3769,13 @@ Partial Class Main
         Me.TextBox29.Size = New System.Drawing.Size(110, 20)
         Me.TextBox29.TabIndex = 46
         '
-        'Label71
+        'Label75
         '
-        Me.Label71.Location = New System.Drawing.Point(860, 113)
-        Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(110, 20)
-        Me.Label71.TabIndex = 47
-        Me.Label71.Text = "Text Box 30"
+        Me.Label75.Location = New System.Drawing.Point(860, 113)
+        Me.Label75.Name = "Label75"
+        Me.Label75.Size = New System.Drawing.Size(110, 20)
+        Me.Label75.TabIndex = 47
+        Me.Label75.Text = "(not used)"
         '
         'TextBox30
         '
@@ -3666,38 +3807,38 @@ Partial Class Main
         Me.TabPage8.Controls.Add(Me.txtPITCH)
         Me.TabPage8.Controls.Add(Me.Label205)
         Me.TabPage8.Controls.Add(Me.txtSS)
-        Me.TabPage8.Controls.Add(Me.Label147)
+        Me.TabPage8.Controls.Add(Me.Label72)
         Me.TabPage8.Controls.Add(Me.txtgforce)
-        Me.TabPage8.Controls.Add(Me.Label96)
+        Me.TabPage8.Controls.Add(Me.Label71)
         Me.TabPage8.Controls.Add(Me.txtelevtrim)
-        Me.TabPage8.Controls.Add(Me.Label63)
+        Me.TabPage8.Controls.Add(Me.Label94)
         Me.TabPage8.Controls.Add(Me.txtFFStll)
-        Me.TabPage8.Controls.Add(Me.Label111)
+        Me.TabPage8.Controls.Add(Me.Label143)
         Me.TabPage8.Controls.Add(Me.txtClnStll)
-        Me.TabPage8.Controls.Add(Me.Label110)
+        Me.TabPage8.Controls.Add(Me.Label147)
         Me.TabPage8.Controls.Add(Me.txtLAT)
-        Me.TabPage8.Controls.Add(Me.Label109)
+        Me.TabPage8.Controls.Add(Me.Label96)
         Me.TabPage8.Controls.Add(Me.txtLAT1)
-        Me.TabPage8.Controls.Add(Me.Label206)
+        Me.TabPage8.Controls.Add(Me.Label63)
         Me.TabPage8.Controls.Add(Me.txtLONG)
-        Me.TabPage8.Controls.Add(Me.Label64)
+        Me.TabPage8.Controls.Add(Me.Label111)
         Me.TabPage8.Controls.Add(Me.txtLONG1)
-        Me.TabPage8.Controls.Add(Me.Label76)
+        Me.TabPage8.Controls.Add(Me.Label110)
         Me.TabPage8.Controls.Add(Me.txtSEASON)
-        Me.TabPage8.Controls.Add(Me.Label75)
+        Me.TabPage8.Controls.Add(Me.Label109)
         Me.TabPage8.Controls.Add(Me.txtRWYcond)
-        Me.TabPage8.Controls.Add(Me.Label74)
+        Me.TabPage8.Controls.Add(Me.Label206)
         Me.TabPage8.Controls.Add(Me.Button5)
         Me.TabPage8.Controls.Add(Me.TextBox28)
-        Me.TabPage8.Controls.Add(Me.Label73)
+        Me.TabPage8.Controls.Add(Me.Label64)
         Me.TabPage8.Controls.Add(Me.TextBox29)
-        Me.TabPage8.Controls.Add(Me.Label72)
+        Me.TabPage8.Controls.Add(Me.Label76)
         Me.TabPage8.Controls.Add(Me.TextBox30)
-        Me.TabPage8.Controls.Add(Me.Label71)
+        Me.TabPage8.Controls.Add(Me.Label75)
         Me.TabPage8.AutoScroll = True
         Me.TabPage8.Location = New System.Drawing.Point(4, 22)
         Me.TabPage8.Name = "TabPage8"
-        Me.TabPage8.Size = New System.Drawing.Size(1208, 148)
+        Me.TabPage8.Size = New System.Drawing.Size(1324, 148)
         Me.TabPage8.TabIndex = 0
         Me.TabPage8.Text = "FLIGHT"
         '
@@ -3707,7 +3848,7 @@ Partial Class Main
         Me.Label256.Name = "Label256"
         Me.Label256.Size = New System.Drawing.Size(110, 20)
         Me.Label256.TabIndex = 0
-        Me.Label256.Text = "ENG1N1"
+        Me.Label256.Text = "ENG1 N1 %"
         '
         'txtENG1N1
         '
@@ -3722,7 +3863,7 @@ Partial Class Main
         Me.Label257.Name = "Label257"
         Me.Label257.Size = New System.Drawing.Size(110, 20)
         Me.Label257.TabIndex = 2
-        Me.Label257.Text = "ENG2N1"
+        Me.Label257.Text = "ENG2 N1 %"
         '
         'txtENG2N1
         '
@@ -3737,7 +3878,7 @@ Partial Class Main
         Me.Label397.Name = "Label397"
         Me.Label397.Size = New System.Drawing.Size(110, 20)
         Me.Label397.TabIndex = 4
-        Me.Label397.Text = "ENG3N1"
+        Me.Label397.Text = "ENG3 N1 %"
         '
         'txtENG3N1
         '
@@ -3752,7 +3893,7 @@ Partial Class Main
         Me.Label401.Name = "Label401"
         Me.Label401.Size = New System.Drawing.Size(110, 20)
         Me.Label401.TabIndex = 6
-        Me.Label401.Text = "ENG4N1"
+        Me.Label401.Text = "ENG4 N1 %"
         '
         'txtENG4N1
         '
@@ -3767,7 +3908,7 @@ Partial Class Main
         Me.Label400.Name = "Label400"
         Me.Label400.Size = New System.Drawing.Size(110, 20)
         Me.Label400.TabIndex = 8
-        Me.Label400.Text = "ENG1N2"
+        Me.Label400.Text = "ENG1 N2 %"
         '
         'txtENG1N2
         '
@@ -3782,7 +3923,7 @@ Partial Class Main
         Me.Label399.Name = "Label399"
         Me.Label399.Size = New System.Drawing.Size(110, 20)
         Me.Label399.TabIndex = 10
-        Me.Label399.Text = "ENG2N2"
+        Me.Label399.Text = "ENG2 N2 %"
         '
         'txtENG2N2
         '
@@ -3797,7 +3938,7 @@ Partial Class Main
         Me.Label333.Name = "Label333"
         Me.Label333.Size = New System.Drawing.Size(110, 20)
         Me.Label333.TabIndex = 12
-        Me.Label333.Text = "ENG3N2"
+        Me.Label333.Text = "ENG3 N2 %"
         '
         'txtENG3N2
         '
@@ -3812,7 +3953,7 @@ Partial Class Main
         Me.Label330.Name = "Label330"
         Me.Label330.Size = New System.Drawing.Size(110, 20)
         Me.Label330.TabIndex = 14
-        Me.Label330.Text = "ENG4N2"
+        Me.Label330.Text = "ENG4 N2 %"
         '
         'txtENG4N2
         '
@@ -3827,7 +3968,7 @@ Partial Class Main
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(110, 20)
         Me.Label85.TabIndex = 16
-        Me.Label85.Text = "eng 1RPM"
+        Me.Label85.Text = "ENG1 RPM"
         '
         'eng1RPM
         '
@@ -3842,7 +3983,7 @@ Partial Class Main
         Me.Label386.Name = "Label386"
         Me.Label386.Size = New System.Drawing.Size(110, 20)
         Me.Label386.TabIndex = 18
-        Me.Label386.Text = "eng 2RPM"
+        Me.Label386.Text = "ENG2 RPM"
         '
         'eng2RPM
         '
@@ -3857,7 +3998,7 @@ Partial Class Main
         Me.Label385.Name = "Label385"
         Me.Label385.Size = New System.Drawing.Size(110, 20)
         Me.Label385.TabIndex = 20
-        Me.Label385.Text = "eng 3RPM"
+        Me.Label385.Text = "ENG3 RPM"
         '
         'eng3RPM
         '
@@ -3872,7 +4013,7 @@ Partial Class Main
         Me.Label352.Name = "Label352"
         Me.Label352.Size = New System.Drawing.Size(110, 20)
         Me.Label352.TabIndex = 22
-        Me.Label352.Text = "eng 4RPM"
+        Me.Label352.Text = "ENG4 RPM"
         '
         'eng4RPM
         '
@@ -3887,7 +4028,7 @@ Partial Class Main
         Me.Label351.Name = "Label351"
         Me.Label351.Size = New System.Drawing.Size(110, 20)
         Me.Label351.TabIndex = 24
-        Me.Label351.Text = "eng 1man"
+        Me.Label351.Text = "ENG1 MANIFOLD"
         '
         'eng1man
         '
@@ -3902,7 +4043,7 @@ Partial Class Main
         Me.Label345.Name = "Label345"
         Me.Label345.Size = New System.Drawing.Size(110, 20)
         Me.Label345.TabIndex = 26
-        Me.Label345.Text = "eng 2man"
+        Me.Label345.Text = "ENG2 MANIFOLD"
         '
         'eng2man
         '
@@ -3944,7 +4085,7 @@ Partial Class Main
         Me.TabPage9.AutoScroll = True
         Me.TabPage9.Location = New System.Drawing.Point(4, 22)
         Me.TabPage9.Name = "TabPage9"
-        Me.TabPage9.Size = New System.Drawing.Size(1208, 148)
+        Me.TabPage9.Size = New System.Drawing.Size(1324, 148)
         Me.TabPage9.TabIndex = 1
         Me.TabPage9.Text = "ENGINES"
         '
@@ -3952,9 +4093,9 @@ Partial Class Main
         '
         Me.TabControl4.Controls.Add(Me.TabPage8)
         Me.TabControl4.Controls.Add(Me.TabPage9)
-        Me.TabControl4.Location = New System.Drawing.Point(6, 944)
+        Me.TabControl4.Location = New System.Drawing.Point(6, 558)
         Me.TabControl4.Name = "TabControl4"
-        Me.TabControl4.Size = New System.Drawing.Size(1216, 174)
+        Me.TabControl4.Size = New System.Drawing.Size(1332, 174)
         Me.TabControl4.TabIndex = 27
         '
         'Label59
@@ -3963,7 +4104,7 @@ Partial Class Main
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(110, 20)
         Me.Label59.TabIndex = 0
-        Me.Label59.Text = "WIDEFS"
+        Me.Label59.Text = "WIDEFS VERSION"
         '
         'txtWIDEFS
         '
@@ -3997,7 +4138,7 @@ Partial Class Main
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(110, 20)
         Me.Label21.TabIndex = 1
-        Me.Label21.Text = "FSUIPC"
+        Me.Label21.Text = "LINK VERSION"
         '
         'txtFSUIPC
         '
@@ -4012,7 +4153,7 @@ Partial Class Main
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(110, 20)
         Me.Label22.TabIndex = 3
-        Me.Label22.Text = "MSFS"
+        Me.Label22.Text = "SIMULATOR"
         '
         'txtMSFS
         '
@@ -4039,112 +4180,112 @@ Partial Class Main
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(6, 89)
+        Me.Label24.Location = New System.Drawing.Point(990, 9)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(110, 20)
         Me.Label24.TabIndex = 7
-        Me.Label24.Text = "Text Box 1"
+        Me.Label24.Text = "(not used)"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(120, 86)
+        Me.TextBox1.Location = New System.Drawing.Point(1104, 6)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(110, 20)
         Me.TextBox1.TabIndex = 8
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(238, 89)
+        Me.Label25.Location = New System.Drawing.Point(254, 35)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(110, 20)
         Me.Label25.TabIndex = 9
-        Me.Label25.Text = "Text Box 2"
+        Me.Label25.Text = "(not used)"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(352, 86)
+        Me.TextBox2.Location = New System.Drawing.Point(368, 32)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(110, 20)
         Me.TextBox2.TabIndex = 10
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(470, 89)
+        Me.Label26.Location = New System.Drawing.Point(486, 35)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(110, 20)
         Me.Label26.TabIndex = 11
-        Me.Label26.Text = "Text Box 3"
+        Me.Label26.Text = "(not used)"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(584, 86)
+        Me.TextBox3.Location = New System.Drawing.Point(600, 32)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(110, 20)
         Me.TextBox3.TabIndex = 12
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(702, 89)
+        Me.Label27.Location = New System.Drawing.Point(718, 35)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(110, 20)
         Me.Label27.TabIndex = 13
-        Me.Label27.Text = "Text Box 4"
+        Me.Label27.Text = "(not used)"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(816, 86)
+        Me.TextBox4.Location = New System.Drawing.Point(832, 32)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(110, 20)
         Me.TextBox4.TabIndex = 14
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(934, 89)
+        Me.Label28.Location = New System.Drawing.Point(950, 35)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(110, 20)
         Me.Label28.TabIndex = 15
-        Me.Label28.Text = "Text Box 5"
+        Me.Label28.Text = "(not used)"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(1048, 86)
+        Me.TextBox5.Location = New System.Drawing.Point(1064, 32)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(110, 20)
         Me.TextBox5.TabIndex = 16
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(6, 115)
+        Me.Label29.Location = New System.Drawing.Point(254, 61)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(110, 20)
         Me.Label29.TabIndex = 17
-        Me.Label29.Text = "Text Box 6"
+        Me.Label29.Text = "(not used)"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(120, 112)
+        Me.TextBox6.Location = New System.Drawing.Point(368, 58)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(110, 20)
         Me.TextBox6.TabIndex = 18
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(238, 115)
+        Me.Label30.Location = New System.Drawing.Point(486, 61)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(110, 20)
         Me.Label30.TabIndex = 19
-        Me.Label30.Text = "Text Box 7"
+        Me.Label30.Text = "(not used)"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(352, 112)
+        Me.TextBox7.Location = New System.Drawing.Point(600, 58)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(110, 20)
         Me.TextBox7.TabIndex = 20
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(470, 112)
+        Me.CheckBox1.Location = New System.Drawing.Point(718, 58)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox1.TabIndex = 21
@@ -4152,7 +4293,7 @@ Partial Class Main
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(668, 112)
+        Me.Button3.Location = New System.Drawing.Point(916, 58)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(150, 26)
         Me.Button3.TabIndex = 22
@@ -4160,157 +4301,157 @@ Partial Class Main
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(826, 115)
+        Me.Label31.Location = New System.Drawing.Point(1074, 61)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(110, 20)
         Me.Label31.TabIndex = 23
-        Me.Label31.Text = "Text Box 8"
+        Me.Label31.Text = "(not used)"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(940, 112)
+        Me.TextBox8.Location = New System.Drawing.Point(1188, 58)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(110, 20)
         Me.TextBox8.TabIndex = 24
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(6, 147)
+        Me.Label32.Location = New System.Drawing.Point(254, 87)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(110, 20)
         Me.Label32.TabIndex = 25
-        Me.Label32.Text = "Text Box 9"
+        Me.Label32.Text = "(not used)"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(120, 144)
+        Me.TextBox9.Location = New System.Drawing.Point(368, 84)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(110, 20)
         Me.TextBox9.TabIndex = 26
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(238, 147)
+        Me.Label33.Location = New System.Drawing.Point(486, 87)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(110, 20)
         Me.Label33.TabIndex = 27
-        Me.Label33.Text = "Text Box 10"
+        Me.Label33.Text = "(not used)"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(352, 144)
+        Me.TextBox10.Location = New System.Drawing.Point(600, 84)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(110, 20)
         Me.TextBox10.TabIndex = 28
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(470, 147)
+        Me.Label34.Location = New System.Drawing.Point(1074, 87)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(110, 20)
         Me.Label34.TabIndex = 29
-        Me.Label34.Text = "Text Box 11"
+        Me.Label34.Text = "(not used)"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(584, 144)
+        Me.TextBox11.Location = New System.Drawing.Point(1188, 84)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(110, 20)
         Me.TextBox11.TabIndex = 30
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(702, 147)
+        Me.Label35.Location = New System.Drawing.Point(6, 89)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(110, 20)
         Me.Label35.TabIndex = 31
-        Me.Label35.Text = "Text Box 12"
+        Me.Label35.Text = "(not used)"
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(816, 144)
+        Me.TextBox12.Location = New System.Drawing.Point(120, 86)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(110, 20)
         Me.TextBox12.TabIndex = 32
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(934, 147)
+        Me.Label36.Location = New System.Drawing.Point(718, 93)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(110, 20)
         Me.Label36.TabIndex = 33
-        Me.Label36.Text = "Text Box 13"
+        Me.Label36.Text = "(not used)"
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(1048, 144)
+        Me.TextBox13.Location = New System.Drawing.Point(832, 90)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(110, 20)
         Me.TextBox13.TabIndex = 34
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(6, 173)
+        Me.Label37.Location = New System.Drawing.Point(238, 113)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(110, 20)
         Me.Label37.TabIndex = 35
-        Me.Label37.Text = "Text Box 14"
+        Me.Label37.Text = "(not used)"
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(120, 170)
+        Me.TextBox14.Location = New System.Drawing.Point(352, 110)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(110, 20)
         Me.TextBox14.TabIndex = 36
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(238, 173)
+        Me.Label38.Location = New System.Drawing.Point(470, 113)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(110, 20)
         Me.Label38.TabIndex = 37
-        Me.Label38.Text = "Text Box 15"
+        Me.Label38.Text = "(not used)"
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(352, 170)
+        Me.TextBox15.Location = New System.Drawing.Point(584, 110)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(110, 20)
         Me.TextBox15.TabIndex = 38
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(470, 173)
+        Me.Label39.Location = New System.Drawing.Point(950, 113)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(110, 20)
         Me.Label39.TabIndex = 39
-        Me.Label39.Text = "Text Box 16"
+        Me.Label39.Text = "(not used)"
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(584, 170)
+        Me.TextBox16.Location = New System.Drawing.Point(1064, 110)
         Me.TextBox16.Name = "TextBox16"
         Me.TextBox16.Size = New System.Drawing.Size(110, 20)
         Me.TextBox16.TabIndex = 40
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(702, 173)
+        Me.Label40.Location = New System.Drawing.Point(6, 115)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(110, 20)
         Me.Label40.TabIndex = 41
-        Me.Label40.Text = "Text Box 17"
+        Me.Label40.Text = "(not used)"
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(816, 170)
+        Me.TextBox17.Location = New System.Drawing.Point(120, 112)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(110, 20)
         Me.TextBox17.TabIndex = 42
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(934, 170)
+        Me.CheckBox2.Location = New System.Drawing.Point(702, 116)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox2.TabIndex = 43
@@ -4318,7 +4459,7 @@ Partial Class Main
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(6, 196)
+        Me.Button4.Location = New System.Drawing.Point(238, 136)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(150, 26)
         Me.Button4.TabIndex = 44
@@ -4326,157 +4467,157 @@ Partial Class Main
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(164, 199)
+        Me.Label41.Location = New System.Drawing.Point(396, 139)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(110, 20)
         Me.Label41.TabIndex = 45
-        Me.Label41.Text = "Text Box 18"
+        Me.Label41.Text = "(not used)"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(278, 196)
+        Me.TextBox18.Location = New System.Drawing.Point(510, 136)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(110, 20)
         Me.TextBox18.TabIndex = 46
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(396, 199)
+        Me.Label42.Location = New System.Drawing.Point(900, 139)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(110, 20)
         Me.Label42.TabIndex = 47
-        Me.Label42.Text = "Text Box 19"
+        Me.Label42.Text = "(not used)"
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(510, 196)
+        Me.TextBox19.Location = New System.Drawing.Point(1014, 136)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(110, 20)
         Me.TextBox19.TabIndex = 48
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(628, 199)
+        Me.Label43.Location = New System.Drawing.Point(6, 141)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(110, 20)
         Me.Label43.TabIndex = 49
-        Me.Label43.Text = "Text Box 20"
+        Me.Label43.Text = "(not used)"
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(742, 196)
+        Me.TextBox20.Location = New System.Drawing.Point(120, 138)
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.Size = New System.Drawing.Size(110, 20)
         Me.TextBox20.TabIndex = 50
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(860, 199)
+        Me.Label44.Location = New System.Drawing.Point(628, 145)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(110, 20)
         Me.Label44.TabIndex = 51
-        Me.Label44.Text = "Text Box 21"
+        Me.Label44.Text = "(not used)"
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(974, 196)
+        Me.TextBox21.Location = New System.Drawing.Point(742, 142)
         Me.TextBox21.Name = "TextBox21"
         Me.TextBox21.Size = New System.Drawing.Size(110, 20)
         Me.TextBox21.TabIndex = 52
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(6, 231)
+        Me.Label45.Location = New System.Drawing.Point(396, 165)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(110, 20)
         Me.Label45.TabIndex = 53
-        Me.Label45.Text = "Text Box 22"
+        Me.Label45.Text = "(not used)"
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(120, 228)
+        Me.TextBox22.Location = New System.Drawing.Point(510, 162)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(110, 20)
         Me.TextBox22.TabIndex = 54
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(238, 231)
+        Me.Label46.Location = New System.Drawing.Point(860, 165)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(110, 20)
         Me.Label46.TabIndex = 55
-        Me.Label46.Text = "Text Box 23"
+        Me.Label46.Text = "(not used)"
         '
         'TextBox23
         '
-        Me.TextBox23.Location = New System.Drawing.Point(352, 228)
+        Me.TextBox23.Location = New System.Drawing.Point(974, 162)
         Me.TextBox23.Name = "TextBox23"
         Me.TextBox23.Size = New System.Drawing.Size(110, 20)
         Me.TextBox23.TabIndex = 56
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(470, 231)
+        Me.Label47.Location = New System.Drawing.Point(6, 167)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(110, 20)
         Me.Label47.TabIndex = 57
-        Me.Label47.Text = "Text Box 24"
+        Me.Label47.Text = "(not used)"
         '
         'TextBox24
         '
-        Me.TextBox24.Location = New System.Drawing.Point(584, 228)
+        Me.TextBox24.Location = New System.Drawing.Point(120, 164)
         Me.TextBox24.Name = "TextBox24"
         Me.TextBox24.Size = New System.Drawing.Size(110, 20)
         Me.TextBox24.TabIndex = 58
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(702, 231)
+        Me.Label48.Location = New System.Drawing.Point(628, 171)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(110, 20)
         Me.Label48.TabIndex = 59
-        Me.Label48.Text = "Text Box 25"
+        Me.Label48.Text = "(not used)"
         '
         'TextBox25
         '
-        Me.TextBox25.Location = New System.Drawing.Point(816, 228)
+        Me.TextBox25.Location = New System.Drawing.Point(742, 168)
         Me.TextBox25.Name = "TextBox25"
         Me.TextBox25.Size = New System.Drawing.Size(110, 20)
         Me.TextBox25.TabIndex = 60
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(934, 231)
+        Me.Label49.Location = New System.Drawing.Point(238, 191)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(110, 20)
         Me.Label49.TabIndex = 61
-        Me.Label49.Text = "Text Box 26"
+        Me.Label49.Text = "(not used)"
         '
         'TextBox26
         '
-        Me.TextBox26.Location = New System.Drawing.Point(1048, 228)
+        Me.TextBox26.Location = New System.Drawing.Point(352, 188)
         Me.TextBox26.Name = "TextBox26"
         Me.TextBox26.Size = New System.Drawing.Size(110, 20)
         Me.TextBox26.TabIndex = 62
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(6, 257)
+        Me.Label50.Location = New System.Drawing.Point(860, 191)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(110, 20)
         Me.Label50.TabIndex = 63
-        Me.Label50.Text = "Text Box 27"
+        Me.Label50.Text = "(not used)"
         '
         'TextBox27
         '
-        Me.TextBox27.Location = New System.Drawing.Point(120, 254)
+        Me.TextBox27.Location = New System.Drawing.Point(974, 188)
         Me.TextBox27.Name = "TextBox27"
         Me.TextBox27.Size = New System.Drawing.Size(110, 20)
         Me.TextBox27.TabIndex = 64
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(238, 254)
+        Me.CheckBox3.Location = New System.Drawing.Point(1092, 162)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox3.TabIndex = 65
@@ -4484,7 +4625,7 @@ Partial Class Main
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(436, 257)
+        Me.Label51.Location = New System.Drawing.Point(470, 197)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(110, 20)
         Me.Label51.TabIndex = 66
@@ -4492,7 +4633,7 @@ Partial Class Main
         '
         'lblSTN17
         '
-        Me.lblSTN17.Location = New System.Drawing.Point(550, 254)
+        Me.lblSTN17.Location = New System.Drawing.Point(584, 194)
         Me.lblSTN17.Name = "lblSTN17"
         Me.lblSTN17.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN17.TabIndex = 67
@@ -4500,7 +4641,7 @@ Partial Class Main
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(708, 257)
+        Me.Label52.Location = New System.Drawing.Point(6, 217)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(110, 20)
         Me.Label52.TabIndex = 68
@@ -4508,7 +4649,7 @@ Partial Class Main
         '
         'lblSTNwt16
         '
-        Me.lblSTNwt16.Location = New System.Drawing.Point(822, 254)
+        Me.lblSTNwt16.Location = New System.Drawing.Point(120, 214)
         Me.lblSTNwt16.Name = "lblSTNwt16"
         Me.lblSTNwt16.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt16.TabIndex = 69
@@ -4516,7 +4657,7 @@ Partial Class Main
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(6, 283)
+        Me.Label53.Location = New System.Drawing.Point(742, 217)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(110, 20)
         Me.Label53.TabIndex = 70
@@ -4524,7 +4665,7 @@ Partial Class Main
         '
         'lblSTN16
         '
-        Me.lblSTN16.Location = New System.Drawing.Point(120, 280)
+        Me.lblSTN16.Location = New System.Drawing.Point(856, 214)
         Me.lblSTN16.Name = "lblSTN16"
         Me.lblSTN16.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN16.TabIndex = 71
@@ -4532,7 +4673,7 @@ Partial Class Main
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(278, 283)
+        Me.Label54.Location = New System.Drawing.Point(1014, 217)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(110, 20)
         Me.Label54.TabIndex = 72
@@ -4540,7 +4681,7 @@ Partial Class Main
         '
         'lblSTNwt15
         '
-        Me.lblSTNwt15.Location = New System.Drawing.Point(392, 280)
+        Me.lblSTNwt15.Location = New System.Drawing.Point(1128, 214)
         Me.lblSTNwt15.Name = "lblSTNwt15"
         Me.lblSTNwt15.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt15.TabIndex = 73
@@ -4548,7 +4689,7 @@ Partial Class Main
         '
         'lblSTN15
         '
-        Me.lblSTN15.Location = New System.Drawing.Point(550, 280)
+        Me.lblSTN15.Location = New System.Drawing.Point(278, 214)
         Me.lblSTN15.Name = "lblSTN15"
         Me.lblSTN15.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN15.TabIndex = 74
@@ -4556,7 +4697,7 @@ Partial Class Main
         '
         'lblSTNwt14
         '
-        Me.lblSTNwt14.Location = New System.Drawing.Point(708, 280)
+        Me.lblSTNwt14.Location = New System.Drawing.Point(436, 220)
         Me.lblSTNwt14.Name = "lblSTNwt14"
         Me.lblSTNwt14.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt14.TabIndex = 75
@@ -4564,7 +4705,7 @@ Partial Class Main
         '
         'lblSTN14
         '
-        Me.lblSTN14.Location = New System.Drawing.Point(866, 280)
+        Me.lblSTN14.Location = New System.Drawing.Point(6, 240)
         Me.lblSTN14.Name = "lblSTN14"
         Me.lblSTN14.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN14.TabIndex = 76
@@ -4572,7 +4713,7 @@ Partial Class Main
         '
         'lblSTNwt13
         '
-        Me.lblSTNwt13.Location = New System.Drawing.Point(1024, 280)
+        Me.lblSTNwt13.Location = New System.Drawing.Point(164, 240)
         Me.lblSTNwt13.Name = "lblSTNwt13"
         Me.lblSTNwt13.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt13.TabIndex = 77
@@ -4580,7 +4721,7 @@ Partial Class Main
         '
         'lblSTN13
         '
-        Me.lblSTN13.Location = New System.Drawing.Point(6, 306)
+        Me.lblSTN13.Location = New System.Drawing.Point(594, 240)
         Me.lblSTN13.Name = "lblSTN13"
         Me.lblSTN13.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN13.TabIndex = 78
@@ -4588,7 +4729,7 @@ Partial Class Main
         '
         'lblSTNwt12
         '
-        Me.lblSTNwt12.Location = New System.Drawing.Point(164, 306)
+        Me.lblSTNwt12.Location = New System.Drawing.Point(752, 240)
         Me.lblSTNwt12.Name = "lblSTNwt12"
         Me.lblSTNwt12.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt12.TabIndex = 79
@@ -4596,7 +4737,7 @@ Partial Class Main
         '
         'lblSTN12
         '
-        Me.lblSTN12.Location = New System.Drawing.Point(322, 306)
+        Me.lblSTN12.Location = New System.Drawing.Point(910, 240)
         Me.lblSTN12.Name = "lblSTN12"
         Me.lblSTN12.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN12.TabIndex = 80
@@ -4604,7 +4745,7 @@ Partial Class Main
         '
         'lblSTNwt11
         '
-        Me.lblSTNwt11.Location = New System.Drawing.Point(480, 306)
+        Me.lblSTNwt11.Location = New System.Drawing.Point(1068, 240)
         Me.lblSTNwt11.Name = "lblSTNwt11"
         Me.lblSTNwt11.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt11.TabIndex = 81
@@ -4612,7 +4753,7 @@ Partial Class Main
         '
         'lblSTN11
         '
-        Me.lblSTN11.Location = New System.Drawing.Point(638, 306)
+        Me.lblSTN11.Location = New System.Drawing.Point(322, 246)
         Me.lblSTN11.Name = "lblSTN11"
         Me.lblSTN11.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN11.TabIndex = 82
@@ -4620,7 +4761,7 @@ Partial Class Main
         '
         'lblSTNwt10
         '
-        Me.lblSTNwt10.Location = New System.Drawing.Point(796, 306)
+        Me.lblSTNwt10.Location = New System.Drawing.Point(6, 266)
         Me.lblSTNwt10.Name = "lblSTNwt10"
         Me.lblSTNwt10.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt10.TabIndex = 83
@@ -4628,7 +4769,7 @@ Partial Class Main
         '
         'lblSTN10
         '
-        Me.lblSTN10.Location = New System.Drawing.Point(954, 306)
+        Me.lblSTN10.Location = New System.Drawing.Point(164, 266)
         Me.lblSTN10.Name = "lblSTN10"
         Me.lblSTN10.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN10.TabIndex = 84
@@ -4636,7 +4777,7 @@ Partial Class Main
         '
         'lblSTNwt9
         '
-        Me.lblSTNwt9.Location = New System.Drawing.Point(6, 332)
+        Me.lblSTNwt9.Location = New System.Drawing.Point(480, 266)
         Me.lblSTNwt9.Name = "lblSTNwt9"
         Me.lblSTNwt9.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt9.TabIndex = 85
@@ -4644,7 +4785,7 @@ Partial Class Main
         '
         'lblSTN9
         '
-        Me.lblSTN9.Location = New System.Drawing.Point(164, 332)
+        Me.lblSTN9.Location = New System.Drawing.Point(638, 266)
         Me.lblSTN9.Name = "lblSTN9"
         Me.lblSTN9.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN9.TabIndex = 86
@@ -4652,7 +4793,7 @@ Partial Class Main
         '
         'lblSTNwt8
         '
-        Me.lblSTNwt8.Location = New System.Drawing.Point(322, 332)
+        Me.lblSTNwt8.Location = New System.Drawing.Point(796, 266)
         Me.lblSTNwt8.Name = "lblSTNwt8"
         Me.lblSTNwt8.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt8.TabIndex = 87
@@ -4660,7 +4801,7 @@ Partial Class Main
         '
         'lblSTN8
         '
-        Me.lblSTN8.Location = New System.Drawing.Point(480, 332)
+        Me.lblSTN8.Location = New System.Drawing.Point(954, 266)
         Me.lblSTN8.Name = "lblSTN8"
         Me.lblSTN8.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN8.TabIndex = 88
@@ -4668,7 +4809,7 @@ Partial Class Main
         '
         'lblSTNwt7
         '
-        Me.lblSTNwt7.Location = New System.Drawing.Point(638, 332)
+        Me.lblSTNwt7.Location = New System.Drawing.Point(1112, 266)
         Me.lblSTNwt7.Name = "lblSTNwt7"
         Me.lblSTNwt7.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt7.TabIndex = 89
@@ -4676,7 +4817,7 @@ Partial Class Main
         '
         'lblSTN7
         '
-        Me.lblSTN7.Location = New System.Drawing.Point(796, 332)
+        Me.lblSTN7.Location = New System.Drawing.Point(322, 272)
         Me.lblSTN7.Name = "lblSTN7"
         Me.lblSTN7.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN7.TabIndex = 90
@@ -4684,7 +4825,7 @@ Partial Class Main
         '
         'lblSTNwt6
         '
-        Me.lblSTNwt6.Location = New System.Drawing.Point(954, 332)
+        Me.lblSTNwt6.Location = New System.Drawing.Point(6, 292)
         Me.lblSTNwt6.Name = "lblSTNwt6"
         Me.lblSTNwt6.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt6.TabIndex = 91
@@ -4692,7 +4833,7 @@ Partial Class Main
         '
         'lblSTN6
         '
-        Me.lblSTN6.Location = New System.Drawing.Point(6, 358)
+        Me.lblSTN6.Location = New System.Drawing.Point(164, 292)
         Me.lblSTN6.Name = "lblSTN6"
         Me.lblSTN6.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN6.TabIndex = 92
@@ -4700,7 +4841,7 @@ Partial Class Main
         '
         'lblSTNwt5
         '
-        Me.lblSTNwt5.Location = New System.Drawing.Point(164, 358)
+        Me.lblSTNwt5.Location = New System.Drawing.Point(480, 292)
         Me.lblSTNwt5.Name = "lblSTNwt5"
         Me.lblSTNwt5.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt5.TabIndex = 93
@@ -4708,7 +4849,7 @@ Partial Class Main
         '
         'lblSTN5
         '
-        Me.lblSTN5.Location = New System.Drawing.Point(322, 358)
+        Me.lblSTN5.Location = New System.Drawing.Point(638, 292)
         Me.lblSTN5.Name = "lblSTN5"
         Me.lblSTN5.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN5.TabIndex = 94
@@ -4716,7 +4857,7 @@ Partial Class Main
         '
         'lblSTNwt4
         '
-        Me.lblSTNwt4.Location = New System.Drawing.Point(480, 358)
+        Me.lblSTNwt4.Location = New System.Drawing.Point(796, 292)
         Me.lblSTNwt4.Name = "lblSTNwt4"
         Me.lblSTNwt4.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt4.TabIndex = 95
@@ -4724,7 +4865,7 @@ Partial Class Main
         '
         'lblSTN4
         '
-        Me.lblSTN4.Location = New System.Drawing.Point(638, 358)
+        Me.lblSTN4.Location = New System.Drawing.Point(954, 292)
         Me.lblSTN4.Name = "lblSTN4"
         Me.lblSTN4.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN4.TabIndex = 96
@@ -4732,7 +4873,7 @@ Partial Class Main
         '
         'lblSTNwt3
         '
-        Me.lblSTNwt3.Location = New System.Drawing.Point(796, 358)
+        Me.lblSTNwt3.Location = New System.Drawing.Point(1112, 292)
         Me.lblSTNwt3.Name = "lblSTNwt3"
         Me.lblSTNwt3.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt3.TabIndex = 97
@@ -4740,7 +4881,7 @@ Partial Class Main
         '
         'lblSTN3
         '
-        Me.lblSTN3.Location = New System.Drawing.Point(954, 358)
+        Me.lblSTN3.Location = New System.Drawing.Point(322, 298)
         Me.lblSTN3.Name = "lblSTN3"
         Me.lblSTN3.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN3.TabIndex = 98
@@ -4748,7 +4889,7 @@ Partial Class Main
         '
         'lblSTNwt2
         '
-        Me.lblSTNwt2.Location = New System.Drawing.Point(6, 384)
+        Me.lblSTNwt2.Location = New System.Drawing.Point(6, 318)
         Me.lblSTNwt2.Name = "lblSTNwt2"
         Me.lblSTNwt2.Size = New System.Drawing.Size(150, 20)
         Me.lblSTNwt2.TabIndex = 99
@@ -4756,7 +4897,7 @@ Partial Class Main
         '
         'lblSTN2
         '
-        Me.lblSTN2.Location = New System.Drawing.Point(164, 384)
+        Me.lblSTN2.Location = New System.Drawing.Point(164, 318)
         Me.lblSTN2.Name = "lblSTN2"
         Me.lblSTN2.Size = New System.Drawing.Size(150, 20)
         Me.lblSTN2.TabIndex = 100
@@ -4868,7 +5009,7 @@ Partial Class Main
         Me.TabPage34.AutoScroll = True
         Me.TabPage34.Location = New System.Drawing.Point(4, 22)
         Me.TabPage34.Name = "TabPage34"
-        Me.TabPage34.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage34.Size = New System.Drawing.Size(1324, 350)
         Me.TabPage34.TabIndex = 0
         Me.TabPage34.Text = "SIM LINK"
         '
@@ -4878,7 +5019,7 @@ Partial Class Main
         Me.Label184.Name = "Label184"
         Me.Label184.Size = New System.Drawing.Size(110, 20)
         Me.Label184.TabIndex = 0
-        Me.Label184.Text = "PMSYSver"
+        Me.Label184.Text = "PM SYSTEMS"
         '
         'txtPMSYSver
         '
@@ -4893,7 +5034,7 @@ Partial Class Main
         Me.Label183.Name = "Label183"
         Me.Label183.Size = New System.Drawing.Size(110, 20)
         Me.Label183.TabIndex = 2
-        Me.Label183.Text = "FCUver"
+        Me.Label183.Text = "FCU"
         '
         'txtFCUver
         '
@@ -4908,7 +5049,7 @@ Partial Class Main
         Me.Label149.Name = "Label149"
         Me.Label149.Size = New System.Drawing.Size(110, 20)
         Me.Label149.TabIndex = 4
-        Me.Label149.Text = "MCDUver"
+        Me.Label149.Text = "MCDU"
         '
         'txtMCDUver
         '
@@ -4923,7 +5064,7 @@ Partial Class Main
         Me.Label181.Name = "Label181"
         Me.Label181.Size = New System.Drawing.Size(110, 20)
         Me.Label181.TabIndex = 6
-        Me.Label181.Text = "GCver"
+        Me.Label181.Text = "GC"
         '
         'txtGCver
         '
@@ -4938,7 +5079,7 @@ Partial Class Main
         Me.Label182.Name = "Label182"
         Me.Label182.Size = New System.Drawing.Size(110, 20)
         Me.Label182.TabIndex = 8
-        Me.Label182.Text = "PMSNDSver"
+        Me.Label182.Text = "PM SOUNDS"
         '
         'txtPMSNDSver
         '
@@ -4971,7 +5112,7 @@ Partial Class Main
         Me.TabPage41.AutoScroll = True
         Me.TabPage41.Location = New System.Drawing.Point(4, 22)
         Me.TabPage41.Name = "TabPage41"
-        Me.TabPage41.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage41.Size = New System.Drawing.Size(1324, 350)
         Me.TabPage41.TabIndex = 1
         Me.TabPage41.Text = "VERSIONS"
         '
@@ -5049,7 +5190,7 @@ Partial Class Main
         Me.Label353.Name = "Label353"
         Me.Label353.Size = New System.Drawing.Size(110, 20)
         Me.Label353.TabIndex = 9
-        Me.Label353.Text = "mom 14"
+        Me.Label353.Text = "STN 14 MOMENT"
         '
         'mom14
         '
@@ -5064,7 +5205,7 @@ Partial Class Main
         Me.Label350.Name = "Label350"
         Me.Label350.Size = New System.Drawing.Size(110, 20)
         Me.Label350.TabIndex = 11
-        Me.Label350.Text = "mom 13"
+        Me.Label350.Text = "STN 13 MOMENT"
         '
         'mom13
         '
@@ -5079,7 +5220,7 @@ Partial Class Main
         Me.Label354.Name = "Label354"
         Me.Label354.Size = New System.Drawing.Size(110, 20)
         Me.Label354.TabIndex = 13
-        Me.Label354.Text = "mom 12"
+        Me.Label354.Text = "STN 12 MOMENT"
         '
         'mom12
         '
@@ -5094,7 +5235,7 @@ Partial Class Main
         Me.Label349.Name = "Label349"
         Me.Label349.Size = New System.Drawing.Size(110, 20)
         Me.Label349.TabIndex = 15
-        Me.Label349.Text = "mom 11"
+        Me.Label349.Text = "STN 11 MOMENT"
         '
         'mom11
         '
@@ -5109,7 +5250,7 @@ Partial Class Main
         Me.Label355.Name = "Label355"
         Me.Label355.Size = New System.Drawing.Size(110, 20)
         Me.Label355.TabIndex = 17
-        Me.Label355.Text = "mom 10"
+        Me.Label355.Text = "STN 10 MOMENT"
         '
         'mom10
         '
@@ -5124,7 +5265,7 @@ Partial Class Main
         Me.Label348.Name = "Label348"
         Me.Label348.Size = New System.Drawing.Size(110, 20)
         Me.Label348.TabIndex = 19
-        Me.Label348.Text = "mom 9"
+        Me.Label348.Text = "STN 9 MOMENT"
         '
         'mom9
         '
@@ -5139,7 +5280,7 @@ Partial Class Main
         Me.Label356.Name = "Label356"
         Me.Label356.Size = New System.Drawing.Size(110, 20)
         Me.Label356.TabIndex = 21
-        Me.Label356.Text = "mom 8"
+        Me.Label356.Text = "STN 8 MOMENT"
         '
         'mom8
         '
@@ -5154,7 +5295,7 @@ Partial Class Main
         Me.Label347.Name = "Label347"
         Me.Label347.Size = New System.Drawing.Size(110, 20)
         Me.Label347.TabIndex = 23
-        Me.Label347.Text = "mom 7"
+        Me.Label347.Text = "STN 7 MOMENT"
         '
         'mom7
         '
@@ -5169,7 +5310,7 @@ Partial Class Main
         Me.Label346.Name = "Label346"
         Me.Label346.Size = New System.Drawing.Size(110, 20)
         Me.Label346.TabIndex = 25
-        Me.Label346.Text = "mom 6"
+        Me.Label346.Text = "STN 6 MOMENT"
         '
         'mom6
         '
@@ -5184,7 +5325,7 @@ Partial Class Main
         Me.Label357.Name = "Label357"
         Me.Label357.Size = New System.Drawing.Size(110, 20)
         Me.Label357.TabIndex = 27
-        Me.Label357.Text = "mom 5"
+        Me.Label357.Text = "STN 5 MOMENT"
         '
         'mom5
         '
@@ -5199,7 +5340,7 @@ Partial Class Main
         Me.Label415.Name = "Label415"
         Me.Label415.Size = New System.Drawing.Size(110, 20)
         Me.Label415.TabIndex = 29
-        Me.Label415.Text = "mom 4"
+        Me.Label415.Text = "STN 4 MOMENT"
         '
         'mom4
         '
@@ -5214,7 +5355,7 @@ Partial Class Main
         Me.Label427.Name = "Label427"
         Me.Label427.Size = New System.Drawing.Size(110, 20)
         Me.Label427.TabIndex = 31
-        Me.Label427.Text = "mom 3"
+        Me.Label427.Text = "STN 3 MOMENT"
         '
         'mom3
         '
@@ -5229,7 +5370,7 @@ Partial Class Main
         Me.Label430.Name = "Label430"
         Me.Label430.Size = New System.Drawing.Size(110, 20)
         Me.Label430.TabIndex = 33
-        Me.Label430.Text = "mom 2"
+        Me.Label430.Text = "STN 2 MOMENT"
         '
         'mom2
         '
@@ -5368,7 +5509,7 @@ Partial Class Main
         Me.TabPage42.AutoScroll = True
         Me.TabPage42.Location = New System.Drawing.Point(4, 22)
         Me.TabPage42.Name = "TabPage42"
-        Me.TabPage42.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage42.Size = New System.Drawing.Size(1324, 350)
         Me.TabPage42.TabIndex = 2
         Me.TabPage42.Text = "OPTIONS"
         '
@@ -5404,7 +5545,7 @@ Partial Class Main
         Me.TabPage43.AutoScroll = True
         Me.TabPage43.Location = New System.Drawing.Point(4, 22)
         Me.TabPage43.Name = "TabPage43"
-        Me.TabPage43.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage43.Size = New System.Drawing.Size(1324, 350)
         Me.TabPage43.TabIndex = 3
         Me.TabPage43.Text = "IS.CFG"
         '
@@ -5476,7 +5617,7 @@ Partial Class Main
         Me.TabPage44.AutoScroll = True
         Me.TabPage44.Location = New System.Drawing.Point(4, 22)
         Me.TabPage44.Name = "TabPage44"
-        Me.TabPage44.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage44.Size = New System.Drawing.Size(1324, 350)
         Me.TabPage44.TabIndex = 4
         Me.TabPage44.Text = "SWITCHES"
         '
@@ -5489,10 +5630,18 @@ Partial Class Main
         Me.TabControl12.Controls.Add(Me.TabPage44)
         Me.TabControl12.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
         Me.TabControl12.ItemSize = New System.Drawing.Size(0, 22)
-        Me.TabControl12.Location = New System.Drawing.Point(6, 1124)
+        Me.TabControl12.Location = New System.Drawing.Point(6, 738)
         Me.TabControl12.Name = "TabControl12"
-        Me.TabControl12.Size = New System.Drawing.Size(1216, 442)
+        Me.TabControl12.Size = New System.Drawing.Size(1332, 376)
         Me.TabControl12.TabIndex = 28
+        '
+        'Button19
+        '
+        Me.Button19.Location = New System.Drawing.Point(6, 1120)
+        Me.Button19.Name = "Button19"
+        Me.Button19.Size = New System.Drawing.Size(150, 26)
+        Me.Button19.TabIndex = 29
+        Me.Button19.Text = "SYNC TIME (PC UTC)"
         '
         'GENERAL
         '
@@ -5506,9 +5655,9 @@ Partial Class Main
         Me.GENERAL.Controls.Add(Me.txtFSUTCDateTime)
         Me.GENERAL.Controls.Add(Me.Label19)
         Me.GENERAL.Controls.Add(Me.txtUTCDateTime)
-        Me.GENERAL.Controls.Add(Me.Label94)
+        Me.GENERAL.Controls.Add(Me.Label74)
         Me.GENERAL.Controls.Add(Me.txtFPS)
-        Me.GENERAL.Controls.Add(Me.Label143)
+        Me.GENERAL.Controls.Add(Me.Label73)
         Me.GENERAL.Controls.Add(Me.GroupBox17)
         Me.GENERAL.Controls.Add(Me.gbxGENERALSU)
         Me.GENERAL.Controls.Add(Me.gbxPMSYSTEMSa320)
@@ -5525,6 +5674,7 @@ Partial Class Main
         Me.GENERAL.Controls.Add(Me.Panel10)
         Me.GENERAL.Controls.Add(Me.TabControl4)
         Me.GENERAL.Controls.Add(Me.TabControl12)
+        Me.GENERAL.Controls.Add(Me.Button19)
         Me.GENERAL.AutoScroll = True
         Me.GENERAL.Location = New System.Drawing.Point(4, 22)
         Me.GENERAL.Name = "GENERAL"
@@ -5544,7 +5694,7 @@ Partial Class Main
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(110, 20)
         Me.Label65.TabIndex = 1
-        Me.Label65.Text = "Progress Bar 1"
+        Me.Label65.Text = "WAKING"
         '
         'ProgressBar1
         '
@@ -5645,14 +5795,14 @@ Partial Class Main
         '
         'lbxNETWORK
         '
-        Me.lbxNETWORK.Location = New System.Drawing.Point(6, 248)
+        Me.lbxNETWORK.Location = New System.Drawing.Point(686, 6)
         Me.lbxNETWORK.Name = "lbxNETWORK"
         Me.lbxNETWORK.Size = New System.Drawing.Size(600, 220)
         Me.lbxNETWORK.TabIndex = 3
         '
         'Button32
         '
-        Me.Button32.Location = New System.Drawing.Point(614, 248)
+        Me.Button32.Location = New System.Drawing.Point(338, 98)
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(150, 26)
         Me.Button32.TabIndex = 4
@@ -5660,7 +5810,7 @@ Partial Class Main
         '
         'Button33
         '
-        Me.Button33.Location = New System.Drawing.Point(772, 248)
+        Me.Button33.Location = New System.Drawing.Point(338, 130)
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(150, 26)
         Me.Button33.TabIndex = 5
@@ -5696,7 +5846,7 @@ Partial Class Main
         Me.Label118.Name = "Label118"
         Me.Label118.Size = New System.Drawing.Size(110, 20)
         Me.Label118.TabIndex = 3
-        Me.Label118.Text = "IP"
+        Me.Label118.Text = "FOREFLIGHT IP"
         '
         'txtIP
         '
@@ -5721,7 +5871,7 @@ Partial Class Main
         Me.GroupBox40.Controls.Add(Me.txtIP)
         Me.GroupBox40.Controls.Add(Me.Label118)
         Me.GroupBox40.Controls.Add(Me.Label292)
-        Me.GroupBox40.Location = New System.Drawing.Point(930, 248)
+        Me.GroupBox40.Location = New System.Drawing.Point(338, 162)
         Me.GroupBox40.Name = "GroupBox40"
         Me.GroupBox40.Size = New System.Drawing.Size(240, 152)
         Me.GroupBox40.TabIndex = 6
@@ -5729,38 +5879,38 @@ Partial Class Main
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(6, 477)
+        Me.Label90.Location = New System.Drawing.Point(586, 235)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(110, 20)
         Me.Label90.TabIndex = 7
-        Me.Label90.Text = "Text Box 85"
+        Me.Label90.Text = "UDP FROM"
         '
         'TextBox85
         '
-        Me.TextBox85.Location = New System.Drawing.Point(120, 474)
+        Me.TextBox85.Location = New System.Drawing.Point(700, 232)
         Me.TextBox85.Name = "TextBox85"
         Me.TextBox85.Size = New System.Drawing.Size(110, 20)
         Me.TextBox85.TabIndex = 8
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(238, 477)
+        Me.Label91.Location = New System.Drawing.Point(818, 235)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(110, 20)
         Me.Label91.TabIndex = 9
-        Me.Label91.Text = "Text Box 86"
+        Me.Label91.Text = "UDP DATA"
         '
         'TextBox86
         '
         Me.TextBox86.Multiline = True
-        Me.TextBox86.Location = New System.Drawing.Point(352, 474)
+        Me.TextBox86.Location = New System.Drawing.Point(932, 232)
         Me.TextBox86.Name = "TextBox86"
         Me.TextBox86.Size = New System.Drawing.Size(300, 60)
         Me.TextBox86.TabIndex = 10
         '
         'CheckBox107
         '
-        Me.CheckBox107.Location = New System.Drawing.Point(660, 474)
+        Me.CheckBox107.Location = New System.Drawing.Point(6, 248)
         Me.CheckBox107.Name = "CheckBox107"
         Me.CheckBox107.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox107.TabIndex = 11
@@ -5768,7 +5918,7 @@ Partial Class Main
         '
         'PictureBox11
         '
-        Me.PictureBox11.Location = New System.Drawing.Point(858, 474)
+        Me.PictureBox11.Location = New System.Drawing.Point(1294, 6)
         Me.PictureBox11.Name = "PictureBox11"
         Me.PictureBox11.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox11.TabIndex = 12
@@ -5800,7 +5950,7 @@ Partial Class Main
         Me.Label358.Name = "Label358"
         Me.Label358.Size = New System.Drawing.Size(110, 20)
         Me.Label358.TabIndex = 0
-        Me.Label358.Text = "ICAO"
+        Me.Label358.Text = "AIRPORT"
         '
         'ICAO
         '
@@ -5831,7 +5981,7 @@ Partial Class Main
         Me.Label360.Name = "Label360"
         Me.Label360.Size = New System.Drawing.Size(110, 20)
         Me.Label360.TabIndex = 4
-        Me.Label360.Text = "RWY"
+        Me.Label360.Text = "RUNWAY"
         '
         'RWY
         '
@@ -6020,7 +6170,7 @@ Partial Class Main
         '
         'Button188
         '
-        Me.Button188.Location = New System.Drawing.Point(6, 181)
+        Me.Button188.Location = New System.Drawing.Point(846, 38)
         Me.Button188.Name = "Button188"
         Me.Button188.Size = New System.Drawing.Size(150, 26)
         Me.Button188.TabIndex = 4
@@ -6028,7 +6178,7 @@ Partial Class Main
         '
         'Button189
         '
-        Me.Button189.Location = New System.Drawing.Point(164, 181)
+        Me.Button189.Location = New System.Drawing.Point(1004, 38)
         Me.Button189.Name = "Button189"
         Me.Button189.Size = New System.Drawing.Size(150, 26)
         Me.Button189.TabIndex = 5
@@ -6036,7 +6186,7 @@ Partial Class Main
         '
         'PictureBox47
         '
-        Me.PictureBox47.Location = New System.Drawing.Point(322, 181)
+        Me.PictureBox47.Location = New System.Drawing.Point(1162, 6)
         Me.PictureBox47.Name = "PictureBox47"
         Me.PictureBox47.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox47.TabIndex = 6
@@ -6053,7 +6203,7 @@ Partial Class Main
         Me.TabPage23.AutoScroll = True
         Me.TabPage23.Location = New System.Drawing.Point(4, 22)
         Me.TabPage23.Name = "TabPage23"
-        Me.TabPage23.Size = New System.Drawing.Size(1180, 296)
+        Me.TabPage23.Size = New System.Drawing.Size(1296, 296)
         Me.TabPage23.TabIndex = 0
         Me.TabPage23.Text = "RUNWAY / GATE"
         '
@@ -6246,7 +6396,7 @@ Partial Class Main
         Me.TabPage30.AutoScroll = True
         Me.TabPage30.Location = New System.Drawing.Point(4, 22)
         Me.TabPage30.Name = "TabPage30"
-        Me.TabPage30.Size = New System.Drawing.Size(1180, 296)
+        Me.TabPage30.Size = New System.Drawing.Size(1296, 296)
         Me.TabPage30.TabIndex = 1
         Me.TabPage30.Text = "PRESETS"
         '
@@ -6255,7 +6405,7 @@ Partial Class Main
         Me.TabPage31.AutoScroll = True
         Me.TabPage31.Location = New System.Drawing.Point(4, 22)
         Me.TabPage31.Name = "TabPage31"
-        Me.TabPage31.Size = New System.Drawing.Size(1180, 296)
+        Me.TabPage31.Size = New System.Drawing.Size(1296, 296)
         Me.TabPage31.TabIndex = 2
         Me.TabPage31.Text = "MORE"
         '
@@ -6264,7 +6414,7 @@ Partial Class Main
         Me.TabPage32.AutoScroll = True
         Me.TabPage32.Location = New System.Drawing.Point(4, 22)
         Me.TabPage32.Name = "TabPage32"
-        Me.TabPage32.Size = New System.Drawing.Size(1180, 296)
+        Me.TabPage32.Size = New System.Drawing.Size(1296, 296)
         Me.TabPage32.TabIndex = 3
         Me.TabPage32.Text = "OTHER"
         '
@@ -6278,7 +6428,7 @@ Partial Class Main
         Me.TabControl10.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl10.Location = New System.Drawing.Point(6, 6)
         Me.TabControl10.Name = "TabControl10"
-        Me.TabControl10.Size = New System.Drawing.Size(1188, 322)
+        Me.TabControl10.Size = New System.Drawing.Size(1304, 322)
         Me.TabControl10.TabIndex = 0
         '
         'TabPage49
@@ -6287,7 +6437,7 @@ Partial Class Main
         Me.TabPage49.AutoScroll = True
         Me.TabPage49.Location = New System.Drawing.Point(4, 22)
         Me.TabPage49.Name = "TabPage49"
-        Me.TabPage49.Size = New System.Drawing.Size(1208, 358)
+        Me.TabPage49.Size = New System.Drawing.Size(1324, 358)
         Me.TabPage49.TabIndex = 0
         Me.TabPage49.Text = "AIRPORT"
         '
@@ -6297,7 +6447,7 @@ Partial Class Main
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(110, 20)
         Me.Label20.TabIndex = 0
-        Me.Label20.Text = "Combo Box 4"
+        Me.Label20.Text = "N/S"
         '
         'ComboBox4
         '
@@ -6313,7 +6463,7 @@ Partial Class Main
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(110, 20)
         Me.Label58.TabIndex = 2
-        Me.Label58.Text = "LATin"
+        Me.Label58.Text = "LAT (deg)"
         '
         'txtLATin
         '
@@ -6328,7 +6478,7 @@ Partial Class Main
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(110, 20)
         Me.Label82.TabIndex = 4
-        Me.Label82.Text = "LAT1in"
+        Me.Label82.Text = "LAT (min)"
         '
         'txtLAT1in
         '
@@ -6343,7 +6493,7 @@ Partial Class Main
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(110, 20)
         Me.Label83.TabIndex = 6
-        Me.Label83.Text = "LAT2in"
+        Me.Label83.Text = "LAT (sec)"
         '
         'txtLAT2in
         '
@@ -6354,160 +6504,160 @@ Partial Class Main
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(6, 36)
+        Me.Label80.Location = New System.Drawing.Point(964, 9)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(110, 20)
         Me.Label80.TabIndex = 8
-        Me.Label80.Text = "Combo Box 5"
+        Me.Label80.Text = "E/W"
         '
         'ComboBox5
         '
         Me.ComboBox5.Items.AddRange(New Object() {"E", "W"})
-        Me.ComboBox5.Location = New System.Drawing.Point(120, 33)
+        Me.ComboBox5.Location = New System.Drawing.Point(1078, 6)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox5.TabIndex = 9
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(268, 36)
+        Me.Label81.Location = New System.Drawing.Point(268, 35)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(110, 20)
         Me.Label81.TabIndex = 10
-        Me.Label81.Text = "LONGin"
+        Me.Label81.Text = "LON (deg)"
         '
         'txtLONGin
         '
-        Me.txtLONGin.Location = New System.Drawing.Point(382, 33)
+        Me.txtLONGin.Location = New System.Drawing.Point(382, 32)
         Me.txtLONGin.Name = "txtLONGin"
         Me.txtLONGin.Size = New System.Drawing.Size(110, 20)
         Me.txtLONGin.TabIndex = 11
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(500, 36)
+        Me.Label10.Location = New System.Drawing.Point(500, 35)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(110, 20)
         Me.Label10.TabIndex = 12
-        Me.Label10.Text = "LONG1in"
+        Me.Label10.Text = "LON (min)"
         '
         'txtLONG1in
         '
-        Me.txtLONG1in.Location = New System.Drawing.Point(614, 33)
+        Me.txtLONG1in.Location = New System.Drawing.Point(614, 32)
         Me.txtLONG1in.Name = "txtLONG1in"
         Me.txtLONG1in.Size = New System.Drawing.Size(110, 20)
         Me.txtLONG1in.TabIndex = 13
         '
         'label1
         '
-        Me.label1.Location = New System.Drawing.Point(732, 36)
+        Me.label1.Location = New System.Drawing.Point(732, 35)
         Me.label1.Name = "label1"
         Me.label1.Size = New System.Drawing.Size(110, 20)
         Me.label1.TabIndex = 14
-        Me.label1.Text = "LONG2in"
+        Me.label1.Text = "LON (sec)"
         '
         'txtLONG2in
         '
-        Me.txtLONG2in.Location = New System.Drawing.Point(846, 33)
+        Me.txtLONG2in.Location = New System.Drawing.Point(846, 32)
         Me.txtLONG2in.Name = "txtLONG2in"
         Me.txtLONG2in.Size = New System.Drawing.Size(110, 20)
         Me.txtLONG2in.TabIndex = 15
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(6, 63)
+        Me.Label11.Location = New System.Drawing.Point(6, 36)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(110, 20)
         Me.Label11.TabIndex = 16
-        Me.Label11.Text = "DECIMAL"
+        Me.Label11.Text = "DECIMAL MIN"
         '
         'cbxDECIMAL
         '
         Me.cbxDECIMAL.Items.AddRange(New Object() {"No", "Yes"})
-        Me.cbxDECIMAL.Location = New System.Drawing.Point(120, 60)
+        Me.cbxDECIMAL.Location = New System.Drawing.Point(120, 33)
         Me.cbxDECIMAL.Name = "cbxDECIMAL"
         Me.cbxDECIMAL.Size = New System.Drawing.Size(140, 21)
         Me.cbxDECIMAL.TabIndex = 17
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(268, 63)
+        Me.Label12.Location = New System.Drawing.Point(964, 36)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(110, 20)
         Me.Label12.TabIndex = 18
-        Me.Label12.Text = "DIST"
+        Me.Label12.Text = "START POSITION"
         '
         'cbxDIST
         '
         Me.cbxDIST.Items.AddRange(New Object() {"No", "5", "10", "15", "20", "18 (ILS - R)", "18 (ILS - L)", "HOLD R", "HOLD L", "R Downwind", "L Downwind"})
-        Me.cbxDIST.Location = New System.Drawing.Point(382, 60)
+        Me.cbxDIST.Location = New System.Drawing.Point(1078, 33)
         Me.cbxDIST.Name = "cbxDIST"
         Me.cbxDIST.Size = New System.Drawing.Size(140, 21)
         Me.cbxDIST.TabIndex = 19
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(530, 63)
+        Me.Label16.Location = New System.Drawing.Point(268, 61)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(110, 20)
         Me.Label16.TabIndex = 20
-        Me.Label16.Text = "IASIN"
+        Me.Label16.Text = "IAS (kt)"
         '
         'txtIASIN
         '
-        Me.txtIASIN.Location = New System.Drawing.Point(644, 60)
+        Me.txtIASIN.Location = New System.Drawing.Point(382, 58)
         Me.txtIASIN.Name = "txtIASIN"
         Me.txtIASIN.Size = New System.Drawing.Size(110, 20)
         Me.txtIASIN.TabIndex = 21
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(762, 63)
+        Me.Label14.Location = New System.Drawing.Point(500, 61)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(110, 20)
         Me.Label14.TabIndex = 22
-        Me.Label14.Text = "ALTIN"
+        Me.Label14.Text = "ALT (ft)"
         '
         'txtALTIN
         '
-        Me.txtALTIN.Location = New System.Drawing.Point(876, 60)
+        Me.txtALTIN.Location = New System.Drawing.Point(614, 58)
         Me.txtALTIN.Name = "txtALTIN"
         Me.txtALTIN.Size = New System.Drawing.Size(110, 20)
         Me.txtALTIN.TabIndex = 23
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(6, 90)
+        Me.Label15.Location = New System.Drawing.Point(732, 61)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(110, 20)
         Me.Label15.TabIndex = 24
-        Me.Label15.Text = "HDGin"
+        Me.Label15.Text = "HDG"
         '
         'txtHDGin
         '
-        Me.txtHDGin.Location = New System.Drawing.Point(120, 87)
+        Me.txtHDGin.Location = New System.Drawing.Point(846, 58)
         Me.txtHDGin.Name = "txtHDGin"
         Me.txtHDGin.Size = New System.Drawing.Size(110, 20)
         Me.txtHDGin.TabIndex = 25
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(238, 90)
+        Me.Label89.Location = New System.Drawing.Point(6, 63)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(110, 20)
         Me.Label89.TabIndex = 26
-        Me.Label89.Text = "elevtrim IN"
+        Me.Label89.Text = "ELEV TRIM"
         '
         'txtelevtrimIN
         '
-        Me.txtelevtrimIN.Location = New System.Drawing.Point(352, 87)
+        Me.txtelevtrimIN.Location = New System.Drawing.Point(120, 60)
         Me.txtelevtrimIN.Name = "txtelevtrimIN"
         Me.txtelevtrimIN.Size = New System.Drawing.Size(110, 20)
         Me.txtelevtrimIN.TabIndex = 27
         '
         'chkGND
         '
-        Me.chkGND.Location = New System.Drawing.Point(470, 87)
+        Me.chkGND.Location = New System.Drawing.Point(964, 60)
         Me.chkGND.Name = "chkGND"
         Me.chkGND.Size = New System.Drawing.Size(190, 20)
         Me.chkGND.TabIndex = 28
@@ -6515,7 +6665,7 @@ Partial Class Main
         '
         'chkgear
         '
-        Me.chkgear.Location = New System.Drawing.Point(668, 87)
+        Me.chkgear.Location = New System.Drawing.Point(238, 84)
         Me.chkgear.Name = "chkgear"
         Me.chkgear.Size = New System.Drawing.Size(190, 20)
         Me.chkgear.TabIndex = 29
@@ -6523,7 +6673,7 @@ Partial Class Main
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(866, 87)
+        Me.Button2.Location = New System.Drawing.Point(1162, 60)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(150, 26)
         Me.Button2.TabIndex = 30
@@ -6531,7 +6681,7 @@ Partial Class Main
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(1024, 87)
+        Me.Button21.Location = New System.Drawing.Point(436, 84)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(150, 26)
         Me.Button21.TabIndex = 31
@@ -6539,7 +6689,7 @@ Partial Class Main
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(6, 122)
+        Me.Label5.Location = New System.Drawing.Point(594, 87)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(110, 20)
         Me.Label5.TabIndex = 32
@@ -6547,7 +6697,7 @@ Partial Class Main
         '
         'lblKXXX
         '
-        Me.lblKXXX.Location = New System.Drawing.Point(120, 119)
+        Me.lblKXXX.Location = New System.Drawing.Point(708, 84)
         Me.lblKXXX.Name = "lblKXXX"
         Me.lblKXXX.Size = New System.Drawing.Size(150, 20)
         Me.lblKXXX.TabIndex = 33
@@ -6555,7 +6705,7 @@ Partial Class Main
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(278, 122)
+        Me.Label62.Location = New System.Drawing.Point(866, 89)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(110, 20)
         Me.Label62.TabIndex = 34
@@ -6563,7 +6713,7 @@ Partial Class Main
         '
         'lblRUNWAY
         '
-        Me.lblRUNWAY.Location = New System.Drawing.Point(392, 119)
+        Me.lblRUNWAY.Location = New System.Drawing.Point(980, 86)
         Me.lblRUNWAY.Name = "lblRUNWAY"
         Me.lblRUNWAY.Size = New System.Drawing.Size(150, 20)
         Me.lblRUNWAY.TabIndex = 35
@@ -6571,7 +6721,7 @@ Partial Class Main
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(550, 122)
+        Me.Label9.Location = New System.Drawing.Point(6, 113)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(110, 20)
         Me.Label9.TabIndex = 36
@@ -6579,7 +6729,7 @@ Partial Class Main
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(664, 119)
+        Me.Label79.Location = New System.Drawing.Point(120, 110)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(150, 20)
         Me.Label79.TabIndex = 37
@@ -6587,7 +6737,7 @@ Partial Class Main
         '
         'Label223
         '
-        Me.Label223.Location = New System.Drawing.Point(822, 122)
+        Me.Label223.Location = New System.Drawing.Point(594, 113)
         Me.Label223.Name = "Label223"
         Me.Label223.Size = New System.Drawing.Size(110, 20)
         Me.Label223.TabIndex = 38
@@ -6595,7 +6745,7 @@ Partial Class Main
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(936, 119)
+        Me.Label78.Location = New System.Drawing.Point(708, 110)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(150, 20)
         Me.Label78.TabIndex = 39
@@ -6603,7 +6753,7 @@ Partial Class Main
         '
         'Label290
         '
-        Me.Label290.Location = New System.Drawing.Point(6, 145)
+        Me.Label290.Location = New System.Drawing.Point(1138, 92)
         Me.Label290.Name = "Label290"
         Me.Label290.Size = New System.Drawing.Size(150, 20)
         Me.Label290.TabIndex = 40
@@ -6655,7 +6805,7 @@ Partial Class Main
         Me.TabPage50.AutoScroll = True
         Me.TabPage50.Location = New System.Drawing.Point(4, 22)
         Me.TabPage50.Name = "TabPage50"
-        Me.TabPage50.Size = New System.Drawing.Size(1208, 358)
+        Me.TabPage50.Size = New System.Drawing.Size(1324, 358)
         Me.TabPage50.TabIndex = 1
         Me.TabPage50.Text = "MANUAL POSITION"
         '
@@ -6715,7 +6865,7 @@ Partial Class Main
         Me.Label409.Name = "Label409"
         Me.Label409.Size = New System.Drawing.Size(110, 20)
         Me.Label409.TabIndex = 3
-        Me.Label409.Text = "Text Box 114"
+        Me.Label409.Text = "SAVED TIME"
         '
         'TextBox114
         '
@@ -6730,7 +6880,7 @@ Partial Class Main
         Me.Label410.Name = "Label410"
         Me.Label410.Size = New System.Drawing.Size(110, 20)
         Me.Label410.TabIndex = 5
-        Me.Label410.Text = "Text Box 115"
+        Me.Label410.Text = "SIT NAME"
         '
         'TextBox115
         '
@@ -6743,65 +6893,65 @@ Partial Class Main
         '
         Me.Label411.Location = New System.Drawing.Point(796, 9)
         Me.Label411.Name = "Label411"
-        Me.Label411.Size = New System.Drawing.Size(110, 20)
+        Me.Label411.Size = New System.Drawing.Size(111, 20)
         Me.Label411.TabIndex = 7
-        Me.Label411.Text = "Text Box 116"
+        Me.Label411.Text = "SIT DESCRIPTION"
         '
         'TextBox116
         '
-        Me.TextBox116.Location = New System.Drawing.Point(910, 6)
+        Me.TextBox116.Location = New System.Drawing.Point(911, 6)
         Me.TextBox116.Name = "TextBox116"
         Me.TextBox116.Size = New System.Drawing.Size(110, 20)
         Me.TextBox116.TabIndex = 8
         '
         'Label412
         '
-        Me.Label412.Location = New System.Drawing.Point(6, 115)
+        Me.Label412.Location = New System.Drawing.Point(1029, 9)
         Me.Label412.Name = "Label412"
         Me.Label412.Size = New System.Drawing.Size(110, 20)
         Me.Label412.TabIndex = 9
-        Me.Label412.Text = "Text Box 117"
+        Me.Label412.Text = "SIT LINE 1"
         '
         'TextBox117
         '
-        Me.TextBox117.Location = New System.Drawing.Point(120, 112)
+        Me.TextBox117.Location = New System.Drawing.Point(1143, 6)
         Me.TextBox117.Name = "TextBox117"
         Me.TextBox117.Size = New System.Drawing.Size(110, 20)
         Me.TextBox117.TabIndex = 10
         '
         'Label413
         '
-        Me.Label413.Location = New System.Drawing.Point(238, 115)
+        Me.Label413.Location = New System.Drawing.Point(332, 35)
         Me.Label413.Name = "Label413"
         Me.Label413.Size = New System.Drawing.Size(110, 20)
         Me.Label413.TabIndex = 11
-        Me.Label413.Text = "Text Box 118"
+        Me.Label413.Text = "SIT LINE 2"
         '
         'TextBox118
         '
-        Me.TextBox118.Location = New System.Drawing.Point(352, 112)
+        Me.TextBox118.Location = New System.Drawing.Point(446, 32)
         Me.TextBox118.Name = "TextBox118"
         Me.TextBox118.Size = New System.Drawing.Size(110, 20)
         Me.TextBox118.TabIndex = 12
         '
         'Label414
         '
-        Me.Label414.Location = New System.Drawing.Point(470, 115)
+        Me.Label414.Location = New System.Drawing.Point(564, 35)
         Me.Label414.Name = "Label414"
         Me.Label414.Size = New System.Drawing.Size(110, 20)
         Me.Label414.TabIndex = 13
-        Me.Label414.Text = "Text Box 119"
+        Me.Label414.Text = ".SIT FILE"
         '
         'TextBox119
         '
-        Me.TextBox119.Location = New System.Drawing.Point(584, 112)
+        Me.TextBox119.Location = New System.Drawing.Point(678, 32)
         Me.TextBox119.Name = "TextBox119"
         Me.TextBox119.Size = New System.Drawing.Size(110, 20)
         Me.TextBox119.TabIndex = 14
         '
         'Button204
         '
-        Me.Button204.Location = New System.Drawing.Point(702, 112)
+        Me.Button204.Location = New System.Drawing.Point(796, 32)
         Me.Button204.Name = "Button204"
         Me.Button204.Size = New System.Drawing.Size(150, 26)
         Me.Button204.TabIndex = 15
@@ -6809,7 +6959,7 @@ Partial Class Main
         '
         'Button205
         '
-        Me.Button205.Location = New System.Drawing.Point(860, 112)
+        Me.Button205.Location = New System.Drawing.Point(954, 32)
         Me.Button205.Name = "Button205"
         Me.Button205.Size = New System.Drawing.Size(150, 26)
         Me.Button205.TabIndex = 16
@@ -6817,7 +6967,7 @@ Partial Class Main
         '
         'Button206
         '
-        Me.Button206.Location = New System.Drawing.Point(1018, 112)
+        Me.Button206.Location = New System.Drawing.Point(1112, 32)
         Me.Button206.Name = "Button206"
         Me.Button206.Size = New System.Drawing.Size(150, 26)
         Me.Button206.TabIndex = 17
@@ -6846,7 +6996,7 @@ Partial Class Main
         Me.TabPage51.AutoScroll = True
         Me.TabPage51.Location = New System.Drawing.Point(4, 22)
         Me.TabPage51.Name = "TabPage51"
-        Me.TabPage51.Size = New System.Drawing.Size(1208, 358)
+        Me.TabPage51.Size = New System.Drawing.Size(1324, 358)
         Me.TabPage51.TabIndex = 2
         Me.TabPage51.Text = "SITUATION"
         '
@@ -6856,7 +7006,7 @@ Partial Class Main
         Me.Label417.Name = "Label417"
         Me.Label417.Size = New System.Drawing.Size(110, 20)
         Me.Label417.TabIndex = 0
-        Me.Label417.Text = "Text Box 120"
+        Me.Label417.Text = "HOLD FIX"
         '
         'TextBox120
         '
@@ -6871,7 +7021,7 @@ Partial Class Main
         Me.Label418.Name = "Label418"
         Me.Label418.Size = New System.Drawing.Size(110, 20)
         Me.Label418.TabIndex = 2
-        Me.Label418.Text = "Text Box 121"
+        Me.Label418.Text = "INBOUND CRS"
         '
         'TextBox121
         '
@@ -6884,14 +7034,14 @@ Partial Class Main
         '
         Me.Label419.Location = New System.Drawing.Point(472, 23)
         Me.Label419.Name = "Label419"
-        Me.Label419.Size = New System.Drawing.Size(110, 20)
+        Me.Label419.Size = New System.Drawing.Size(118, 20)
         Me.Label419.TabIndex = 4
-        Me.Label419.Text = "Combo Box 15"
+        Me.Label419.Text = "HOLD SIDE OF FIX"
         '
         'ComboBox15
         '
         Me.ComboBox15.Items.AddRange(New Object() {"N - NORTH", "NE - NORTHEAST", "E - EAST", "SE - SOUTHEAST", "S - SOUTH", "SW - SOUTHWEST", "W - WEST", "NW - NORTHWEST"})
-        Me.ComboBox15.Location = New System.Drawing.Point(586, 20)
+        Me.ComboBox15.Location = New System.Drawing.Point(594, 20)
         Me.ComboBox15.Name = "ComboBox15"
         Me.ComboBox15.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox15.TabIndex = 5
@@ -6902,7 +7052,7 @@ Partial Class Main
         Me.Label420.Name = "Label420"
         Me.Label420.Size = New System.Drawing.Size(110, 20)
         Me.Label420.TabIndex = 6
-        Me.Label420.Text = "Text Box 126"
+        Me.Label420.Text = "AIRCRAFT HDG"
         '
         'TextBox126
         '
@@ -6917,7 +7067,7 @@ Partial Class Main
         Me.Label421.Name = "Label421"
         Me.Label421.Size = New System.Drawing.Size(110, 20)
         Me.Label421.TabIndex = 8
-        Me.Label421.Text = "Combo Box 16"
+        Me.Label421.Text = "TURNS"
         '
         'ComboBox16
         '
@@ -6931,13 +7081,13 @@ Partial Class Main
         '
         Me.Label422.Location = New System.Drawing.Point(502, 50)
         Me.Label422.Name = "Label422"
-        Me.Label422.Size = New System.Drawing.Size(110, 20)
+        Me.Label422.Size = New System.Drawing.Size(111, 20)
         Me.Label422.TabIndex = 10
-        Me.Label422.Text = "Text Box 122"
+        Me.Label422.Text = "HOLD SPEED (kt)"
         '
         'TextBox122
         '
-        Me.TextBox122.Location = New System.Drawing.Point(616, 47)
+        Me.TextBox122.Location = New System.Drawing.Point(617, 47)
         Me.TextBox122.Name = "TextBox122"
         Me.TextBox122.Size = New System.Drawing.Size(110, 20)
         Me.TextBox122.TabIndex = 11
@@ -6948,7 +7098,7 @@ Partial Class Main
         Me.Label423.Name = "Label423"
         Me.Label423.Size = New System.Drawing.Size(110, 20)
         Me.Label423.TabIndex = 12
-        Me.Label423.Text = "Text Box 123"
+        Me.Label423.Text = "HOLD ALT (ft)"
         '
         'TextBox123
         '
@@ -6963,7 +7113,7 @@ Partial Class Main
         Me.Label424.Name = "Label424"
         Me.Label424.Size = New System.Drawing.Size(110, 20)
         Me.Label424.TabIndex = 14
-        Me.Label424.Text = "Text Box 124"
+        Me.Label424.Text = "LEG (min)"
         '
         'TextBox124
         '
@@ -6978,7 +7128,7 @@ Partial Class Main
         Me.Label425.Name = "Label425"
         Me.Label425.Size = New System.Drawing.Size(110, 20)
         Me.Label425.TabIndex = 16
-        Me.Label425.Text = "Text Box 125"
+        Me.Label425.Text = "DIST TO FIX"
         '
         'TextBox125
         '
@@ -7001,7 +7151,7 @@ Partial Class Main
         Me.Label426.Name = "Label426"
         Me.Label426.Size = New System.Drawing.Size(110, 20)
         Me.Label426.TabIndex = 19
-        Me.Label426.Text = "Text Box 128"
+        Me.Label426.Text = "ENTRY"
         '
         'TextBox128
         '
@@ -7016,7 +7166,7 @@ Partial Class Main
         Me.Label428.Name = "Label428"
         Me.Label428.Size = New System.Drawing.Size(110, 20)
         Me.Label428.TabIndex = 21
-        Me.Label428.Text = "Text Box 127"
+        Me.Label428.Text = "OUTBOUND CRS"
         '
         'TextBox127
         '
@@ -7087,7 +7237,7 @@ Partial Class Main
         Me.TabPage52.AutoScroll = True
         Me.TabPage52.Location = New System.Drawing.Point(4, 22)
         Me.TabPage52.Name = "TabPage52"
-        Me.TabPage52.Size = New System.Drawing.Size(1208, 358)
+        Me.TabPage52.Size = New System.Drawing.Size(1324, 358)
         Me.TabPage52.TabIndex = 3
         Me.TabPage52.Text = "HOLDING"
         '
@@ -7149,7 +7299,7 @@ Partial Class Main
         '
         'Button107
         '
-        Me.Button107.Location = New System.Drawing.Point(6, 38)
+        Me.Button107.Location = New System.Drawing.Point(1112, 6)
         Me.Button107.Name = "Button107"
         Me.Button107.Size = New System.Drawing.Size(150, 26)
         Me.Button107.TabIndex = 7
@@ -7157,7 +7307,7 @@ Partial Class Main
         '
         'Button108
         '
-        Me.Button108.Location = New System.Drawing.Point(164, 38)
+        Me.Button108.Location = New System.Drawing.Point(6, 32)
         Me.Button108.Name = "Button108"
         Me.Button108.Size = New System.Drawing.Size(150, 26)
         Me.Button108.TabIndex = 8
@@ -7165,7 +7315,7 @@ Partial Class Main
         '
         'Button109
         '
-        Me.Button109.Location = New System.Drawing.Point(322, 38)
+        Me.Button109.Location = New System.Drawing.Point(164, 38)
         Me.Button109.Name = "Button109"
         Me.Button109.Size = New System.Drawing.Size(150, 26)
         Me.Button109.TabIndex = 9
@@ -7173,7 +7323,7 @@ Partial Class Main
         '
         'Button110
         '
-        Me.Button110.Location = New System.Drawing.Point(480, 38)
+        Me.Button110.Location = New System.Drawing.Point(322, 38)
         Me.Button110.Name = "Button110"
         Me.Button110.Size = New System.Drawing.Size(150, 26)
         Me.Button110.TabIndex = 10
@@ -7181,7 +7331,7 @@ Partial Class Main
         '
         'Button111
         '
-        Me.Button111.Location = New System.Drawing.Point(638, 38)
+        Me.Button111.Location = New System.Drawing.Point(480, 38)
         Me.Button111.Name = "Button111"
         Me.Button111.Size = New System.Drawing.Size(150, 26)
         Me.Button111.TabIndex = 11
@@ -7189,14 +7339,14 @@ Partial Class Main
         '
         'PictureBox31
         '
-        Me.PictureBox31.Location = New System.Drawing.Point(796, 38)
+        Me.PictureBox31.Location = New System.Drawing.Point(638, 38)
         Me.PictureBox31.Name = "PictureBox31"
         Me.PictureBox31.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox31.TabIndex = 12
         '
         'PictureBox33
         '
-        Me.PictureBox33.Location = New System.Drawing.Point(852, 38)
+        Me.PictureBox33.Location = New System.Drawing.Point(694, 38)
         Me.PictureBox33.Name = "PictureBox33"
         Me.PictureBox33.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox33.TabIndex = 13
@@ -7220,7 +7370,7 @@ Partial Class Main
         Me.TabPage53.AutoScroll = True
         Me.TabPage53.Location = New System.Drawing.Point(4, 22)
         Me.TabPage53.Name = "TabPage53"
-        Me.TabPage53.Size = New System.Drawing.Size(1208, 358)
+        Me.TabPage53.Size = New System.Drawing.Size(1324, 358)
         Me.TabPage53.TabIndex = 4
         Me.TabPage53.Text = "SLEW"
         '
@@ -7235,7 +7385,7 @@ Partial Class Main
         Me.TabControl14.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl14.Location = New System.Drawing.Point(6, 6)
         Me.TabControl14.Name = "TabControl14"
-        Me.TabControl14.Size = New System.Drawing.Size(1216, 384)
+        Me.TabControl14.Size = New System.Drawing.Size(1332, 384)
         Me.TabControl14.TabIndex = 0
         '
         'POSITION
@@ -7294,7 +7444,7 @@ Partial Class Main
         Me.Label328.Name = "Label328"
         Me.Label328.Size = New System.Drawing.Size(110, 20)
         Me.Label328.TabIndex = 5
-        Me.Label328.Text = "ICAO"
+        Me.Label328.Text = "STATION"
         '
         'txtICAO
         '
@@ -7305,7 +7455,7 @@ Partial Class Main
         '
         'Button37
         '
-        Me.Button37.Location = New System.Drawing.Point(6, 32)
+        Me.Button37.Location = New System.Drawing.Point(1104, 6)
         Me.Button37.Name = "Button37"
         Me.Button37.Size = New System.Drawing.Size(150, 26)
         Me.Button37.TabIndex = 7
@@ -7313,7 +7463,7 @@ Partial Class Main
         '
         'Button38
         '
-        Me.Button38.Location = New System.Drawing.Point(164, 32)
+        Me.Button38.Location = New System.Drawing.Point(6, 32)
         Me.Button38.Name = "Button38"
         Me.Button38.Size = New System.Drawing.Size(150, 26)
         Me.Button38.TabIndex = 8
@@ -7321,7 +7471,7 @@ Partial Class Main
         '
         'Button36
         '
-        Me.Button36.Location = New System.Drawing.Point(322, 32)
+        Me.Button36.Location = New System.Drawing.Point(164, 32)
         Me.Button36.Name = "Button36"
         Me.Button36.Size = New System.Drawing.Size(150, 26)
         Me.Button36.TabIndex = 9
@@ -7329,7 +7479,7 @@ Partial Class Main
         '
         'Button39
         '
-        Me.Button39.Location = New System.Drawing.Point(480, 32)
+        Me.Button39.Location = New System.Drawing.Point(322, 32)
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(150, 26)
         Me.Button39.TabIndex = 10
@@ -7337,7 +7487,7 @@ Partial Class Main
         '
         'Button180
         '
-        Me.Button180.Location = New System.Drawing.Point(638, 32)
+        Me.Button180.Location = New System.Drawing.Point(480, 32)
         Me.Button180.Name = "Button180"
         Me.Button180.Size = New System.Drawing.Size(150, 26)
         Me.Button180.TabIndex = 11
@@ -7346,7 +7496,7 @@ Partial Class Main
         'sandclock
         '
         Me.sandclock.Visible = False
-        Me.sandclock.Location = New System.Drawing.Point(796, 32)
+        Me.sandclock.Location = New System.Drawing.Point(1262, 6)
         Me.sandclock.Name = "sandclock"
         Me.sandclock.Size = New System.Drawing.Size(48, 48)
         Me.sandclock.TabIndex = 12
@@ -7357,7 +7507,7 @@ Partial Class Main
         Me.Label383.Name = "Label383"
         Me.Label383.Size = New System.Drawing.Size(110, 20)
         Me.Label383.TabIndex = 0
-        Me.Label383.Text = "Numeric Up Down 1"
+        Me.Label383.Text = "HOUR"
         '
         'NumericUpDown1
         '
@@ -7373,7 +7523,7 @@ Partial Class Main
         Me.Label382.Name = "Label382"
         Me.Label382.Size = New System.Drawing.Size(110, 20)
         Me.Label382.TabIndex = 2
-        Me.Label382.Text = "Numeric Up Down 2"
+        Me.Label382.Text = "MINUTE"
         '
         'NumericUpDown2
         '
@@ -7409,22 +7559,22 @@ Partial Class Main
         '
         'Label384
         '
-        Me.Label384.Location = New System.Drawing.Point(6, 41)
+        Me.Label384.Location = New System.Drawing.Point(944, 9)
         Me.Label384.Name = "Label384"
         Me.Label384.Size = New System.Drawing.Size(110, 20)
         Me.Label384.TabIndex = 7
-        Me.Label384.Text = "Date Time Picker 1"
+        Me.Label384.Text = "DATE"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(120, 38)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(1058, 6)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(200, 20)
         Me.DateTimePicker1.TabIndex = 8
         '
         'Button187
         '
-        Me.Button187.Location = New System.Drawing.Point(328, 38)
+        Me.Button187.Location = New System.Drawing.Point(6, 32)
         Me.Button187.Name = "Button187"
         Me.Button187.Size = New System.Drawing.Size(150, 26)
         Me.Button187.TabIndex = 9
@@ -7432,7 +7582,7 @@ Partial Class Main
         '
         'Button186
         '
-        Me.Button186.Location = New System.Drawing.Point(486, 38)
+        Me.Button186.Location = New System.Drawing.Point(164, 32)
         Me.Button186.Name = "Button186"
         Me.Button186.Size = New System.Drawing.Size(150, 26)
         Me.Button186.TabIndex = 10
@@ -7440,39 +7590,39 @@ Partial Class Main
         '
         'Label196
         '
-        Me.Label196.Location = New System.Drawing.Point(644, 41)
+        Me.Label196.Location = New System.Drawing.Point(322, 35)
         Me.Label196.Name = "Label196"
         Me.Label196.Size = New System.Drawing.Size(110, 20)
         Me.Label196.TabIndex = 11
-        Me.Label196.Text = "Progress Bar 3"
+        Me.Label196.Text = "TIME SERVER"
         '
         'ProgressBar3
         '
-        Me.ProgressBar3.Location = New System.Drawing.Point(758, 38)
+        Me.ProgressBar3.Location = New System.Drawing.Point(436, 32)
         Me.ProgressBar3.Name = "ProgressBar3"
         Me.ProgressBar3.Size = New System.Drawing.Size(150, 18)
         Me.ProgressBar3.TabIndex = 12
         '
         'PictureBox65
         '
-        Me.PictureBox65.Location = New System.Drawing.Point(916, 38)
+        Me.PictureBox65.Location = New System.Drawing.Point(1266, 6)
         Me.PictureBox65.Name = "PictureBox65"
         Me.PictureBox65.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox65.TabIndex = 13
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(6, 95)
+        Me.Label7.Location = New System.Drawing.Point(594, 41)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(110, 20)
+        Me.Label7.Size = New System.Drawing.Size(111, 20)
         Me.Label7.TabIndex = 14
-        Me.Label7.Text = "Text Box 112"
+        Me.Label7.Text = "TIME SERVER LOG"
         '
         'TextBox112
         '
         Me.TextBox112.Multiline = True
         Me.TextBox112.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox112.Location = New System.Drawing.Point(120, 92)
+        Me.TextBox112.Location = New System.Drawing.Point(709, 38)
         Me.TextBox112.Name = "TextBox112"
         Me.TextBox112.Size = New System.Drawing.Size(400, 80)
         Me.TextBox112.TabIndex = 15
@@ -7483,7 +7633,7 @@ Partial Class Main
         Me.Label404.Name = "Label404"
         Me.Label404.Size = New System.Drawing.Size(110, 20)
         Me.Label404.TabIndex = 0
-        Me.Label404.Text = "tod"
+        Me.Label404.Text = "TIME OF DAY"
         '
         'cbxtod
         '
@@ -7542,7 +7692,7 @@ Partial Class Main
         Me.gbx5.Controls.Add(Me.Button201)
         Me.gbx5.Controls.Add(Me.Button202)
         Me.gbx5.Controls.Add(Me.Button203)
-        Me.gbx5.Location = New System.Drawing.Point(528, 92)
+        Me.gbx5.Location = New System.Drawing.Point(6, 64)
         Me.gbx5.Name = "gbx5"
         Me.gbx5.Size = New System.Drawing.Size(270, 209)
         Me.gbx5.TabIndex = 16
@@ -7554,7 +7704,7 @@ Partial Class Main
         Me.Label405.Name = "Label405"
         Me.Label405.Size = New System.Drawing.Size(110, 20)
         Me.Label405.TabIndex = 0
-        Me.Label405.Text = "Combo Box 11"
+        Me.Label405.Text = "MOON PHASE"
         '
         'ComboBox11
         '
@@ -7586,7 +7736,7 @@ Partial Class Main
         Me.Label406.Name = "Label406"
         Me.Label406.Size = New System.Drawing.Size(110, 20)
         Me.Label406.TabIndex = 4
-        Me.Label406.Text = "Text Box 106"
+        Me.Label406.Text = "MOON"
         '
         'TextBox106
         '
@@ -7601,7 +7751,7 @@ Partial Class Main
         Me.Label275.Name = "Label275"
         Me.Label275.Size = New System.Drawing.Size(110, 20)
         Me.Label275.TabIndex = 6
-        Me.Label275.Text = "Text Box 107"
+        Me.Label275.Text = "MOONRISE"
         '
         'TextBox107
         '
@@ -7616,7 +7766,7 @@ Partial Class Main
         Me.Label274.Name = "Label274"
         Me.Label274.Size = New System.Drawing.Size(110, 20)
         Me.Label274.TabIndex = 8
-        Me.Label274.Text = "Text Box 108"
+        Me.Label274.Text = "MOONSET"
         '
         'TextBox108
         '
@@ -7631,7 +7781,7 @@ Partial Class Main
         Me.Label155.Name = "Label155"
         Me.Label155.Size = New System.Drawing.Size(110, 20)
         Me.Label155.TabIndex = 10
-        Me.Label155.Text = "Text Box 109"
+        Me.Label155.Text = "MOON UP"
         '
         'TextBox109
         '
@@ -7654,7 +7804,7 @@ Partial Class Main
         Me.GroupBox16.Controls.Add(Me.Label274)
         Me.GroupBox16.Controls.Add(Me.TextBox109)
         Me.GroupBox16.Controls.Add(Me.Label155)
-        Me.GroupBox16.Location = New System.Drawing.Point(6, 307)
+        Me.GroupBox16.Location = New System.Drawing.Point(284, 124)
         Me.GroupBox16.Name = "GroupBox16"
         Me.GroupBox16.Size = New System.Drawing.Size(472, 138)
         Me.GroupBox16.TabIndex = 17
@@ -7683,7 +7833,7 @@ Partial Class Main
         Me.TabPage54.AutoScroll = True
         Me.TabPage54.Location = New System.Drawing.Point(4, 22)
         Me.TabPage54.Name = "TabPage54"
-        Me.TabPage54.Size = New System.Drawing.Size(1208, 681)
+        Me.TabPage54.Size = New System.Drawing.Size(1324, 681)
         Me.TabPage54.TabIndex = 0
         Me.TabPage54.Text = "TIME & DATE"
         '
@@ -7693,7 +7843,7 @@ Partial Class Main
         Me.Label172.Name = "Label172"
         Me.Label172.Size = New System.Drawing.Size(110, 20)
         Me.Label172.TabIndex = 0
-        Me.Label172.Text = "W1UPALT"
+        Me.Label172.Text = "WIND TOP (ft)"
         '
         'txtW1UPALT
         '
@@ -7708,7 +7858,7 @@ Partial Class Main
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(110, 20)
         Me.Label98.TabIndex = 2
-        Me.Label98.Text = "W1DIR"
+        Me.Label98.Text = "WIND DIR"
         '
         'txtW1DIR
         '
@@ -7723,7 +7873,7 @@ Partial Class Main
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(110, 20)
         Me.Label102.TabIndex = 4
-        Me.Label102.Text = "W1SPD"
+        Me.Label102.Text = "WIND SPD (kt)"
         '
         'txtW1SPD
         '
@@ -7738,7 +7888,7 @@ Partial Class Main
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(110, 20)
         Me.Label106.TabIndex = 6
-        Me.Label106.Text = "W1GUST"
+        Me.Label106.Text = "GUST (kt)"
         '
         'txtW1GUST
         '
@@ -7753,7 +7903,7 @@ Partial Class Main
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(110, 20)
         Me.Label105.TabIndex = 8
-        Me.Label105.Text = "W1TURB"
+        Me.Label105.Text = "WIND TURB"
         '
         'txtW1TURB
         '
@@ -7768,7 +7918,7 @@ Partial Class Main
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(110, 20)
         Me.Label104.TabIndex = 10
-        Me.Label104.Text = "W1SHEAR"
+        Me.Label104.Text = "WIND SHEAR"
         '
         'txtW1SHEAR
         '
@@ -7783,7 +7933,7 @@ Partial Class Main
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(110, 20)
         Me.Label103.TabIndex = 12
-        Me.Label103.Text = "W1VARIANCE"
+        Me.Label103.Text = "DIR VARIANCE"
         '
         'txtW1VARIANCE
         '
@@ -7798,7 +7948,7 @@ Partial Class Main
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(110, 20)
         Me.Label107.TabIndex = 14
-        Me.Label107.Text = "V1UP"
+        Me.Label107.Text = "VIS TOP (ft)"
         '
         'txtV1UP
         '
@@ -7813,7 +7963,7 @@ Partial Class Main
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(110, 20)
         Me.Label108.TabIndex = 16
-        Me.Label108.Text = "V1LOW"
+        Me.Label108.Text = "VIS BASE (ft)"
         '
         'txtV1LOW
         '
@@ -7826,43 +7976,43 @@ Partial Class Main
         '
         Me.Label200.Location = New System.Drawing.Point(8, 101)
         Me.Label200.Name = "Label200"
-        Me.Label200.Size = New System.Drawing.Size(110, 20)
+        Me.Label200.Size = New System.Drawing.Size(111, 20)
         Me.Label200.TabIndex = 18
-        Me.Label200.Text = "V1RANGE"
+        Me.Label200.Text = "VISIBILITY (SM)"
         '
         'txtV1RANGE
         '
-        Me.txtV1RANGE.Location = New System.Drawing.Point(122, 98)
+        Me.txtV1RANGE.Location = New System.Drawing.Point(123, 98)
         Me.txtV1RANGE.Name = "txtV1RANGE"
         Me.txtV1RANGE.Size = New System.Drawing.Size(110, 20)
         Me.txtV1RANGE.TabIndex = 19
         '
         'Label201
         '
-        Me.Label201.Location = New System.Drawing.Point(240, 101)
+        Me.Label201.Location = New System.Drawing.Point(241, 101)
         Me.Label201.Name = "Label201"
         Me.Label201.Size = New System.Drawing.Size(110, 20)
         Me.Label201.TabIndex = 20
-        Me.Label201.Text = "C1COV"
+        Me.Label201.Text = "CLOUD COVER"
         '
         'txtC1COV
         '
-        Me.txtC1COV.Location = New System.Drawing.Point(354, 98)
+        Me.txtC1COV.Location = New System.Drawing.Point(355, 98)
         Me.txtC1COV.Name = "txtC1COV"
         Me.txtC1COV.Size = New System.Drawing.Size(110, 20)
         Me.txtC1COV.TabIndex = 21
         '
         'Label326
         '
-        Me.Label326.Location = New System.Drawing.Point(472, 101)
+        Me.Label326.Location = New System.Drawing.Point(473, 101)
         Me.Label326.Name = "Label326"
         Me.Label326.Size = New System.Drawing.Size(110, 20)
         Me.Label326.TabIndex = 22
-        Me.Label326.Text = "C1TYPE"
+        Me.Label326.Text = "CLOUD TYPE"
         '
         'txtC1TYPE
         '
-        Me.txtC1TYPE.Location = New System.Drawing.Point(586, 98)
+        Me.txtC1TYPE.Location = New System.Drawing.Point(587, 98)
         Me.txtC1TYPE.Name = "txtC1TYPE"
         Me.txtC1TYPE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1TYPE.TabIndex = 23
@@ -7871,43 +8021,43 @@ Partial Class Main
         '
         Me.Label218.Location = New System.Drawing.Point(8, 127)
         Me.Label218.Name = "Label218"
-        Me.Label218.Size = New System.Drawing.Size(110, 20)
+        Me.Label218.Size = New System.Drawing.Size(111, 20)
         Me.Label218.TabIndex = 24
-        Me.Label218.Text = "C1LOW"
+        Me.Label218.Text = "CLOUD BASE (ft)"
         '
         'txtC1LOW
         '
-        Me.txtC1LOW.Location = New System.Drawing.Point(122, 124)
+        Me.txtC1LOW.Location = New System.Drawing.Point(123, 124)
         Me.txtC1LOW.Name = "txtC1LOW"
         Me.txtC1LOW.Size = New System.Drawing.Size(110, 20)
         Me.txtC1LOW.TabIndex = 25
         '
         'Label219
         '
-        Me.Label219.Location = New System.Drawing.Point(240, 127)
+        Me.Label219.Location = New System.Drawing.Point(241, 127)
         Me.Label219.Name = "Label219"
         Me.Label219.Size = New System.Drawing.Size(110, 20)
         Me.Label219.TabIndex = 26
-        Me.Label219.Text = "C1TURB"
+        Me.Label219.Text = "CLOUD TURB"
         '
         'txtC1TURB
         '
-        Me.txtC1TURB.Location = New System.Drawing.Point(354, 124)
+        Me.txtC1TURB.Location = New System.Drawing.Point(355, 124)
         Me.txtC1TURB.Name = "txtC1TURB"
         Me.txtC1TURB.Size = New System.Drawing.Size(110, 20)
         Me.txtC1TURB.TabIndex = 27
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(472, 127)
+        Me.Label216.Location = New System.Drawing.Point(473, 127)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(110, 20)
         Me.Label216.TabIndex = 28
-        Me.Label216.Text = "C1ICE"
+        Me.Label216.Text = "ICING"
         '
         'txtC1ICE
         '
-        Me.txtC1ICE.Location = New System.Drawing.Point(586, 124)
+        Me.txtC1ICE.Location = New System.Drawing.Point(587, 124)
         Me.txtC1ICE.Name = "txtC1ICE"
         Me.txtC1ICE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1ICE.TabIndex = 29
@@ -7918,7 +8068,7 @@ Partial Class Main
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(110, 20)
         Me.Label217.TabIndex = 30
-        Me.Label217.Text = "C1PTYPE"
+        Me.Label217.Text = "PRECIP"
         '
         'txtC1PTYPE
         '
@@ -7933,7 +8083,7 @@ Partial Class Main
         Me.Label212.Name = "Label212"
         Me.Label212.Size = New System.Drawing.Size(110, 20)
         Me.Label212.TabIndex = 32
-        Me.Label212.Text = "C1PRATE"
+        Me.Label212.Text = "PRECIP RATE"
         '
         'txtC1PRATE
         '
@@ -7946,13 +8096,13 @@ Partial Class Main
         '
         Me.Label213.Location = New System.Drawing.Point(472, 153)
         Me.Label213.Name = "Label213"
-        Me.Label213.Size = New System.Drawing.Size(110, 20)
+        Me.Label213.Size = New System.Drawing.Size(118, 20)
         Me.Label213.TabIndex = 34
-        Me.Label213.Text = "C1PBASE"
+        Me.Label213.Text = "PRECIP BASE (ft)"
         '
         'txtC1PBASE
         '
-        Me.txtC1PBASE.Location = New System.Drawing.Point(586, 150)
+        Me.txtC1PBASE.Location = New System.Drawing.Point(594, 150)
         Me.txtC1PBASE.Name = "txtC1PBASE"
         Me.txtC1PBASE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1PBASE.TabIndex = 35
@@ -7963,7 +8113,7 @@ Partial Class Main
         Me.Label435.Name = "Label435"
         Me.Label435.Size = New System.Drawing.Size(110, 20)
         Me.Label435.TabIndex = 36
-        Me.Label435.Text = "T1DAY"
+        Me.Label435.Text = "TEMP (C)"
         '
         'txtT1DAY
         '
@@ -7978,7 +8128,7 @@ Partial Class Main
         Me.Label301.Name = "Label301"
         Me.Label301.Size = New System.Drawing.Size(110, 20)
         Me.Label301.TabIndex = 38
-        Me.Label301.Text = "T1DEW"
+        Me.Label301.Text = "DEWPOINT (C)"
         '
         'txtT1DEW
         '
@@ -7993,7 +8143,7 @@ Partial Class Main
         Me.Label300.Name = "Label300"
         Me.Label300.Size = New System.Drawing.Size(110, 20)
         Me.Label300.TabIndex = 40
-        Me.Label300.Text = "P1QNH"
+        Me.Label300.Text = "QNH (hPa)"
         '
         'txtP1QNH
         '
@@ -8008,7 +8158,7 @@ Partial Class Main
         Me.Label299.Name = "Label299"
         Me.Label299.Size = New System.Drawing.Size(110, 20)
         Me.Label299.TabIndex = 42
-        Me.Label299.Text = "D1DYN"
+        Me.Label299.Text = "DYNAMICS"
         '
         'txtD1DYN
         '
@@ -8023,7 +8173,7 @@ Partial Class Main
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(110, 20)
         Me.Label113.TabIndex = 44
-        Me.Label113.Text = "C1UP"
+        Me.Label113.Text = "CLOUD TOP (ft)"
         '
         'txtC1UP
         '
@@ -8082,7 +8232,7 @@ Partial Class Main
         Me.gbx1.Controls.Add(Me.Label113)
         Me.gbx1.Location = New System.Drawing.Point(6, 6)
         Me.gbx1.Name = "gbx1"
-        Me.gbx1.Size = New System.Drawing.Size(704, 230)
+        Me.gbx1.Size = New System.Drawing.Size(712, 230)
         Me.gbx1.TabIndex = 0
         Me.gbx1.Text = "CURRENT WEATHER"
         '
@@ -8092,7 +8242,7 @@ Partial Class Main
         Me.TabPage45.AutoScroll = True
         Me.TabPage45.Location = New System.Drawing.Point(4, 22)
         Me.TabPage45.Name = "TabPage45"
-        Me.TabPage45.Size = New System.Drawing.Size(1180, 538)
+        Me.TabPage45.Size = New System.Drawing.Size(1296, 616)
         Me.TabPage45.TabIndex = 0
         Me.TabPage45.Text = "CURRENT"
         '
@@ -8102,7 +8252,7 @@ Partial Class Main
         Me.Label312.Name = "Label312"
         Me.Label312.Size = New System.Drawing.Size(110, 20)
         Me.Label312.TabIndex = 0
-        Me.Label312.Text = "W2ALT"
+        Me.Label312.Text = "WIND TOP (ft)"
         '
         'txtW2ALT
         '
@@ -8117,7 +8267,7 @@ Partial Class Main
         Me.Label281.Name = "Label281"
         Me.Label281.Size = New System.Drawing.Size(110, 20)
         Me.Label281.TabIndex = 2
-        Me.Label281.Text = "W2DIR"
+        Me.Label281.Text = "WIND DIR"
         '
         'txtW2DIR
         '
@@ -8132,7 +8282,7 @@ Partial Class Main
         Me.Label375.Name = "Label375"
         Me.Label375.Size = New System.Drawing.Size(110, 20)
         Me.Label375.TabIndex = 4
-        Me.Label375.Text = "W2SPD"
+        Me.Label375.Text = "WIND SPD (kt)"
         '
         'txtW2SPD
         '
@@ -8147,7 +8297,7 @@ Partial Class Main
         Me.Label381.Name = "Label381"
         Me.Label381.Size = New System.Drawing.Size(110, 20)
         Me.Label381.TabIndex = 6
-        Me.Label381.Text = "W2GUST"
+        Me.Label381.Text = "GUST (kt)"
         '
         'txtW2GUST
         '
@@ -8162,7 +8312,7 @@ Partial Class Main
         Me.Label402.Name = "Label402"
         Me.Label402.Size = New System.Drawing.Size(110, 20)
         Me.Label402.TabIndex = 8
-        Me.Label402.Text = "W2VAR"
+        Me.Label402.Text = "DIR VARIANCE"
         '
         'txtW2VAR
         '
@@ -8171,75 +8321,107 @@ Partial Class Main
         Me.txtW2VAR.Size = New System.Drawing.Size(110, 20)
         Me.txtW2VAR.TabIndex = 9
         '
+        'Label1033
+        '
+        Me.Label1033.Location = New System.Drawing.Point(240, 75)
+        Me.Label1033.Name = "Label1033"
+        Me.Label1033.Size = New System.Drawing.Size(111, 20)
+        Me.Label1033.TabIndex = 10
+        Me.Label1033.Text = "WIND TURBULENCE"
+        '
         'TrackBar1
         '
         Me.TrackBar1.Maximum = 4
-        Me.TrackBar1.Location = New System.Drawing.Point(240, 72)
+        Me.TrackBar1.Location = New System.Drawing.Point(355, 72)
         Me.TrackBar1.Name = "TrackBar1"
         Me.TrackBar1.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar1.TabIndex = 10
+        Me.TrackBar1.TabIndex = 11
         '
         'Label141
         '
         Me.Label141.Location = New System.Drawing.Point(8, 123)
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New System.Drawing.Size(150, 20)
-        Me.Label141.TabIndex = 11
+        Me.Label141.TabIndex = 12
         Me.Label141.Text = "---"
+        '
+        'Label1034
+        '
+        Me.Label1034.Location = New System.Drawing.Point(166, 126)
+        Me.Label1034.Name = "Label1034"
+        Me.Label1034.Size = New System.Drawing.Size(110, 20)
+        Me.Label1034.TabIndex = 13
+        Me.Label1034.Text = "WIND SHEAR"
         '
         'TrackBar2
         '
         Me.TrackBar2.Maximum = 3
-        Me.TrackBar2.Location = New System.Drawing.Point(166, 123)
+        Me.TrackBar2.Location = New System.Drawing.Point(280, 123)
         Me.TrackBar2.Name = "TrackBar2"
         Me.TrackBar2.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar2.TabIndex = 12
+        Me.TrackBar2.TabIndex = 14
         '
         'Label69
         '
         Me.Label69.Location = New System.Drawing.Point(8, 174)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(150, 20)
-        Me.Label69.TabIndex = 13
+        Me.Label69.TabIndex = 15
         Me.Label69.Text = "---"
+        '
+        'Label1146
+        '
+        Me.Label1146.Location = New System.Drawing.Point(166, 177)
+        Me.Label1146.Name = "Label1146"
+        Me.Label1146.Size = New System.Drawing.Size(110, 20)
+        Me.Label1146.TabIndex = 16
+        Me.Label1146.Text = "TEMP (C)"
         '
         'txtT2TEMP
         '
-        Me.txtT2TEMP.Location = New System.Drawing.Point(166, 174)
+        Me.txtT2TEMP.Location = New System.Drawing.Point(280, 174)
         Me.txtT2TEMP.Name = "txtT2TEMP"
         Me.txtT2TEMP.Size = New System.Drawing.Size(110, 20)
-        Me.txtT2TEMP.TabIndex = 14
+        Me.txtT2TEMP.TabIndex = 17
+        '
+        'Label1143
+        '
+        Me.Label1143.Location = New System.Drawing.Point(8, 203)
+        Me.Label1143.Name = "Label1143"
+        Me.Label1143.Size = New System.Drawing.Size(110, 20)
+        Me.Label1143.TabIndex = 18
+        Me.Label1143.Text = "QNH (hPa)"
         '
         'txtP2QNH
         '
-        Me.txtP2QNH.Location = New System.Drawing.Point(284, 174)
+        Me.txtP2QNH.Location = New System.Drawing.Point(122, 200)
         Me.txtP2QNH.Name = "txtP2QNH"
         Me.txtP2QNH.Size = New System.Drawing.Size(110, 20)
-        Me.txtP2QNH.TabIndex = 15
+        Me.txtP2QNH.TabIndex = 19
+        '
+        'Label1036
+        '
+        Me.Label1036.Location = New System.Drawing.Point(240, 203)
+        Me.Label1036.Name = "Label1036"
+        Me.Label1036.Size = New System.Drawing.Size(110, 20)
+        Me.Label1036.TabIndex = 20
+        Me.Label1036.Text = "DYNAMICS"
         '
         'TrackBar4
         '
         Me.TrackBar4.Maximum = 4
-        Me.TrackBar4.Location = New System.Drawing.Point(8, 200)
+        Me.TrackBar4.Location = New System.Drawing.Point(354, 200)
         Me.TrackBar4.Name = "TrackBar4"
         Me.TrackBar4.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar4.TabIndex = 16
+        Me.TrackBar4.TabIndex = 21
         '
         'Label144
         '
-        Me.Label144.Location = New System.Drawing.Point(166, 200)
+        Me.Label144.Location = New System.Drawing.Point(8, 251)
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(150, 20)
-        Me.Label144.TabIndex = 17
+        Me.Label144.TabIndex = 22
         Me.Label144.Text = "---"
-        '
-        'Label93
-        '
-        Me.Label93.Location = New System.Drawing.Point(8, 251)
-        Me.Label93.Name = "Label93"
-        Me.Label93.Size = New System.Drawing.Size(150, 20)
-        Me.Label93.TabIndex = 18
-        Me.Label93.Text = "---"
         '
         'gbx2
         '
@@ -8254,310 +8436,593 @@ Partial Class Main
         Me.gbx2.Controls.Add(Me.txtW2VAR)
         Me.gbx2.Controls.Add(Me.Label402)
         Me.gbx2.Controls.Add(Me.TrackBar1)
+        Me.gbx2.Controls.Add(Me.Label1033)
         Me.gbx2.Controls.Add(Me.Label141)
         Me.gbx2.Controls.Add(Me.TrackBar2)
+        Me.gbx2.Controls.Add(Me.Label1034)
         Me.gbx2.Controls.Add(Me.Label69)
         Me.gbx2.Controls.Add(Me.txtT2TEMP)
+        Me.gbx2.Controls.Add(Me.Label1146)
         Me.gbx2.Controls.Add(Me.txtP2QNH)
+        Me.gbx2.Controls.Add(Me.Label1143)
         Me.gbx2.Controls.Add(Me.TrackBar4)
+        Me.gbx2.Controls.Add(Me.Label1036)
         Me.gbx2.Controls.Add(Me.Label144)
-        Me.gbx2.Controls.Add(Me.Label93)
         Me.gbx2.Location = New System.Drawing.Point(6, 6)
         Me.gbx2.Name = "gbx2"
-        Me.gbx2.Size = New System.Drawing.Size(472, 279)
+        Me.gbx2.Size = New System.Drawing.Size(513, 279)
         Me.gbx2.TabIndex = 0
         Me.gbx2.Text = "WIND / TEMP / QNH"
+        '
+        'Label1035
+        '
+        Me.Label1035.Location = New System.Drawing.Point(8, 23)
+        Me.Label1035.Name = "Label1035"
+        Me.Label1035.Size = New System.Drawing.Size(110, 20)
+        Me.Label1035.TabIndex = 0
+        Me.Label1035.Text = "VISIBILITY"
         '
         'TrackBar3
         '
         Me.TrackBar3.Maximum = 18
-        Me.TrackBar3.Location = New System.Drawing.Point(8, 20)
+        Me.TrackBar3.Location = New System.Drawing.Point(122, 20)
         Me.TrackBar3.Name = "TrackBar3"
         Me.TrackBar3.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar3.TabIndex = 0
+        Me.TrackBar3.TabIndex = 1
         '
         'Label145
         '
         Me.Label145.Location = New System.Drawing.Point(8, 71)
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New System.Drawing.Size(150, 20)
-        Me.Label145.TabIndex = 1
+        Me.Label145.TabIndex = 2
         Me.Label145.Text = "---"
+        '
+        'Label1150
+        '
+        Me.Label1150.Location = New System.Drawing.Point(8, 100)
+        Me.Label1150.Name = "Label1150"
+        Me.Label1150.Size = New System.Drawing.Size(110, 20)
+        Me.Label1150.TabIndex = 3
+        Me.Label1150.Text = "VIS TOP (ft)"
         '
         'txtV2UP
         '
-        Me.txtV2UP.Location = New System.Drawing.Point(8, 97)
+        Me.txtV2UP.Location = New System.Drawing.Point(122, 97)
         Me.txtV2UP.Name = "txtV2UP"
         Me.txtV2UP.Size = New System.Drawing.Size(110, 20)
-        Me.txtV2UP.TabIndex = 2
+        Me.txtV2UP.TabIndex = 4
+        '
+        'Label1149
+        '
+        Me.Label1149.Location = New System.Drawing.Point(8, 126)
+        Me.Label1149.Name = "Label1149"
+        Me.Label1149.Size = New System.Drawing.Size(110, 20)
+        Me.Label1149.TabIndex = 5
+        Me.Label1149.Text = "VIS BASE (ft)"
         '
         'txtV2LOW
         '
-        Me.txtV2LOW.Location = New System.Drawing.Point(8, 123)
+        Me.txtV2LOW.Location = New System.Drawing.Point(122, 123)
         Me.txtV2LOW.Name = "txtV2LOW"
         Me.txtV2LOW.Size = New System.Drawing.Size(110, 20)
-        Me.txtV2LOW.TabIndex = 3
+        Me.txtV2LOW.TabIndex = 6
         '
         'gbx3
         '
         Me.gbx3.Controls.Add(Me.TrackBar3)
+        Me.gbx3.Controls.Add(Me.Label1035)
         Me.gbx3.Controls.Add(Me.Label145)
         Me.gbx3.Controls.Add(Me.txtV2UP)
+        Me.gbx3.Controls.Add(Me.Label1150)
         Me.gbx3.Controls.Add(Me.txtV2LOW)
-        Me.gbx3.Location = New System.Drawing.Point(486, 6)
+        Me.gbx3.Controls.Add(Me.Label1149)
+        Me.gbx3.Location = New System.Drawing.Point(527, 6)
         Me.gbx3.Name = "gbx3"
-        Me.gbx3.Size = New System.Drawing.Size(166, 151)
+        Me.gbx3.Size = New System.Drawing.Size(280, 151)
         Me.gbx3.TabIndex = 1
         Me.gbx3.Text = "VISIBILITY"
+        '
+        'Label1058
+        '
+        Me.Label1058.Location = New System.Drawing.Point(8, 23)
+        Me.Label1058.Name = "Label1058"
+        Me.Label1058.Size = New System.Drawing.Size(110, 20)
+        Me.Label1058.TabIndex = 0
+        Me.Label1058.Text = "L1 COVER"
         '
         'cbxC2COV
         '
         Me.cbxC2COV.Items.AddRange(New Object() {"None", "Few(1/8)", "Few(2/8)", "Scattered(3/8)", "Scattered(4/8)", "Broken(5/8)", "Broken(6/8)", "Broken(7/8)", "Overcast(8/8)"})
-        Me.cbxC2COV.Location = New System.Drawing.Point(8, 20)
+        Me.cbxC2COV.Location = New System.Drawing.Point(122, 20)
         Me.cbxC2COV.Name = "cbxC2COV"
         Me.cbxC2COV.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2COV.TabIndex = 0
+        Me.cbxC2COV.TabIndex = 1
         '
-        'cbxC2TYP
+        'Label1064
         '
-        Me.cbxC2TYP.Items.AddRange(New Object() {"Cirrus", "Cumulus", "Stratus", "Thunderstorm"})
-        Me.cbxC2TYP.Location = New System.Drawing.Point(156, 20)
-        Me.cbxC2TYP.Name = "cbxC2TYP"
-        Me.cbxC2TYP.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2TYP.TabIndex = 1
-        '
-        'txtC2LOW
-        '
-        Me.txtC2LOW.Location = New System.Drawing.Point(304, 20)
-        Me.txtC2LOW.Name = "txtC2LOW"
-        Me.txtC2LOW.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2LOW.TabIndex = 2
-        '
-        'txtC2UP
-        '
-        Me.txtC2UP.Location = New System.Drawing.Point(422, 20)
-        Me.txtC2UP.Name = "txtC2UP"
-        Me.txtC2UP.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2UP.TabIndex = 3
-        '
-        'cbxC2TURB
-        '
-        Me.cbxC2TURB.Items.AddRange(New Object() {"None", "Light", "Moderate", "Heavy", "Severe"})
-        Me.cbxC2TURB.Location = New System.Drawing.Point(8, 47)
-        Me.cbxC2TURB.Name = "cbxC2TURB"
-        Me.cbxC2TURB.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2TURB.TabIndex = 4
-        '
-        'cbxC2ICE
-        '
-        Me.cbxC2ICE.Items.AddRange(New Object() {"None", "Trace", "Light", "Moderate", "Severe"})
-        Me.cbxC2ICE.Location = New System.Drawing.Point(156, 47)
-        Me.cbxC2ICE.Name = "cbxC2ICE"
-        Me.cbxC2ICE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2ICE.TabIndex = 5
-        '
-        'cbxC2PTYPE
-        '
-        Me.cbxC2PTYPE.Items.AddRange(New Object() {"None", "Rain", "Snow"})
-        Me.cbxC2PTYPE.Location = New System.Drawing.Point(304, 47)
-        Me.cbxC2PTYPE.Name = "cbxC2PTYPE"
-        Me.cbxC2PTYPE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2PTYPE.TabIndex = 6
-        '
-        'cbxC2PRATE
-        '
-        Me.cbxC2PRATE.Items.AddRange(New Object() {"None", "Very Light", "Light", "Moderate", "Heavy", "Very Heavy"})
-        Me.cbxC2PRATE.Location = New System.Drawing.Point(452, 47)
-        Me.cbxC2PRATE.Name = "cbxC2PRATE"
-        Me.cbxC2PRATE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2PRATE.TabIndex = 7
-        '
-        'txtC2PBASE
-        '
-        Me.txtC2PBASE.Location = New System.Drawing.Point(8, 74)
-        Me.txtC2PBASE.Name = "txtC2PBASE"
-        Me.txtC2PBASE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2PBASE.TabIndex = 8
+        Me.Label1064.Location = New System.Drawing.Point(270, 23)
+        Me.Label1064.Name = "Label1064"
+        Me.Label1064.Size = New System.Drawing.Size(110, 20)
+        Me.Label1064.TabIndex = 2
+        Me.Label1064.Text = "L2 COVER"
         '
         'cbxC2_1COV
         '
         Me.cbxC2_1COV.Items.AddRange(New Object() {"None", "Few(1/8)", "Few(2/8)", "Scattered(3/8)", "Scattered(4/8)", "Broken(5/8)", "Broken(6/8)", "Broken(7/8)", "Overcast(8/8)"})
-        Me.cbxC2_1COV.Location = New System.Drawing.Point(126, 74)
+        Me.cbxC2_1COV.Location = New System.Drawing.Point(384, 20)
         Me.cbxC2_1COV.Name = "cbxC2_1COV"
         Me.cbxC2_1COV.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_1COV.TabIndex = 9
+        Me.cbxC2_1COV.TabIndex = 3
         '
-        'cbxC2_1TYP
+        'Label1070
         '
-        Me.cbxC2_1TYP.Items.AddRange(New Object() {"Cirrus", "Cumulus", "Stratus", "Thunderstorm"})
-        Me.cbxC2_1TYP.Location = New System.Drawing.Point(274, 74)
-        Me.cbxC2_1TYP.Name = "cbxC2_1TYP"
-        Me.cbxC2_1TYP.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_1TYP.TabIndex = 10
-        '
-        'txtC2_1LOW
-        '
-        Me.txtC2_1LOW.Location = New System.Drawing.Point(422, 74)
-        Me.txtC2_1LOW.Name = "txtC2_1LOW"
-        Me.txtC2_1LOW.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2_1LOW.TabIndex = 11
-        '
-        'txtC2_1UP
-        '
-        Me.txtC2_1UP.Location = New System.Drawing.Point(8, 101)
-        Me.txtC2_1UP.Name = "txtC2_1UP"
-        Me.txtC2_1UP.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2_1UP.TabIndex = 12
-        '
-        'cbxC2_1TURB
-        '
-        Me.cbxC2_1TURB.Items.AddRange(New Object() {"None", "Light", "Moderate", "Heavy", "Severe"})
-        Me.cbxC2_1TURB.Location = New System.Drawing.Point(126, 101)
-        Me.cbxC2_1TURB.Name = "cbxC2_1TURB"
-        Me.cbxC2_1TURB.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_1TURB.TabIndex = 13
-        '
-        'cbxC2_1ICE
-        '
-        Me.cbxC2_1ICE.Items.AddRange(New Object() {"None", "Trace", "Light", "Moderate", "Severe"})
-        Me.cbxC2_1ICE.Location = New System.Drawing.Point(274, 101)
-        Me.cbxC2_1ICE.Name = "cbxC2_1ICE"
-        Me.cbxC2_1ICE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_1ICE.TabIndex = 14
-        '
-        'cbxC2_1PTYPE
-        '
-        Me.cbxC2_1PTYPE.Items.AddRange(New Object() {"None", "Rain", "Snow"})
-        Me.cbxC2_1PTYPE.Location = New System.Drawing.Point(422, 101)
-        Me.cbxC2_1PTYPE.Name = "cbxC2_1PTYPE"
-        Me.cbxC2_1PTYPE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_1PTYPE.TabIndex = 15
-        '
-        'cbxC2_1PRATE
-        '
-        Me.cbxC2_1PRATE.Items.AddRange(New Object() {"None", "Very Light", "Light", "Moderate", "Heavy", "Very Heavy"})
-        Me.cbxC2_1PRATE.Location = New System.Drawing.Point(8, 128)
-        Me.cbxC2_1PRATE.Name = "cbxC2_1PRATE"
-        Me.cbxC2_1PRATE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_1PRATE.TabIndex = 16
-        '
-        'txtC2_1PBASE
-        '
-        Me.txtC2_1PBASE.Location = New System.Drawing.Point(156, 128)
-        Me.txtC2_1PBASE.Name = "txtC2_1PBASE"
-        Me.txtC2_1PBASE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2_1PBASE.TabIndex = 17
+        Me.Label1070.Location = New System.Drawing.Point(532, 23)
+        Me.Label1070.Name = "Label1070"
+        Me.Label1070.Size = New System.Drawing.Size(110, 20)
+        Me.Label1070.TabIndex = 4
+        Me.Label1070.Text = "L3 COVER"
         '
         'cbxC2_2COV
         '
         Me.cbxC2_2COV.Items.AddRange(New Object() {"None", "Few(1/8)", "Few(2/8)", "Scattered(3/8)", "Scattered(4/8)", "Broken(5/8)", "Broken(6/8)", "Broken(7/8)", "Overcast(8/8)"})
-        Me.cbxC2_2COV.Location = New System.Drawing.Point(274, 128)
+        Me.cbxC2_2COV.Location = New System.Drawing.Point(646, 20)
         Me.cbxC2_2COV.Name = "cbxC2_2COV"
         Me.cbxC2_2COV.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_2COV.TabIndex = 18
+        Me.cbxC2_2COV.TabIndex = 5
+        '
+        'Label1063
+        '
+        Me.Label1063.Location = New System.Drawing.Point(8, 50)
+        Me.Label1063.Name = "Label1063"
+        Me.Label1063.Size = New System.Drawing.Size(110, 20)
+        Me.Label1063.TabIndex = 6
+        Me.Label1063.Text = "L1 TYPE"
+        '
+        'cbxC2TYP
+        '
+        Me.cbxC2TYP.Items.AddRange(New Object() {"Cirrus", "Cumulus", "Stratus", "Thunderstorm"})
+        Me.cbxC2TYP.Location = New System.Drawing.Point(122, 47)
+        Me.cbxC2TYP.Name = "cbxC2TYP"
+        Me.cbxC2TYP.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2TYP.TabIndex = 7
+        '
+        'Label1069
+        '
+        Me.Label1069.Location = New System.Drawing.Point(270, 50)
+        Me.Label1069.Name = "Label1069"
+        Me.Label1069.Size = New System.Drawing.Size(110, 20)
+        Me.Label1069.TabIndex = 8
+        Me.Label1069.Text = "L2 TYPE"
+        '
+        'cbxC2_1TYP
+        '
+        Me.cbxC2_1TYP.Items.AddRange(New Object() {"Cirrus", "Cumulus", "Stratus", "Thunderstorm"})
+        Me.cbxC2_1TYP.Location = New System.Drawing.Point(384, 47)
+        Me.cbxC2_1TYP.Name = "cbxC2_1TYP"
+        Me.cbxC2_1TYP.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2_1TYP.TabIndex = 9
+        '
+        'Label1075
+        '
+        Me.Label1075.Location = New System.Drawing.Point(532, 50)
+        Me.Label1075.Name = "Label1075"
+        Me.Label1075.Size = New System.Drawing.Size(110, 20)
+        Me.Label1075.TabIndex = 10
+        Me.Label1075.Text = "L3 TYPE"
         '
         'cbxC2_2TYP
         '
         Me.cbxC2_2TYP.Items.AddRange(New Object() {"Cirrus", "Cumulus", "Stratus", "Thunderstorm"})
-        Me.cbxC2_2TYP.Location = New System.Drawing.Point(422, 128)
+        Me.cbxC2_2TYP.Location = New System.Drawing.Point(646, 47)
         Me.cbxC2_2TYP.Name = "cbxC2_2TYP"
         Me.cbxC2_2TYP.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_2TYP.TabIndex = 19
+        Me.cbxC2_2TYP.TabIndex = 11
+        '
+        'Label1105
+        '
+        Me.Label1105.Location = New System.Drawing.Point(8, 77)
+        Me.Label1105.Name = "Label1105"
+        Me.Label1105.Size = New System.Drawing.Size(110, 20)
+        Me.Label1105.TabIndex = 12
+        Me.Label1105.Text = "L1 BASE (ft)"
+        '
+        'txtC2LOW
+        '
+        Me.txtC2LOW.Location = New System.Drawing.Point(122, 74)
+        Me.txtC2LOW.Name = "txtC2LOW"
+        Me.txtC2LOW.Size = New System.Drawing.Size(110, 20)
+        Me.txtC2LOW.TabIndex = 13
+        '
+        'Label1108
+        '
+        Me.Label1108.Location = New System.Drawing.Point(240, 77)
+        Me.Label1108.Name = "Label1108"
+        Me.Label1108.Size = New System.Drawing.Size(110, 20)
+        Me.Label1108.TabIndex = 14
+        Me.Label1108.Text = "L2 BASE (ft)"
+        '
+        'txtC2_1LOW
+        '
+        Me.txtC2_1LOW.Location = New System.Drawing.Point(354, 74)
+        Me.txtC2_1LOW.Name = "txtC2_1LOW"
+        Me.txtC2_1LOW.Size = New System.Drawing.Size(110, 20)
+        Me.txtC2_1LOW.TabIndex = 15
+        '
+        'Label1111
+        '
+        Me.Label1111.Location = New System.Drawing.Point(472, 77)
+        Me.Label1111.Name = "Label1111"
+        Me.Label1111.Size = New System.Drawing.Size(110, 20)
+        Me.Label1111.TabIndex = 16
+        Me.Label1111.Text = "L3 BASE (ft)"
         '
         'txtC2_2LOW
         '
-        Me.txtC2_2LOW.Location = New System.Drawing.Point(8, 155)
+        Me.txtC2_2LOW.Location = New System.Drawing.Point(586, 74)
         Me.txtC2_2LOW.Name = "txtC2_2LOW"
         Me.txtC2_2LOW.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2_2LOW.TabIndex = 20
+        Me.txtC2_2LOW.TabIndex = 17
+        '
+        'Label1107
+        '
+        Me.Label1107.Location = New System.Drawing.Point(8, 103)
+        Me.Label1107.Name = "Label1107"
+        Me.Label1107.Size = New System.Drawing.Size(110, 20)
+        Me.Label1107.TabIndex = 18
+        Me.Label1107.Text = "L1 TOP (ft)"
+        '
+        'txtC2UP
+        '
+        Me.txtC2UP.Location = New System.Drawing.Point(122, 100)
+        Me.txtC2UP.Name = "txtC2UP"
+        Me.txtC2UP.Size = New System.Drawing.Size(110, 20)
+        Me.txtC2UP.TabIndex = 19
+        '
+        'Label1110
+        '
+        Me.Label1110.Location = New System.Drawing.Point(240, 103)
+        Me.Label1110.Name = "Label1110"
+        Me.Label1110.Size = New System.Drawing.Size(110, 20)
+        Me.Label1110.TabIndex = 20
+        Me.Label1110.Text = "L2 TOP (ft)"
+        '
+        'txtC2_1UP
+        '
+        Me.txtC2_1UP.Location = New System.Drawing.Point(354, 100)
+        Me.txtC2_1UP.Name = "txtC2_1UP"
+        Me.txtC2_1UP.Size = New System.Drawing.Size(110, 20)
+        Me.txtC2_1UP.TabIndex = 21
+        '
+        'Label1113
+        '
+        Me.Label1113.Location = New System.Drawing.Point(472, 103)
+        Me.Label1113.Name = "Label1113"
+        Me.Label1113.Size = New System.Drawing.Size(110, 20)
+        Me.Label1113.TabIndex = 22
+        Me.Label1113.Text = "L3 TOP (ft)"
         '
         'txtC2_2UP
         '
-        Me.txtC2_2UP.Location = New System.Drawing.Point(126, 155)
+        Me.txtC2_2UP.Location = New System.Drawing.Point(586, 100)
         Me.txtC2_2UP.Name = "txtC2_2UP"
         Me.txtC2_2UP.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2_2UP.TabIndex = 21
+        Me.txtC2_2UP.TabIndex = 23
+        '
+        'Label1062
+        '
+        Me.Label1062.Location = New System.Drawing.Point(8, 129)
+        Me.Label1062.Name = "Label1062"
+        Me.Label1062.Size = New System.Drawing.Size(110, 20)
+        Me.Label1062.TabIndex = 24
+        Me.Label1062.Text = "L1 TURB"
+        '
+        'cbxC2TURB
+        '
+        Me.cbxC2TURB.Items.AddRange(New Object() {"None", "Light", "Moderate", "Heavy", "Severe"})
+        Me.cbxC2TURB.Location = New System.Drawing.Point(122, 126)
+        Me.cbxC2TURB.Name = "cbxC2TURB"
+        Me.cbxC2TURB.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2TURB.TabIndex = 25
+        '
+        'Label1068
+        '
+        Me.Label1068.Location = New System.Drawing.Point(270, 129)
+        Me.Label1068.Name = "Label1068"
+        Me.Label1068.Size = New System.Drawing.Size(110, 20)
+        Me.Label1068.TabIndex = 26
+        Me.Label1068.Text = "L2 TURB"
+        '
+        'cbxC2_1TURB
+        '
+        Me.cbxC2_1TURB.Items.AddRange(New Object() {"None", "Light", "Moderate", "Heavy", "Severe"})
+        Me.cbxC2_1TURB.Location = New System.Drawing.Point(384, 126)
+        Me.cbxC2_1TURB.Name = "cbxC2_1TURB"
+        Me.cbxC2_1TURB.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2_1TURB.TabIndex = 27
+        '
+        'Label1074
+        '
+        Me.Label1074.Location = New System.Drawing.Point(532, 129)
+        Me.Label1074.Name = "Label1074"
+        Me.Label1074.Size = New System.Drawing.Size(110, 20)
+        Me.Label1074.TabIndex = 28
+        Me.Label1074.Text = "L3 TURB"
         '
         'cbxC2_2TURB
         '
         Me.cbxC2_2TURB.Items.AddRange(New Object() {"None", "Light", "Moderate", "Heavy", "Severe"})
-        Me.cbxC2_2TURB.Location = New System.Drawing.Point(244, 155)
+        Me.cbxC2_2TURB.Location = New System.Drawing.Point(646, 126)
         Me.cbxC2_2TURB.Name = "cbxC2_2TURB"
         Me.cbxC2_2TURB.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_2TURB.TabIndex = 22
+        Me.cbxC2_2TURB.TabIndex = 29
+        '
+        'Label1059
+        '
+        Me.Label1059.Location = New System.Drawing.Point(8, 156)
+        Me.Label1059.Name = "Label1059"
+        Me.Label1059.Size = New System.Drawing.Size(110, 20)
+        Me.Label1059.TabIndex = 30
+        Me.Label1059.Text = "L1 ICING"
+        '
+        'cbxC2ICE
+        '
+        Me.cbxC2ICE.Items.AddRange(New Object() {"None", "Trace", "Light", "Moderate", "Severe"})
+        Me.cbxC2ICE.Location = New System.Drawing.Point(122, 153)
+        Me.cbxC2ICE.Name = "cbxC2ICE"
+        Me.cbxC2ICE.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2ICE.TabIndex = 31
+        '
+        'Label1065
+        '
+        Me.Label1065.Location = New System.Drawing.Point(270, 156)
+        Me.Label1065.Name = "Label1065"
+        Me.Label1065.Size = New System.Drawing.Size(110, 20)
+        Me.Label1065.TabIndex = 32
+        Me.Label1065.Text = "L2 ICING"
+        '
+        'cbxC2_1ICE
+        '
+        Me.cbxC2_1ICE.Items.AddRange(New Object() {"None", "Trace", "Light", "Moderate", "Severe"})
+        Me.cbxC2_1ICE.Location = New System.Drawing.Point(384, 153)
+        Me.cbxC2_1ICE.Name = "cbxC2_1ICE"
+        Me.cbxC2_1ICE.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2_1ICE.TabIndex = 33
+        '
+        'Label1071
+        '
+        Me.Label1071.Location = New System.Drawing.Point(532, 156)
+        Me.Label1071.Name = "Label1071"
+        Me.Label1071.Size = New System.Drawing.Size(110, 20)
+        Me.Label1071.TabIndex = 34
+        Me.Label1071.Text = "L3 ICING"
         '
         'cbxC2_2ICE
         '
         Me.cbxC2_2ICE.Items.AddRange(New Object() {"None", "Trace", "Light", "Moderate", "Severe"})
-        Me.cbxC2_2ICE.Location = New System.Drawing.Point(392, 155)
+        Me.cbxC2_2ICE.Location = New System.Drawing.Point(646, 153)
         Me.cbxC2_2ICE.Name = "cbxC2_2ICE"
         Me.cbxC2_2ICE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_2ICE.TabIndex = 23
+        Me.cbxC2_2ICE.TabIndex = 35
+        '
+        'Label1061
+        '
+        Me.Label1061.Location = New System.Drawing.Point(8, 183)
+        Me.Label1061.Name = "Label1061"
+        Me.Label1061.Size = New System.Drawing.Size(110, 20)
+        Me.Label1061.TabIndex = 36
+        Me.Label1061.Text = "L1 PRECIP"
+        '
+        'cbxC2PTYPE
+        '
+        Me.cbxC2PTYPE.Items.AddRange(New Object() {"None", "Rain", "Snow"})
+        Me.cbxC2PTYPE.Location = New System.Drawing.Point(122, 180)
+        Me.cbxC2PTYPE.Name = "cbxC2PTYPE"
+        Me.cbxC2PTYPE.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2PTYPE.TabIndex = 37
+        '
+        'Label1067
+        '
+        Me.Label1067.Location = New System.Drawing.Point(270, 183)
+        Me.Label1067.Name = "Label1067"
+        Me.Label1067.Size = New System.Drawing.Size(110, 20)
+        Me.Label1067.TabIndex = 38
+        Me.Label1067.Text = "L2 PRECIP"
+        '
+        'cbxC2_1PTYPE
+        '
+        Me.cbxC2_1PTYPE.Items.AddRange(New Object() {"None", "Rain", "Snow"})
+        Me.cbxC2_1PTYPE.Location = New System.Drawing.Point(384, 180)
+        Me.cbxC2_1PTYPE.Name = "cbxC2_1PTYPE"
+        Me.cbxC2_1PTYPE.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2_1PTYPE.TabIndex = 39
+        '
+        'Label1073
+        '
+        Me.Label1073.Location = New System.Drawing.Point(532, 183)
+        Me.Label1073.Name = "Label1073"
+        Me.Label1073.Size = New System.Drawing.Size(110, 20)
+        Me.Label1073.TabIndex = 40
+        Me.Label1073.Text = "L3 PRECIP"
         '
         'cbxC2_2PTYPE
         '
         Me.cbxC2_2PTYPE.Items.AddRange(New Object() {"None", "Rain", "Snow"})
-        Me.cbxC2_2PTYPE.Location = New System.Drawing.Point(8, 182)
+        Me.cbxC2_2PTYPE.Location = New System.Drawing.Point(646, 180)
         Me.cbxC2_2PTYPE.Name = "cbxC2_2PTYPE"
         Me.cbxC2_2PTYPE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_2PTYPE.TabIndex = 24
+        Me.cbxC2_2PTYPE.TabIndex = 41
+        '
+        'Label1060
+        '
+        Me.Label1060.Location = New System.Drawing.Point(8, 210)
+        Me.Label1060.Name = "Label1060"
+        Me.Label1060.Size = New System.Drawing.Size(110, 20)
+        Me.Label1060.TabIndex = 42
+        Me.Label1060.Text = "L1 RATE"
+        '
+        'cbxC2PRATE
+        '
+        Me.cbxC2PRATE.Items.AddRange(New Object() {"None", "Very Light", "Light", "Moderate", "Heavy", "Very Heavy"})
+        Me.cbxC2PRATE.Location = New System.Drawing.Point(122, 207)
+        Me.cbxC2PRATE.Name = "cbxC2PRATE"
+        Me.cbxC2PRATE.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2PRATE.TabIndex = 43
+        '
+        'Label1066
+        '
+        Me.Label1066.Location = New System.Drawing.Point(270, 210)
+        Me.Label1066.Name = "Label1066"
+        Me.Label1066.Size = New System.Drawing.Size(110, 20)
+        Me.Label1066.TabIndex = 44
+        Me.Label1066.Text = "L2 RATE"
+        '
+        'cbxC2_1PRATE
+        '
+        Me.cbxC2_1PRATE.Items.AddRange(New Object() {"None", "Very Light", "Light", "Moderate", "Heavy", "Very Heavy"})
+        Me.cbxC2_1PRATE.Location = New System.Drawing.Point(384, 207)
+        Me.cbxC2_1PRATE.Name = "cbxC2_1PRATE"
+        Me.cbxC2_1PRATE.Size = New System.Drawing.Size(140, 21)
+        Me.cbxC2_1PRATE.TabIndex = 45
+        '
+        'Label1072
+        '
+        Me.Label1072.Location = New System.Drawing.Point(532, 210)
+        Me.Label1072.Name = "Label1072"
+        Me.Label1072.Size = New System.Drawing.Size(110, 20)
+        Me.Label1072.TabIndex = 46
+        Me.Label1072.Text = "L3 RATE"
         '
         'cbxC2_2PRATE
         '
         Me.cbxC2_2PRATE.Items.AddRange(New Object() {"None", "Very Light", "Light", "Moderate", "Heavy", "Very Heavy"})
-        Me.cbxC2_2PRATE.Location = New System.Drawing.Point(156, 182)
+        Me.cbxC2_2PRATE.Location = New System.Drawing.Point(646, 207)
         Me.cbxC2_2PRATE.Name = "cbxC2_2PRATE"
         Me.cbxC2_2PRATE.Size = New System.Drawing.Size(140, 21)
-        Me.cbxC2_2PRATE.TabIndex = 25
+        Me.cbxC2_2PRATE.TabIndex = 47
+        '
+        'Label1106
+        '
+        Me.Label1106.Location = New System.Drawing.Point(8, 237)
+        Me.Label1106.Name = "Label1106"
+        Me.Label1106.Size = New System.Drawing.Size(110, 20)
+        Me.Label1106.TabIndex = 48
+        Me.Label1106.Text = "L1 PRECIP BASE"
+        '
+        'txtC2PBASE
+        '
+        Me.txtC2PBASE.Location = New System.Drawing.Point(122, 234)
+        Me.txtC2PBASE.Name = "txtC2PBASE"
+        Me.txtC2PBASE.Size = New System.Drawing.Size(110, 20)
+        Me.txtC2PBASE.TabIndex = 49
+        '
+        'Label1109
+        '
+        Me.Label1109.Location = New System.Drawing.Point(240, 237)
+        Me.Label1109.Name = "Label1109"
+        Me.Label1109.Size = New System.Drawing.Size(110, 20)
+        Me.Label1109.TabIndex = 50
+        Me.Label1109.Text = "L2 PRECIP BASE"
+        '
+        'txtC2_1PBASE
+        '
+        Me.txtC2_1PBASE.Location = New System.Drawing.Point(354, 234)
+        Me.txtC2_1PBASE.Name = "txtC2_1PBASE"
+        Me.txtC2_1PBASE.Size = New System.Drawing.Size(110, 20)
+        Me.txtC2_1PBASE.TabIndex = 51
+        '
+        'Label1112
+        '
+        Me.Label1112.Location = New System.Drawing.Point(472, 237)
+        Me.Label1112.Name = "Label1112"
+        Me.Label1112.Size = New System.Drawing.Size(110, 20)
+        Me.Label1112.TabIndex = 52
+        Me.Label1112.Text = "L3 PRECIP BASE"
         '
         'txtC2_2PBASE
         '
-        Me.txtC2_2PBASE.Location = New System.Drawing.Point(304, 182)
+        Me.txtC2_2PBASE.Location = New System.Drawing.Point(586, 234)
         Me.txtC2_2PBASE.Name = "txtC2_2PBASE"
         Me.txtC2_2PBASE.Size = New System.Drawing.Size(110, 20)
-        Me.txtC2_2PBASE.TabIndex = 26
+        Me.txtC2_2PBASE.TabIndex = 53
+        '
+        'Label1037
+        '
+        Me.Label1037.Location = New System.Drawing.Point(8, 263)
+        Me.Label1037.Name = "Label1037"
+        Me.Label1037.Size = New System.Drawing.Size(110, 20)
+        Me.Label1037.TabIndex = 54
+        Me.Label1037.Text = "WIND DIR (x10)"
         '
         'TrackBar5
         '
         Me.TrackBar5.Maximum = 35
-        Me.TrackBar5.Location = New System.Drawing.Point(422, 182)
+        Me.TrackBar5.Location = New System.Drawing.Point(122, 260)
         Me.TrackBar5.Name = "TrackBar5"
         Me.TrackBar5.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar5.TabIndex = 27
+        Me.TrackBar5.TabIndex = 55
         '
         'gbx4
         '
         Me.gbx4.Controls.Add(Me.cbxC2COV)
-        Me.gbx4.Controls.Add(Me.cbxC2TYP)
-        Me.gbx4.Controls.Add(Me.txtC2LOW)
-        Me.gbx4.Controls.Add(Me.txtC2UP)
-        Me.gbx4.Controls.Add(Me.cbxC2TURB)
-        Me.gbx4.Controls.Add(Me.cbxC2ICE)
-        Me.gbx4.Controls.Add(Me.cbxC2PTYPE)
-        Me.gbx4.Controls.Add(Me.cbxC2PRATE)
-        Me.gbx4.Controls.Add(Me.txtC2PBASE)
+        Me.gbx4.Controls.Add(Me.Label1058)
         Me.gbx4.Controls.Add(Me.cbxC2_1COV)
-        Me.gbx4.Controls.Add(Me.cbxC2_1TYP)
-        Me.gbx4.Controls.Add(Me.txtC2_1LOW)
-        Me.gbx4.Controls.Add(Me.txtC2_1UP)
-        Me.gbx4.Controls.Add(Me.cbxC2_1TURB)
-        Me.gbx4.Controls.Add(Me.cbxC2_1ICE)
-        Me.gbx4.Controls.Add(Me.cbxC2_1PTYPE)
-        Me.gbx4.Controls.Add(Me.cbxC2_1PRATE)
-        Me.gbx4.Controls.Add(Me.txtC2_1PBASE)
+        Me.gbx4.Controls.Add(Me.Label1064)
         Me.gbx4.Controls.Add(Me.cbxC2_2COV)
+        Me.gbx4.Controls.Add(Me.Label1070)
+        Me.gbx4.Controls.Add(Me.cbxC2TYP)
+        Me.gbx4.Controls.Add(Me.Label1063)
+        Me.gbx4.Controls.Add(Me.cbxC2_1TYP)
+        Me.gbx4.Controls.Add(Me.Label1069)
         Me.gbx4.Controls.Add(Me.cbxC2_2TYP)
+        Me.gbx4.Controls.Add(Me.Label1075)
+        Me.gbx4.Controls.Add(Me.txtC2LOW)
+        Me.gbx4.Controls.Add(Me.Label1105)
+        Me.gbx4.Controls.Add(Me.txtC2_1LOW)
+        Me.gbx4.Controls.Add(Me.Label1108)
         Me.gbx4.Controls.Add(Me.txtC2_2LOW)
+        Me.gbx4.Controls.Add(Me.Label1111)
+        Me.gbx4.Controls.Add(Me.txtC2UP)
+        Me.gbx4.Controls.Add(Me.Label1107)
+        Me.gbx4.Controls.Add(Me.txtC2_1UP)
+        Me.gbx4.Controls.Add(Me.Label1110)
         Me.gbx4.Controls.Add(Me.txtC2_2UP)
+        Me.gbx4.Controls.Add(Me.Label1113)
+        Me.gbx4.Controls.Add(Me.cbxC2TURB)
+        Me.gbx4.Controls.Add(Me.Label1062)
+        Me.gbx4.Controls.Add(Me.cbxC2_1TURB)
+        Me.gbx4.Controls.Add(Me.Label1068)
         Me.gbx4.Controls.Add(Me.cbxC2_2TURB)
+        Me.gbx4.Controls.Add(Me.Label1074)
+        Me.gbx4.Controls.Add(Me.cbxC2ICE)
+        Me.gbx4.Controls.Add(Me.Label1059)
+        Me.gbx4.Controls.Add(Me.cbxC2_1ICE)
+        Me.gbx4.Controls.Add(Me.Label1065)
         Me.gbx4.Controls.Add(Me.cbxC2_2ICE)
+        Me.gbx4.Controls.Add(Me.Label1071)
+        Me.gbx4.Controls.Add(Me.cbxC2PTYPE)
+        Me.gbx4.Controls.Add(Me.Label1061)
+        Me.gbx4.Controls.Add(Me.cbxC2_1PTYPE)
+        Me.gbx4.Controls.Add(Me.Label1067)
         Me.gbx4.Controls.Add(Me.cbxC2_2PTYPE)
+        Me.gbx4.Controls.Add(Me.Label1073)
+        Me.gbx4.Controls.Add(Me.cbxC2PRATE)
+        Me.gbx4.Controls.Add(Me.Label1060)
+        Me.gbx4.Controls.Add(Me.cbxC2_1PRATE)
+        Me.gbx4.Controls.Add(Me.Label1066)
         Me.gbx4.Controls.Add(Me.cbxC2_2PRATE)
+        Me.gbx4.Controls.Add(Me.Label1072)
+        Me.gbx4.Controls.Add(Me.txtC2PBASE)
+        Me.gbx4.Controls.Add(Me.Label1106)
+        Me.gbx4.Controls.Add(Me.txtC2_1PBASE)
+        Me.gbx4.Controls.Add(Me.Label1109)
         Me.gbx4.Controls.Add(Me.txtC2_2PBASE)
+        Me.gbx4.Controls.Add(Me.Label1112)
         Me.gbx4.Controls.Add(Me.TrackBar5)
+        Me.gbx4.Controls.Add(Me.Label1037)
         Me.gbx4.Location = New System.Drawing.Point(6, 291)
         Me.gbx4.Name = "gbx4"
-        Me.gbx4.Size = New System.Drawing.Size(600, 235)
+        Me.gbx4.Size = New System.Drawing.Size(794, 313)
         Me.gbx4.TabIndex = 2
         Me.gbx4.Text = "CLOUD LAYERS"
         '
@@ -8569,7 +9034,7 @@ Partial Class Main
         Me.TabPage46.AutoScroll = True
         Me.TabPage46.Location = New System.Drawing.Point(4, 22)
         Me.TabPage46.Name = "TabPage46"
-        Me.TabPage46.Size = New System.Drawing.Size(1180, 538)
+        Me.TabPage46.Size = New System.Drawing.Size(1296, 616)
         Me.TabPage46.TabIndex = 1
         Me.TabPage46.Text = "SET LAYERS"
         '
@@ -8621,21 +9086,21 @@ Partial Class Main
         '
         Me.Label403.Location = New System.Drawing.Point(180, 9)
         Me.Label403.Name = "Label403"
-        Me.Label403.Size = New System.Drawing.Size(110, 20)
+        Me.Label403.Size = New System.Drawing.Size(118, 20)
         Me.Label403.TabIndex = 1
-        Me.Label403.Text = "CAT"
+        Me.Label403.Text = "WEATHER CATEGORY"
         '
         'cbxCAT
         '
         Me.cbxCAT.Items.AddRange(New Object() {"VFR", "MVFR", "IFR", "LIFR", "ILS CAT I", "ILS CAT II", "ILS CAT III A", "ILS CAT III B", "ILS CAT III C"})
-        Me.cbxCAT.Location = New System.Drawing.Point(294, 6)
+        Me.cbxCAT.Location = New System.Drawing.Point(302, 6)
         Me.cbxCAT.Name = "cbxCAT"
         Me.cbxCAT.Size = New System.Drawing.Size(140, 21)
         Me.cbxCAT.TabIndex = 2
         '
         'Button126
         '
-        Me.Button126.Location = New System.Drawing.Point(442, 6)
+        Me.Button126.Location = New System.Drawing.Point(450, 6)
         Me.Button126.Name = "Button126"
         Me.Button126.Size = New System.Drawing.Size(150, 26)
         Me.Button126.TabIndex = 3
@@ -8643,14 +9108,14 @@ Partial Class Main
         '
         'Panel11
         '
-        Me.Panel11.Location = New System.Drawing.Point(600, 6)
+        Me.Panel11.Location = New System.Drawing.Point(608, 6)
         Me.Panel11.Name = "Panel11"
-        Me.Panel11.Size = New System.Drawing.Size(60, 14)
+        Me.Panel11.Size = New System.Drawing.Size(60, 8)
         Me.Panel11.TabIndex = 4
         '
         'Button118
         '
-        Me.Button118.Location = New System.Drawing.Point(668, 6)
+        Me.Button118.Location = New System.Drawing.Point(676, 6)
         Me.Button118.Name = "Button118"
         Me.Button118.Size = New System.Drawing.Size(150, 26)
         Me.Button118.TabIndex = 5
@@ -8667,34 +9132,43 @@ Partial Class Main
         Me.TabPage47.AutoScroll = True
         Me.TabPage47.Location = New System.Drawing.Point(4, 22)
         Me.TabPage47.Name = "TabPage47"
-        Me.TabPage47.Size = New System.Drawing.Size(1180, 538)
+        Me.TabPage47.Size = New System.Drawing.Size(1296, 616)
         Me.TabPage47.TabIndex = 2
         Me.TabPage47.Text = "PRESETS"
+        '
+        'Label1002
+        '
+        Me.Label1002.Location = New System.Drawing.Point(6, 9)
+        Me.Label1002.Name = "Label1002"
+        Me.Label1002.Size = New System.Drawing.Size(110, 20)
+        Me.Label1002.TabIndex = 0
+        Me.Label1002.Text = "RUNWAY STATE"
         '
         'ComboBox2
         '
         Me.ComboBox2.Items.AddRange(New Object() {"DRY", "WET", "WET 6mm", "SLUSH 6mm", "SLUSH 13mm", "SNOW 5cm", "ICE"})
-        Me.ComboBox2.Location = New System.Drawing.Point(6, 6)
+        Me.ComboBox2.Location = New System.Drawing.Point(120, 6)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox2.TabIndex = 0
+        Me.ComboBox2.TabIndex = 1
         '
         'Button124
         '
-        Me.Button124.Location = New System.Drawing.Point(154, 6)
+        Me.Button124.Location = New System.Drawing.Point(268, 6)
         Me.Button124.Name = "Button124"
         Me.Button124.Size = New System.Drawing.Size(150, 26)
-        Me.Button124.TabIndex = 1
+        Me.Button124.TabIndex = 2
         Me.Button124.Text = "SET RWY STATE"
         '
         'TabPage48
         '
         Me.TabPage48.Controls.Add(Me.ComboBox2)
+        Me.TabPage48.Controls.Add(Me.Label1002)
         Me.TabPage48.Controls.Add(Me.Button124)
         Me.TabPage48.AutoScroll = True
         Me.TabPage48.Location = New System.Drawing.Point(4, 22)
         Me.TabPage48.Name = "TabPage48"
-        Me.TabPage48.Size = New System.Drawing.Size(1180, 538)
+        Me.TabPage48.Size = New System.Drawing.Size(1296, 616)
         Me.TabPage48.TabIndex = 3
         Me.TabPage48.Text = "RUNWAY STATE"
         '
@@ -8708,7 +9182,7 @@ Partial Class Main
         Me.TabControl13.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl13.Location = New System.Drawing.Point(6, 6)
         Me.TabControl13.Name = "TabControl13"
-        Me.TabControl13.Size = New System.Drawing.Size(1188, 564)
+        Me.TabControl13.Size = New System.Drawing.Size(1304, 642)
         Me.TabControl13.TabIndex = 0
         '
         'TabPage55
@@ -8717,7 +9191,7 @@ Partial Class Main
         Me.TabPage55.AutoScroll = True
         Me.TabPage55.Location = New System.Drawing.Point(4, 22)
         Me.TabPage55.Name = "TabPage55"
-        Me.TabPage55.Size = New System.Drawing.Size(1208, 681)
+        Me.TabPage55.Size = New System.Drawing.Size(1324, 681)
         Me.TabPage55.TabIndex = 1
         Me.TabPage55.Text = "WEATHER"
         '
@@ -8727,7 +9201,7 @@ Partial Class Main
         Me.Label371.Name = "Label371"
         Me.Label371.Size = New System.Drawing.Size(110, 20)
         Me.Label371.TabIndex = 0
-        Me.Label371.Text = "Text Box 88"
+        Me.Label371.Text = "STATIONS"
         '
         'TextBox88
         '
@@ -8750,7 +9224,7 @@ Partial Class Main
         Me.Label416.Name = "Label416"
         Me.Label416.Size = New System.Drawing.Size(110, 20)
         Me.Label416.TabIndex = 3
-        Me.Label416.Text = "Combo Box 14"
+        Me.Label416.Text = "RADIUS (NM)"
         '
         'ComboBox14
         '
@@ -8768,19 +9242,27 @@ Partial Class Main
         Me.Button179.TabIndex = 5
         Me.Button179.Text = "GET NEARBY"
         '
+        'Label1005
+        '
+        Me.Label1005.Location = New System.Drawing.Point(818, 23)
+        Me.Label1005.Name = "Label1005"
+        Me.Label1005.Size = New System.Drawing.Size(110, 20)
+        Me.Label1005.TabIndex = 6
+        Me.Label1005.Text = "DOWNLOAD"
+        '
         'ProgressBar2
         '
-        Me.ProgressBar2.Location = New System.Drawing.Point(818, 20)
+        Me.ProgressBar2.Location = New System.Drawing.Point(932, 20)
         Me.ProgressBar2.Name = "ProgressBar2"
         Me.ProgressBar2.Size = New System.Drawing.Size(150, 18)
-        Me.ProgressBar2.TabIndex = 6
+        Me.ProgressBar2.TabIndex = 7
         '
         'lbMETARS
         '
         Me.lbMETARS.Location = New System.Drawing.Point(8, 52)
         Me.lbMETARS.Name = "lbMETARS"
         Me.lbMETARS.Size = New System.Drawing.Size(300, 120)
-        Me.lbMETARS.TabIndex = 7
+        Me.lbMETARS.TabIndex = 8
         '
         'lbMETARSl
         '
@@ -8790,14 +9272,14 @@ Partial Class Main
         Me.lbMETARSl.Location = New System.Drawing.Point(316, 52)
         Me.lbMETARSl.Name = "lbMETARSl"
         Me.lbMETARSl.Size = New System.Drawing.Size(700, 200)
-        Me.lbMETARSl.TabIndex = 8
+        Me.lbMETARSl.TabIndex = 9
         '
         'Label313
         '
         Me.Label313.Location = New System.Drawing.Point(1024, 52)
         Me.Label313.Name = "Label313"
         Me.Label313.Size = New System.Drawing.Size(150, 20)
-        Me.Label313.TabIndex = 9
+        Me.Label313.TabIndex = 10
         Me.Label313.Text = "---"
         '
         'Label325
@@ -8805,7 +9287,7 @@ Partial Class Main
         Me.Label325.Location = New System.Drawing.Point(8, 258)
         Me.Label325.Name = "Label325"
         Me.Label325.Size = New System.Drawing.Size(150, 20)
-        Me.Label325.TabIndex = 10
+        Me.Label325.TabIndex = 11
         Me.Label325.Text = "---"
         '
         'PictureBox64
@@ -8813,7 +9295,7 @@ Partial Class Main
         Me.PictureBox64.Location = New System.Drawing.Point(166, 258)
         Me.PictureBox64.Name = "PictureBox64"
         Me.PictureBox64.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox64.TabIndex = 11
+        Me.PictureBox64.TabIndex = 12
         '
         'GroupBox3
         '
@@ -8824,6 +9306,7 @@ Partial Class Main
         Me.GroupBox3.Controls.Add(Me.Label416)
         Me.GroupBox3.Controls.Add(Me.Button179)
         Me.GroupBox3.Controls.Add(Me.ProgressBar2)
+        Me.GroupBox3.Controls.Add(Me.Label1005)
         Me.GroupBox3.Controls.Add(Me.lbMETARS)
         Me.GroupBox3.Controls.Add(Me.lbMETARSl)
         Me.GroupBox3.Controls.Add(Me.Label313)
@@ -8869,55 +9352,71 @@ Partial Class Main
         '
         'Label317
         '
-        Me.Label317.Location = New System.Drawing.Point(8, 115)
+        Me.Label317.Location = New System.Drawing.Point(988, 69)
         Me.Label317.Name = "Label317"
         Me.Label317.Size = New System.Drawing.Size(110, 20)
         Me.Label317.TabIndex = 4
-        Me.Label317.Text = "Text Box 110"
+        Me.Label317.Text = "CATEGORY"
         '
         'TextBox110
         '
-        Me.TextBox110.Location = New System.Drawing.Point(122, 112)
+        Me.TextBox110.Location = New System.Drawing.Point(1102, 66)
         Me.TextBox110.Name = "TextBox110"
         Me.TextBox110.Size = New System.Drawing.Size(110, 20)
         Me.TextBox110.TabIndex = 5
         '
         'Label380
         '
-        Me.Label380.Location = New System.Drawing.Point(240, 115)
+        Me.Label380.Location = New System.Drawing.Point(8, 115)
         Me.Label380.Name = "Label380"
         Me.Label380.Size = New System.Drawing.Size(110, 20)
         Me.Label380.TabIndex = 6
-        Me.Label380.Text = "Text Box 111"
+        Me.Label380.Text = "METAR AGE"
         '
         'TextBox111
         '
-        Me.TextBox111.Location = New System.Drawing.Point(354, 112)
+        Me.TextBox111.Location = New System.Drawing.Point(122, 112)
         Me.TextBox111.Name = "TextBox111"
         Me.TextBox111.Size = New System.Drawing.Size(110, 20)
         Me.TextBox111.TabIndex = 7
         '
         'Button177
         '
-        Me.Button177.Location = New System.Drawing.Point(472, 112)
+        Me.Button177.Location = New System.Drawing.Point(240, 112)
         Me.Button177.Name = "Button177"
         Me.Button177.Size = New System.Drawing.Size(150, 26)
         Me.Button177.TabIndex = 8
         Me.Button177.Text = "USE METAR"
         '
+        'Label1031
+        '
+        Me.Label1031.Location = New System.Drawing.Point(398, 115)
+        Me.Label1031.Name = "Label1031"
+        Me.Label1031.Size = New System.Drawing.Size(118, 20)
+        Me.Label1031.TabIndex = 9
+        Me.Label1031.Text = "ALTIMETER (inHg)"
+        '
         'TextBox91
         '
-        Me.TextBox91.Location = New System.Drawing.Point(630, 112)
+        Me.TextBox91.Location = New System.Drawing.Point(520, 112)
         Me.TextBox91.Name = "TextBox91"
         Me.TextBox91.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox91.TabIndex = 9
+        Me.TextBox91.TabIndex = 10
+        '
+        'Label1032
+        '
+        Me.Label1032.Location = New System.Drawing.Point(638, 115)
+        Me.Label1032.Name = "Label1032"
+        Me.Label1032.Size = New System.Drawing.Size(110, 20)
+        Me.Label1032.TabIndex = 11
+        Me.Label1032.Text = "STATION (ICAO)"
         '
         'TextBox92
         '
-        Me.TextBox92.Location = New System.Drawing.Point(748, 112)
+        Me.TextBox92.Location = New System.Drawing.Point(752, 112)
         Me.TextBox92.Name = "TextBox92"
         Me.TextBox92.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox92.TabIndex = 10
+        Me.TextBox92.TabIndex = 12
         '
         'GroupBox31
         '
@@ -8931,10 +9430,12 @@ Partial Class Main
         Me.GroupBox31.Controls.Add(Me.Label380)
         Me.GroupBox31.Controls.Add(Me.Button177)
         Me.GroupBox31.Controls.Add(Me.TextBox91)
+        Me.GroupBox31.Controls.Add(Me.Label1031)
         Me.GroupBox31.Controls.Add(Me.TextBox92)
+        Me.GroupBox31.Controls.Add(Me.Label1032)
         Me.GroupBox31.Location = New System.Drawing.Point(6, 326)
         Me.GroupBox31.Name = "GroupBox31"
-        Me.GroupBox31.Size = New System.Drawing.Size(988, 146)
+        Me.GroupBox31.Size = New System.Drawing.Size(1220, 146)
         Me.GroupBox31.TabIndex = 1
         Me.GroupBox31.Text = "SELECTED METAR"
         '
@@ -8944,7 +9445,7 @@ Partial Class Main
         Me.Label316.Name = "Label316"
         Me.Label316.Size = New System.Drawing.Size(110, 20)
         Me.Label316.TabIndex = 0
-        Me.Label316.Text = "Text Box 90"
+        Me.Label316.Text = "ATIS FREQ"
         '
         'TextBox90
         '
@@ -8983,7 +9484,7 @@ Partial Class Main
         Me.Label319.Name = "Label319"
         Me.Label319.Size = New System.Drawing.Size(110, 20)
         Me.Label319.TabIndex = 5
-        Me.Label319.Text = "Installed"
+        Me.Label319.Text = "VOICE"
         '
         'cmbInstalled
         '
@@ -8998,7 +9499,7 @@ Partial Class Main
         Me.Label320.Name = "Label320"
         Me.Label320.Size = New System.Drawing.Size(110, 20)
         Me.Label320.TabIndex = 7
-        Me.Label320.Text = "Volume"
+        Me.Label320.Text = "VOLUME"
         '
         'btnVolume
         '
@@ -9015,7 +9516,7 @@ Partial Class Main
         Me.Label321.Name = "Label321"
         Me.Label321.Size = New System.Drawing.Size(110, 20)
         Me.Label321.TabIndex = 9
-        Me.Label321.Text = "Rate"
+        Me.Label321.Text = "RATE"
         '
         'btnRate
         '
@@ -9040,7 +9541,7 @@ Partial Class Main
         Me.Label322.Name = "Label322"
         Me.Label322.Size = New System.Drawing.Size(110, 20)
         Me.Label322.TabIndex = 12
-        Me.Label322.Text = "Voice Text 2"
+        Me.Label322.Text = "ATIS TEXT"
         '
         'txtVoiceText2
         '
@@ -9081,7 +9582,7 @@ Partial Class Main
         Me.TabPage56.AutoScroll = True
         Me.TabPage56.Location = New System.Drawing.Point(4, 22)
         Me.TabPage56.Name = "TabPage56"
-        Me.TabPage56.Size = New System.Drawing.Size(1208, 681)
+        Me.TabPage56.Size = New System.Drawing.Size(1324, 681)
         Me.TabPage56.TabIndex = 2
         Me.TabPage56.Text = "METAR / ATIS"
         '
@@ -9092,10 +9593,18 @@ Partial Class Main
         Me.TabControl15.Controls.Add(Me.TabPage56)
         Me.TabControl15.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
         Me.TabControl15.ItemSize = New System.Drawing.Size(0, 22)
-        Me.TabControl15.Location = New System.Drawing.Point(6, 86)
+        Me.TabControl15.Location = New System.Drawing.Point(6, 64)
         Me.TabControl15.Name = "TabControl15"
-        Me.TabControl15.Size = New System.Drawing.Size(1216, 707)
+        Me.TabControl15.Size = New System.Drawing.Size(1332, 707)
         Me.TabControl15.TabIndex = 13
+        '
+        'Label93
+        '
+        Me.Label93.Location = New System.Drawing.Point(6, 777)
+        Me.Label93.Name = "Label93"
+        Me.Label93.Size = New System.Drawing.Size(150, 20)
+        Me.Label93.TabIndex = 14
+        Me.Label93.Text = "---"
         '
         'ENVIRONMENT
         '
@@ -9113,6 +9622,7 @@ Partial Class Main
         Me.ENVIRONMENT.Controls.Add(Me.Button180)
         Me.ENVIRONMENT.Controls.Add(Me.sandclock)
         Me.ENVIRONMENT.Controls.Add(Me.TabControl15)
+        Me.ENVIRONMENT.Controls.Add(Me.Label93)
         Me.ENVIRONMENT.AutoScroll = True
         Me.ENVIRONMENT.Location = New System.Drawing.Point(4, 22)
         Me.ENVIRONMENT.Name = "ENVIRONMENT"
@@ -9149,7 +9659,7 @@ Partial Class Main
         Me.Label276.Name = "Label276"
         Me.Label276.Size = New System.Drawing.Size(110, 20)
         Me.Label276.TabIndex = 3
-        Me.Label276.Text = "Text Box 55"
+        Me.Label276.Text = "LBS PER GAL"
         '
         'TextBox55
         '
@@ -9165,7 +9675,7 @@ Partial Class Main
         Me.Label259.Name = "Label259"
         Me.Label259.Size = New System.Drawing.Size(110, 20)
         Me.Label259.TabIndex = 0
-        Me.Label259.Text = "OUTLcap"
+        Me.Label259.Text = "L OUTER CAP"
         '
         'txtOUTLcap
         '
@@ -9180,7 +9690,7 @@ Partial Class Main
         Me.Label260.Name = "Label260"
         Me.Label260.Size = New System.Drawing.Size(110, 20)
         Me.Label260.TabIndex = 2
-        Me.Label260.Text = "INLcap"
+        Me.Label260.Text = "L INNER CAP"
         '
         'txtINLcap
         '
@@ -9189,400 +9699,624 @@ Partial Class Main
         Me.txtINLcap.Size = New System.Drawing.Size(110, 20)
         Me.txtINLcap.TabIndex = 3
         '
+        'Label1116
+        '
+        Me.Label1116.Location = New System.Drawing.Point(470, 9)
+        Me.Label1116.Name = "Label1116"
+        Me.Label1116.Size = New System.Drawing.Size(110, 20)
+        Me.Label1116.TabIndex = 4
+        Me.Label1116.Text = "CENTER CAP"
+        '
         'txtCTRcap
         '
-        Me.txtCTRcap.Location = New System.Drawing.Point(470, 6)
+        Me.txtCTRcap.Location = New System.Drawing.Point(584, 6)
         Me.txtCTRcap.Name = "txtCTRcap"
         Me.txtCTRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRcap.TabIndex = 4
+        Me.txtCTRcap.TabIndex = 5
+        '
+        'Label1133
+        '
+        Me.Label1133.Location = New System.Drawing.Point(702, 9)
+        Me.Label1133.Name = "Label1133"
+        Me.Label1133.Size = New System.Drawing.Size(110, 20)
+        Me.Label1133.TabIndex = 6
+        Me.Label1133.Text = "R INNER CAP"
         '
         'txtINRcap
         '
-        Me.txtINRcap.Location = New System.Drawing.Point(588, 6)
+        Me.txtINRcap.Location = New System.Drawing.Point(816, 6)
         Me.txtINRcap.Name = "txtINRcap"
         Me.txtINRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRcap.TabIndex = 5
+        Me.txtINRcap.TabIndex = 7
+        '
+        'Label1141
+        '
+        Me.Label1141.Location = New System.Drawing.Point(934, 9)
+        Me.Label1141.Name = "Label1141"
+        Me.Label1141.Size = New System.Drawing.Size(110, 20)
+        Me.Label1141.TabIndex = 8
+        Me.Label1141.Text = "R OUTER CAP"
         '
         'txtOUTRcap
         '
-        Me.txtOUTRcap.Location = New System.Drawing.Point(706, 6)
+        Me.txtOUTRcap.Location = New System.Drawing.Point(1048, 6)
         Me.txtOUTRcap.Name = "txtOUTRcap"
         Me.txtOUTRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRcap.TabIndex = 6
+        Me.txtOUTRcap.TabIndex = 9
+        '
+        'Label1136
+        '
+        Me.Label1136.Location = New System.Drawing.Point(6, 35)
+        Me.Label1136.Name = "Label1136"
+        Me.Label1136.Size = New System.Drawing.Size(110, 20)
+        Me.Label1136.TabIndex = 10
+        Me.Label1136.Text = "L OUTER %"
         '
         'txtOUTL
         '
-        Me.txtOUTL.Location = New System.Drawing.Point(824, 6)
+        Me.txtOUTL.Location = New System.Drawing.Point(120, 32)
         Me.txtOUTL.Name = "txtOUTL"
         Me.txtOUTL.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTL.TabIndex = 7
+        Me.txtOUTL.TabIndex = 11
+        '
+        'Label1128
+        '
+        Me.Label1128.Location = New System.Drawing.Point(238, 35)
+        Me.Label1128.Name = "Label1128"
+        Me.Label1128.Size = New System.Drawing.Size(110, 20)
+        Me.Label1128.TabIndex = 12
+        Me.Label1128.Text = "L INNER %"
         '
         'txtINL
         '
-        Me.txtINL.Location = New System.Drawing.Point(942, 6)
+        Me.txtINL.Location = New System.Drawing.Point(352, 32)
         Me.txtINL.Name = "txtINL"
         Me.txtINL.Size = New System.Drawing.Size(110, 20)
-        Me.txtINL.TabIndex = 8
+        Me.txtINL.TabIndex = 13
+        '
+        'Label1114
+        '
+        Me.Label1114.Location = New System.Drawing.Point(470, 35)
+        Me.Label1114.Name = "Label1114"
+        Me.Label1114.Size = New System.Drawing.Size(110, 20)
+        Me.Label1114.TabIndex = 14
+        Me.Label1114.Text = "CENTER %"
         '
         'txtCTR
         '
-        Me.txtCTR.Location = New System.Drawing.Point(1060, 6)
+        Me.txtCTR.Location = New System.Drawing.Point(584, 32)
         Me.txtCTR.Name = "txtCTR"
         Me.txtCTR.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTR.TabIndex = 9
+        Me.txtCTR.TabIndex = 15
+        '
+        'Label1131
+        '
+        Me.Label1131.Location = New System.Drawing.Point(702, 35)
+        Me.Label1131.Name = "Label1131"
+        Me.Label1131.Size = New System.Drawing.Size(110, 20)
+        Me.Label1131.TabIndex = 16
+        Me.Label1131.Text = "R INNER %"
         '
         'txtINR
         '
-        Me.txtINR.Location = New System.Drawing.Point(6, 32)
+        Me.txtINR.Location = New System.Drawing.Point(816, 32)
         Me.txtINR.Name = "txtINR"
         Me.txtINR.Size = New System.Drawing.Size(110, 20)
-        Me.txtINR.TabIndex = 10
+        Me.txtINR.TabIndex = 17
+        '
+        'Label1139
+        '
+        Me.Label1139.Location = New System.Drawing.Point(934, 35)
+        Me.Label1139.Name = "Label1139"
+        Me.Label1139.Size = New System.Drawing.Size(110, 20)
+        Me.Label1139.TabIndex = 18
+        Me.Label1139.Text = "R OUTER %"
         '
         'txtOUTR
         '
-        Me.txtOUTR.Location = New System.Drawing.Point(124, 32)
+        Me.txtOUTR.Location = New System.Drawing.Point(1048, 32)
         Me.txtOUTR.Name = "txtOUTR"
         Me.txtOUTR.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTR.TabIndex = 11
+        Me.txtOUTR.TabIndex = 19
+        '
+        'Label1138
+        '
+        Me.Label1138.Location = New System.Drawing.Point(6, 61)
+        Me.Label1138.Name = "Label1138"
+        Me.Label1138.Size = New System.Drawing.Size(110, 20)
+        Me.Label1138.TabIndex = 20
+        Me.Label1138.Text = "SET L OUTER"
         '
         'txtOUTLinput
         '
-        Me.txtOUTLinput.Location = New System.Drawing.Point(242, 32)
+        Me.txtOUTLinput.Location = New System.Drawing.Point(120, 58)
         Me.txtOUTLinput.Name = "txtOUTLinput"
         Me.txtOUTLinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLinput.TabIndex = 12
+        Me.txtOUTLinput.TabIndex = 21
+        '
+        'Label1130
+        '
+        Me.Label1130.Location = New System.Drawing.Point(238, 61)
+        Me.Label1130.Name = "Label1130"
+        Me.Label1130.Size = New System.Drawing.Size(110, 20)
+        Me.Label1130.TabIndex = 22
+        Me.Label1130.Text = "SET L INNER"
         '
         'txtINLinput
         '
-        Me.txtINLinput.Location = New System.Drawing.Point(360, 32)
+        Me.txtINLinput.Location = New System.Drawing.Point(352, 58)
         Me.txtINLinput.Name = "txtINLinput"
         Me.txtINLinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLinput.TabIndex = 13
+        Me.txtINLinput.TabIndex = 23
+        '
+        'Label1117
+        '
+        Me.Label1117.Location = New System.Drawing.Point(470, 61)
+        Me.Label1117.Name = "Label1117"
+        Me.Label1117.Size = New System.Drawing.Size(110, 20)
+        Me.Label1117.TabIndex = 24
+        Me.Label1117.Text = "SET CENTER"
         '
         'txtCTRinput
         '
-        Me.txtCTRinput.Location = New System.Drawing.Point(478, 32)
+        Me.txtCTRinput.Location = New System.Drawing.Point(584, 58)
         Me.txtCTRinput.Name = "txtCTRinput"
         Me.txtCTRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRinput.TabIndex = 14
+        Me.txtCTRinput.TabIndex = 25
+        '
+        'Label1134
+        '
+        Me.Label1134.Location = New System.Drawing.Point(702, 61)
+        Me.Label1134.Name = "Label1134"
+        Me.Label1134.Size = New System.Drawing.Size(110, 20)
+        Me.Label1134.TabIndex = 26
+        Me.Label1134.Text = "SET R INNER"
         '
         'txtINRinput
         '
-        Me.txtINRinput.Location = New System.Drawing.Point(596, 32)
+        Me.txtINRinput.Location = New System.Drawing.Point(816, 58)
         Me.txtINRinput.Name = "txtINRinput"
         Me.txtINRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRinput.TabIndex = 15
+        Me.txtINRinput.TabIndex = 27
+        '
+        'Label1142
+        '
+        Me.Label1142.Location = New System.Drawing.Point(934, 61)
+        Me.Label1142.Name = "Label1142"
+        Me.Label1142.Size = New System.Drawing.Size(110, 20)
+        Me.Label1142.TabIndex = 28
+        Me.Label1142.Text = "SET R OUTER"
         '
         'txtOUTRinput
         '
-        Me.txtOUTRinput.Location = New System.Drawing.Point(714, 32)
+        Me.txtOUTRinput.Location = New System.Drawing.Point(1048, 58)
         Me.txtOUTRinput.Name = "txtOUTRinput"
         Me.txtOUTRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRinput.TabIndex = 16
+        Me.txtOUTRinput.TabIndex = 29
+        '
+        'Label1129
+        '
+        Me.Label1129.Location = New System.Drawing.Point(6, 87)
+        Me.Label1129.Name = "Label1129"
+        Me.Label1129.Size = New System.Drawing.Size(110, 20)
+        Me.Label1129.TabIndex = 30
+        Me.Label1129.Text = "L INNER QTY"
         '
         'txtINLK
         '
-        Me.txtINLK.Location = New System.Drawing.Point(832, 32)
+        Me.txtINLK.Location = New System.Drawing.Point(120, 84)
         Me.txtINLK.Name = "txtINLK"
         Me.txtINLK.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLK.TabIndex = 17
+        Me.txtINLK.TabIndex = 31
+        '
+        'Label1115
+        '
+        Me.Label1115.Location = New System.Drawing.Point(238, 87)
+        Me.Label1115.Name = "Label1115"
+        Me.Label1115.Size = New System.Drawing.Size(110, 20)
+        Me.Label1115.TabIndex = 32
+        Me.Label1115.Text = "CENTER QTY"
         '
         'txtCTRK
         '
-        Me.txtCTRK.Location = New System.Drawing.Point(950, 32)
+        Me.txtCTRK.Location = New System.Drawing.Point(352, 84)
         Me.txtCTRK.Name = "txtCTRK"
         Me.txtCTRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRK.TabIndex = 18
+        Me.txtCTRK.TabIndex = 33
+        '
+        'Label1132
+        '
+        Me.Label1132.Location = New System.Drawing.Point(470, 87)
+        Me.Label1132.Name = "Label1132"
+        Me.Label1132.Size = New System.Drawing.Size(110, 20)
+        Me.Label1132.TabIndex = 34
+        Me.Label1132.Text = "R INNER QTY"
         '
         'txtINRK
         '
-        Me.txtINRK.Location = New System.Drawing.Point(1068, 32)
+        Me.txtINRK.Location = New System.Drawing.Point(584, 84)
         Me.txtINRK.Name = "txtINRK"
         Me.txtINRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRK.TabIndex = 19
+        Me.txtINRK.TabIndex = 35
+        '
+        'Label1140
+        '
+        Me.Label1140.Location = New System.Drawing.Point(702, 87)
+        Me.Label1140.Name = "Label1140"
+        Me.Label1140.Size = New System.Drawing.Size(110, 20)
+        Me.Label1140.TabIndex = 36
+        Me.Label1140.Text = "R OUTER QTY"
         '
         'txtOUTRK
         '
-        Me.txtOUTRK.Location = New System.Drawing.Point(6, 58)
+        Me.txtOUTRK.Location = New System.Drawing.Point(816, 84)
         Me.txtOUTRK.Name = "txtOUTRK"
         Me.txtOUTRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRK.TabIndex = 20
+        Me.txtOUTRK.TabIndex = 37
+        '
+        'Label1148
+        '
+        Me.Label1148.Location = New System.Drawing.Point(934, 87)
+        Me.Label1148.Name = "Label1148"
+        Me.Label1148.Size = New System.Drawing.Size(110, 20)
+        Me.Label1148.TabIndex = 38
+        Me.Label1148.Text = "TOTAL TO LOAD"
         '
         'txtTOTALinput
         '
-        Me.txtTOTALinput.Location = New System.Drawing.Point(124, 58)
+        Me.txtTOTALinput.Location = New System.Drawing.Point(1048, 84)
         Me.txtTOTALinput.Name = "txtTOTALinput"
         Me.txtTOTALinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtTOTALinput.TabIndex = 21
+        Me.txtTOTALinput.TabIndex = 39
         '
         'Button40
         '
-        Me.Button40.Location = New System.Drawing.Point(242, 58)
+        Me.Button40.Location = New System.Drawing.Point(6, 110)
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(150, 26)
-        Me.Button40.TabIndex = 22
+        Me.Button40.TabIndex = 40
         Me.Button40.Text = "LOAD FUEL"
         '
         'Button42
         '
-        Me.Button42.Location = New System.Drawing.Point(400, 58)
+        Me.Button42.Location = New System.Drawing.Point(164, 110)
         Me.Button42.Name = "Button42"
         Me.Button42.Size = New System.Drawing.Size(150, 26)
-        Me.Button42.TabIndex = 23
+        Me.Button42.TabIndex = 41
         Me.Button42.Text = "SPLIT TOTAL"
         '
         'Button121
         '
-        Me.Button121.Location = New System.Drawing.Point(558, 58)
+        Me.Button121.Location = New System.Drawing.Point(322, 110)
         Me.Button121.Name = "Button121"
         Me.Button121.Size = New System.Drawing.Size(150, 26)
-        Me.Button121.TabIndex = 24
+        Me.Button121.TabIndex = 42
         Me.Button121.Text = "LOAD TOTAL"
         '
         'Button148
         '
-        Me.Button148.Location = New System.Drawing.Point(716, 58)
+        Me.Button148.Location = New System.Drawing.Point(480, 110)
         Me.Button148.Name = "Button148"
         Me.Button148.Size = New System.Drawing.Size(150, 26)
-        Me.Button148.TabIndex = 25
+        Me.Button148.TabIndex = 43
         Me.Button148.Text = "LOAD PLANNED"
         '
         'Button43
         '
-        Me.Button43.Location = New System.Drawing.Point(874, 58)
+        Me.Button43.Location = New System.Drawing.Point(638, 110)
         Me.Button43.Name = "Button43"
         Me.Button43.Size = New System.Drawing.Size(150, 26)
-        Me.Button43.TabIndex = 26
+        Me.Button43.TabIndex = 44
         Me.Button43.Text = "FULL TANKS"
         '
         'Button44
         '
-        Me.Button44.Location = New System.Drawing.Point(1032, 58)
+        Me.Button44.Location = New System.Drawing.Point(796, 110)
         Me.Button44.Name = "Button44"
         Me.Button44.Size = New System.Drawing.Size(150, 26)
-        Me.Button44.TabIndex = 27
+        Me.Button44.TabIndex = 45
         Me.Button44.Text = "EMPTY TANKS"
         '
         'Button197
         '
-        Me.Button197.Location = New System.Drawing.Point(6, 90)
+        Me.Button197.Location = New System.Drawing.Point(954, 110)
         Me.Button197.Name = "Button197"
         Me.Button197.Size = New System.Drawing.Size(150, 26)
-        Me.Button197.TabIndex = 28
+        Me.Button197.TabIndex = 46
         Me.Button197.Text = "FUEL 75%"
         '
         'Button198
         '
-        Me.Button198.Location = New System.Drawing.Point(164, 90)
+        Me.Button198.Location = New System.Drawing.Point(1112, 110)
         Me.Button198.Name = "Button198"
         Me.Button198.Size = New System.Drawing.Size(150, 26)
-        Me.Button198.TabIndex = 29
+        Me.Button198.TabIndex = 47
         Me.Button198.Text = "FUEL 25%"
         '
         'Button199
         '
-        Me.Button199.Location = New System.Drawing.Point(322, 90)
+        Me.Button199.Location = New System.Drawing.Point(6, 142)
         Me.Button199.Name = "Button199"
         Me.Button199.Size = New System.Drawing.Size(150, 26)
-        Me.Button199.TabIndex = 30
+        Me.Button199.TabIndex = 48
         Me.Button199.Text = "FUEL 50%"
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(480, 90)
+        Me.Label100.Location = New System.Drawing.Point(164, 142)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(150, 20)
-        Me.Label100.TabIndex = 31
+        Me.Label100.TabIndex = 49
         Me.Label100.Text = "---"
         '
         'Label187
         '
-        Me.Label187.Location = New System.Drawing.Point(638, 90)
+        Me.Label187.Location = New System.Drawing.Point(322, 142)
         Me.Label187.Name = "Label187"
         Me.Label187.Size = New System.Drawing.Size(150, 20)
-        Me.Label187.TabIndex = 32
+        Me.Label187.TabIndex = 50
         Me.Label187.Text = "---"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(796, 90)
+        Me.Label191.Location = New System.Drawing.Point(480, 142)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(150, 20)
-        Me.Label191.TabIndex = 33
+        Me.Label191.TabIndex = 51
         Me.Label191.Text = "---"
         '
         'Label194
         '
-        Me.Label194.Location = New System.Drawing.Point(954, 90)
+        Me.Label194.Location = New System.Drawing.Point(638, 142)
         Me.Label194.Name = "Label194"
         Me.Label194.Size = New System.Drawing.Size(150, 20)
-        Me.Label194.TabIndex = 34
+        Me.Label194.TabIndex = 52
         Me.Label194.Text = "---"
         '
         'Label305
         '
-        Me.Label305.Location = New System.Drawing.Point(6, 122)
+        Me.Label305.Location = New System.Drawing.Point(796, 142)
         Me.Label305.Name = "Label305"
         Me.Label305.Size = New System.Drawing.Size(150, 20)
-        Me.Label305.TabIndex = 35
+        Me.Label305.TabIndex = 53
         Me.Label305.Text = "---"
         '
         'Label153
         '
-        Me.Label153.Location = New System.Drawing.Point(164, 122)
+        Me.Label153.Location = New System.Drawing.Point(954, 142)
         Me.Label153.Name = "Label153"
         Me.Label153.Size = New System.Drawing.Size(150, 20)
-        Me.Label153.TabIndex = 36
+        Me.Label153.TabIndex = 54
         Me.Label153.Text = "---"
         '
         'Label154
         '
-        Me.Label154.Location = New System.Drawing.Point(322, 122)
+        Me.Label154.Location = New System.Drawing.Point(1112, 142)
         Me.Label154.Name = "Label154"
         Me.Label154.Size = New System.Drawing.Size(150, 20)
-        Me.Label154.TabIndex = 37
+        Me.Label154.TabIndex = 55
         Me.Label154.Text = "---"
         '
         'Label150
         '
-        Me.Label150.Location = New System.Drawing.Point(480, 122)
+        Me.Label150.Location = New System.Drawing.Point(164, 168)
         Me.Label150.Name = "Label150"
         Me.Label150.Size = New System.Drawing.Size(150, 20)
-        Me.Label150.TabIndex = 38
+        Me.Label150.TabIndex = 56
         Me.Label150.Text = "---"
         '
         'Label151
         '
-        Me.Label151.Location = New System.Drawing.Point(638, 122)
+        Me.Label151.Location = New System.Drawing.Point(322, 168)
         Me.Label151.Name = "Label151"
         Me.Label151.Size = New System.Drawing.Size(150, 20)
-        Me.Label151.TabIndex = 39
+        Me.Label151.TabIndex = 57
         Me.Label151.Text = "---"
         '
         'Label152
         '
-        Me.Label152.Location = New System.Drawing.Point(796, 122)
+        Me.Label152.Location = New System.Drawing.Point(480, 168)
         Me.Label152.Name = "Label152"
         Me.Label152.Size = New System.Drawing.Size(150, 20)
-        Me.Label152.TabIndex = 40
+        Me.Label152.TabIndex = 58
         Me.Label152.Text = "---"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(954, 122)
+        Me.Label185.Location = New System.Drawing.Point(638, 168)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(150, 20)
-        Me.Label185.TabIndex = 41
+        Me.Label185.TabIndex = 59
         Me.Label185.Text = "---"
+        '
+        'Label1019
+        '
+        Me.Label1019.Location = New System.Drawing.Point(796, 171)
+        Me.Label1019.Name = "Label1019"
+        Me.Label1019.Size = New System.Drawing.Size(110, 20)
+        Me.Label1019.TabIndex = 60
+        Me.Label1019.Text = "UNIT"
         '
         'TextBox47
         '
-        Me.TextBox47.Location = New System.Drawing.Point(6, 148)
+        Me.TextBox47.Location = New System.Drawing.Point(910, 168)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox47.TabIndex = 42
+        Me.TextBox47.TabIndex = 61
+        '
+        'Label1018
+        '
+        Me.Label1018.Location = New System.Drawing.Point(1028, 171)
+        Me.Label1018.Name = "Label1018"
+        Me.Label1018.Size = New System.Drawing.Size(110, 20)
+        Me.Label1018.TabIndex = 62
+        Me.Label1018.Text = "UNIT"
         '
         'TextBox46
         '
-        Me.TextBox46.Location = New System.Drawing.Point(124, 148)
+        Me.TextBox46.Location = New System.Drawing.Point(1142, 168)
         Me.TextBox46.Name = "TextBox46"
         Me.TextBox46.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox46.TabIndex = 43
+        Me.TextBox46.TabIndex = 63
+        '
+        'Label1017
+        '
+        Me.Label1017.Location = New System.Drawing.Point(6, 197)
+        Me.Label1017.Name = "Label1017"
+        Me.Label1017.Size = New System.Drawing.Size(110, 20)
+        Me.Label1017.TabIndex = 64
+        Me.Label1017.Text = "UNIT"
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(242, 148)
+        Me.TextBox45.Location = New System.Drawing.Point(120, 194)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox45.TabIndex = 44
+        Me.TextBox45.TabIndex = 65
+        '
+        'Label1016
+        '
+        Me.Label1016.Location = New System.Drawing.Point(238, 197)
+        Me.Label1016.Name = "Label1016"
+        Me.Label1016.Size = New System.Drawing.Size(110, 20)
+        Me.Label1016.TabIndex = 66
+        Me.Label1016.Text = "UNIT"
         '
         'TextBox44
         '
-        Me.TextBox44.Location = New System.Drawing.Point(360, 148)
+        Me.TextBox44.Location = New System.Drawing.Point(352, 194)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox44.TabIndex = 45
+        Me.TextBox44.TabIndex = 67
+        '
+        'Label1015
+        '
+        Me.Label1015.Location = New System.Drawing.Point(470, 197)
+        Me.Label1015.Name = "Label1015"
+        Me.Label1015.Size = New System.Drawing.Size(110, 20)
+        Me.Label1015.TabIndex = 68
+        Me.Label1015.Text = "UNIT"
         '
         'TextBox43
         '
-        Me.TextBox43.Location = New System.Drawing.Point(478, 148)
+        Me.TextBox43.Location = New System.Drawing.Point(584, 194)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox43.TabIndex = 46
+        Me.TextBox43.TabIndex = 69
         '
         'Label148
         '
-        Me.Label148.Location = New System.Drawing.Point(596, 148)
+        Me.Label148.Location = New System.Drawing.Point(702, 194)
         Me.Label148.Name = "Label148"
         Me.Label148.Size = New System.Drawing.Size(150, 20)
-        Me.Label148.TabIndex = 47
+        Me.Label148.TabIndex = 70
         Me.Label148.Text = "---"
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(754, 148)
+        Me.Label92.Location = New System.Drawing.Point(860, 194)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(150, 20)
-        Me.Label92.TabIndex = 48
+        Me.Label92.TabIndex = 71
         Me.Label92.Text = "---"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(912, 148)
+        Me.Label84.Location = New System.Drawing.Point(1018, 194)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(150, 20)
-        Me.Label84.TabIndex = 49
+        Me.Label84.TabIndex = 72
         Me.Label84.Text = "---"
         '
         'Label101
         '
-        Me.Label101.Location = New System.Drawing.Point(6, 174)
+        Me.Label101.Location = New System.Drawing.Point(6, 220)
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(150, 20)
-        Me.Label101.TabIndex = 50
+        Me.Label101.TabIndex = 73
         Me.Label101.Text = "---"
         '
         'PictureBox23
         '
-        Me.PictureBox23.Location = New System.Drawing.Point(164, 174)
+        Me.PictureBox23.Location = New System.Drawing.Point(1260, 168)
         Me.PictureBox23.Name = "PictureBox23"
         Me.PictureBox23.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox23.TabIndex = 51
+        Me.PictureBox23.TabIndex = 74
+        '
+        'Label1014
+        '
+        Me.Label1014.Location = New System.Drawing.Point(164, 223)
+        Me.Label1014.Name = "Label1014"
+        Me.Label1014.Size = New System.Drawing.Size(110, 20)
+        Me.Label1014.TabIndex = 75
+        Me.Label1014.Text = "(not used)"
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(220, 174)
+        Me.TextBox42.Location = New System.Drawing.Point(278, 220)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox42.TabIndex = 52
+        Me.TextBox42.TabIndex = 76
+        '
+        'Label1012
+        '
+        Me.Label1012.Location = New System.Drawing.Point(396, 223)
+        Me.Label1012.Name = "Label1012"
+        Me.Label1012.Size = New System.Drawing.Size(110, 20)
+        Me.Label1012.TabIndex = 77
+        Me.Label1012.Text = "(not used)"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(338, 174)
+        Me.TextBox40.Location = New System.Drawing.Point(510, 220)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox40.TabIndex = 53
+        Me.TextBox40.TabIndex = 78
+        '
+        'Label1011
+        '
+        Me.Label1011.Location = New System.Drawing.Point(628, 223)
+        Me.Label1011.Name = "Label1011"
+        Me.Label1011.Size = New System.Drawing.Size(110, 20)
+        Me.Label1011.TabIndex = 79
+        Me.Label1011.Text = "(not used)"
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(456, 174)
+        Me.TextBox38.Location = New System.Drawing.Point(742, 220)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox38.TabIndex = 54
+        Me.TextBox38.TabIndex = 80
+        '
+        'Label1009
+        '
+        Me.Label1009.Location = New System.Drawing.Point(860, 223)
+        Me.Label1009.Name = "Label1009"
+        Me.Label1009.Size = New System.Drawing.Size(110, 20)
+        Me.Label1009.TabIndex = 81
+        Me.Label1009.Text = "(not used)"
         '
         'TextBox36
         '
-        Me.TextBox36.Location = New System.Drawing.Point(574, 174)
+        Me.TextBox36.Location = New System.Drawing.Point(974, 220)
         Me.TextBox36.Name = "TextBox36"
         Me.TextBox36.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox36.TabIndex = 55
+        Me.TextBox36.TabIndex = 82
+        '
+        'Label1006
+        '
+        Me.Label1006.Location = New System.Drawing.Point(6, 249)
+        Me.Label1006.Name = "Label1006"
+        Me.Label1006.Size = New System.Drawing.Size(110, 20)
+        Me.Label1006.TabIndex = 83
+        Me.Label1006.Text = "(not used)"
         '
         'TextBox31
         '
-        Me.TextBox31.Location = New System.Drawing.Point(692, 174)
+        Me.TextBox31.Location = New System.Drawing.Point(120, 246)
         Me.TextBox31.Name = "TextBox31"
         Me.TextBox31.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox31.TabIndex = 56
+        Me.TextBox31.TabIndex = 84
         '
         'TabPage1
         '
@@ -9591,23 +10325,41 @@ Partial Class Main
         Me.TabPage1.Controls.Add(Me.txtINLcap)
         Me.TabPage1.Controls.Add(Me.Label260)
         Me.TabPage1.Controls.Add(Me.txtCTRcap)
+        Me.TabPage1.Controls.Add(Me.Label1116)
         Me.TabPage1.Controls.Add(Me.txtINRcap)
+        Me.TabPage1.Controls.Add(Me.Label1133)
         Me.TabPage1.Controls.Add(Me.txtOUTRcap)
+        Me.TabPage1.Controls.Add(Me.Label1141)
         Me.TabPage1.Controls.Add(Me.txtOUTL)
+        Me.TabPage1.Controls.Add(Me.Label1136)
         Me.TabPage1.Controls.Add(Me.txtINL)
+        Me.TabPage1.Controls.Add(Me.Label1128)
         Me.TabPage1.Controls.Add(Me.txtCTR)
+        Me.TabPage1.Controls.Add(Me.Label1114)
         Me.TabPage1.Controls.Add(Me.txtINR)
+        Me.TabPage1.Controls.Add(Me.Label1131)
         Me.TabPage1.Controls.Add(Me.txtOUTR)
+        Me.TabPage1.Controls.Add(Me.Label1139)
         Me.TabPage1.Controls.Add(Me.txtOUTLinput)
+        Me.TabPage1.Controls.Add(Me.Label1138)
         Me.TabPage1.Controls.Add(Me.txtINLinput)
+        Me.TabPage1.Controls.Add(Me.Label1130)
         Me.TabPage1.Controls.Add(Me.txtCTRinput)
+        Me.TabPage1.Controls.Add(Me.Label1117)
         Me.TabPage1.Controls.Add(Me.txtINRinput)
+        Me.TabPage1.Controls.Add(Me.Label1134)
         Me.TabPage1.Controls.Add(Me.txtOUTRinput)
+        Me.TabPage1.Controls.Add(Me.Label1142)
         Me.TabPage1.Controls.Add(Me.txtINLK)
+        Me.TabPage1.Controls.Add(Me.Label1129)
         Me.TabPage1.Controls.Add(Me.txtCTRK)
+        Me.TabPage1.Controls.Add(Me.Label1115)
         Me.TabPage1.Controls.Add(Me.txtINRK)
+        Me.TabPage1.Controls.Add(Me.Label1132)
         Me.TabPage1.Controls.Add(Me.txtOUTRK)
+        Me.TabPage1.Controls.Add(Me.Label1140)
         Me.TabPage1.Controls.Add(Me.txtTOTALinput)
+        Me.TabPage1.Controls.Add(Me.Label1148)
         Me.TabPage1.Controls.Add(Me.Button40)
         Me.TabPage1.Controls.Add(Me.Button42)
         Me.TabPage1.Controls.Add(Me.Button121)
@@ -9629,24 +10381,34 @@ Partial Class Main
         Me.TabPage1.Controls.Add(Me.Label152)
         Me.TabPage1.Controls.Add(Me.Label185)
         Me.TabPage1.Controls.Add(Me.TextBox47)
+        Me.TabPage1.Controls.Add(Me.Label1019)
         Me.TabPage1.Controls.Add(Me.TextBox46)
+        Me.TabPage1.Controls.Add(Me.Label1018)
         Me.TabPage1.Controls.Add(Me.TextBox45)
+        Me.TabPage1.Controls.Add(Me.Label1017)
         Me.TabPage1.Controls.Add(Me.TextBox44)
+        Me.TabPage1.Controls.Add(Me.Label1016)
         Me.TabPage1.Controls.Add(Me.TextBox43)
+        Me.TabPage1.Controls.Add(Me.Label1015)
         Me.TabPage1.Controls.Add(Me.Label148)
         Me.TabPage1.Controls.Add(Me.Label92)
         Me.TabPage1.Controls.Add(Me.Label84)
         Me.TabPage1.Controls.Add(Me.Label101)
         Me.TabPage1.Controls.Add(Me.PictureBox23)
         Me.TabPage1.Controls.Add(Me.TextBox42)
+        Me.TabPage1.Controls.Add(Me.Label1014)
         Me.TabPage1.Controls.Add(Me.TextBox40)
+        Me.TabPage1.Controls.Add(Me.Label1012)
         Me.TabPage1.Controls.Add(Me.TextBox38)
+        Me.TabPage1.Controls.Add(Me.Label1011)
         Me.TabPage1.Controls.Add(Me.TextBox36)
+        Me.TabPage1.Controls.Add(Me.Label1009)
         Me.TabPage1.Controls.Add(Me.TextBox31)
+        Me.TabPage1.Controls.Add(Me.Label1006)
         Me.TabPage1.AutoScroll = True
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(1208, 372)
+        Me.TabPage1.Size = New System.Drawing.Size(1324, 445)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "TANKS"
         '
@@ -9680,7 +10442,7 @@ Partial Class Main
         Me.Label162.Name = "Label162"
         Me.Label162.Size = New System.Drawing.Size(110, 20)
         Me.Label162.TabIndex = 3
-        Me.Label162.Text = "FUEL"
+        Me.Label162.Text = "WIND H/T"
         '
         'cbxFUEL
         '
@@ -9694,28 +10456,28 @@ Partial Class Main
         '
         Me.Label161.Location = New System.Drawing.Point(270, 49)
         Me.Label161.Name = "Label161"
-        Me.Label161.Size = New System.Drawing.Size(110, 20)
+        Me.Label161.Size = New System.Drawing.Size(132, 20)
         Me.Label161.TabIndex = 5
-        Me.Label161.Text = "FUEL1"
+        Me.Label161.Text = "TRIP DIST (x10 NM)"
         '
         'txtFUEL1
         '
-        Me.txtFUEL1.Location = New System.Drawing.Point(384, 46)
+        Me.txtFUEL1.Location = New System.Drawing.Point(406, 46)
         Me.txtFUEL1.Name = "txtFUEL1"
         Me.txtFUEL1.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL1.TabIndex = 6
         '
         'Label160
         '
-        Me.Label160.Location = New System.Drawing.Point(502, 49)
+        Me.Label160.Location = New System.Drawing.Point(524, 49)
         Me.Label160.Name = "Label160"
         Me.Label160.Size = New System.Drawing.Size(110, 20)
         Me.Label160.TabIndex = 7
-        Me.Label160.Text = "FUEL2"
+        Me.Label160.Text = "FLIGHT LEVEL"
         '
         'txtFUEL2
         '
-        Me.txtFUEL2.Location = New System.Drawing.Point(616, 46)
+        Me.txtFUEL2.Location = New System.Drawing.Point(638, 46)
         Me.txtFUEL2.Name = "txtFUEL2"
         Me.txtFUEL2.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL2.TabIndex = 8
@@ -9726,7 +10488,7 @@ Partial Class Main
         Me.Label159.Name = "Label159"
         Me.Label159.Size = New System.Drawing.Size(110, 20)
         Me.Label159.TabIndex = 9
-        Me.Label159.Text = "FUEL3"
+        Me.Label159.Text = "ZFW"
         '
         'txtFUEL3
         '
@@ -9741,7 +10503,7 @@ Partial Class Main
         Me.Label158.Name = "Label158"
         Me.Label158.Size = New System.Drawing.Size(110, 20)
         Me.Label158.TabIndex = 11
-        Me.Label158.Text = "FUEL4"
+        Me.Label158.Text = "TAXI (min)"
         '
         'txtFUEL4
         '
@@ -9756,7 +10518,7 @@ Partial Class Main
         Me.Label157.Name = "Label157"
         Me.Label157.Size = New System.Drawing.Size(110, 20)
         Me.Label157.TabIndex = 13
-        Me.Label157.Text = "FUEL5"
+        Me.Label157.Text = "HOLD (min)"
         '
         'txtFUEL5
         '
@@ -9769,43 +10531,43 @@ Partial Class Main
         '
         Me.Label156.Location = New System.Drawing.Point(8, 102)
         Me.Label156.Name = "Label156"
-        Me.Label156.Size = New System.Drawing.Size(110, 20)
+        Me.Label156.Size = New System.Drawing.Size(132, 20)
         Me.Label156.TabIndex = 15
-        Me.Label156.Text = "FUEL6"
+        Me.Label156.Text = "ALTN DIST (x10 NM)"
         '
         'txtFUEL6
         '
-        Me.txtFUEL6.Location = New System.Drawing.Point(122, 99)
+        Me.txtFUEL6.Location = New System.Drawing.Point(144, 99)
         Me.txtFUEL6.Name = "txtFUEL6"
         Me.txtFUEL6.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL6.TabIndex = 16
         '
         'Label169
         '
-        Me.Label169.Location = New System.Drawing.Point(240, 102)
+        Me.Label169.Location = New System.Drawing.Point(262, 102)
         Me.Label169.Name = "Label169"
         Me.Label169.Size = New System.Drawing.Size(110, 20)
         Me.Label169.TabIndex = 17
-        Me.Label169.Text = "FUEL7"
+        Me.Label169.Text = "CONTINGENCY"
         '
         'txtFUEL7
         '
-        Me.txtFUEL7.Location = New System.Drawing.Point(354, 99)
+        Me.txtFUEL7.Location = New System.Drawing.Point(376, 99)
         Me.txtFUEL7.Name = "txtFUEL7"
         Me.txtFUEL7.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL7.TabIndex = 18
         '
         'Label167
         '
-        Me.Label167.Location = New System.Drawing.Point(472, 102)
+        Me.Label167.Location = New System.Drawing.Point(494, 102)
         Me.Label167.Name = "Label167"
         Me.Label167.Size = New System.Drawing.Size(110, 20)
         Me.Label167.TabIndex = 19
-        Me.Label167.Text = "FUEL8"
+        Me.Label167.Text = "EXTRA (min)"
         '
         'txtFUEL8
         '
-        Me.txtFUEL8.Location = New System.Drawing.Point(586, 99)
+        Me.txtFUEL8.Location = New System.Drawing.Point(608, 99)
         Me.txtFUEL8.Name = "txtFUEL8"
         Me.txtFUEL8.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL8.TabIndex = 20
@@ -9816,7 +10578,7 @@ Partial Class Main
         Me.Label166.Name = "Label166"
         Me.Label166.Size = New System.Drawing.Size(110, 20)
         Me.Label166.TabIndex = 21
-        Me.Label166.Text = "FUEL9"
+        Me.Label166.Text = "EXTRA FUEL"
         '
         'txtFUEL9
         '
@@ -9831,7 +10593,7 @@ Partial Class Main
         Me.Label165.Name = "Label165"
         Me.Label165.Size = New System.Drawing.Size(110, 20)
         Me.Label165.TabIndex = 23
-        Me.Label165.Text = "FUEL10"
+        Me.Label165.Text = "WIND (kt)"
         '
         'txtFUEL10
         '
@@ -9846,7 +10608,7 @@ Partial Class Main
         Me.Label164.Name = "Label164"
         Me.Label164.Size = New System.Drawing.Size(110, 20)
         Me.Label164.TabIndex = 25
-        Me.Label164.Text = "FUEL11"
+        Me.Label164.Text = "TAS (kt)"
         '
         'txtFUEL11
         '
@@ -9923,122 +10685,230 @@ Partial Class Main
         Me.GroupBox10.Enabled = False
         Me.GroupBox10.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(734, 179)
+        Me.GroupBox10.Size = New System.Drawing.Size(756, 179)
         Me.GroupBox10.TabIndex = 0
         Me.GroupBox10.Text = "A32X FUEL"
+        '
+        'Label1076
+        '
+        Me.Label1076.Location = New System.Drawing.Point(8, 23)
+        Me.Label1076.Name = "Label1076"
+        Me.Label1076.Size = New System.Drawing.Size(110, 20)
+        Me.Label1076.TabIndex = 0
+        Me.Label1076.Text = "CRUISE MACH"
         '
         'cbxFUELMACH
         '
         Me.cbxFUELMACH.Items.AddRange(New Object() {"0.4", "0.5", "0.6", "0.7", "0.72", "0.74"})
-        Me.cbxFUELMACH.Location = New System.Drawing.Point(8, 20)
+        Me.cbxFUELMACH.Location = New System.Drawing.Point(122, 20)
         Me.cbxFUELMACH.Name = "cbxFUELMACH"
         Me.cbxFUELMACH.Size = New System.Drawing.Size(140, 21)
-        Me.cbxFUELMACH.TabIndex = 0
+        Me.cbxFUELMACH.TabIndex = 1
+        '
+        'Label1119
+        '
+        Me.Label1119.Location = New System.Drawing.Point(270, 23)
+        Me.Label1119.Name = "Label1119"
+        Me.Label1119.Size = New System.Drawing.Size(110, 20)
+        Me.Label1119.TabIndex = 2
+        Me.Label1119.Text = "TRIP FUEL"
         '
         'txtFUEL1a
         '
-        Me.txtFUEL1a.Location = New System.Drawing.Point(156, 20)
+        Me.txtFUEL1a.Location = New System.Drawing.Point(384, 20)
         Me.txtFUEL1a.Name = "txtFUEL1a"
         Me.txtFUEL1a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL1a.TabIndex = 1
+        Me.txtFUEL1a.TabIndex = 3
+        '
+        'Label1120
+        '
+        Me.Label1120.Location = New System.Drawing.Point(8, 50)
+        Me.Label1120.Name = "Label1120"
+        Me.Label1120.Size = New System.Drawing.Size(110, 20)
+        Me.Label1120.TabIndex = 4
+        Me.Label1120.Text = "FL CORRECTION"
         '
         'txtFUEL2a
         '
-        Me.txtFUEL2a.Location = New System.Drawing.Point(8, 47)
+        Me.txtFUEL2a.Location = New System.Drawing.Point(122, 47)
         Me.txtFUEL2a.Name = "txtFUEL2a"
         Me.txtFUEL2a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL2a.TabIndex = 2
+        Me.txtFUEL2a.TabIndex = 5
+        '
+        'Label1121
+        '
+        Me.Label1121.Location = New System.Drawing.Point(240, 50)
+        Me.Label1121.Name = "Label1121"
+        Me.Label1121.Size = New System.Drawing.Size(110, 20)
+        Me.Label1121.TabIndex = 6
+        Me.Label1121.Text = "ZFW CORRECTION"
         '
         'txtFUEL3a
         '
-        Me.txtFUEL3a.Location = New System.Drawing.Point(126, 47)
+        Me.txtFUEL3a.Location = New System.Drawing.Point(354, 47)
         Me.txtFUEL3a.Name = "txtFUEL3a"
         Me.txtFUEL3a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL3a.TabIndex = 3
+        Me.txtFUEL3a.TabIndex = 7
+        '
+        'Label1122
+        '
+        Me.Label1122.Location = New System.Drawing.Point(8, 76)
+        Me.Label1122.Name = "Label1122"
+        Me.Label1122.Size = New System.Drawing.Size(110, 20)
+        Me.Label1122.TabIndex = 8
+        Me.Label1122.Text = "TAXI FUEL"
         '
         'txtFUEL4a
         '
-        Me.txtFUEL4a.Location = New System.Drawing.Point(8, 73)
+        Me.txtFUEL4a.Location = New System.Drawing.Point(122, 73)
         Me.txtFUEL4a.Name = "txtFUEL4a"
         Me.txtFUEL4a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL4a.TabIndex = 4
+        Me.txtFUEL4a.TabIndex = 9
+        '
+        'Label1123
+        '
+        Me.Label1123.Location = New System.Drawing.Point(240, 76)
+        Me.Label1123.Name = "Label1123"
+        Me.Label1123.Size = New System.Drawing.Size(110, 20)
+        Me.Label1123.TabIndex = 10
+        Me.Label1123.Text = "HOLD FUEL"
         '
         'txtFUEL5a
         '
-        Me.txtFUEL5a.Location = New System.Drawing.Point(126, 73)
+        Me.txtFUEL5a.Location = New System.Drawing.Point(354, 73)
         Me.txtFUEL5a.Name = "txtFUEL5a"
         Me.txtFUEL5a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL5a.TabIndex = 5
+        Me.txtFUEL5a.TabIndex = 11
+        '
+        'Label1124
+        '
+        Me.Label1124.Location = New System.Drawing.Point(8, 102)
+        Me.Label1124.Name = "Label1124"
+        Me.Label1124.Size = New System.Drawing.Size(110, 20)
+        Me.Label1124.TabIndex = 12
+        Me.Label1124.Text = "ALTN FUEL"
         '
         'txtFUEL6a
         '
-        Me.txtFUEL6a.Location = New System.Drawing.Point(8, 99)
+        Me.txtFUEL6a.Location = New System.Drawing.Point(122, 99)
         Me.txtFUEL6a.Name = "txtFUEL6a"
         Me.txtFUEL6a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL6a.TabIndex = 6
+        Me.txtFUEL6a.TabIndex = 13
+        '
+        'Label1125
+        '
+        Me.Label1125.Location = New System.Drawing.Point(240, 102)
+        Me.Label1125.Name = "Label1125"
+        Me.Label1125.Size = New System.Drawing.Size(118, 20)
+        Me.Label1125.TabIndex = 14
+        Me.Label1125.Text = "CONTINGENCY FUEL"
         '
         'txtFUEL7a
         '
-        Me.txtFUEL7a.Location = New System.Drawing.Point(126, 99)
+        Me.txtFUEL7a.Location = New System.Drawing.Point(362, 99)
         Me.txtFUEL7a.Name = "txtFUEL7a"
         Me.txtFUEL7a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL7a.TabIndex = 7
+        Me.txtFUEL7a.TabIndex = 15
+        '
+        'Label1126
+        '
+        Me.Label1126.Location = New System.Drawing.Point(8, 128)
+        Me.Label1126.Name = "Label1126"
+        Me.Label1126.Size = New System.Drawing.Size(110, 20)
+        Me.Label1126.TabIndex = 16
+        Me.Label1126.Text = "EXTRA FUEL"
         '
         'txtFUEL8a
         '
-        Me.txtFUEL8a.Location = New System.Drawing.Point(8, 125)
+        Me.txtFUEL8a.Location = New System.Drawing.Point(122, 125)
         Me.txtFUEL8a.Name = "txtFUEL8a"
         Me.txtFUEL8a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL8a.TabIndex = 8
+        Me.txtFUEL8a.TabIndex = 17
+        '
+        'Label1127
+        '
+        Me.Label1127.Location = New System.Drawing.Point(240, 128)
+        Me.Label1127.Name = "Label1127"
+        Me.Label1127.Size = New System.Drawing.Size(111, 20)
+        Me.Label1127.TabIndex = 18
+        Me.Label1127.Text = "WIND CORRECTION"
         '
         'txtFUEL9a
         '
-        Me.txtFUEL9a.Location = New System.Drawing.Point(126, 125)
+        Me.txtFUEL9a.Location = New System.Drawing.Point(355, 125)
         Me.txtFUEL9a.Name = "txtFUEL9a"
         Me.txtFUEL9a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL9a.TabIndex = 9
+        Me.txtFUEL9a.TabIndex = 19
+        '
+        'Label1118
+        '
+        Me.Label1118.Location = New System.Drawing.Point(8, 154)
+        Me.Label1118.Name = "Label1118"
+        Me.Label1118.Size = New System.Drawing.Size(110, 20)
+        Me.Label1118.TabIndex = 20
+        Me.Label1118.Text = "ISA CORRECTION"
         '
         'txtFUEL10a
         '
-        Me.txtFUEL10a.Location = New System.Drawing.Point(8, 151)
+        Me.txtFUEL10a.Location = New System.Drawing.Point(122, 151)
         Me.txtFUEL10a.Name = "txtFUEL10a"
         Me.txtFUEL10a.Size = New System.Drawing.Size(110, 20)
-        Me.txtFUEL10a.TabIndex = 10
+        Me.txtFUEL10a.TabIndex = 21
+        '
+        'Label1144
+        '
+        Me.Label1144.Location = New System.Drawing.Point(240, 154)
+        Me.Label1144.Name = "Label1144"
+        Me.Label1144.Size = New System.Drawing.Size(110, 20)
+        Me.Label1144.TabIndex = 22
+        Me.Label1144.Text = "SAT (C)"
         '
         'txtSAT
         '
-        Me.txtSAT.Location = New System.Drawing.Point(126, 151)
+        Me.txtSAT.Location = New System.Drawing.Point(354, 151)
         Me.txtSAT.Name = "txtSAT"
         Me.txtSAT.Size = New System.Drawing.Size(110, 20)
-        Me.txtSAT.TabIndex = 11
+        Me.txtSAT.TabIndex = 23
         '
         'Button41
         '
         Me.Button41.Location = New System.Drawing.Point(8, 177)
         Me.Button41.Name = "Button41"
         Me.Button41.Size = New System.Drawing.Size(150, 26)
-        Me.Button41.TabIndex = 12
+        Me.Button41.TabIndex = 24
         Me.Button41.Text = "CALCULATE"
         '
         'GroupBox19
         '
         Me.GroupBox19.Controls.Add(Me.cbxFUELMACH)
+        Me.GroupBox19.Controls.Add(Me.Label1076)
         Me.GroupBox19.Controls.Add(Me.txtFUEL1a)
+        Me.GroupBox19.Controls.Add(Me.Label1119)
         Me.GroupBox19.Controls.Add(Me.txtFUEL2a)
+        Me.GroupBox19.Controls.Add(Me.Label1120)
         Me.GroupBox19.Controls.Add(Me.txtFUEL3a)
+        Me.GroupBox19.Controls.Add(Me.Label1121)
         Me.GroupBox19.Controls.Add(Me.txtFUEL4a)
+        Me.GroupBox19.Controls.Add(Me.Label1122)
         Me.GroupBox19.Controls.Add(Me.txtFUEL5a)
+        Me.GroupBox19.Controls.Add(Me.Label1123)
         Me.GroupBox19.Controls.Add(Me.txtFUEL6a)
+        Me.GroupBox19.Controls.Add(Me.Label1124)
         Me.GroupBox19.Controls.Add(Me.txtFUEL7a)
+        Me.GroupBox19.Controls.Add(Me.Label1125)
         Me.GroupBox19.Controls.Add(Me.txtFUEL8a)
+        Me.GroupBox19.Controls.Add(Me.Label1126)
         Me.GroupBox19.Controls.Add(Me.txtFUEL9a)
+        Me.GroupBox19.Controls.Add(Me.Label1127)
         Me.GroupBox19.Controls.Add(Me.txtFUEL10a)
+        Me.GroupBox19.Controls.Add(Me.Label1118)
         Me.GroupBox19.Controls.Add(Me.txtSAT)
+        Me.GroupBox19.Controls.Add(Me.Label1144)
         Me.GroupBox19.Controls.Add(Me.Button41)
         Me.GroupBox19.Enabled = False
-        Me.GroupBox19.Location = New System.Drawing.Point(748, 6)
+        Me.GroupBox19.Location = New System.Drawing.Point(770, 6)
         Me.GroupBox19.Name = "GroupBox19"
-        Me.GroupBox19.Size = New System.Drawing.Size(274, 211)
+        Me.GroupBox19.Size = New System.Drawing.Size(502, 211)
         Me.GroupBox19.TabIndex = 1
         Me.GroupBox19.Text = "A32X WEIGHTS"
         '
@@ -10049,7 +10919,7 @@ Partial Class Main
         Me.TabPage2.AutoScroll = True
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(1208, 372)
+        Me.TabPage2.Size = New System.Drawing.Size(1324, 445)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "A32X PLANNER"
         '
@@ -10059,7 +10929,7 @@ Partial Class Main
         Me.Label176.Name = "Label176"
         Me.Label176.Size = New System.Drawing.Size(110, 20)
         Me.Label176.TabIndex = 0
-        Me.Label176.Text = "Combo Box 9"
+        Me.Label176.Text = "WIND H/T"
         '
         'ComboBox9
         '
@@ -10075,7 +10945,7 @@ Partial Class Main
         Me.Label168.Name = "Label168"
         Me.Label168.Size = New System.Drawing.Size(110, 20)
         Me.Label168.TabIndex = 2
-        Me.Label168.Text = "Combo Box 10"
+        Me.Label168.Text = "TAS (kt)"
         '
         'ComboBox10
         '
@@ -10091,7 +10961,7 @@ Partial Class Main
         Me.Label273.Name = "Label273"
         Me.Label273.Size = New System.Drawing.Size(110, 20)
         Me.Label273.TabIndex = 4
-        Me.Label273.Text = "Text Box 58"
+        Me.Label273.Text = "TAXI FUEL"
         '
         'TextBox58
         '
@@ -10106,7 +10976,7 @@ Partial Class Main
         Me.Label272.Name = "Label272"
         Me.Label272.Size = New System.Drawing.Size(110, 20)
         Me.Label272.TabIndex = 6
-        Me.Label272.Text = "Text Box 60"
+        Me.Label272.Text = "TRIP FUEL"
         '
         'TextBox60
         '
@@ -10117,286 +10987,294 @@ Partial Class Main
         '
         'Label271
         '
-        Me.Label271.Location = New System.Drawing.Point(6, 36)
+        Me.Label271.Location = New System.Drawing.Point(994, 9)
         Me.Label271.Name = "Label271"
         Me.Label271.Size = New System.Drawing.Size(110, 20)
         Me.Label271.TabIndex = 8
-        Me.Label271.Text = "Text Box 63"
+        Me.Label271.Text = "RESERVE FUEL"
         '
         'TextBox63
         '
-        Me.TextBox63.Location = New System.Drawing.Point(120, 33)
+        Me.TextBox63.Location = New System.Drawing.Point(1108, 6)
         Me.TextBox63.Name = "TextBox63"
         Me.TextBox63.Size = New System.Drawing.Size(110, 20)
         Me.TextBox63.TabIndex = 9
         '
         'Label270
         '
-        Me.Label270.Location = New System.Drawing.Point(238, 36)
+        Me.Label270.Location = New System.Drawing.Point(530, 35)
         Me.Label270.Name = "Label270"
         Me.Label270.Size = New System.Drawing.Size(110, 20)
         Me.Label270.TabIndex = 10
-        Me.Label270.Text = "Text Box 64"
+        Me.Label270.Text = "WIND (kt)"
         '
         'TextBox64
         '
-        Me.TextBox64.Location = New System.Drawing.Point(352, 33)
+        Me.TextBox64.Location = New System.Drawing.Point(644, 32)
         Me.TextBox64.Name = "TextBox64"
         Me.TextBox64.Size = New System.Drawing.Size(110, 20)
         Me.TextBox64.TabIndex = 11
         '
         'Label261
         '
-        Me.Label261.Location = New System.Drawing.Point(470, 36)
+        Me.Label261.Location = New System.Drawing.Point(762, 35)
         Me.Label261.Name = "Label261"
         Me.Label261.Size = New System.Drawing.Size(110, 20)
         Me.Label261.TabIndex = 12
-        Me.Label261.Text = "Text Box 65"
+        Me.Label261.Text = "TAXI (min)"
         '
         'TextBox65
         '
-        Me.TextBox65.Location = New System.Drawing.Point(584, 33)
+        Me.TextBox65.Location = New System.Drawing.Point(876, 32)
         Me.TextBox65.Name = "TextBox65"
         Me.TextBox65.Size = New System.Drawing.Size(110, 20)
         Me.TextBox65.TabIndex = 13
         '
         'Label263
         '
-        Me.Label263.Location = New System.Drawing.Point(702, 36)
+        Me.Label263.Location = New System.Drawing.Point(994, 35)
         Me.Label263.Name = "Label263"
         Me.Label263.Size = New System.Drawing.Size(110, 20)
         Me.Label263.TabIndex = 14
-        Me.Label263.Text = "Text Box 66"
+        Me.Label263.Text = "HOLD (min)"
         '
         'TextBox66
         '
-        Me.TextBox66.Location = New System.Drawing.Point(816, 33)
+        Me.TextBox66.Location = New System.Drawing.Point(1108, 32)
         Me.TextBox66.Name = "TextBox66"
         Me.TextBox66.Size = New System.Drawing.Size(110, 20)
         Me.TextBox66.TabIndex = 15
         '
         'Label264
         '
-        Me.Label264.Location = New System.Drawing.Point(934, 36)
+        Me.Label264.Location = New System.Drawing.Point(6, 36)
         Me.Label264.Name = "Label264"
         Me.Label264.Size = New System.Drawing.Size(110, 20)
         Me.Label264.TabIndex = 16
-        Me.Label264.Text = "Text Box 67"
+        Me.Label264.Text = "TRIP DIST (NM)"
         '
         'TextBox67
         '
-        Me.TextBox67.Location = New System.Drawing.Point(1048, 33)
+        Me.TextBox67.Location = New System.Drawing.Point(120, 33)
         Me.TextBox67.Name = "TextBox67"
         Me.TextBox67.Size = New System.Drawing.Size(110, 20)
         Me.TextBox67.TabIndex = 17
         '
         'Label265
         '
-        Me.Label265.Location = New System.Drawing.Point(6, 62)
+        Me.Label265.Location = New System.Drawing.Point(238, 36)
         Me.Label265.Name = "Label265"
-        Me.Label265.Size = New System.Drawing.Size(110, 20)
+        Me.Label265.Size = New System.Drawing.Size(125, 20)
         Me.Label265.TabIndex = 18
-        Me.Label265.Text = "Text Box 68"
+        Me.Label265.Text = "RESERVE DIST (NM)"
         '
         'TextBox68
         '
-        Me.TextBox68.Location = New System.Drawing.Point(120, 59)
+        Me.TextBox68.Location = New System.Drawing.Point(367, 33)
         Me.TextBox68.Name = "TextBox68"
         Me.TextBox68.Size = New System.Drawing.Size(110, 20)
         Me.TextBox68.TabIndex = 19
         '
         'Label266
         '
-        Me.Label266.Location = New System.Drawing.Point(238, 62)
+        Me.Label266.Location = New System.Drawing.Point(485, 61)
         Me.Label266.Name = "Label266"
-        Me.Label266.Size = New System.Drawing.Size(110, 20)
+        Me.Label266.Size = New System.Drawing.Size(125, 20)
         Me.Label266.TabIndex = 20
-        Me.Label266.Text = "Text Box 69"
+        Me.Label266.Text = "TAS FOR PLAN (kt)"
         '
         'TextBox69
         '
-        Me.TextBox69.Location = New System.Drawing.Point(352, 59)
+        Me.TextBox69.Location = New System.Drawing.Point(614, 58)
         Me.TextBox69.Name = "TextBox69"
         Me.TextBox69.Size = New System.Drawing.Size(110, 20)
         Me.TextBox69.TabIndex = 21
         '
         'Label267
         '
-        Me.Label267.Location = New System.Drawing.Point(470, 62)
+        Me.Label267.Location = New System.Drawing.Point(732, 61)
         Me.Label267.Name = "Label267"
         Me.Label267.Size = New System.Drawing.Size(110, 20)
         Me.Label267.TabIndex = 22
-        Me.Label267.Text = "Text Box 70"
+        Me.Label267.Text = "BURN (per h)"
         '
         'TextBox70
         '
-        Me.TextBox70.Location = New System.Drawing.Point(584, 59)
+        Me.TextBox70.Location = New System.Drawing.Point(846, 58)
         Me.TextBox70.Name = "TextBox70"
         Me.TextBox70.Size = New System.Drawing.Size(110, 20)
         Me.TextBox70.TabIndex = 23
         '
         'Label268
         '
-        Me.Label268.Location = New System.Drawing.Point(702, 62)
+        Me.Label268.Location = New System.Drawing.Point(964, 61)
         Me.Label268.Name = "Label268"
         Me.Label268.Size = New System.Drawing.Size(110, 20)
         Me.Label268.TabIndex = 24
-        Me.Label268.Text = "Text Box 71"
+        Me.Label268.Text = "POWER %"
         '
         'TextBox71
         '
-        Me.TextBox71.Location = New System.Drawing.Point(816, 59)
+        Me.TextBox71.Location = New System.Drawing.Point(1078, 58)
         Me.TextBox71.Name = "TextBox71"
         Me.TextBox71.Size = New System.Drawing.Size(110, 20)
         Me.TextBox71.TabIndex = 25
         '
         'Label269
         '
-        Me.Label269.Location = New System.Drawing.Point(934, 62)
+        Me.Label269.Location = New System.Drawing.Point(6, 62)
         Me.Label269.Name = "Label269"
         Me.Label269.Size = New System.Drawing.Size(110, 20)
         Me.Label269.TabIndex = 26
-        Me.Label269.Text = "Text Box 72"
+        Me.Label269.Text = "GROUND SPEED"
         '
         'TextBox72
         '
-        Me.TextBox72.Location = New System.Drawing.Point(1048, 59)
+        Me.TextBox72.Location = New System.Drawing.Point(120, 59)
         Me.TextBox72.Name = "TextBox72"
         Me.TextBox72.Size = New System.Drawing.Size(110, 20)
         Me.TextBox72.TabIndex = 27
         '
         'Label279
         '
-        Me.Label279.Location = New System.Drawing.Point(6, 88)
+        Me.Label279.Location = New System.Drawing.Point(238, 62)
         Me.Label279.Name = "Label279"
         Me.Label279.Size = New System.Drawing.Size(110, 20)
         Me.Label279.TabIndex = 28
-        Me.Label279.Text = "Text Box 73"
+        Me.Label279.Text = "HOLD FUEL"
         '
         'TextBox73
         '
-        Me.TextBox73.Location = New System.Drawing.Point(120, 85)
+        Me.TextBox73.Location = New System.Drawing.Point(352, 59)
         Me.TextBox73.Name = "TextBox73"
         Me.TextBox73.Size = New System.Drawing.Size(110, 20)
         Me.TextBox73.TabIndex = 29
         '
         'Label278
         '
-        Me.Label278.Location = New System.Drawing.Point(238, 88)
+        Me.Label278.Location = New System.Drawing.Point(470, 87)
         Me.Label278.Name = "Label278"
         Me.Label278.Size = New System.Drawing.Size(110, 20)
         Me.Label278.TabIndex = 30
-        Me.Label278.Text = "Text Box 74"
+        Me.Label278.Text = "FUEL FLOW /h"
         '
         'TextBox74
         '
-        Me.TextBox74.Location = New System.Drawing.Point(352, 85)
+        Me.TextBox74.Location = New System.Drawing.Point(584, 84)
         Me.TextBox74.Name = "TextBox74"
         Me.TextBox74.Size = New System.Drawing.Size(110, 20)
         Me.TextBox74.TabIndex = 31
         '
         'Label277
         '
-        Me.Label277.Location = New System.Drawing.Point(470, 88)
+        Me.Label277.Location = New System.Drawing.Point(702, 87)
         Me.Label277.Name = "Label277"
-        Me.Label277.Size = New System.Drawing.Size(110, 20)
+        Me.Label277.Size = New System.Drawing.Size(118, 20)
         Me.Label277.TabIndex = 32
-        Me.Label277.Text = "Text Box 75"
+        Me.Label277.Text = "MAX TAXI WT (lb)"
         '
         'TextBox75
         '
-        Me.TextBox75.Location = New System.Drawing.Point(584, 85)
+        Me.TextBox75.Location = New System.Drawing.Point(824, 84)
         Me.TextBox75.Name = "TextBox75"
         Me.TextBox75.Size = New System.Drawing.Size(110, 20)
         Me.TextBox75.TabIndex = 33
         '
         'Label280
         '
-        Me.Label280.Location = New System.Drawing.Point(702, 88)
+        Me.Label280.Location = New System.Drawing.Point(942, 87)
         Me.Label280.Name = "Label280"
         Me.Label280.Size = New System.Drawing.Size(110, 20)
         Me.Label280.TabIndex = 34
-        Me.Label280.Text = "Text Box 76"
+        Me.Label280.Text = "MTOW (lb)"
         '
         'TextBox76
         '
-        Me.TextBox76.Location = New System.Drawing.Point(816, 85)
+        Me.TextBox76.Location = New System.Drawing.Point(1056, 84)
         Me.TextBox76.Name = "TextBox76"
         Me.TextBox76.Size = New System.Drawing.Size(110, 20)
         Me.TextBox76.TabIndex = 35
         '
+        'Label1030
+        '
+        Me.Label1030.Location = New System.Drawing.Point(6, 88)
+        Me.Label1030.Name = "Label1030"
+        Me.Label1030.Size = New System.Drawing.Size(110, 20)
+        Me.Label1030.TabIndex = 36
+        Me.Label1030.Text = "MLW (lb)"
+        '
         'TextBox77
         '
-        Me.TextBox77.Location = New System.Drawing.Point(934, 85)
+        Me.TextBox77.Location = New System.Drawing.Point(120, 85)
         Me.TextBox77.Name = "TextBox77"
         Me.TextBox77.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox77.TabIndex = 36
+        Me.TextBox77.TabIndex = 37
         '
         'Button147
         '
-        Me.Button147.Location = New System.Drawing.Point(6, 111)
+        Me.Button147.Location = New System.Drawing.Point(238, 85)
         Me.Button147.Name = "Button147"
         Me.Button147.Size = New System.Drawing.Size(150, 26)
-        Me.Button147.TabIndex = 37
+        Me.Button147.TabIndex = 38
         Me.Button147.Text = "PLAN"
         '
         'Label262
         '
-        Me.Label262.Location = New System.Drawing.Point(164, 111)
+        Me.Label262.Location = New System.Drawing.Point(396, 110)
         Me.Label262.Name = "Label262"
         Me.Label262.Size = New System.Drawing.Size(150, 20)
-        Me.Label262.TabIndex = 38
+        Me.Label262.TabIndex = 39
         Me.Label262.Text = "---"
         '
         'lblTaxiW
         '
-        Me.lblTaxiW.Location = New System.Drawing.Point(322, 111)
+        Me.lblTaxiW.Location = New System.Drawing.Point(554, 110)
         Me.lblTaxiW.Name = "lblTaxiW"
         Me.lblTaxiW.Size = New System.Drawing.Size(150, 20)
-        Me.lblTaxiW.TabIndex = 39
+        Me.lblTaxiW.TabIndex = 40
         Me.lblTaxiW.Text = "---"
         '
         'TAXIW
         '
         Me.TAXIW.Visible = False
-        Me.TAXIW.Location = New System.Drawing.Point(480, 111)
+        Me.TAXIW.Location = New System.Drawing.Point(712, 110)
         Me.TAXIW.Name = "TAXIW"
         Me.TAXIW.Size = New System.Drawing.Size(150, 20)
-        Me.TAXIW.TabIndex = 40
+        Me.TAXIW.TabIndex = 41
         Me.TAXIW.Text = "---"
         '
         'lblTOW
         '
-        Me.lblTOW.Location = New System.Drawing.Point(638, 111)
+        Me.lblTOW.Location = New System.Drawing.Point(870, 110)
         Me.lblTOW.Name = "lblTOW"
         Me.lblTOW.Size = New System.Drawing.Size(150, 20)
-        Me.lblTOW.TabIndex = 41
+        Me.lblTOW.TabIndex = 42
         Me.lblTOW.Text = "---"
         '
         'TOW
         '
         Me.TOW.Visible = False
-        Me.TOW.Location = New System.Drawing.Point(796, 111)
+        Me.TOW.Location = New System.Drawing.Point(1028, 110)
         Me.TOW.Name = "TOW"
         Me.TOW.Size = New System.Drawing.Size(150, 20)
-        Me.TOW.TabIndex = 42
+        Me.TOW.TabIndex = 43
         Me.TOW.Text = "---"
         '
         'lblLW
         '
-        Me.lblLW.Location = New System.Drawing.Point(954, 111)
+        Me.lblLW.Location = New System.Drawing.Point(6, 111)
         Me.lblLW.Name = "lblLW"
         Me.lblLW.Size = New System.Drawing.Size(150, 20)
-        Me.lblLW.TabIndex = 43
+        Me.lblLW.TabIndex = 44
         Me.lblLW.Text = "---"
         '
         'LW
         '
         Me.LW.Visible = False
-        Me.LW.Location = New System.Drawing.Point(6, 143)
+        Me.LW.Location = New System.Drawing.Point(164, 117)
         Me.LW.Name = "LW"
         Me.LW.Size = New System.Drawing.Size(150, 20)
-        Me.LW.TabIndex = 44
+        Me.LW.TabIndex = 45
         Me.LW.Text = "---"
         '
         'Label70
@@ -10421,7 +11299,7 @@ Partial Class Main
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(110, 20)
         Me.Label95.TabIndex = 2
-        Me.Label95.Text = "CG"
+        Me.Label95.Text = "CG % MAC"
         '
         'txtCG
         '
@@ -10436,10 +11314,10 @@ Partial Class Main
         Me.GroupBox8.Controls.Add(Me.Label70)
         Me.GroupBox8.Controls.Add(Me.txtCG)
         Me.GroupBox8.Controls.Add(Me.Label95)
-        Me.GroupBox8.Location = New System.Drawing.Point(164, 143)
+        Me.GroupBox8.Location = New System.Drawing.Point(322, 136)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(280, 74)
-        Me.GroupBox8.TabIndex = 45
+        Me.GroupBox8.TabIndex = 46
         Me.GroupBox8.Text = "ZFW / CG"
         '
         'rd600
@@ -10468,141 +11346,253 @@ Partial Class Main
         '
         'rd900
         '
-        Me.rd900.Location = New System.Drawing.Point(8, 46)
+        Me.rd900.Location = New System.Drawing.Point(602, 20)
         Me.rd900.Name = "rd900"
         Me.rd900.Size = New System.Drawing.Size(190, 20)
         Me.rd900.TabIndex = 3
         Me.rd900.Text = "ATR 900"
         '
+        'Label1003
+        '
+        Me.Label1003.Location = New System.Drawing.Point(8, 49)
+        Me.Label1003.Name = "Label1003"
+        Me.Label1003.Size = New System.Drawing.Size(110, 20)
+        Me.Label1003.TabIndex = 4
+        Me.Label1003.Text = "WIND H/T"
+        '
         'ComboBox3
         '
         Me.ComboBox3.Items.AddRange(New Object() {"H", "T"})
-        Me.ComboBox3.Location = New System.Drawing.Point(206, 46)
+        Me.ComboBox3.Location = New System.Drawing.Point(122, 46)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox3.TabIndex = 4
+        Me.ComboBox3.TabIndex = 5
+        '
+        'Label1104
+        '
+        Me.Label1104.Location = New System.Drawing.Point(270, 49)
+        Me.Label1104.Name = "Label1104"
+        Me.Label1104.Size = New System.Drawing.Size(110, 20)
+        Me.Label1104.TabIndex = 6
+        Me.Label1104.Text = "TRIP FUEL"
         '
         'txtBASEFuel
         '
-        Me.txtBASEFuel.Location = New System.Drawing.Point(354, 46)
+        Me.txtBASEFuel.Location = New System.Drawing.Point(384, 46)
         Me.txtBASEFuel.Name = "txtBASEFuel"
         Me.txtBASEFuel.Size = New System.Drawing.Size(110, 20)
-        Me.txtBASEFuel.TabIndex = 5
+        Me.txtBASEFuel.TabIndex = 7
+        '
+        'Label1007
+        '
+        Me.Label1007.Location = New System.Drawing.Point(502, 49)
+        Me.Label1007.Name = "Label1007"
+        Me.Label1007.Size = New System.Drawing.Size(110, 20)
+        Me.Label1007.TabIndex = 8
+        Me.Label1007.Text = "WIND FACTOR"
         '
         'TextBox32
         '
-        Me.TextBox32.Location = New System.Drawing.Point(472, 46)
+        Me.TextBox32.Location = New System.Drawing.Point(616, 46)
         Me.TextBox32.Name = "TextBox32"
         Me.TextBox32.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox32.TabIndex = 6
+        Me.TextBox32.TabIndex = 9
+        '
+        'Label1008
+        '
+        Me.Label1008.Location = New System.Drawing.Point(8, 76)
+        Me.Label1008.Name = "Label1008"
+        Me.Label1008.Size = New System.Drawing.Size(110, 20)
+        Me.Label1008.TabIndex = 10
+        Me.Label1008.Text = "WIND DIST (NM)"
         '
         'TextBox34
         '
-        Me.TextBox34.Location = New System.Drawing.Point(8, 73)
+        Me.TextBox34.Location = New System.Drawing.Point(122, 73)
         Me.TextBox34.Name = "TextBox34"
         Me.TextBox34.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox34.TabIndex = 7
+        Me.TextBox34.TabIndex = 11
+        '
+        'Label1010
+        '
+        Me.Label1010.Location = New System.Drawing.Point(240, 76)
+        Me.Label1010.Name = "Label1010"
+        Me.Label1010.Size = New System.Drawing.Size(110, 20)
+        Me.Label1010.TabIndex = 12
+        Me.Label1010.Text = "TAXI FUEL"
         '
         'TextBox37
         '
-        Me.TextBox37.Location = New System.Drawing.Point(126, 73)
+        Me.TextBox37.Location = New System.Drawing.Point(354, 73)
         Me.TextBox37.Name = "TextBox37"
         Me.TextBox37.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox37.TabIndex = 8
+        Me.TextBox37.TabIndex = 13
+        '
+        'Label1013
+        '
+        Me.Label1013.Location = New System.Drawing.Point(472, 76)
+        Me.Label1013.Name = "Label1013"
+        Me.Label1013.Size = New System.Drawing.Size(110, 20)
+        Me.Label1013.TabIndex = 14
+        Me.Label1013.Text = "HOLD FUEL"
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(244, 73)
+        Me.TextBox41.Location = New System.Drawing.Point(586, 73)
         Me.TextBox41.Name = "TextBox41"
         Me.TextBox41.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox41.TabIndex = 9
+        Me.TextBox41.TabIndex = 15
+        '
+        'Label1020
+        '
+        Me.Label1020.Location = New System.Drawing.Point(8, 102)
+        Me.Label1020.Name = "Label1020"
+        Me.Label1020.Size = New System.Drawing.Size(110, 20)
+        Me.Label1020.TabIndex = 16
+        Me.Label1020.Text = "ALTN FUEL"
         '
         'TextBox48
         '
-        Me.TextBox48.Location = New System.Drawing.Point(362, 73)
+        Me.TextBox48.Location = New System.Drawing.Point(122, 99)
         Me.TextBox48.Name = "TextBox48"
         Me.TextBox48.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox48.TabIndex = 10
+        Me.TextBox48.TabIndex = 17
+        '
+        'Label1023
+        '
+        Me.Label1023.Location = New System.Drawing.Point(240, 102)
+        Me.Label1023.Name = "Label1023"
+        Me.Label1023.Size = New System.Drawing.Size(110, 20)
+        Me.Label1023.TabIndex = 18
+        Me.Label1023.Text = "WIND (kt)"
         '
         'TextBox53
         '
-        Me.TextBox53.Location = New System.Drawing.Point(480, 73)
+        Me.TextBox53.Location = New System.Drawing.Point(354, 99)
         Me.TextBox53.Name = "TextBox53"
         Me.TextBox53.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox53.TabIndex = 11
+        Me.TextBox53.TabIndex = 19
+        '
+        'Label1024
+        '
+        Me.Label1024.Location = New System.Drawing.Point(472, 102)
+        Me.Label1024.Name = "Label1024"
+        Me.Label1024.Size = New System.Drawing.Size(110, 20)
+        Me.Label1024.TabIndex = 20
+        Me.Label1024.Text = "EXTRA FUEL"
         '
         'TextBox54
         '
-        Me.TextBox54.Location = New System.Drawing.Point(8, 99)
+        Me.TextBox54.Location = New System.Drawing.Point(586, 99)
         Me.TextBox54.Name = "TextBox54"
         Me.TextBox54.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox54.TabIndex = 12
+        Me.TextBox54.TabIndex = 21
+        '
+        'Label1025
+        '
+        Me.Label1025.Location = New System.Drawing.Point(8, 128)
+        Me.Label1025.Name = "Label1025"
+        Me.Label1025.Size = New System.Drawing.Size(110, 20)
+        Me.Label1025.TabIndex = 22
+        Me.Label1025.Text = "HOLD (min)"
         '
         'TextBox56
         '
-        Me.TextBox56.Location = New System.Drawing.Point(126, 99)
+        Me.TextBox56.Location = New System.Drawing.Point(122, 125)
         Me.TextBox56.Name = "TextBox56"
         Me.TextBox56.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox56.TabIndex = 13
+        Me.TextBox56.TabIndex = 23
+        '
+        'Label1026
+        '
+        Me.Label1026.Location = New System.Drawing.Point(240, 128)
+        Me.Label1026.Name = "Label1026"
+        Me.Label1026.Size = New System.Drawing.Size(110, 20)
+        Me.Label1026.TabIndex = 24
+        Me.Label1026.Text = "ALTN DIST (NM)"
         '
         'TextBox57
         '
-        Me.TextBox57.Location = New System.Drawing.Point(244, 99)
+        Me.TextBox57.Location = New System.Drawing.Point(354, 125)
         Me.TextBox57.Name = "TextBox57"
         Me.TextBox57.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox57.TabIndex = 14
+        Me.TextBox57.TabIndex = 25
+        '
+        'Label1027
+        '
+        Me.Label1027.Location = New System.Drawing.Point(472, 128)
+        Me.Label1027.Name = "Label1027"
+        Me.Label1027.Size = New System.Drawing.Size(110, 20)
+        Me.Label1027.TabIndex = 26
+        Me.Label1027.Text = "TAXI (min)"
         '
         'TextBox59
         '
-        Me.TextBox59.Location = New System.Drawing.Point(362, 99)
+        Me.TextBox59.Location = New System.Drawing.Point(586, 125)
         Me.TextBox59.Name = "TextBox59"
         Me.TextBox59.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox59.TabIndex = 15
+        Me.TextBox59.TabIndex = 27
+        '
+        'Label1028
+        '
+        Me.Label1028.Location = New System.Drawing.Point(8, 154)
+        Me.Label1028.Name = "Label1028"
+        Me.Label1028.Size = New System.Drawing.Size(110, 20)
+        Me.Label1028.TabIndex = 28
+        Me.Label1028.Text = "FLIGHT LEVEL"
         '
         'TextBox61
         '
-        Me.TextBox61.Location = New System.Drawing.Point(480, 99)
+        Me.TextBox61.Location = New System.Drawing.Point(122, 151)
         Me.TextBox61.Name = "TextBox61"
         Me.TextBox61.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox61.TabIndex = 16
+        Me.TextBox61.TabIndex = 29
+        '
+        'Label1029
+        '
+        Me.Label1029.Location = New System.Drawing.Point(240, 154)
+        Me.Label1029.Name = "Label1029"
+        Me.Label1029.Size = New System.Drawing.Size(110, 20)
+        Me.Label1029.TabIndex = 30
+        Me.Label1029.Text = "TRIP DIST (NM)"
         '
         'TextBox62
         '
-        Me.TextBox62.Location = New System.Drawing.Point(8, 125)
+        Me.TextBox62.Location = New System.Drawing.Point(354, 151)
         Me.TextBox62.Name = "TextBox62"
         Me.TextBox62.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox62.TabIndex = 17
+        Me.TextBox62.TabIndex = 31
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(126, 125)
+        Me.Label88.Location = New System.Drawing.Point(472, 151)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(150, 20)
-        Me.Label88.TabIndex = 18
+        Me.Label88.TabIndex = 32
         Me.Label88.Text = "---"
         '
         'Button91
         '
-        Me.Button91.Location = New System.Drawing.Point(284, 125)
+        Me.Button91.Location = New System.Drawing.Point(630, 151)
         Me.Button91.Name = "Button91"
         Me.Button91.Size = New System.Drawing.Size(150, 26)
-        Me.Button91.TabIndex = 19
+        Me.Button91.TabIndex = 33
         Me.Button91.Text = "PLAN FUEL"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(442, 125)
+        Me.Label186.Location = New System.Drawing.Point(8, 183)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(150, 20)
-        Me.Label186.TabIndex = 20
+        Me.Label186.TabIndex = 34
         Me.Label186.Text = "---"
         '
         'Button92
         '
-        Me.Button92.Location = New System.Drawing.Point(8, 157)
+        Me.Button92.Location = New System.Drawing.Point(166, 183)
         Me.Button92.Name = "Button92"
         Me.Button92.Size = New System.Drawing.Size(150, 26)
-        Me.Button92.TabIndex = 21
+        Me.Button92.TabIndex = 35
         Me.Button92.Text = "LOAD PLANNED FUEL"
         '
         'GroupBox30
@@ -10612,44 +11602,58 @@ Partial Class Main
         Me.GroupBox30.Controls.Add(Me.rd800)
         Me.GroupBox30.Controls.Add(Me.rd900)
         Me.GroupBox30.Controls.Add(Me.ComboBox3)
+        Me.GroupBox30.Controls.Add(Me.Label1003)
         Me.GroupBox30.Controls.Add(Me.txtBASEFuel)
+        Me.GroupBox30.Controls.Add(Me.Label1104)
         Me.GroupBox30.Controls.Add(Me.TextBox32)
+        Me.GroupBox30.Controls.Add(Me.Label1007)
         Me.GroupBox30.Controls.Add(Me.TextBox34)
+        Me.GroupBox30.Controls.Add(Me.Label1008)
         Me.GroupBox30.Controls.Add(Me.TextBox37)
+        Me.GroupBox30.Controls.Add(Me.Label1010)
         Me.GroupBox30.Controls.Add(Me.TextBox41)
+        Me.GroupBox30.Controls.Add(Me.Label1013)
         Me.GroupBox30.Controls.Add(Me.TextBox48)
+        Me.GroupBox30.Controls.Add(Me.Label1020)
         Me.GroupBox30.Controls.Add(Me.TextBox53)
+        Me.GroupBox30.Controls.Add(Me.Label1023)
         Me.GroupBox30.Controls.Add(Me.TextBox54)
+        Me.GroupBox30.Controls.Add(Me.Label1024)
         Me.GroupBox30.Controls.Add(Me.TextBox56)
+        Me.GroupBox30.Controls.Add(Me.Label1025)
         Me.GroupBox30.Controls.Add(Me.TextBox57)
+        Me.GroupBox30.Controls.Add(Me.Label1026)
         Me.GroupBox30.Controls.Add(Me.TextBox59)
+        Me.GroupBox30.Controls.Add(Me.Label1027)
         Me.GroupBox30.Controls.Add(Me.TextBox61)
+        Me.GroupBox30.Controls.Add(Me.Label1028)
         Me.GroupBox30.Controls.Add(Me.TextBox62)
+        Me.GroupBox30.Controls.Add(Me.Label1029)
         Me.GroupBox30.Controls.Add(Me.Label88)
         Me.GroupBox30.Controls.Add(Me.Button91)
         Me.GroupBox30.Controls.Add(Me.Label186)
         Me.GroupBox30.Controls.Add(Me.Button92)
         Me.GroupBox30.Enabled = False
-        Me.GroupBox30.Location = New System.Drawing.Point(452, 143)
+        Me.GroupBox30.Location = New System.Drawing.Point(6, 216)
         Me.GroupBox30.Name = "GroupBox30"
-        Me.GroupBox30.Size = New System.Drawing.Size(602, 191)
-        Me.GroupBox30.TabIndex = 46
+        Me.GroupBox30.Size = New System.Drawing.Size(800, 217)
+        Me.GroupBox30.TabIndex = 47
         Me.GroupBox30.Text = "TURBOPROP PLANNER"
         '
         'Label178
         '
-        Me.Label178.Location = New System.Drawing.Point(6, 340)
+        Me.Label178.Location = New System.Drawing.Point(814, 136)
         Me.Label178.Name = "Label178"
         Me.Label178.Size = New System.Drawing.Size(150, 20)
-        Me.Label178.TabIndex = 47
+        Me.Label178.TabIndex = 48
         Me.Label178.Text = "---"
         '
         'Label177
         '
-        Me.Label177.Location = New System.Drawing.Point(164, 340)
+        Me.Label177.Location = New System.Drawing.Point(972, 136)
         Me.Label177.Name = "Label177"
         Me.Label177.Size = New System.Drawing.Size(150, 20)
-        Me.Label177.TabIndex = 48
+        Me.Label177.TabIndex = 49
         Me.Label177.Text = "---"
         '
         'TabPage10
@@ -10691,6 +11695,7 @@ Partial Class Main
         Me.TabPage10.Controls.Add(Me.TextBox76)
         Me.TabPage10.Controls.Add(Me.Label280)
         Me.TabPage10.Controls.Add(Me.TextBox77)
+        Me.TabPage10.Controls.Add(Me.Label1030)
         Me.TabPage10.Controls.Add(Me.Button147)
         Me.TabPage10.Controls.Add(Me.Label262)
         Me.TabPage10.Controls.Add(Me.lblTaxiW)
@@ -10706,7 +11711,7 @@ Partial Class Main
         Me.TabPage10.AutoScroll = True
         Me.TabPage10.Location = New System.Drawing.Point(4, 22)
         Me.TabPage10.Name = "TabPage10"
-        Me.TabPage10.Size = New System.Drawing.Size(1208, 372)
+        Me.TabPage10.Size = New System.Drawing.Size(1324, 445)
         Me.TabPage10.TabIndex = 2
         Me.TabPage10.Text = "FUEL PLAN"
         '
@@ -10780,7 +11785,7 @@ Partial Class Main
         Me.lblSTN20.Name = "lblSTN20"
         Me.lblSTN20.Size = New System.Drawing.Size(110, 20)
         Me.lblSTN20.TabIndex = 8
-        Me.lblSTN20.Text = "STNwt SET1"
+        Me.lblSTN20.Text = "STN 1 SET WT"
         '
         'lblSTNwtSET1
         '
@@ -10795,7 +11800,7 @@ Partial Class Main
         Me.lblSTN19.Name = "lblSTN19"
         Me.lblSTN19.Size = New System.Drawing.Size(110, 20)
         Me.lblSTN19.TabIndex = 10
-        Me.lblSTN19.Text = "arm 1"
+        Me.lblSTN19.Text = "STN 1 ARM"
         '
         'arm1
         '
@@ -10804,393 +11809,737 @@ Partial Class Main
         Me.arm1.Size = New System.Drawing.Size(110, 20)
         Me.arm1.TabIndex = 11
         '
+        'Label1094
+        '
+        Me.Label1094.Location = New System.Drawing.Point(470, 35)
+        Me.Label1094.Name = "Label1094"
+        Me.Label1094.Size = New System.Drawing.Size(110, 20)
+        Me.Label1094.TabIndex = 12
+        Me.Label1094.Text = "STN 1 MOMENT"
+        '
         'mom1
         '
-        Me.mom1.Location = New System.Drawing.Point(470, 32)
+        Me.mom1.Location = New System.Drawing.Point(584, 32)
         Me.mom1.Name = "mom1"
         Me.mom1.Size = New System.Drawing.Size(110, 20)
-        Me.mom1.TabIndex = 12
+        Me.mom1.TabIndex = 13
         '
         'Button169
         '
-        Me.Button169.Location = New System.Drawing.Point(588, 32)
+        Me.Button169.Location = New System.Drawing.Point(1094, 6)
         Me.Button169.Name = "Button169"
         Me.Button169.Size = New System.Drawing.Size(150, 26)
-        Me.Button169.TabIndex = 13
+        Me.Button169.TabIndex = 14
         Me.Button169.Text = "SET PAYLOAD"
         '
         'Button170
         '
-        Me.Button170.Location = New System.Drawing.Point(746, 32)
+        Me.Button170.Location = New System.Drawing.Point(702, 32)
         Me.Button170.Name = "Button170"
         Me.Button170.Size = New System.Drawing.Size(150, 26)
-        Me.Button170.TabIndex = 14
+        Me.Button170.TabIndex = 15
         Me.Button170.Text = "CALC CG"
         '
         'emptyWT
         '
-        Me.emptyWT.Location = New System.Drawing.Point(904, 32)
+        Me.emptyWT.Location = New System.Drawing.Point(860, 32)
         Me.emptyWT.Name = "emptyWT"
         Me.emptyWT.Size = New System.Drawing.Size(150, 20)
-        Me.emptyWT.TabIndex = 15
+        Me.emptyWT.TabIndex = 16
         Me.emptyWT.Text = "---"
+        '
+        'Label1056
+        '
+        Me.Label1056.Location = New System.Drawing.Point(1018, 41)
+        Me.Label1056.Name = "Label1056"
+        Me.Label1056.Size = New System.Drawing.Size(110, 20)
+        Me.Label1056.TabIndex = 17
+        Me.Label1056.Text = "EMPTY ARM"
         '
         'armEmpty
         '
-        Me.armEmpty.Location = New System.Drawing.Point(1062, 32)
+        Me.armEmpty.Location = New System.Drawing.Point(1132, 38)
         Me.armEmpty.Name = "armEmpty"
         Me.armEmpty.Size = New System.Drawing.Size(110, 20)
-        Me.armEmpty.TabIndex = 16
+        Me.armEmpty.TabIndex = 18
+        '
+        'Label1099
+        '
+        Me.Label1099.Location = New System.Drawing.Point(6, 61)
+        Me.Label1099.Name = "Label1099"
+        Me.Label1099.Size = New System.Drawing.Size(110, 20)
+        Me.Label1099.TabIndex = 19
+        Me.Label1099.Text = "EMPTY MOMENT"
         '
         'momEmpty
         '
-        Me.momEmpty.Location = New System.Drawing.Point(6, 64)
+        Me.momEmpty.Location = New System.Drawing.Point(120, 58)
         Me.momEmpty.Name = "momEmpty"
         Me.momEmpty.Size = New System.Drawing.Size(110, 20)
-        Me.momEmpty.TabIndex = 17
+        Me.momEmpty.TabIndex = 20
         '
         'FuelWT
         '
-        Me.FuelWT.Location = New System.Drawing.Point(124, 64)
+        Me.FuelWT.Location = New System.Drawing.Point(238, 58)
         Me.FuelWT.Name = "FuelWT"
         Me.FuelWT.Size = New System.Drawing.Size(150, 20)
-        Me.FuelWT.TabIndex = 18
+        Me.FuelWT.TabIndex = 21
         Me.FuelWT.Text = "---"
+        '
+        'Label1057
+        '
+        Me.Label1057.Location = New System.Drawing.Point(396, 61)
+        Me.Label1057.Name = "Label1057"
+        Me.Label1057.Size = New System.Drawing.Size(110, 20)
+        Me.Label1057.TabIndex = 22
+        Me.Label1057.Text = "FUEL ARM"
         '
         'armFuel
         '
-        Me.armFuel.Location = New System.Drawing.Point(282, 64)
+        Me.armFuel.Location = New System.Drawing.Point(510, 58)
         Me.armFuel.Name = "armFuel"
         Me.armFuel.Size = New System.Drawing.Size(110, 20)
-        Me.armFuel.TabIndex = 19
+        Me.armFuel.TabIndex = 23
+        '
+        'Label1100
+        '
+        Me.Label1100.Location = New System.Drawing.Point(628, 67)
+        Me.Label1100.Name = "Label1100"
+        Me.Label1100.Size = New System.Drawing.Size(110, 20)
+        Me.Label1100.TabIndex = 24
+        Me.Label1100.Text = "FUEL MOMENT"
         '
         'momFuel
         '
-        Me.momFuel.Location = New System.Drawing.Point(400, 64)
+        Me.momFuel.Location = New System.Drawing.Point(742, 64)
         Me.momFuel.Name = "momFuel"
         Me.momFuel.Size = New System.Drawing.Size(110, 20)
-        Me.momFuel.TabIndex = 20
+        Me.momFuel.TabIndex = 25
         '
         'Label308
         '
-        Me.Label308.Location = New System.Drawing.Point(518, 64)
+        Me.Label308.Location = New System.Drawing.Point(860, 58)
         Me.Label308.Name = "Label308"
         Me.Label308.Size = New System.Drawing.Size(150, 20)
-        Me.Label308.TabIndex = 21
+        Me.Label308.TabIndex = 26
         Me.Label308.Text = "---"
+        '
+        'Label1085
+        '
+        Me.Label1085.Location = New System.Drawing.Point(1018, 67)
+        Me.Label1085.Name = "Label1085"
+        Me.Label1085.Size = New System.Drawing.Size(110, 20)
+        Me.Label1085.TabIndex = 27
+        Me.Label1085.Text = "STN 18 SET WT"
         '
         'lblSTNwtSET18
         '
-        Me.lblSTNwtSET18.Location = New System.Drawing.Point(676, 64)
+        Me.lblSTNwtSET18.Location = New System.Drawing.Point(1132, 64)
         Me.lblSTNwtSET18.Name = "lblSTNwtSET18"
         Me.lblSTNwtSET18.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET18.TabIndex = 22
+        Me.lblSTNwtSET18.TabIndex = 28
+        '
+        'Label1084
+        '
+        Me.Label1084.Location = New System.Drawing.Point(6, 87)
+        Me.Label1084.Name = "Label1084"
+        Me.Label1084.Size = New System.Drawing.Size(110, 20)
+        Me.Label1084.TabIndex = 29
+        Me.Label1084.Text = "STN 17 SET WT"
         '
         'lblSTNwtSET17
         '
-        Me.lblSTNwtSET17.Location = New System.Drawing.Point(794, 64)
+        Me.lblSTNwtSET17.Location = New System.Drawing.Point(120, 84)
         Me.lblSTNwtSET17.Name = "lblSTNwtSET17"
         Me.lblSTNwtSET17.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET17.TabIndex = 23
+        Me.lblSTNwtSET17.TabIndex = 30
+        '
+        'Label1083
+        '
+        Me.Label1083.Location = New System.Drawing.Point(238, 87)
+        Me.Label1083.Name = "Label1083"
+        Me.Label1083.Size = New System.Drawing.Size(110, 20)
+        Me.Label1083.TabIndex = 31
+        Me.Label1083.Text = "STN 16 SET WT"
         '
         'lblSTNwtSET16
         '
-        Me.lblSTNwtSET16.Location = New System.Drawing.Point(912, 64)
+        Me.lblSTNwtSET16.Location = New System.Drawing.Point(352, 84)
         Me.lblSTNwtSET16.Name = "lblSTNwtSET16"
         Me.lblSTNwtSET16.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET16.TabIndex = 24
+        Me.lblSTNwtSET16.TabIndex = 32
+        '
+        'Label1082
+        '
+        Me.Label1082.Location = New System.Drawing.Point(470, 93)
+        Me.Label1082.Name = "Label1082"
+        Me.Label1082.Size = New System.Drawing.Size(110, 20)
+        Me.Label1082.TabIndex = 33
+        Me.Label1082.Text = "STN 15 SET WT"
         '
         'lblSTNwtSET15
         '
-        Me.lblSTNwtSET15.Location = New System.Drawing.Point(1030, 64)
+        Me.lblSTNwtSET15.Location = New System.Drawing.Point(584, 90)
         Me.lblSTNwtSET15.Name = "lblSTNwtSET15"
         Me.lblSTNwtSET15.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET15.TabIndex = 25
+        Me.lblSTNwtSET15.TabIndex = 34
+        '
+        'Label1081
+        '
+        Me.Label1081.Location = New System.Drawing.Point(702, 93)
+        Me.Label1081.Name = "Label1081"
+        Me.Label1081.Size = New System.Drawing.Size(110, 20)
+        Me.Label1081.TabIndex = 35
+        Me.Label1081.Text = "STN 14 SET WT"
         '
         'lblSTNwtSET14
         '
-        Me.lblSTNwtSET14.Location = New System.Drawing.Point(6, 90)
+        Me.lblSTNwtSET14.Location = New System.Drawing.Point(816, 90)
         Me.lblSTNwtSET14.Name = "lblSTNwtSET14"
         Me.lblSTNwtSET14.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET14.TabIndex = 26
+        Me.lblSTNwtSET14.TabIndex = 36
+        '
+        'Label1080
+        '
+        Me.Label1080.Location = New System.Drawing.Point(934, 93)
+        Me.Label1080.Name = "Label1080"
+        Me.Label1080.Size = New System.Drawing.Size(110, 20)
+        Me.Label1080.TabIndex = 37
+        Me.Label1080.Text = "STN 13 SET WT"
         '
         'lblSTNwtSET13
         '
-        Me.lblSTNwtSET13.Location = New System.Drawing.Point(124, 90)
+        Me.lblSTNwtSET13.Location = New System.Drawing.Point(1048, 90)
         Me.lblSTNwtSET13.Name = "lblSTNwtSET13"
         Me.lblSTNwtSET13.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET13.TabIndex = 27
+        Me.lblSTNwtSET13.TabIndex = 38
+        '
+        'Label1079
+        '
+        Me.Label1079.Location = New System.Drawing.Point(6, 113)
+        Me.Label1079.Name = "Label1079"
+        Me.Label1079.Size = New System.Drawing.Size(110, 20)
+        Me.Label1079.TabIndex = 39
+        Me.Label1079.Text = "STN 12 SET WT"
         '
         'lblSTNwtSET12
         '
-        Me.lblSTNwtSET12.Location = New System.Drawing.Point(242, 90)
+        Me.lblSTNwtSET12.Location = New System.Drawing.Point(120, 110)
         Me.lblSTNwtSET12.Name = "lblSTNwtSET12"
         Me.lblSTNwtSET12.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET12.TabIndex = 28
+        Me.lblSTNwtSET12.TabIndex = 40
+        '
+        'Label1078
+        '
+        Me.Label1078.Location = New System.Drawing.Point(238, 113)
+        Me.Label1078.Name = "Label1078"
+        Me.Label1078.Size = New System.Drawing.Size(110, 20)
+        Me.Label1078.TabIndex = 41
+        Me.Label1078.Text = "STN 11 SET WT"
         '
         'lblSTNwtSET11
         '
-        Me.lblSTNwtSET11.Location = New System.Drawing.Point(360, 90)
+        Me.lblSTNwtSET11.Location = New System.Drawing.Point(352, 110)
         Me.lblSTNwtSET11.Name = "lblSTNwtSET11"
         Me.lblSTNwtSET11.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET11.TabIndex = 29
+        Me.lblSTNwtSET11.TabIndex = 42
+        '
+        'Label1077
+        '
+        Me.Label1077.Location = New System.Drawing.Point(470, 119)
+        Me.Label1077.Name = "Label1077"
+        Me.Label1077.Size = New System.Drawing.Size(110, 20)
+        Me.Label1077.TabIndex = 43
+        Me.Label1077.Text = "STN 10 SET WT"
         '
         'lblSTNwtSET10
         '
-        Me.lblSTNwtSET10.Location = New System.Drawing.Point(478, 90)
+        Me.lblSTNwtSET10.Location = New System.Drawing.Point(584, 116)
         Me.lblSTNwtSET10.Name = "lblSTNwtSET10"
         Me.lblSTNwtSET10.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET10.TabIndex = 30
+        Me.lblSTNwtSET10.TabIndex = 44
+        '
+        'Label1093
+        '
+        Me.Label1093.Location = New System.Drawing.Point(702, 119)
+        Me.Label1093.Name = "Label1093"
+        Me.Label1093.Size = New System.Drawing.Size(110, 20)
+        Me.Label1093.TabIndex = 45
+        Me.Label1093.Text = "STN 9 SET WT"
         '
         'lblSTNwtSET9
         '
-        Me.lblSTNwtSET9.Location = New System.Drawing.Point(596, 90)
+        Me.lblSTNwtSET9.Location = New System.Drawing.Point(816, 116)
         Me.lblSTNwtSET9.Name = "lblSTNwtSET9"
         Me.lblSTNwtSET9.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET9.TabIndex = 31
+        Me.lblSTNwtSET9.TabIndex = 46
+        '
+        'Label1092
+        '
+        Me.Label1092.Location = New System.Drawing.Point(934, 119)
+        Me.Label1092.Name = "Label1092"
+        Me.Label1092.Size = New System.Drawing.Size(110, 20)
+        Me.Label1092.TabIndex = 47
+        Me.Label1092.Text = "STN 8 SET WT"
         '
         'lblSTNwtSET8
         '
-        Me.lblSTNwtSET8.Location = New System.Drawing.Point(714, 90)
+        Me.lblSTNwtSET8.Location = New System.Drawing.Point(1048, 116)
         Me.lblSTNwtSET8.Name = "lblSTNwtSET8"
         Me.lblSTNwtSET8.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET8.TabIndex = 32
+        Me.lblSTNwtSET8.TabIndex = 48
+        '
+        'Label1091
+        '
+        Me.Label1091.Location = New System.Drawing.Point(6, 139)
+        Me.Label1091.Name = "Label1091"
+        Me.Label1091.Size = New System.Drawing.Size(110, 20)
+        Me.Label1091.TabIndex = 49
+        Me.Label1091.Text = "STN 7 SET WT"
         '
         'lblSTNwtSET7
         '
-        Me.lblSTNwtSET7.Location = New System.Drawing.Point(832, 90)
+        Me.lblSTNwtSET7.Location = New System.Drawing.Point(120, 136)
         Me.lblSTNwtSET7.Name = "lblSTNwtSET7"
         Me.lblSTNwtSET7.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET7.TabIndex = 33
+        Me.lblSTNwtSET7.TabIndex = 50
+        '
+        'Label1090
+        '
+        Me.Label1090.Location = New System.Drawing.Point(238, 139)
+        Me.Label1090.Name = "Label1090"
+        Me.Label1090.Size = New System.Drawing.Size(110, 20)
+        Me.Label1090.TabIndex = 51
+        Me.Label1090.Text = "STN 6 SET WT"
         '
         'lblSTNwtSET6
         '
-        Me.lblSTNwtSET6.Location = New System.Drawing.Point(950, 90)
+        Me.lblSTNwtSET6.Location = New System.Drawing.Point(352, 136)
         Me.lblSTNwtSET6.Name = "lblSTNwtSET6"
         Me.lblSTNwtSET6.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET6.TabIndex = 34
+        Me.lblSTNwtSET6.TabIndex = 52
+        '
+        'Label1089
+        '
+        Me.Label1089.Location = New System.Drawing.Point(470, 145)
+        Me.Label1089.Name = "Label1089"
+        Me.Label1089.Size = New System.Drawing.Size(110, 20)
+        Me.Label1089.TabIndex = 53
+        Me.Label1089.Text = "STN 5 SET WT"
         '
         'lblSTNwtSET5
         '
-        Me.lblSTNwtSET5.Location = New System.Drawing.Point(1068, 90)
+        Me.lblSTNwtSET5.Location = New System.Drawing.Point(584, 142)
         Me.lblSTNwtSET5.Name = "lblSTNwtSET5"
         Me.lblSTNwtSET5.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET5.TabIndex = 35
+        Me.lblSTNwtSET5.TabIndex = 54
+        '
+        'Label1088
+        '
+        Me.Label1088.Location = New System.Drawing.Point(702, 145)
+        Me.Label1088.Name = "Label1088"
+        Me.Label1088.Size = New System.Drawing.Size(110, 20)
+        Me.Label1088.TabIndex = 55
+        Me.Label1088.Text = "STN 4 SET WT"
         '
         'lblSTNwtSET4
         '
-        Me.lblSTNwtSET4.Location = New System.Drawing.Point(6, 116)
+        Me.lblSTNwtSET4.Location = New System.Drawing.Point(816, 142)
         Me.lblSTNwtSET4.Name = "lblSTNwtSET4"
         Me.lblSTNwtSET4.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET4.TabIndex = 36
+        Me.lblSTNwtSET4.TabIndex = 56
+        '
+        'Label1087
+        '
+        Me.Label1087.Location = New System.Drawing.Point(934, 145)
+        Me.Label1087.Name = "Label1087"
+        Me.Label1087.Size = New System.Drawing.Size(110, 20)
+        Me.Label1087.TabIndex = 57
+        Me.Label1087.Text = "STN 3 SET WT"
         '
         'lblSTNwtSET3
         '
-        Me.lblSTNwtSET3.Location = New System.Drawing.Point(124, 116)
+        Me.lblSTNwtSET3.Location = New System.Drawing.Point(1048, 142)
         Me.lblSTNwtSET3.Name = "lblSTNwtSET3"
         Me.lblSTNwtSET3.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET3.TabIndex = 37
+        Me.lblSTNwtSET3.TabIndex = 58
+        '
+        'Label1086
+        '
+        Me.Label1086.Location = New System.Drawing.Point(6, 165)
+        Me.Label1086.Name = "Label1086"
+        Me.Label1086.Size = New System.Drawing.Size(110, 20)
+        Me.Label1086.TabIndex = 59
+        Me.Label1086.Text = "STN 2 SET WT"
         '
         'lblSTNwtSET2
         '
-        Me.lblSTNwtSET2.Location = New System.Drawing.Point(242, 116)
+        Me.lblSTNwtSET2.Location = New System.Drawing.Point(120, 162)
         Me.lblSTNwtSET2.Name = "lblSTNwtSET2"
         Me.lblSTNwtSET2.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET2.TabIndex = 38
+        Me.lblSTNwtSET2.TabIndex = 60
+        '
+        'Label1047
+        '
+        Me.Label1047.Location = New System.Drawing.Point(238, 165)
+        Me.Label1047.Name = "Label1047"
+        Me.Label1047.Size = New System.Drawing.Size(110, 20)
+        Me.Label1047.TabIndex = 61
+        Me.Label1047.Text = "STN 18 ARM"
         '
         'arm18
         '
-        Me.arm18.Location = New System.Drawing.Point(360, 116)
+        Me.arm18.Location = New System.Drawing.Point(352, 162)
         Me.arm18.Name = "arm18"
         Me.arm18.Size = New System.Drawing.Size(110, 20)
-        Me.arm18.TabIndex = 39
+        Me.arm18.TabIndex = 62
+        '
+        'Label1046
+        '
+        Me.Label1046.Location = New System.Drawing.Point(470, 171)
+        Me.Label1046.Name = "Label1046"
+        Me.Label1046.Size = New System.Drawing.Size(110, 20)
+        Me.Label1046.TabIndex = 63
+        Me.Label1046.Text = "STN 17 ARM"
         '
         'arm17
         '
-        Me.arm17.Location = New System.Drawing.Point(478, 116)
+        Me.arm17.Location = New System.Drawing.Point(584, 168)
         Me.arm17.Name = "arm17"
         Me.arm17.Size = New System.Drawing.Size(110, 20)
-        Me.arm17.TabIndex = 40
+        Me.arm17.TabIndex = 64
+        '
+        'Label1045
+        '
+        Me.Label1045.Location = New System.Drawing.Point(702, 171)
+        Me.Label1045.Name = "Label1045"
+        Me.Label1045.Size = New System.Drawing.Size(110, 20)
+        Me.Label1045.TabIndex = 65
+        Me.Label1045.Text = "STN 16 ARM"
         '
         'arm16
         '
-        Me.arm16.Location = New System.Drawing.Point(596, 116)
+        Me.arm16.Location = New System.Drawing.Point(816, 168)
         Me.arm16.Name = "arm16"
         Me.arm16.Size = New System.Drawing.Size(110, 20)
-        Me.arm16.TabIndex = 41
+        Me.arm16.TabIndex = 66
+        '
+        'Label1044
+        '
+        Me.Label1044.Location = New System.Drawing.Point(934, 171)
+        Me.Label1044.Name = "Label1044"
+        Me.Label1044.Size = New System.Drawing.Size(110, 20)
+        Me.Label1044.TabIndex = 67
+        Me.Label1044.Text = "STN 15 ARM"
         '
         'arm15
         '
-        Me.arm15.Location = New System.Drawing.Point(714, 116)
+        Me.arm15.Location = New System.Drawing.Point(1048, 168)
         Me.arm15.Name = "arm15"
         Me.arm15.Size = New System.Drawing.Size(110, 20)
-        Me.arm15.TabIndex = 42
+        Me.arm15.TabIndex = 68
+        '
+        'Label1043
+        '
+        Me.Label1043.Location = New System.Drawing.Point(6, 191)
+        Me.Label1043.Name = "Label1043"
+        Me.Label1043.Size = New System.Drawing.Size(110, 20)
+        Me.Label1043.TabIndex = 69
+        Me.Label1043.Text = "STN 14 ARM"
         '
         'arm14
         '
-        Me.arm14.Location = New System.Drawing.Point(832, 116)
+        Me.arm14.Location = New System.Drawing.Point(120, 188)
         Me.arm14.Name = "arm14"
         Me.arm14.Size = New System.Drawing.Size(110, 20)
-        Me.arm14.TabIndex = 43
+        Me.arm14.TabIndex = 70
+        '
+        'Label1042
+        '
+        Me.Label1042.Location = New System.Drawing.Point(238, 191)
+        Me.Label1042.Name = "Label1042"
+        Me.Label1042.Size = New System.Drawing.Size(110, 20)
+        Me.Label1042.TabIndex = 71
+        Me.Label1042.Text = "STN 13 ARM"
         '
         'arm13
         '
-        Me.arm13.Location = New System.Drawing.Point(950, 116)
+        Me.arm13.Location = New System.Drawing.Point(352, 188)
         Me.arm13.Name = "arm13"
         Me.arm13.Size = New System.Drawing.Size(110, 20)
-        Me.arm13.TabIndex = 44
+        Me.arm13.TabIndex = 72
+        '
+        'Label1041
+        '
+        Me.Label1041.Location = New System.Drawing.Point(470, 197)
+        Me.Label1041.Name = "Label1041"
+        Me.Label1041.Size = New System.Drawing.Size(110, 20)
+        Me.Label1041.TabIndex = 73
+        Me.Label1041.Text = "STN 12 ARM"
         '
         'arm12
         '
-        Me.arm12.Location = New System.Drawing.Point(1068, 116)
+        Me.arm12.Location = New System.Drawing.Point(584, 194)
         Me.arm12.Name = "arm12"
         Me.arm12.Size = New System.Drawing.Size(110, 20)
-        Me.arm12.TabIndex = 45
+        Me.arm12.TabIndex = 74
+        '
+        'Label1040
+        '
+        Me.Label1040.Location = New System.Drawing.Point(702, 197)
+        Me.Label1040.Name = "Label1040"
+        Me.Label1040.Size = New System.Drawing.Size(110, 20)
+        Me.Label1040.TabIndex = 75
+        Me.Label1040.Text = "STN 11 ARM"
         '
         'arm11
         '
-        Me.arm11.Location = New System.Drawing.Point(6, 142)
+        Me.arm11.Location = New System.Drawing.Point(816, 194)
         Me.arm11.Name = "arm11"
         Me.arm11.Size = New System.Drawing.Size(110, 20)
-        Me.arm11.TabIndex = 46
+        Me.arm11.TabIndex = 76
+        '
+        'Label1039
+        '
+        Me.Label1039.Location = New System.Drawing.Point(934, 197)
+        Me.Label1039.Name = "Label1039"
+        Me.Label1039.Size = New System.Drawing.Size(110, 20)
+        Me.Label1039.TabIndex = 77
+        Me.Label1039.Text = "STN 10 ARM"
         '
         'arm10
         '
-        Me.arm10.Location = New System.Drawing.Point(124, 142)
+        Me.arm10.Location = New System.Drawing.Point(1048, 194)
         Me.arm10.Name = "arm10"
         Me.arm10.Size = New System.Drawing.Size(110, 20)
-        Me.arm10.TabIndex = 47
+        Me.arm10.TabIndex = 78
+        '
+        'Label1055
+        '
+        Me.Label1055.Location = New System.Drawing.Point(6, 217)
+        Me.Label1055.Name = "Label1055"
+        Me.Label1055.Size = New System.Drawing.Size(110, 20)
+        Me.Label1055.TabIndex = 79
+        Me.Label1055.Text = "STN 9 ARM"
         '
         'arm9
         '
-        Me.arm9.Location = New System.Drawing.Point(242, 142)
+        Me.arm9.Location = New System.Drawing.Point(120, 214)
         Me.arm9.Name = "arm9"
         Me.arm9.Size = New System.Drawing.Size(110, 20)
-        Me.arm9.TabIndex = 48
+        Me.arm9.TabIndex = 80
+        '
+        'Label1054
+        '
+        Me.Label1054.Location = New System.Drawing.Point(238, 217)
+        Me.Label1054.Name = "Label1054"
+        Me.Label1054.Size = New System.Drawing.Size(110, 20)
+        Me.Label1054.TabIndex = 81
+        Me.Label1054.Text = "STN 8 ARM"
         '
         'arm8
         '
-        Me.arm8.Location = New System.Drawing.Point(360, 142)
+        Me.arm8.Location = New System.Drawing.Point(352, 214)
         Me.arm8.Name = "arm8"
         Me.arm8.Size = New System.Drawing.Size(110, 20)
-        Me.arm8.TabIndex = 49
+        Me.arm8.TabIndex = 82
+        '
+        'Label1053
+        '
+        Me.Label1053.Location = New System.Drawing.Point(470, 223)
+        Me.Label1053.Name = "Label1053"
+        Me.Label1053.Size = New System.Drawing.Size(110, 20)
+        Me.Label1053.TabIndex = 83
+        Me.Label1053.Text = "STN 7 ARM"
         '
         'arm7
         '
-        Me.arm7.Location = New System.Drawing.Point(478, 142)
+        Me.arm7.Location = New System.Drawing.Point(584, 220)
         Me.arm7.Name = "arm7"
         Me.arm7.Size = New System.Drawing.Size(110, 20)
-        Me.arm7.TabIndex = 50
+        Me.arm7.TabIndex = 84
+        '
+        'Label1052
+        '
+        Me.Label1052.Location = New System.Drawing.Point(702, 223)
+        Me.Label1052.Name = "Label1052"
+        Me.Label1052.Size = New System.Drawing.Size(110, 20)
+        Me.Label1052.TabIndex = 85
+        Me.Label1052.Text = "STN 6 ARM"
         '
         'arm6
         '
-        Me.arm6.Location = New System.Drawing.Point(596, 142)
+        Me.arm6.Location = New System.Drawing.Point(816, 220)
         Me.arm6.Name = "arm6"
         Me.arm6.Size = New System.Drawing.Size(110, 20)
-        Me.arm6.TabIndex = 51
+        Me.arm6.TabIndex = 86
+        '
+        'Label1051
+        '
+        Me.Label1051.Location = New System.Drawing.Point(934, 223)
+        Me.Label1051.Name = "Label1051"
+        Me.Label1051.Size = New System.Drawing.Size(110, 20)
+        Me.Label1051.TabIndex = 87
+        Me.Label1051.Text = "STN 5 ARM"
         '
         'arm5
         '
-        Me.arm5.Location = New System.Drawing.Point(714, 142)
+        Me.arm5.Location = New System.Drawing.Point(1048, 220)
         Me.arm5.Name = "arm5"
         Me.arm5.Size = New System.Drawing.Size(110, 20)
-        Me.arm5.TabIndex = 52
+        Me.arm5.TabIndex = 88
+        '
+        'Label1050
+        '
+        Me.Label1050.Location = New System.Drawing.Point(6, 243)
+        Me.Label1050.Name = "Label1050"
+        Me.Label1050.Size = New System.Drawing.Size(110, 20)
+        Me.Label1050.TabIndex = 89
+        Me.Label1050.Text = "STN 4 ARM"
         '
         'arm4
         '
-        Me.arm4.Location = New System.Drawing.Point(832, 142)
+        Me.arm4.Location = New System.Drawing.Point(120, 240)
         Me.arm4.Name = "arm4"
         Me.arm4.Size = New System.Drawing.Size(110, 20)
-        Me.arm4.TabIndex = 53
+        Me.arm4.TabIndex = 90
+        '
+        'Label1049
+        '
+        Me.Label1049.Location = New System.Drawing.Point(238, 243)
+        Me.Label1049.Name = "Label1049"
+        Me.Label1049.Size = New System.Drawing.Size(110, 20)
+        Me.Label1049.TabIndex = 91
+        Me.Label1049.Text = "STN 3 ARM"
         '
         'arm3
         '
-        Me.arm3.Location = New System.Drawing.Point(950, 142)
+        Me.arm3.Location = New System.Drawing.Point(352, 240)
         Me.arm3.Name = "arm3"
         Me.arm3.Size = New System.Drawing.Size(110, 20)
-        Me.arm3.TabIndex = 54
+        Me.arm3.TabIndex = 92
+        '
+        'Label1048
+        '
+        Me.Label1048.Location = New System.Drawing.Point(470, 249)
+        Me.Label1048.Name = "Label1048"
+        Me.Label1048.Size = New System.Drawing.Size(110, 20)
+        Me.Label1048.TabIndex = 93
+        Me.Label1048.Text = "STN 2 ARM"
         '
         'arm2
         '
-        Me.arm2.Location = New System.Drawing.Point(1068, 142)
+        Me.arm2.Location = New System.Drawing.Point(584, 246)
         Me.arm2.Name = "arm2"
         Me.arm2.Size = New System.Drawing.Size(110, 20)
-        Me.arm2.TabIndex = 55
+        Me.arm2.TabIndex = 94
+        '
+        'Label1098
+        '
+        Me.Label1098.Location = New System.Drawing.Point(702, 249)
+        Me.Label1098.Name = "Label1098"
+        Me.Label1098.Size = New System.Drawing.Size(110, 20)
+        Me.Label1098.TabIndex = 95
+        Me.Label1098.Text = "STN 18 MOMENT"
         '
         'mom18
         '
-        Me.mom18.Location = New System.Drawing.Point(6, 168)
+        Me.mom18.Location = New System.Drawing.Point(816, 246)
         Me.mom18.Name = "mom18"
         Me.mom18.Size = New System.Drawing.Size(110, 20)
-        Me.mom18.TabIndex = 56
+        Me.mom18.TabIndex = 96
+        '
+        'Label1097
+        '
+        Me.Label1097.Location = New System.Drawing.Point(934, 249)
+        Me.Label1097.Name = "Label1097"
+        Me.Label1097.Size = New System.Drawing.Size(110, 20)
+        Me.Label1097.TabIndex = 97
+        Me.Label1097.Text = "STN 17 MOMENT"
         '
         'mom17
         '
-        Me.mom17.Location = New System.Drawing.Point(124, 168)
+        Me.mom17.Location = New System.Drawing.Point(1048, 246)
         Me.mom17.Name = "mom17"
         Me.mom17.Size = New System.Drawing.Size(110, 20)
-        Me.mom17.TabIndex = 57
+        Me.mom17.TabIndex = 98
+        '
+        'Label1096
+        '
+        Me.Label1096.Location = New System.Drawing.Point(6, 269)
+        Me.Label1096.Name = "Label1096"
+        Me.Label1096.Size = New System.Drawing.Size(110, 20)
+        Me.Label1096.TabIndex = 99
+        Me.Label1096.Text = "STN 16 MOMENT"
         '
         'mom16
         '
-        Me.mom16.Location = New System.Drawing.Point(242, 168)
+        Me.mom16.Location = New System.Drawing.Point(120, 266)
         Me.mom16.Name = "mom16"
         Me.mom16.Size = New System.Drawing.Size(110, 20)
-        Me.mom16.TabIndex = 58
+        Me.mom16.TabIndex = 100
+        '
+        'Label1095
+        '
+        Me.Label1095.Location = New System.Drawing.Point(238, 269)
+        Me.Label1095.Name = "Label1095"
+        Me.Label1095.Size = New System.Drawing.Size(110, 20)
+        Me.Label1095.TabIndex = 101
+        Me.Label1095.Text = "STN 15 MOMENT"
         '
         'mom15
         '
-        Me.mom15.Location = New System.Drawing.Point(360, 168)
+        Me.mom15.Location = New System.Drawing.Point(352, 266)
         Me.mom15.Name = "mom15"
         Me.mom15.Size = New System.Drawing.Size(110, 20)
-        Me.mom15.TabIndex = 59
+        Me.mom15.TabIndex = 102
         '
         'Label309
         '
-        Me.Label309.Location = New System.Drawing.Point(478, 168)
+        Me.Label309.Location = New System.Drawing.Point(470, 272)
         Me.Label309.Name = "Label309"
         Me.Label309.Size = New System.Drawing.Size(150, 20)
-        Me.Label309.TabIndex = 60
+        Me.Label309.TabIndex = 103
         Me.Label309.Text = "---"
         '
         'Label307
         '
-        Me.Label307.Location = New System.Drawing.Point(636, 168)
+        Me.Label307.Location = New System.Drawing.Point(628, 272)
         Me.Label307.Name = "Label307"
         Me.Label307.Size = New System.Drawing.Size(150, 20)
-        Me.Label307.TabIndex = 61
+        Me.Label307.TabIndex = 104
         Me.Label307.Text = "---"
         '
         'Label310
         '
-        Me.Label310.Location = New System.Drawing.Point(794, 168)
+        Me.Label310.Location = New System.Drawing.Point(786, 272)
         Me.Label310.Name = "Label310"
         Me.Label310.Size = New System.Drawing.Size(150, 20)
-        Me.Label310.TabIndex = 62
+        Me.Label310.TabIndex = 105
         Me.Label310.Text = "---"
         '
         'lblSTNwt18
         '
-        Me.lblSTNwt18.Location = New System.Drawing.Point(952, 168)
+        Me.lblSTNwt18.Location = New System.Drawing.Point(944, 272)
         Me.lblSTNwt18.Name = "lblSTNwt18"
         Me.lblSTNwt18.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt18.TabIndex = 63
+        Me.lblSTNwt18.TabIndex = 106
         Me.lblSTNwt18.Text = "---"
         '
         'lblSTN18
         '
-        Me.lblSTN18.Location = New System.Drawing.Point(6, 194)
+        Me.lblSTN18.Location = New System.Drawing.Point(1102, 272)
         Me.lblSTN18.Name = "lblSTN18"
         Me.lblSTN18.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN18.TabIndex = 64
+        Me.lblSTN18.TabIndex = 107
         Me.lblSTN18.Text = "---"
         '
         'lblSTNwt17
         '
-        Me.lblSTNwt17.Location = New System.Drawing.Point(164, 194)
+        Me.lblSTNwt17.Location = New System.Drawing.Point(6, 292)
         Me.lblSTNwt17.Name = "lblSTNwt17"
         Me.lblSTNwt17.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt17.TabIndex = 65
+        Me.lblSTNwt17.TabIndex = 108
         Me.lblSTNwt17.Text = "---"
         '
         'TabPage15
@@ -11208,53 +12557,96 @@ Partial Class Main
         Me.TabPage15.Controls.Add(Me.arm1)
         Me.TabPage15.Controls.Add(Me.lblSTN19)
         Me.TabPage15.Controls.Add(Me.mom1)
+        Me.TabPage15.Controls.Add(Me.Label1094)
         Me.TabPage15.Controls.Add(Me.Button169)
         Me.TabPage15.Controls.Add(Me.Button170)
         Me.TabPage15.Controls.Add(Me.emptyWT)
         Me.TabPage15.Controls.Add(Me.armEmpty)
+        Me.TabPage15.Controls.Add(Me.Label1056)
         Me.TabPage15.Controls.Add(Me.momEmpty)
+        Me.TabPage15.Controls.Add(Me.Label1099)
         Me.TabPage15.Controls.Add(Me.FuelWT)
         Me.TabPage15.Controls.Add(Me.armFuel)
+        Me.TabPage15.Controls.Add(Me.Label1057)
         Me.TabPage15.Controls.Add(Me.momFuel)
+        Me.TabPage15.Controls.Add(Me.Label1100)
         Me.TabPage15.Controls.Add(Me.Label308)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET18)
+        Me.TabPage15.Controls.Add(Me.Label1085)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET17)
+        Me.TabPage15.Controls.Add(Me.Label1084)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET16)
+        Me.TabPage15.Controls.Add(Me.Label1083)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET15)
+        Me.TabPage15.Controls.Add(Me.Label1082)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET14)
+        Me.TabPage15.Controls.Add(Me.Label1081)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET13)
+        Me.TabPage15.Controls.Add(Me.Label1080)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET12)
+        Me.TabPage15.Controls.Add(Me.Label1079)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET11)
+        Me.TabPage15.Controls.Add(Me.Label1078)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET10)
+        Me.TabPage15.Controls.Add(Me.Label1077)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET9)
+        Me.TabPage15.Controls.Add(Me.Label1093)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET8)
+        Me.TabPage15.Controls.Add(Me.Label1092)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET7)
+        Me.TabPage15.Controls.Add(Me.Label1091)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET6)
+        Me.TabPage15.Controls.Add(Me.Label1090)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET5)
+        Me.TabPage15.Controls.Add(Me.Label1089)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET4)
+        Me.TabPage15.Controls.Add(Me.Label1088)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET3)
+        Me.TabPage15.Controls.Add(Me.Label1087)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET2)
+        Me.TabPage15.Controls.Add(Me.Label1086)
         Me.TabPage15.Controls.Add(Me.arm18)
+        Me.TabPage15.Controls.Add(Me.Label1047)
         Me.TabPage15.Controls.Add(Me.arm17)
+        Me.TabPage15.Controls.Add(Me.Label1046)
         Me.TabPage15.Controls.Add(Me.arm16)
+        Me.TabPage15.Controls.Add(Me.Label1045)
         Me.TabPage15.Controls.Add(Me.arm15)
+        Me.TabPage15.Controls.Add(Me.Label1044)
         Me.TabPage15.Controls.Add(Me.arm14)
+        Me.TabPage15.Controls.Add(Me.Label1043)
         Me.TabPage15.Controls.Add(Me.arm13)
+        Me.TabPage15.Controls.Add(Me.Label1042)
         Me.TabPage15.Controls.Add(Me.arm12)
+        Me.TabPage15.Controls.Add(Me.Label1041)
         Me.TabPage15.Controls.Add(Me.arm11)
+        Me.TabPage15.Controls.Add(Me.Label1040)
         Me.TabPage15.Controls.Add(Me.arm10)
+        Me.TabPage15.Controls.Add(Me.Label1039)
         Me.TabPage15.Controls.Add(Me.arm9)
+        Me.TabPage15.Controls.Add(Me.Label1055)
         Me.TabPage15.Controls.Add(Me.arm8)
+        Me.TabPage15.Controls.Add(Me.Label1054)
         Me.TabPage15.Controls.Add(Me.arm7)
+        Me.TabPage15.Controls.Add(Me.Label1053)
         Me.TabPage15.Controls.Add(Me.arm6)
+        Me.TabPage15.Controls.Add(Me.Label1052)
         Me.TabPage15.Controls.Add(Me.arm5)
+        Me.TabPage15.Controls.Add(Me.Label1051)
         Me.TabPage15.Controls.Add(Me.arm4)
+        Me.TabPage15.Controls.Add(Me.Label1050)
         Me.TabPage15.Controls.Add(Me.arm3)
+        Me.TabPage15.Controls.Add(Me.Label1049)
         Me.TabPage15.Controls.Add(Me.arm2)
+        Me.TabPage15.Controls.Add(Me.Label1048)
         Me.TabPage15.Controls.Add(Me.mom18)
+        Me.TabPage15.Controls.Add(Me.Label1098)
         Me.TabPage15.Controls.Add(Me.mom17)
+        Me.TabPage15.Controls.Add(Me.Label1097)
         Me.TabPage15.Controls.Add(Me.mom16)
+        Me.TabPage15.Controls.Add(Me.Label1096)
         Me.TabPage15.Controls.Add(Me.mom15)
+        Me.TabPage15.Controls.Add(Me.Label1095)
         Me.TabPage15.Controls.Add(Me.Label309)
         Me.TabPage15.Controls.Add(Me.Label307)
         Me.TabPage15.Controls.Add(Me.Label310)
@@ -11264,7 +12656,7 @@ Partial Class Main
         Me.TabPage15.AutoScroll = True
         Me.TabPage15.Location = New System.Drawing.Point(4, 22)
         Me.TabPage15.Name = "TabPage15"
-        Me.TabPage15.Size = New System.Drawing.Size(1208, 372)
+        Me.TabPage15.Size = New System.Drawing.Size(1324, 445)
         Me.TabPage15.TabIndex = 3
         Me.TabPage15.Text = "PAYLOAD / W&B"
         '
@@ -11278,7 +12670,7 @@ Partial Class Main
         Me.TabControl2.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl2.Location = New System.Drawing.Point(6, 32)
         Me.TabControl2.Name = "TabControl2"
-        Me.TabControl2.Size = New System.Drawing.Size(1216, 398)
+        Me.TabControl2.Size = New System.Drawing.Size(1332, 471)
         Me.TabControl2.TabIndex = 5
         '
         'FUELLOAD
@@ -11325,7 +12717,7 @@ Partial Class Main
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(110, 20)
         Me.Label97.TabIndex = 3
-        Me.Label97.Text = "DATANAME"
+        Me.Label97.Text = "FLIGHT NAME"
         '
         'txtDATANAME
         '
@@ -11340,7 +12732,7 @@ Partial Class Main
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(110, 20)
         Me.Label99.TabIndex = 5
-        Me.Label99.Text = "DATE"
+        Me.Label99.Text = "FLIGHT DATE"
         '
         'txtDATE
         '
@@ -11369,7 +12761,7 @@ Partial Class Main
         '
         'Button29
         '
-        Me.Button29.Location = New System.Drawing.Point(6, 38)
+        Me.Button29.Location = New System.Drawing.Point(6, 32)
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New System.Drawing.Size(150, 26)
         Me.Button29.TabIndex = 9
@@ -11377,7 +12769,7 @@ Partial Class Main
         '
         'Button28
         '
-        Me.Button28.Location = New System.Drawing.Point(164, 38)
+        Me.Button28.Location = New System.Drawing.Point(164, 32)
         Me.Button28.Name = "Button28"
         Me.Button28.Size = New System.Drawing.Size(150, 26)
         Me.Button28.TabIndex = 10
@@ -11385,7 +12777,7 @@ Partial Class Main
         '
         'Button27
         '
-        Me.Button27.Location = New System.Drawing.Point(322, 38)
+        Me.Button27.Location = New System.Drawing.Point(322, 32)
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(150, 26)
         Me.Button27.TabIndex = 11
@@ -11393,7 +12785,7 @@ Partial Class Main
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(480, 38)
+        Me.Button6.Location = New System.Drawing.Point(480, 32)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(150, 26)
         Me.Button6.TabIndex = 12
@@ -11401,7 +12793,7 @@ Partial Class Main
         '
         'Button30
         '
-        Me.Button30.Location = New System.Drawing.Point(638, 38)
+        Me.Button30.Location = New System.Drawing.Point(638, 32)
         Me.Button30.Name = "Button30"
         Me.Button30.Size = New System.Drawing.Size(150, 26)
         Me.Button30.TabIndex = 13
@@ -11425,7 +12817,7 @@ Partial Class Main
         '
         'Button115
         '
-        Me.Button115.Location = New System.Drawing.Point(6, 70)
+        Me.Button115.Location = New System.Drawing.Point(1112, 38)
         Me.Button115.Name = "Button115"
         Me.Button115.Size = New System.Drawing.Size(150, 26)
         Me.Button115.TabIndex = 16
@@ -11433,7 +12825,7 @@ Partial Class Main
         '
         'Button117
         '
-        Me.Button117.Location = New System.Drawing.Point(164, 70)
+        Me.Button117.Location = New System.Drawing.Point(6, 64)
         Me.Button117.Name = "Button117"
         Me.Button117.Size = New System.Drawing.Size(150, 26)
         Me.Button117.TabIndex = 17
@@ -11441,14 +12833,14 @@ Partial Class Main
         '
         'PictureBox34
         '
-        Me.PictureBox34.Location = New System.Drawing.Point(322, 70)
+        Me.PictureBox34.Location = New System.Drawing.Point(1270, 6)
         Me.PictureBox34.Name = "PictureBox34"
         Me.PictureBox34.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox34.TabIndex = 18
         '
         'Button171
         '
-        Me.Button171.Location = New System.Drawing.Point(378, 70)
+        Me.Button171.Location = New System.Drawing.Point(164, 64)
         Me.Button171.Name = "Button171"
         Me.Button171.Size = New System.Drawing.Size(150, 26)
         Me.Button171.TabIndex = 19
@@ -11456,7 +12848,7 @@ Partial Class Main
         '
         'Button172
         '
-        Me.Button172.Location = New System.Drawing.Point(536, 70)
+        Me.Button172.Location = New System.Drawing.Point(322, 64)
         Me.Button172.Name = "Button172"
         Me.Button172.Size = New System.Drawing.Size(150, 26)
         Me.Button172.TabIndex = 20
@@ -11464,21 +12856,21 @@ Partial Class Main
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(694, 70)
+        Me.PictureBox9.Location = New System.Drawing.Point(1270, 60)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox9.TabIndex = 21
         '
         'PictureBox10
         '
-        Me.PictureBox10.Location = New System.Drawing.Point(750, 70)
+        Me.PictureBox10.Location = New System.Drawing.Point(480, 64)
         Me.PictureBox10.Name = "PictureBox10"
         Me.PictureBox10.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox10.TabIndex = 22
         '
         'cbWARNSOUND
         '
-        Me.cbWARNSOUND.Location = New System.Drawing.Point(806, 70)
+        Me.cbWARNSOUND.Location = New System.Drawing.Point(536, 64)
         Me.cbWARNSOUND.Name = "cbWARNSOUND"
         Me.cbWARNSOUND.Size = New System.Drawing.Size(190, 20)
         Me.cbWARNSOUND.TabIndex = 23
@@ -11488,14 +12880,14 @@ Partial Class Main
         '
         Me.clbVARS.Items.AddRange(New Object() {"IAS", "TAS", "GS", "VS", "ALT", "AGL", "PITCH", "BANK", "TRUE HDG", "MAG HDG", "STALL SPEED", "ENG1 N1", "ENG2 N1", "ELEV TRIM", "LATITUDE", "LONGITUDE", "DIST TO THR (NM)", "G FORCE", "ENG1 N2", "ENG2 N2", "FULL FLAP STALL", "CLEAN STALL", "ENG1 RPM", "ENG2 RPM", "ENG1 MANIFOLD", "ENG2 MANIFOLD"})
         Me.clbVARS.CheckOnClick = True
-        Me.clbVARS.Location = New System.Drawing.Point(1004, 70)
+        Me.clbVARS.Location = New System.Drawing.Point(734, 70)
         Me.clbVARS.Name = "clbVARS"
         Me.clbVARS.Size = New System.Drawing.Size(200, 400)
         Me.clbVARS.TabIndex = 24
         '
         'Button34
         '
-        Me.Button34.Location = New System.Drawing.Point(6, 476)
+        Me.Button34.Location = New System.Drawing.Point(942, 70)
         Me.Button34.Name = "Button34"
         Me.Button34.Size = New System.Drawing.Size(150, 26)
         Me.Button34.TabIndex = 25
@@ -11503,7 +12895,7 @@ Partial Class Main
         '
         'lbWARNINGS
         '
-        Me.lbWARNINGS.Location = New System.Drawing.Point(164, 476)
+        Me.lbWARNINGS.Location = New System.Drawing.Point(6, 118)
         Me.lbWARNINGS.Name = "lbWARNINGS"
         Me.lbWARNINGS.Size = New System.Drawing.Size(600, 220)
         Me.lbWARNINGS.TabIndex = 26
@@ -11537,13 +12929,13 @@ Partial Class Main
         '
         Me.Label258.Location = New System.Drawing.Point(482, 23)
         Me.Label258.Name = "Label258"
-        Me.Label258.Size = New System.Drawing.Size(110, 20)
+        Me.Label258.Size = New System.Drawing.Size(125, 20)
         Me.Label258.TabIndex = 3
-        Me.Label258.Text = "playback Slide"
+        Me.Label258.Text = "PLAYBACK POSITION"
         '
         'playbackSlide
         '
-        Me.playbackSlide.Location = New System.Drawing.Point(596, 20)
+        Me.playbackSlide.Location = New System.Drawing.Point(611, 20)
         Me.playbackSlide.Name = "playbackSlide"
         Me.playbackSlide.Size = New System.Drawing.Size(400, 45)
         Me.playbackSlide.TabIndex = 4
@@ -11628,9 +13020,9 @@ Partial Class Main
         Me.playback.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.playback.Controls.Add(Me.CheckBox129)
         Me.playback.Enabled = False
-        Me.playback.Location = New System.Drawing.Point(6, 702)
+        Me.playback.Location = New System.Drawing.Point(6, 476)
         Me.playback.Name = "playback"
-        Me.playback.Size = New System.Drawing.Size(1004, 156)
+        Me.playback.Size = New System.Drawing.Size(1019, 156)
         Me.playback.TabIndex = 27
         Me.playback.Text = "PLAYBACK"
         '
@@ -11663,7 +13055,7 @@ Partial Class Main
         Me.GroupBox32.Controls.Add(Me.Button123)
         Me.GroupBox32.Controls.Add(Me.CheckBox111)
         Me.GroupBox32.Controls.Add(Me.Button31)
-        Me.GroupBox32.Location = New System.Drawing.Point(1018, 702)
+        Me.GroupBox32.Location = New System.Drawing.Point(1033, 102)
         Me.GroupBox32.Name = "GroupBox32"
         Me.GroupBox32.Size = New System.Drawing.Size(206, 112)
         Me.GroupBox32.TabIndex = 28
@@ -11673,20 +13065,20 @@ Partial Class Main
         '
         Me.Label327.Location = New System.Drawing.Point(6, 9)
         Me.Label327.Name = "Label327"
-        Me.Label327.Size = New System.Drawing.Size(110, 20)
+        Me.Label327.Size = New System.Drawing.Size(132, 20)
         Me.Label327.TabIndex = 0
-        Me.Label327.Text = "Text Box 93"
+        Me.Label327.Text = "TAXI BELOW GS (kt)"
         '
         'TextBox93
         '
-        Me.TextBox93.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox93.Location = New System.Drawing.Point(142, 6)
         Me.TextBox93.Name = "TextBox93"
         Me.TextBox93.Size = New System.Drawing.Size(110, 20)
         Me.TextBox93.TabIndex = 1
         '
         'Button181
         '
-        Me.Button181.Location = New System.Drawing.Point(238, 6)
+        Me.Button181.Location = New System.Drawing.Point(260, 6)
         Me.Button181.Name = "Button181"
         Me.Button181.Size = New System.Drawing.Size(150, 26)
         Me.Button181.TabIndex = 2
@@ -11694,7 +13086,7 @@ Partial Class Main
         '
         'Button182
         '
-        Me.Button182.Location = New System.Drawing.Point(396, 6)
+        Me.Button182.Location = New System.Drawing.Point(418, 6)
         Me.Button182.Name = "Button182"
         Me.Button182.Size = New System.Drawing.Size(150, 26)
         Me.Button182.TabIndex = 3
@@ -11703,14 +13095,14 @@ Partial Class Main
         'CheckedListBox1
         '
         Me.CheckedListBox1.CheckOnClick = True
-        Me.CheckedListBox1.Location = New System.Drawing.Point(554, 6)
+        Me.CheckedListBox1.Location = New System.Drawing.Point(576, 6)
         Me.CheckedListBox1.Name = "CheckedListBox1"
         Me.CheckedListBox1.Size = New System.Drawing.Size(300, 160)
         Me.CheckedListBox1.TabIndex = 4
         '
         'Label340
         '
-        Me.Label340.Location = New System.Drawing.Point(862, 6)
+        Me.Label340.Location = New System.Drawing.Point(884, 6)
         Me.Label340.Name = "Label340"
         Me.Label340.Size = New System.Drawing.Size(150, 20)
         Me.Label340.TabIndex = 5
@@ -11718,7 +13110,7 @@ Partial Class Main
         '
         'Label341
         '
-        Me.Label341.Location = New System.Drawing.Point(1020, 6)
+        Me.Label341.Location = New System.Drawing.Point(1042, 6)
         Me.Label341.Name = "Label341"
         Me.Label341.Size = New System.Drawing.Size(150, 20)
         Me.Label341.TabIndex = 6
@@ -11726,7 +13118,7 @@ Partial Class Main
         '
         'Label342
         '
-        Me.Label342.Location = New System.Drawing.Point(6, 172)
+        Me.Label342.Location = New System.Drawing.Point(6, 32)
         Me.Label342.Name = "Label342"
         Me.Label342.Size = New System.Drawing.Size(150, 20)
         Me.Label342.TabIndex = 7
@@ -11734,7 +13126,7 @@ Partial Class Main
         '
         'Label343
         '
-        Me.Label343.Location = New System.Drawing.Point(164, 172)
+        Me.Label343.Location = New System.Drawing.Point(884, 32)
         Me.Label343.Name = "Label343"
         Me.Label343.Size = New System.Drawing.Size(150, 20)
         Me.Label343.TabIndex = 8
@@ -11742,7 +13134,7 @@ Partial Class Main
         '
         'Label344
         '
-        Me.Label344.Location = New System.Drawing.Point(322, 172)
+        Me.Label344.Location = New System.Drawing.Point(1042, 32)
         Me.Label344.Name = "Label344"
         Me.Label344.Size = New System.Drawing.Size(150, 20)
         Me.Label344.TabIndex = 9
@@ -11750,7 +13142,7 @@ Partial Class Main
         '
         'Label429
         '
-        Me.Label429.Location = New System.Drawing.Point(480, 172)
+        Me.Label429.Location = New System.Drawing.Point(164, 38)
         Me.Label429.Name = "Label429"
         Me.Label429.Size = New System.Drawing.Size(150, 20)
         Me.Label429.TabIndex = 10
@@ -11772,7 +13164,7 @@ Partial Class Main
         Me.TabPage35.AutoScroll = True
         Me.TabPage35.Location = New System.Drawing.Point(4, 22)
         Me.TabPage35.Name = "TabPage35"
-        Me.TabPage35.Size = New System.Drawing.Size(1208, 204)
+        Me.TabPage35.Size = New System.Drawing.Size(1324, 178)
         Me.TabPage35.TabIndex = 0
         Me.TabPage35.Text = "TAXI"
         '
@@ -11780,13 +13172,13 @@ Partial Class Main
         '
         Me.Label329.Location = New System.Drawing.Point(6, 9)
         Me.Label329.Name = "Label329"
-        Me.Label329.Size = New System.Drawing.Size(110, 20)
+        Me.Label329.Size = New System.Drawing.Size(146, 20)
         Me.Label329.TabIndex = 0
-        Me.Label329.Text = "Text Box 95"
+        Me.Label329.Text = "CLIMB BELOW ALT (ft)"
         '
         'TextBox95
         '
-        Me.TextBox95.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox95.Location = New System.Drawing.Point(156, 6)
         Me.TextBox95.Name = "TextBox95"
         Me.TextBox95.Size = New System.Drawing.Size(110, 20)
         Me.TextBox95.TabIndex = 1
@@ -11798,7 +13190,7 @@ Partial Class Main
         Me.TabPage36.AutoScroll = True
         Me.TabPage36.Location = New System.Drawing.Point(4, 22)
         Me.TabPage36.Name = "TabPage36"
-        Me.TabPage36.Size = New System.Drawing.Size(1208, 204)
+        Me.TabPage36.Size = New System.Drawing.Size(1324, 178)
         Me.TabPage36.TabIndex = 1
         Me.TabPage36.Text = "CLIMB"
         '
@@ -11806,13 +13198,13 @@ Partial Class Main
         '
         Me.Label331.Location = New System.Drawing.Point(6, 9)
         Me.Label331.Name = "Label331"
-        Me.Label331.Size = New System.Drawing.Size(110, 20)
+        Me.Label331.Size = New System.Drawing.Size(146, 20)
         Me.Label331.TabIndex = 0
-        Me.Label331.Text = "Text Box 97"
+        Me.Label331.Text = "CRUISE ABOVE GS (kt)"
         '
         'TextBox97
         '
-        Me.TextBox97.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox97.Location = New System.Drawing.Point(156, 6)
         Me.TextBox97.Name = "TextBox97"
         Me.TextBox97.Size = New System.Drawing.Size(110, 20)
         Me.TextBox97.TabIndex = 1
@@ -11824,7 +13216,7 @@ Partial Class Main
         Me.TabPage37.AutoScroll = True
         Me.TabPage37.Location = New System.Drawing.Point(4, 22)
         Me.TabPage37.Name = "TabPage37"
-        Me.TabPage37.Size = New System.Drawing.Size(1208, 204)
+        Me.TabPage37.Size = New System.Drawing.Size(1324, 178)
         Me.TabPage37.TabIndex = 2
         Me.TabPage37.Text = "CRUISE"
         '
@@ -11832,13 +13224,13 @@ Partial Class Main
         '
         Me.Label334.Location = New System.Drawing.Point(6, 9)
         Me.Label334.Name = "Label334"
-        Me.Label334.Size = New System.Drawing.Size(110, 20)
+        Me.Label334.Size = New System.Drawing.Size(111, 20)
         Me.Label334.TabIndex = 0
-        Me.Label334.Text = "Text Box 100"
+        Me.Label334.Text = "TIME AT ALT (s)"
         '
         'TextBox100
         '
-        Me.TextBox100.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox100.Location = New System.Drawing.Point(121, 6)
         Me.TextBox100.Name = "TextBox100"
         Me.TextBox100.Size = New System.Drawing.Size(110, 20)
         Me.TextBox100.TabIndex = 1
@@ -11850,7 +13242,7 @@ Partial Class Main
         Me.TabPage38.AutoScroll = True
         Me.TabPage38.Location = New System.Drawing.Point(4, 22)
         Me.TabPage38.Name = "TabPage38"
-        Me.TabPage38.Size = New System.Drawing.Size(1208, 204)
+        Me.TabPage38.Size = New System.Drawing.Size(1324, 178)
         Me.TabPage38.TabIndex = 3
         Me.TabPage38.Text = "DESCENT"
         '
@@ -11860,14 +13252,14 @@ Partial Class Main
         Me.TabControl11.Controls.Add(Me.TabPage36)
         Me.TabControl11.Controls.Add(Me.TabPage37)
         Me.TabControl11.Controls.Add(Me.TabPage38)
-        Me.TabControl11.Location = New System.Drawing.Point(6, 864)
+        Me.TabControl11.Location = New System.Drawing.Point(6, 638)
         Me.TabControl11.Name = "TabControl11"
-        Me.TabControl11.Size = New System.Drawing.Size(1216, 230)
+        Me.TabControl11.Size = New System.Drawing.Size(1332, 204)
         Me.TabControl11.TabIndex = 29
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(6, 1100)
+        Me.PictureBox3.Location = New System.Drawing.Point(6, 848)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox3.TabIndex = 30
@@ -11977,12 +13369,20 @@ Partial Class Main
         Me.cbxTIMER.TabIndex = 3
         Me.cbxTIMER.Text = "60"
         '
+        'Label1147
+        '
+        Me.Label1147.Location = New System.Drawing.Point(8, 102)
+        Me.Label1147.Name = "Label1147"
+        Me.Label1147.Size = New System.Drawing.Size(110, 20)
+        Me.Label1147.TabIndex = 4
+        Me.Label1147.Text = "COUNTDOWN"
+        '
         'txtTIMER
         '
-        Me.txtTIMER.Location = New System.Drawing.Point(8, 99)
+        Me.txtTIMER.Location = New System.Drawing.Point(122, 99)
         Me.txtTIMER.Name = "txtTIMER"
         Me.txtTIMER.Size = New System.Drawing.Size(110, 20)
-        Me.txtTIMER.TabIndex = 4
+        Me.txtTIMER.TabIndex = 5
         Me.txtTIMER.Text = "00:00"
         '
         'btnSTARTTIMER
@@ -11990,7 +13390,7 @@ Partial Class Main
         Me.btnSTARTTIMER.Location = New System.Drawing.Point(8, 125)
         Me.btnSTARTTIMER.Name = "btnSTARTTIMER"
         Me.btnSTARTTIMER.Size = New System.Drawing.Size(150, 26)
-        Me.btnSTARTTIMER.TabIndex = 5
+        Me.btnSTARTTIMER.TabIndex = 6
         Me.btnSTARTTIMER.Text = "START TIMER"
         '
         'Button46
@@ -11998,7 +13398,7 @@ Partial Class Main
         Me.Button46.Location = New System.Drawing.Point(8, 157)
         Me.Button46.Name = "Button46"
         Me.Button46.Size = New System.Drawing.Size(150, 26)
-        Me.Button46.TabIndex = 6
+        Me.Button46.TabIndex = 7
         Me.Button46.Text = "STOP TIMER"
         '
         'GroupBox25
@@ -12008,6 +13408,7 @@ Partial Class Main
         Me.GroupBox25.Controls.Add(Me.cbxTIMER)
         Me.GroupBox25.Controls.Add(Me.Label180)
         Me.GroupBox25.Controls.Add(Me.txtTIMER)
+        Me.GroupBox25.Controls.Add(Me.Label1147)
         Me.GroupBox25.Controls.Add(Me.btnSTARTTIMER)
         Me.GroupBox25.Controls.Add(Me.Button46)
         Me.GroupBox25.Location = New System.Drawing.Point(868, 6)
@@ -12038,7 +13439,7 @@ Partial Class Main
         Me.Label214.Name = "Label214"
         Me.Label214.Size = New System.Drawing.Size(110, 20)
         Me.Label214.TabIndex = 2
-        Me.Label214.Text = "Text Box 33"
+        Me.Label214.Text = "TRIGGER VALUE"
         '
         'TextBox33
         '
@@ -12089,7 +13490,7 @@ Partial Class Main
         Me.GroupBox26.Controls.Add(Me.Label215)
         Me.GroupBox26.Controls.Add(Me.CheckBox113)
         Me.GroupBox26.Controls.Add(Me.CheckBox124)
-        Me.GroupBox26.Location = New System.Drawing.Point(6, 203)
+        Me.GroupBox26.Location = New System.Drawing.Point(6, 32)
         Me.GroupBox26.Name = "GroupBox26"
         Me.GroupBox26.Size = New System.Drawing.Size(280, 178)
         Me.GroupBox26.TabIndex = 5
@@ -12101,7 +13502,7 @@ Partial Class Main
         Me.CheckBox52.Name = "CheckBox52"
         Me.CheckBox52.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox52.TabIndex = 0
-        Me.CheckBox52.Text = "FAIL PACK2"
+        Me.CheckBox52.Text = "PACK 2 FAIL"
         '
         'CheckBox53
         '
@@ -12109,7 +13510,7 @@ Partial Class Main
         Me.CheckBox53.Name = "CheckBox53"
         Me.CheckBox53.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox53.TabIndex = 1
-        Me.CheckBox53.Text = "FAIL PACK1"
+        Me.CheckBox53.Text = "PACK 1 FAIL"
         '
         'Button62
         '
@@ -12124,11 +13525,11 @@ Partial Class Main
         Me.GroupBox27.Controls.Add(Me.CheckBox52)
         Me.GroupBox27.Controls.Add(Me.CheckBox53)
         Me.GroupBox27.Controls.Add(Me.Button62)
-        Me.GroupBox27.Location = New System.Drawing.Point(294, 203)
+        Me.GroupBox27.Location = New System.Drawing.Point(294, 32)
         Me.GroupBox27.Name = "GroupBox27"
         Me.GroupBox27.Size = New System.Drawing.Size(206, 106)
         Me.GroupBox27.TabIndex = 6
-        Me.GroupBox27.Text = "B737 OTHER"
+        Me.GroupBox27.Text = "B737 PACKS"
         '
         'CheckBox105
         '
@@ -12136,7 +13537,7 @@ Partial Class Main
         Me.CheckBox105.Name = "CheckBox105"
         Me.CheckBox105.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox105.TabIndex = 0
-        Me.CheckBox105.Text = "FAIL GEN2"
+        Me.CheckBox105.Text = "GEN 2 FAIL"
         '
         'CheckBox106
         '
@@ -12144,7 +13545,7 @@ Partial Class Main
         Me.CheckBox106.Name = "CheckBox106"
         Me.CheckBox106.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox106.TabIndex = 1
-        Me.CheckBox106.Text = "FAIL GEN1"
+        Me.CheckBox106.Text = "GEN 1 FAIL"
         '
         'CheckBox108
         '
@@ -12152,7 +13553,7 @@ Partial Class Main
         Me.CheckBox108.Name = "CheckBox108"
         Me.CheckBox108.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox108.TabIndex = 2
-        Me.CheckBox108.Text = "FAIL BATTS 0"
+        Me.CheckBox108.Text = "BATTERY 1 FAIL"
         '
         'Button88
         '
@@ -12168,7 +13569,7 @@ Partial Class Main
         Me.CheckBox112.Name = "CheckBox112"
         Me.CheckBox112.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox112.TabIndex = 4
-        Me.CheckBox112.Text = "FAIL HYDPUMPS 5"
+        Me.CheckBox112.Text = "HYD PUMP 6 FAIL"
         '
         'CheckBox114
         '
@@ -12176,7 +13577,7 @@ Partial Class Main
         Me.CheckBox114.Name = "CheckBox114"
         Me.CheckBox114.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox114.TabIndex = 5
-        Me.CheckBox114.Text = "FAIL HYDPUMPS 4"
+        Me.CheckBox114.Text = "HYD PUMP 5 FAIL"
         '
         'CheckBox115
         '
@@ -12184,7 +13585,7 @@ Partial Class Main
         Me.CheckBox115.Name = "CheckBox115"
         Me.CheckBox115.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox115.TabIndex = 6
-        Me.CheckBox115.Text = "FAIL HYDPUMPS 1"
+        Me.CheckBox115.Text = "HYD PUMP 2 FAIL"
         '
         'CheckBox116
         '
@@ -12192,7 +13593,7 @@ Partial Class Main
         Me.CheckBox116.Name = "CheckBox116"
         Me.CheckBox116.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox116.TabIndex = 7
-        Me.CheckBox116.Text = "FAIL HYDPUMPS 0"
+        Me.CheckBox116.Text = "HYD PUMP 1 FAIL"
         '
         'Button89
         '
@@ -12213,11 +13614,11 @@ Partial Class Main
         Me.GroupBox28.Controls.Add(Me.CheckBox115)
         Me.GroupBox28.Controls.Add(Me.CheckBox116)
         Me.GroupBox28.Controls.Add(Me.Button89)
-        Me.GroupBox28.Location = New System.Drawing.Point(508, 203)
+        Me.GroupBox28.Location = New System.Drawing.Point(294, 144)
         Me.GroupBox28.Name = "GroupBox28"
         Me.GroupBox28.Size = New System.Drawing.Size(404, 164)
         Me.GroupBox28.TabIndex = 7
-        Me.GroupBox28.Text = "A320 OTHER"
+        Me.GroupBox28.Text = "A320 ELEC / HYD"
         '
         'CheckBox19
         '
@@ -12225,7 +13626,7 @@ Partial Class Main
         Me.CheckBox19.Name = "CheckBox19"
         Me.CheckBox19.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox19.TabIndex = 0
-        Me.CheckBox19.Text = "FAIL FSFAILURES 0"
+        Me.CheckBox19.Text = "FLT CTRL FAIL BIT 0"
         '
         'CheckBox20
         '
@@ -12233,7 +13634,7 @@ Partial Class Main
         Me.CheckBox20.Name = "CheckBox20"
         Me.CheckBox20.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox20.TabIndex = 1
-        Me.CheckBox20.Text = "FAIL FSFAILURES 1"
+        Me.CheckBox20.Text = "FLT CTRL FAIL BIT 1"
         '
         'CheckBox21
         '
@@ -12241,7 +13642,7 @@ Partial Class Main
         Me.CheckBox21.Name = "CheckBox21"
         Me.CheckBox21.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox21.TabIndex = 2
-        Me.CheckBox21.Text = "FAIL FSFAILURES 2"
+        Me.CheckBox21.Text = "FLT CTRL FAIL BIT 2"
         '
         'CheckBox23
         '
@@ -12249,7 +13650,7 @@ Partial Class Main
         Me.CheckBox23.Name = "CheckBox23"
         Me.CheckBox23.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox23.TabIndex = 3
-        Me.CheckBox23.Text = "FAIL FSFAILURES 4"
+        Me.CheckBox23.Text = "FLT CTRL FAIL BIT 4"
         '
         'CheckBox24
         '
@@ -12257,7 +13658,7 @@ Partial Class Main
         Me.CheckBox24.Name = "CheckBox24"
         Me.CheckBox24.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox24.TabIndex = 4
-        Me.CheckBox24.Text = "FAIL FSFAILURES 5"
+        Me.CheckBox24.Text = "FLT CTRL FAIL BIT 5"
         '
         'CheckBox25
         '
@@ -12265,7 +13666,7 @@ Partial Class Main
         Me.CheckBox25.Name = "CheckBox25"
         Me.CheckBox25.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox25.TabIndex = 5
-        Me.CheckBox25.Text = "FAIL 25"
+        Me.CheckBox25.Text = "ELEVATOR STUCK AT"
         '
         'CheckBox22
         '
@@ -12273,7 +13674,7 @@ Partial Class Main
         Me.CheckBox22.Name = "CheckBox22"
         Me.CheckBox22.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox22.TabIndex = 6
-        Me.CheckBox22.Text = "FAIL 22"
+        Me.CheckBox22.Text = "AILERONS STUCK AT"
         '
         'CheckBox26
         '
@@ -12281,41 +13682,65 @@ Partial Class Main
         Me.CheckBox26.Name = "CheckBox26"
         Me.CheckBox26.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox26.TabIndex = 7
-        Me.CheckBox26.Text = "FAIL 26"
+        Me.CheckBox26.Text = "RUDDER STUCK AT"
+        '
+        'Label1102
+        '
+        Me.Label1102.Location = New System.Drawing.Point(8, 127)
+        Me.Label1102.Name = "Label1102"
+        Me.Label1102.Size = New System.Drawing.Size(110, 20)
+        Me.Label1102.TabIndex = 8
+        Me.Label1102.Text = "ELEVATOR"
         '
         'tbELEV
         '
         Me.tbELEV.Maximum = 10
         Me.tbELEV.Value = 5
-        Me.tbELEV.Location = New System.Drawing.Point(8, 124)
+        Me.tbELEV.Location = New System.Drawing.Point(122, 124)
         Me.tbELEV.Name = "tbELEV"
         Me.tbELEV.Size = New System.Drawing.Size(150, 45)
-        Me.tbELEV.TabIndex = 8
+        Me.tbELEV.TabIndex = 9
+        '
+        'Label1101
+        '
+        Me.Label1101.Location = New System.Drawing.Point(280, 127)
+        Me.Label1101.Name = "Label1101"
+        Me.Label1101.Size = New System.Drawing.Size(110, 20)
+        Me.Label1101.TabIndex = 10
+        Me.Label1101.Text = "AILERONS"
         '
         'tbALIERONS
         '
         Me.tbALIERONS.Maximum = 10
         Me.tbALIERONS.Value = 5
-        Me.tbALIERONS.Location = New System.Drawing.Point(166, 124)
+        Me.tbALIERONS.Location = New System.Drawing.Point(394, 124)
         Me.tbALIERONS.Name = "tbALIERONS"
         Me.tbALIERONS.Size = New System.Drawing.Size(150, 45)
-        Me.tbALIERONS.TabIndex = 9
+        Me.tbALIERONS.TabIndex = 11
+        '
+        'Label1103
+        '
+        Me.Label1103.Location = New System.Drawing.Point(8, 178)
+        Me.Label1103.Name = "Label1103"
+        Me.Label1103.Size = New System.Drawing.Size(110, 20)
+        Me.Label1103.TabIndex = 12
+        Me.Label1103.Text = "RUDDER"
         '
         'tbRUDDER
         '
         Me.tbRUDDER.Maximum = 10
         Me.tbRUDDER.Value = 5
-        Me.tbRUDDER.Location = New System.Drawing.Point(8, 175)
+        Me.tbRUDDER.Location = New System.Drawing.Point(122, 175)
         Me.tbRUDDER.Name = "tbRUDDER"
         Me.tbRUDDER.Size = New System.Drawing.Size(150, 45)
-        Me.tbRUDDER.TabIndex = 10
+        Me.tbRUDDER.TabIndex = 13
         '
         'Button45
         '
-        Me.Button45.Location = New System.Drawing.Point(166, 175)
+        Me.Button45.Location = New System.Drawing.Point(280, 175)
         Me.Button45.Name = "Button45"
         Me.Button45.Size = New System.Drawing.Size(150, 26)
-        Me.Button45.TabIndex = 11
+        Me.Button45.TabIndex = 14
         Me.Button45.Text = "RESET SURFACES"
         '
         'gbxCTRL
@@ -12329,12 +13754,15 @@ Partial Class Main
         Me.gbxCTRL.Controls.Add(Me.CheckBox22)
         Me.gbxCTRL.Controls.Add(Me.CheckBox26)
         Me.gbxCTRL.Controls.Add(Me.tbELEV)
+        Me.gbxCTRL.Controls.Add(Me.Label1102)
         Me.gbxCTRL.Controls.Add(Me.tbALIERONS)
+        Me.gbxCTRL.Controls.Add(Me.Label1101)
         Me.gbxCTRL.Controls.Add(Me.tbRUDDER)
+        Me.gbxCTRL.Controls.Add(Me.Label1103)
         Me.gbxCTRL.Controls.Add(Me.Button45)
-        Me.gbxCTRL.Location = New System.Drawing.Point(6, 387)
+        Me.gbxCTRL.Location = New System.Drawing.Point(706, 203)
         Me.gbxCTRL.Name = "gbxCTRL"
-        Me.gbxCTRL.Size = New System.Drawing.Size(404, 228)
+        Me.gbxCTRL.Size = New System.Drawing.Size(552, 228)
         Me.gbxCTRL.TabIndex = 8
         Me.gbxCTRL.Text = "FLIGHT CONTROLS"
         '
@@ -12344,7 +13772,7 @@ Partial Class Main
         Me.CheckBox45.Name = "CheckBox45"
         Me.CheckBox45.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox45.TabIndex = 0
-        Me.CheckBox45.Text = "FAIL ENG1VALVE"
+        Me.CheckBox45.Text = "ENG1 FUEL VALVE CLOSED"
         '
         'CheckBox46
         '
@@ -12352,7 +13780,7 @@ Partial Class Main
         Me.CheckBox46.Name = "CheckBox46"
         Me.CheckBox46.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox46.TabIndex = 1
-        Me.CheckBox46.Text = "FAIL ENG2VALVE"
+        Me.CheckBox46.Text = "ENG2 FUEL VALVE CLOSED"
         '
         'CheckBox117
         '
@@ -12360,7 +13788,7 @@ Partial Class Main
         Me.CheckBox117.Name = "CheckBox117"
         Me.CheckBox117.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox117.TabIndex = 2
-        Me.CheckBox117.Text = "FAIL 117"
+        Me.CheckBox117.Text = "FUEL LEAK L INNER"
         '
         'CheckBox118
         '
@@ -12368,7 +13796,7 @@ Partial Class Main
         Me.CheckBox118.Name = "CheckBox118"
         Me.CheckBox118.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox118.TabIndex = 3
-        Me.CheckBox118.Text = "FAIL 118"
+        Me.CheckBox118.Text = "FUEL LEAK CENTER"
         '
         'CheckBox119
         '
@@ -12376,7 +13804,7 @@ Partial Class Main
         Me.CheckBox119.Name = "CheckBox119"
         Me.CheckBox119.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox119.TabIndex = 4
-        Me.CheckBox119.Text = "FAIL 119"
+        Me.CheckBox119.Text = "FUEL LEAK R INNER"
         '
         'CheckBox120
         '
@@ -12384,7 +13812,7 @@ Partial Class Main
         Me.CheckBox120.Name = "CheckBox120"
         Me.CheckBox120.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox120.TabIndex = 5
-        Me.CheckBox120.Text = "FAIL AXISFAIL 6"
+        Me.CheckBox120.Text = "THROTTLE 1 STUCK"
         '
         'CheckBox121
         '
@@ -12392,7 +13820,7 @@ Partial Class Main
         Me.CheckBox121.Name = "CheckBox121"
         Me.CheckBox121.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox121.TabIndex = 6
-        Me.CheckBox121.Text = "FAIL AXISFAIL 7"
+        Me.CheckBox121.Text = "THROTTLE 2 STUCK"
         '
         'CheckBox122
         '
@@ -12400,7 +13828,7 @@ Partial Class Main
         Me.CheckBox122.Name = "CheckBox122"
         Me.CheckBox122.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox122.TabIndex = 7
-        Me.CheckBox122.Text = "FAIL ENGFIRE 0"
+        Me.CheckBox122.Text = "ENGINE 1 FIRE"
         '
         'CheckBox123
         '
@@ -12408,7 +13836,7 @@ Partial Class Main
         Me.CheckBox123.Name = "CheckBox123"
         Me.CheckBox123.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox123.TabIndex = 8
-        Me.CheckBox123.Text = "FAIL ENGFIRE 1"
+        Me.CheckBox123.Text = "ENGINE 2 FIRE"
         '
         'Button47
         '
@@ -12430,7 +13858,7 @@ Partial Class Main
         Me.gbxCONTROL.Controls.Add(Me.CheckBox122)
         Me.gbxCONTROL.Controls.Add(Me.CheckBox123)
         Me.gbxCONTROL.Controls.Add(Me.Button47)
-        Me.gbxCONTROL.Location = New System.Drawing.Point(418, 387)
+        Me.gbxCONTROL.Location = New System.Drawing.Point(6, 314)
         Me.gbxCONTROL.Name = "gbxCONTROL"
         Me.gbxCONTROL.Size = New System.Drawing.Size(404, 158)
         Me.gbxCONTROL.TabIndex = 9
@@ -12442,7 +13870,7 @@ Partial Class Main
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox4.TabIndex = 0
-        Me.CheckBox4.Text = "FAIL ELECSYSINOP 0"
+        Me.CheckBox4.Text = "ELEC SYSTEM FAIL BIT 0"
         '
         'CheckBox5
         '
@@ -12450,7 +13878,7 @@ Partial Class Main
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox5.TabIndex = 1
-        Me.CheckBox5.Text = "FAIL ELECSYSINOP 1"
+        Me.CheckBox5.Text = "ELEC SYSTEM FAIL BIT 1"
         '
         'CheckBox6
         '
@@ -12458,7 +13886,7 @@ Partial Class Main
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox6.TabIndex = 2
-        Me.CheckBox6.Text = "FAIL ELECSYSINOP 2"
+        Me.CheckBox6.Text = "ELEC SYSTEM FAIL BIT 2"
         '
         'CheckBox7
         '
@@ -12466,7 +13894,7 @@ Partial Class Main
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox7.TabIndex = 3
-        Me.CheckBox7.Text = "FAIL ELECSYSINOP 3"
+        Me.CheckBox7.Text = "ELEC SYSTEM FAIL BIT 3"
         '
         'CheckBox8
         '
@@ -12474,7 +13902,7 @@ Partial Class Main
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox8.TabIndex = 4
-        Me.CheckBox8.Text = "FAIL ELECSYSINOP 9"
+        Me.CheckBox8.Text = "ELEC SYSTEM FAIL BIT 9"
         '
         'CheckBox9
         '
@@ -12482,7 +13910,7 @@ Partial Class Main
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox9.TabIndex = 5
-        Me.CheckBox9.Text = "FAIL ELECSYSINOP 8"
+        Me.CheckBox9.Text = "ELEC SYSTEM FAIL BIT 8"
         '
         'CheckBox10
         '
@@ -12490,7 +13918,7 @@ Partial Class Main
         Me.CheckBox10.Name = "CheckBox10"
         Me.CheckBox10.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox10.TabIndex = 6
-        Me.CheckBox10.Text = "FAIL ELECSYSINOP 6"
+        Me.CheckBox10.Text = "ELEC SYSTEM FAIL BIT 6"
         '
         'CheckBox11
         '
@@ -12498,7 +13926,7 @@ Partial Class Main
         Me.CheckBox11.Name = "CheckBox11"
         Me.CheckBox11.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox11.TabIndex = 7
-        Me.CheckBox11.Text = "FAIL ELECSYSINOP 5"
+        Me.CheckBox11.Text = "ELEC SYSTEM FAIL BIT 5"
         '
         'CheckBox12
         '
@@ -12506,7 +13934,7 @@ Partial Class Main
         Me.CheckBox12.Name = "CheckBox12"
         Me.CheckBox12.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox12.TabIndex = 8
-        Me.CheckBox12.Text = "FAIL ELECSYSINOP 4"
+        Me.CheckBox12.Text = "ELEC SYSTEM FAIL BIT 4"
         '
         'CheckBox13
         '
@@ -12514,7 +13942,7 @@ Partial Class Main
         Me.CheckBox13.Name = "CheckBox13"
         Me.CheckBox13.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox13.TabIndex = 9
-        Me.CheckBox13.Text = "FAIL ELECSYSINOP 10"
+        Me.CheckBox13.Text = "ELEC SYSTEM FAIL BIT 10"
         '
         'CheckBox14
         '
@@ -12522,7 +13950,7 @@ Partial Class Main
         Me.CheckBox14.Name = "CheckBox14"
         Me.CheckBox14.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox14.TabIndex = 10
-        Me.CheckBox14.Text = "FAIL ELECSYSINOP 11"
+        Me.CheckBox14.Text = "ELEC SYSTEM FAIL BIT 11"
         '
         'Button49
         '
@@ -12555,7 +13983,7 @@ Partial Class Main
         Me.gbxELEC.Controls.Add(Me.CheckBox14)
         Me.gbxELEC.Controls.Add(Me.Button49)
         Me.gbxELEC.Controls.Add(Me.Button53)
-        Me.gbxELEC.Location = New System.Drawing.Point(6, 621)
+        Me.gbxELEC.Location = New System.Drawing.Point(418, 437)
         Me.gbxELEC.Name = "gbxELEC"
         Me.gbxELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxELEC.TabIndex = 10
@@ -12697,12 +14125,20 @@ Partial Class Main
         Me.Button63.TabIndex = 16
         Me.Button63.Text = "RESET"
         '
+        'Label1137
+        '
+        Me.Label1137.Location = New System.Drawing.Point(364, 153)
+        Me.Label1137.Name = "Label1137"
+        Me.Label1137.Size = New System.Drawing.Size(110, 20)
+        Me.Label1137.TabIndex = 17
+        Me.Label1137.Text = "L OUTER QTY"
+        '
         'txtOUTLK
         '
-        Me.txtOUTLK.Location = New System.Drawing.Point(364, 150)
+        Me.txtOUTLK.Location = New System.Drawing.Point(478, 150)
         Me.txtOUTLK.Name = "txtOUTLK"
         Me.txtOUTLK.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLK.TabIndex = 17
+        Me.txtOUTLK.TabIndex = 18
         '
         'gbxPANELFAIL
         '
@@ -12724,7 +14160,8 @@ Partial Class Main
         Me.gbxPANELFAIL.Controls.Add(Me.CheckBox67)
         Me.gbxPANELFAIL.Controls.Add(Me.Button63)
         Me.gbxPANELFAIL.Controls.Add(Me.txtOUTLK)
-        Me.gbxPANELFAIL.Location = New System.Drawing.Point(418, 621)
+        Me.gbxPANELFAIL.Controls.Add(Me.Label1137)
+        Me.gbxPANELFAIL.Location = New System.Drawing.Point(6, 659)
         Me.gbxPANELFAIL.Name = "gbxPANELFAIL"
         Me.gbxPANELFAIL.Size = New System.Drawing.Size(602, 184)
         Me.gbxPANELFAIL.TabIndex = 11
@@ -12736,7 +14173,7 @@ Partial Class Main
         Me.CheckBox27.Name = "CheckBox27"
         Me.CheckBox27.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox27.TabIndex = 0
-        Me.CheckBox27.Text = "FAIL HYDPUMPS 0"
+        Me.CheckBox27.Text = "HYD PUMP 1 FAIL"
         '
         'CheckBox28
         '
@@ -12744,7 +14181,7 @@ Partial Class Main
         Me.CheckBox28.Name = "CheckBox28"
         Me.CheckBox28.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox28.TabIndex = 1
-        Me.CheckBox28.Text = "FAIL HYDPUMPS 1"
+        Me.CheckBox28.Text = "HYD PUMP 2 FAIL"
         '
         'CheckBox29
         '
@@ -12752,7 +14189,7 @@ Partial Class Main
         Me.CheckBox29.Name = "CheckBox29"
         Me.CheckBox29.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox29.TabIndex = 2
-        Me.CheckBox29.Text = "FAIL HYDPUMPS 4"
+        Me.CheckBox29.Text = "HYD PUMP 5 FAIL"
         '
         'CheckBox30
         '
@@ -12760,7 +14197,7 @@ Partial Class Main
         Me.CheckBox30.Name = "CheckBox30"
         Me.CheckBox30.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox30.TabIndex = 3
-        Me.CheckBox30.Text = "FAIL HYDPUMPS 6"
+        Me.CheckBox30.Text = "HYD PUMP 7 FAIL"
         '
         'CheckBox31
         '
@@ -12768,7 +14205,7 @@ Partial Class Main
         Me.CheckBox31.Name = "CheckBox31"
         Me.CheckBox31.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox31.TabIndex = 4
-        Me.CheckBox31.Text = "FAIL HYDPUMPS 5"
+        Me.CheckBox31.Text = "HYD PUMP 6 ON"
         '
         'CheckBox41
         '
@@ -12776,7 +14213,7 @@ Partial Class Main
         Me.CheckBox41.Name = "CheckBox41"
         Me.CheckBox41.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox41.TabIndex = 5
-        Me.CheckBox41.Text = "FAIL GREENHYD"
+        Me.CheckBox41.Text = "GREEN HYD LOSS"
         '
         'CheckBox42
         '
@@ -12784,7 +14221,7 @@ Partial Class Main
         Me.CheckBox42.Name = "CheckBox42"
         Me.CheckBox42.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox42.TabIndex = 6
-        Me.CheckBox42.Text = "FAIL BLUEHYD"
+        Me.CheckBox42.Text = "BLUE HYD LOSS"
         '
         'CheckBox43
         '
@@ -12792,7 +14229,7 @@ Partial Class Main
         Me.CheckBox43.Name = "CheckBox43"
         Me.CheckBox43.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox43.TabIndex = 7
-        Me.CheckBox43.Text = "FAIL YELLOWHYD"
+        Me.CheckBox43.Text = "YELLOW HYD LOSS"
         '
         'Button50
         '
@@ -12813,7 +14250,7 @@ Partial Class Main
         Me.gbxHYD.Controls.Add(Me.CheckBox42)
         Me.gbxHYD.Controls.Add(Me.CheckBox43)
         Me.gbxHYD.Controls.Add(Me.Button50)
-        Me.gbxHYD.Location = New System.Drawing.Point(6, 843)
+        Me.gbxHYD.Location = New System.Drawing.Point(830, 437)
         Me.gbxHYD.Name = "gbxHYD"
         Me.gbxHYD.Size = New System.Drawing.Size(404, 158)
         Me.gbxHYD.TabIndex = 12
@@ -12825,7 +14262,7 @@ Partial Class Main
         Me.CheckBox32.Name = "CheckBox32"
         Me.CheckBox32.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox32.TabIndex = 0
-        Me.CheckBox32.Text = "FAIL FUELPUMPS 0"
+        Me.CheckBox32.Text = "FUEL PUMP 1 FAIL"
         '
         'CheckBox33
         '
@@ -12833,7 +14270,7 @@ Partial Class Main
         Me.CheckBox33.Name = "CheckBox33"
         Me.CheckBox33.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox33.TabIndex = 1
-        Me.CheckBox33.Text = "FAIL FUELPUMPS 1"
+        Me.CheckBox33.Text = "FUEL PUMP 2 FAIL"
         '
         'CheckBox34
         '
@@ -12841,7 +14278,7 @@ Partial Class Main
         Me.CheckBox34.Name = "CheckBox34"
         Me.CheckBox34.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox34.TabIndex = 2
-        Me.CheckBox34.Text = "FAIL FUELPUMPS 3"
+        Me.CheckBox34.Text = "FUEL PUMP 4 FAIL"
         '
         'CheckBox35
         '
@@ -12849,7 +14286,7 @@ Partial Class Main
         Me.CheckBox35.Name = "CheckBox35"
         Me.CheckBox35.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox35.TabIndex = 3
-        Me.CheckBox35.Text = "FAIL FUELPUMPS 2"
+        Me.CheckBox35.Text = "FUEL PUMP 3 FAIL"
         '
         'CheckBox36
         '
@@ -12857,7 +14294,7 @@ Partial Class Main
         Me.CheckBox36.Name = "CheckBox36"
         Me.CheckBox36.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox36.TabIndex = 4
-        Me.CheckBox36.Text = "FAIL FUELPUMPS 4"
+        Me.CheckBox36.Text = "FUEL PUMP 5 FAIL"
         '
         'CheckBox37
         '
@@ -12865,7 +14302,7 @@ Partial Class Main
         Me.CheckBox37.Name = "CheckBox37"
         Me.CheckBox37.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox37.TabIndex = 5
-        Me.CheckBox37.Text = "FAIL FUELPUMPS 5"
+        Me.CheckBox37.Text = "FUEL PUMP 6 FAIL"
         '
         'CheckBox47
         '
@@ -12873,7 +14310,7 @@ Partial Class Main
         Me.CheckBox47.Name = "CheckBox47"
         Me.CheckBox47.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox47.TabIndex = 6
-        Me.CheckBox47.Text = "FAIL 47"
+        Me.CheckBox47.Text = "FUEL LEAK L INNER"
         '
         'CheckBox48
         '
@@ -12881,7 +14318,7 @@ Partial Class Main
         Me.CheckBox48.Name = "CheckBox48"
         Me.CheckBox48.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox48.TabIndex = 7
-        Me.CheckBox48.Text = "FAIL 48"
+        Me.CheckBox48.Text = "FUEL LEAK CENTER"
         '
         'CheckBox49
         '
@@ -12889,7 +14326,7 @@ Partial Class Main
         Me.CheckBox49.Name = "CheckBox49"
         Me.CheckBox49.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox49.TabIndex = 8
-        Me.CheckBox49.Text = "FAIL 49"
+        Me.CheckBox49.Text = "FUEL LEAK R INNER"
         '
         'Button51
         '
@@ -12911,7 +14348,7 @@ Partial Class Main
         Me.gbxFUEL.Controls.Add(Me.CheckBox48)
         Me.gbxFUEL.Controls.Add(Me.CheckBox49)
         Me.gbxFUEL.Controls.Add(Me.Button51)
-        Me.gbxFUEL.Location = New System.Drawing.Point(418, 843)
+        Me.gbxFUEL.Location = New System.Drawing.Point(830, 601)
         Me.gbxFUEL.Name = "gbxFUEL"
         Me.gbxFUEL.Size = New System.Drawing.Size(404, 158)
         Me.gbxFUEL.TabIndex = 13
@@ -12923,7 +14360,7 @@ Partial Class Main
         Me.CheckBox38.Name = "CheckBox38"
         Me.CheckBox38.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox38.TabIndex = 0
-        Me.CheckBox38.Text = "FAIL GEN2"
+        Me.CheckBox38.Text = "GEN 2 FAIL"
         '
         'CheckBox39
         '
@@ -12931,7 +14368,7 @@ Partial Class Main
         Me.CheckBox39.Name = "CheckBox39"
         Me.CheckBox39.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox39.TabIndex = 1
-        Me.CheckBox39.Text = "FAIL BATTS 0"
+        Me.CheckBox39.Text = "BATTERY 1 FAIL"
         '
         'CheckBox40
         '
@@ -12939,7 +14376,7 @@ Partial Class Main
         Me.CheckBox40.Name = "CheckBox40"
         Me.CheckBox40.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox40.TabIndex = 2
-        Me.CheckBox40.Text = "FAIL BATTS 1"
+        Me.CheckBox40.Text = "BATTERY 2 FAIL"
         '
         'CheckBox44
         '
@@ -12947,7 +14384,7 @@ Partial Class Main
         Me.CheckBox44.Name = "CheckBox44"
         Me.CheckBox44.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox44.TabIndex = 3
-        Me.CheckBox44.Text = "FAIL GEN1"
+        Me.CheckBox44.Text = "GEN 1 FAIL"
         '
         'Button52
         '
@@ -12964,11 +14401,11 @@ Partial Class Main
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox40)
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox44)
         Me.gbxAIRCOND.Controls.Add(Me.Button52)
-        Me.gbxAIRCOND.Location = New System.Drawing.Point(830, 843)
+        Me.gbxAIRCOND.Location = New System.Drawing.Point(616, 659)
         Me.gbxAIRCOND.Name = "gbxAIRCOND"
         Me.gbxAIRCOND.Size = New System.Drawing.Size(206, 158)
         Me.gbxAIRCOND.TabIndex = 14
-        Me.gbxAIRCOND.Text = "B737 AIR COND"
+        Me.gbxAIRCOND.Text = "B737 GENERATORS / BATTERIES"
         '
         'CheckBox94
         '
@@ -12976,7 +14413,7 @@ Partial Class Main
         Me.CheckBox94.Name = "CheckBox94"
         Me.CheckBox94.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox94.TabIndex = 0
-        Me.CheckBox94.Text = "FAIL PACK2"
+        Me.CheckBox94.Text = "PACK 2 FAIL"
         '
         'CheckBox95
         '
@@ -12984,7 +14421,7 @@ Partial Class Main
         Me.CheckBox95.Name = "CheckBox95"
         Me.CheckBox95.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox95.TabIndex = 1
-        Me.CheckBox95.Text = "FAIL PACK1"
+        Me.CheckBox95.Text = "PACK 1 FAIL"
         '
         'Button86
         '
@@ -13000,7 +14437,7 @@ Partial Class Main
         Me.CheckBox96.Name = "CheckBox96"
         Me.CheckBox96.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox96.TabIndex = 3
-        Me.CheckBox96.Text = "FAIL 96"
+        Me.CheckBox96.Text = "FUEL LEAK R INNER"
         '
         'CheckBox97
         '
@@ -13008,7 +14445,7 @@ Partial Class Main
         Me.CheckBox97.Name = "CheckBox97"
         Me.CheckBox97.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox97.TabIndex = 4
-        Me.CheckBox97.Text = "FAIL FUELPUMPS 2"
+        Me.CheckBox97.Text = "FUEL PUMP 3 FAIL"
         '
         'CheckBox98
         '
@@ -13016,7 +14453,7 @@ Partial Class Main
         Me.CheckBox98.Name = "CheckBox98"
         Me.CheckBox98.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox98.TabIndex = 5
-        Me.CheckBox98.Text = "FAIL 98"
+        Me.CheckBox98.Text = "FUEL LEAK CENTER"
         '
         'CheckBox99
         '
@@ -13024,7 +14461,7 @@ Partial Class Main
         Me.CheckBox99.Name = "CheckBox99"
         Me.CheckBox99.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox99.TabIndex = 6
-        Me.CheckBox99.Text = "FAIL FUELPUMPS 0"
+        Me.CheckBox99.Text = "FUEL PUMP 1 FAIL"
         '
         'CheckBox100
         '
@@ -13032,7 +14469,7 @@ Partial Class Main
         Me.CheckBox100.Name = "CheckBox100"
         Me.CheckBox100.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox100.TabIndex = 7
-        Me.CheckBox100.Text = "FAIL 100"
+        Me.CheckBox100.Text = "FUEL LEAK L INNER"
         '
         'CheckBox101
         '
@@ -13040,7 +14477,7 @@ Partial Class Main
         Me.CheckBox101.Name = "CheckBox101"
         Me.CheckBox101.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox101.TabIndex = 8
-        Me.CheckBox101.Text = "FAIL FUELPUMPS 3"
+        Me.CheckBox101.Text = "FUEL PUMP 4 FAIL"
         '
         'CheckBox102
         '
@@ -13048,7 +14485,7 @@ Partial Class Main
         Me.CheckBox102.Name = "CheckBox102"
         Me.CheckBox102.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox102.TabIndex = 9
-        Me.CheckBox102.Text = "FAIL FUELPUMPS 1"
+        Me.CheckBox102.Text = "FUEL PUMP 2 FAIL"
         '
         'CheckBox103
         '
@@ -13056,7 +14493,7 @@ Partial Class Main
         Me.CheckBox103.Name = "CheckBox103"
         Me.CheckBox103.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox103.TabIndex = 10
-        Me.CheckBox103.Text = "FAIL FUELPUMPS 4"
+        Me.CheckBox103.Text = "FUEL PUMP 5 FAIL"
         '
         'CheckBox104
         '
@@ -13064,7 +14501,7 @@ Partial Class Main
         Me.CheckBox104.Name = "CheckBox104"
         Me.CheckBox104.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox104.TabIndex = 11
-        Me.CheckBox104.Text = "FAIL FUELPUMPS 5"
+        Me.CheckBox104.Text = "FUEL PUMP 6 FAIL"
         '
         'Button87
         '
@@ -13089,79 +14526,88 @@ Partial Class Main
         Me.gbxPMELEC.Controls.Add(Me.CheckBox103)
         Me.gbxPMELEC.Controls.Add(Me.CheckBox104)
         Me.gbxPMELEC.Controls.Add(Me.Button87)
-        Me.gbxPMELEC.Location = New System.Drawing.Point(6, 1007)
+        Me.gbxPMELEC.Location = New System.Drawing.Point(830, 765)
         Me.gbxPMELEC.Name = "gbxPMELEC"
         Me.gbxPMELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxPMELEC.TabIndex = 15
-        Me.gbxPMELEC.Text = "A320 ELEC / HYD"
+        Me.gbxPMELEC.Text = "A320 PACKS / FUEL"
+        '
+        'Label1001
+        '
+        Me.Label1001.Location = New System.Drawing.Point(6, 9)
+        Me.Label1001.Name = "Label1001"
+        Me.Label1001.Size = New System.Drawing.Size(110, 20)
+        Me.Label1001.TabIndex = 0
+        Me.Label1001.Text = "DIAGRAM"
         '
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"A32X HYD", "A32X FUEL", "A32X ELEC", "A32X AIR COND", "B737 HYD", "B737 FUEL", "B737 ELEC", "B737 AIR COND"})
-        Me.ComboBox1.Location = New System.Drawing.Point(6, 6)
+        Me.ComboBox1.Location = New System.Drawing.Point(120, 6)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox1.TabIndex = 0
+        Me.ComboBox1.TabIndex = 1
         '
         'pbHYD
         '
-        Me.pbHYD.Location = New System.Drawing.Point(154, 6)
+        Me.pbHYD.Location = New System.Drawing.Point(268, 6)
         Me.pbHYD.Name = "pbHYD"
         Me.pbHYD.Size = New System.Drawing.Size(400, 260)
-        Me.pbHYD.TabIndex = 1
+        Me.pbHYD.TabIndex = 2
         '
         'pbFUEL
         '
-        Me.pbFUEL.Location = New System.Drawing.Point(562, 6)
+        Me.pbFUEL.Location = New System.Drawing.Point(676, 6)
         Me.pbFUEL.Name = "pbFUEL"
         Me.pbFUEL.Size = New System.Drawing.Size(400, 260)
-        Me.pbFUEL.TabIndex = 2
+        Me.pbFUEL.TabIndex = 3
         '
         'pbELEC
         '
         Me.pbELEC.Location = New System.Drawing.Point(6, 272)
         Me.pbELEC.Name = "pbELEC"
         Me.pbELEC.Size = New System.Drawing.Size(400, 260)
-        Me.pbELEC.TabIndex = 3
+        Me.pbELEC.TabIndex = 4
         '
         'pbAIRCOND
         '
         Me.pbAIRCOND.Location = New System.Drawing.Point(414, 272)
         Me.pbAIRCOND.Name = "pbAIRCOND"
         Me.pbAIRCOND.Size = New System.Drawing.Size(400, 260)
-        Me.pbAIRCOND.TabIndex = 4
+        Me.pbAIRCOND.TabIndex = 5
         '
         'pb737HYD
         '
-        Me.pb737HYD.Location = New System.Drawing.Point(6, 538)
+        Me.pb737HYD.Location = New System.Drawing.Point(822, 272)
         Me.pb737HYD.Name = "pb737HYD"
         Me.pb737HYD.Size = New System.Drawing.Size(400, 260)
-        Me.pb737HYD.TabIndex = 5
+        Me.pb737HYD.TabIndex = 6
         '
         'pb737FUEL
         '
-        Me.pb737FUEL.Location = New System.Drawing.Point(414, 538)
+        Me.pb737FUEL.Location = New System.Drawing.Point(6, 538)
         Me.pb737FUEL.Name = "pb737FUEL"
         Me.pb737FUEL.Size = New System.Drawing.Size(400, 260)
-        Me.pb737FUEL.TabIndex = 6
+        Me.pb737FUEL.TabIndex = 7
         '
         'pb737ELEC
         '
-        Me.pb737ELEC.Location = New System.Drawing.Point(6, 804)
+        Me.pb737ELEC.Location = New System.Drawing.Point(414, 538)
         Me.pb737ELEC.Name = "pb737ELEC"
         Me.pb737ELEC.Size = New System.Drawing.Size(400, 260)
-        Me.pb737ELEC.TabIndex = 7
+        Me.pb737ELEC.TabIndex = 8
         '
         'pb737AIRCOND
         '
-        Me.pb737AIRCOND.Location = New System.Drawing.Point(414, 804)
+        Me.pb737AIRCOND.Location = New System.Drawing.Point(822, 538)
         Me.pb737AIRCOND.Name = "pb737AIRCOND"
         Me.pb737AIRCOND.Size = New System.Drawing.Size(400, 260)
-        Me.pb737AIRCOND.TabIndex = 8
+        Me.pb737AIRCOND.TabIndex = 9
         '
         'TabPage6
         '
         Me.TabPage6.Controls.Add(Me.ComboBox1)
+        Me.TabPage6.Controls.Add(Me.Label1001)
         Me.TabPage6.Controls.Add(Me.pbHYD)
         Me.TabPage6.Controls.Add(Me.pbFUEL)
         Me.TabPage6.Controls.Add(Me.pbELEC)
@@ -13173,7 +14619,7 @@ Partial Class Main
         Me.TabPage6.AutoScroll = True
         Me.TabPage6.Location = New System.Drawing.Point(4, 22)
         Me.TabPage6.Name = "TabPage6"
-        Me.TabPage6.Size = New System.Drawing.Size(1208, 1076)
+        Me.TabPage6.Size = New System.Drawing.Size(1324, 810)
         Me.TabPage6.TabIndex = 0
         Me.TabPage6.Text = "SYSTEM DIAGRAMS"
         '
@@ -13182,9 +14628,9 @@ Partial Class Main
         Me.TabControl3.Controls.Add(Me.TabPage6)
         Me.TabControl3.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
         Me.TabControl3.ItemSize = New System.Drawing.Size(0, 22)
-        Me.TabControl3.Location = New System.Drawing.Point(6, 1229)
+        Me.TabControl3.Location = New System.Drawing.Point(6, 987)
         Me.TabControl3.Name = "TabControl3"
-        Me.TabControl3.Size = New System.Drawing.Size(1216, 1102)
+        Me.TabControl3.Size = New System.Drawing.Size(1332, 836)
         Me.TabControl3.TabIndex = 16
         '
         'FAILURES
@@ -13400,12 +14846,20 @@ Partial Class Main
         Me.Button80.TabIndex = 3
         Me.Button80.Text = "CONTROL 65790"
         '
+        'Label1145
+        '
+        Me.Label1145.Location = New System.Drawing.Point(8, 151)
+        Me.Label1145.Name = "Label1145"
+        Me.Label1145.Size = New System.Drawing.Size(110, 20)
+        Me.Label1145.TabIndex = 4
+        Me.Label1145.Text = "SIM RATE"
+        '
         'txtSIMRATE
         '
-        Me.txtSIMRATE.Location = New System.Drawing.Point(8, 148)
+        Me.txtSIMRATE.Location = New System.Drawing.Point(122, 148)
         Me.txtSIMRATE.Name = "txtSIMRATE"
         Me.txtSIMRATE.Size = New System.Drawing.Size(110, 20)
-        Me.txtSIMRATE.TabIndex = 4
+        Me.txtSIMRATE.TabIndex = 5
         '
         'GroupBox22
         '
@@ -13414,9 +14868,10 @@ Partial Class Main
         Me.GroupBox22.Controls.Add(Me.Button79)
         Me.GroupBox22.Controls.Add(Me.Button80)
         Me.GroupBox22.Controls.Add(Me.txtSIMRATE)
+        Me.GroupBox22.Controls.Add(Me.Label1145)
         Me.GroupBox22.Location = New System.Drawing.Point(884, 6)
         Me.GroupBox22.Name = "GroupBox22"
-        Me.GroupBox22.Size = New System.Drawing.Size(166, 176)
+        Me.GroupBox22.Size = New System.Drawing.Size(240, 176)
         Me.GroupBox22.TabIndex = 5
         Me.GroupBox22.Text = "SIM RATE"
         '
@@ -13512,33 +14967,42 @@ Partial Class Main
         Me.GroupBox23.Controls.Add(Me.Button98)
         Me.GroupBox23.Controls.Add(Me.Button99)
         Me.GroupBox23.Controls.Add(Me.Button102)
-        Me.GroupBox23.Location = New System.Drawing.Point(6, 226)
+        Me.GroupBox23.Location = New System.Drawing.Point(6, 60)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(324, 182)
         Me.GroupBox23.TabIndex = 6
         Me.GroupBox23.Text = "KEYS 3"
         '
+        'Label1135
+        '
+        Me.Label1135.Location = New System.Drawing.Point(8, 23)
+        Me.Label1135.Name = "Label1135"
+        Me.Label1135.Size = New System.Drawing.Size(110, 20)
+        Me.Label1135.TabIndex = 0
+        Me.Label1135.Text = "IR ALIGN TIME"
+        '
         'txtIR
         '
-        Me.txtIR.Location = New System.Drawing.Point(8, 20)
+        Me.txtIR.Location = New System.Drawing.Point(122, 20)
         Me.txtIR.Name = "txtIR"
         Me.txtIR.Size = New System.Drawing.Size(110, 20)
-        Me.txtIR.TabIndex = 0
+        Me.txtIR.TabIndex = 1
         '
         'PictureBox27
         '
         Me.PictureBox27.Location = New System.Drawing.Point(8, 46)
         Me.PictureBox27.Name = "PictureBox27"
         Me.PictureBox27.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox27.TabIndex = 1
+        Me.PictureBox27.TabIndex = 2
         '
         'gbxIR
         '
         Me.gbxIR.Controls.Add(Me.txtIR)
+        Me.gbxIR.Controls.Add(Me.Label1135)
         Me.gbxIR.Controls.Add(Me.PictureBox27)
-        Me.gbxIR.Location = New System.Drawing.Point(338, 226)
+        Me.gbxIR.Location = New System.Drawing.Point(338, 162)
         Me.gbxIR.Name = "gbxIR"
-        Me.gbxIR.Size = New System.Drawing.Size(126, 102)
+        Me.gbxIR.Size = New System.Drawing.Size(240, 102)
         Me.gbxIR.TabIndex = 7
         Me.gbxIR.Text = "IR ALIGN"
         '
@@ -13600,7 +15064,7 @@ Partial Class Main
         '
         'Button159
         '
-        Me.Button159.Location = New System.Drawing.Point(6, 38)
+        Me.Button159.Location = New System.Drawing.Point(1112, 6)
         Me.Button159.Name = "Button159"
         Me.Button159.Size = New System.Drawing.Size(150, 26)
         Me.Button159.TabIndex = 7
@@ -13608,7 +15072,7 @@ Partial Class Main
         '
         'Button160
         '
-        Me.Button160.Location = New System.Drawing.Point(164, 38)
+        Me.Button160.Location = New System.Drawing.Point(6, 38)
         Me.Button160.Name = "Button160"
         Me.Button160.Size = New System.Drawing.Size(150, 26)
         Me.Button160.TabIndex = 8
@@ -13616,7 +15080,7 @@ Partial Class Main
         '
         'Button161
         '
-        Me.Button161.Location = New System.Drawing.Point(322, 38)
+        Me.Button161.Location = New System.Drawing.Point(164, 38)
         Me.Button161.Name = "Button161"
         Me.Button161.Size = New System.Drawing.Size(150, 26)
         Me.Button161.TabIndex = 9
@@ -13624,7 +15088,7 @@ Partial Class Main
         '
         'Button162
         '
-        Me.Button162.Location = New System.Drawing.Point(480, 38)
+        Me.Button162.Location = New System.Drawing.Point(322, 38)
         Me.Button162.Name = "Button162"
         Me.Button162.Size = New System.Drawing.Size(150, 26)
         Me.Button162.TabIndex = 10
@@ -13632,7 +15096,7 @@ Partial Class Main
         '
         'Button163
         '
-        Me.Button163.Location = New System.Drawing.Point(638, 38)
+        Me.Button163.Location = New System.Drawing.Point(480, 38)
         Me.Button163.Name = "Button163"
         Me.Button163.Size = New System.Drawing.Size(150, 26)
         Me.Button163.TabIndex = 11
@@ -13640,7 +15104,7 @@ Partial Class Main
         '
         'Button164
         '
-        Me.Button164.Location = New System.Drawing.Point(796, 38)
+        Me.Button164.Location = New System.Drawing.Point(638, 38)
         Me.Button164.Name = "Button164"
         Me.Button164.Size = New System.Drawing.Size(150, 26)
         Me.Button164.TabIndex = 12
@@ -13648,7 +15112,7 @@ Partial Class Main
         '
         'Button165
         '
-        Me.Button165.Location = New System.Drawing.Point(954, 38)
+        Me.Button165.Location = New System.Drawing.Point(796, 38)
         Me.Button165.Name = "Button165"
         Me.Button165.Size = New System.Drawing.Size(150, 26)
         Me.Button165.TabIndex = 13
@@ -13656,7 +15120,7 @@ Partial Class Main
         '
         'Button166
         '
-        Me.Button166.Location = New System.Drawing.Point(6, 70)
+        Me.Button166.Location = New System.Drawing.Point(954, 38)
         Me.Button166.Name = "Button166"
         Me.Button166.Size = New System.Drawing.Size(150, 26)
         Me.Button166.TabIndex = 14
@@ -13664,7 +15128,7 @@ Partial Class Main
         '
         'Button167
         '
-        Me.Button167.Location = New System.Drawing.Point(164, 70)
+        Me.Button167.Location = New System.Drawing.Point(1112, 38)
         Me.Button167.Name = "Button167"
         Me.Button167.Size = New System.Drawing.Size(150, 26)
         Me.Button167.TabIndex = 15
@@ -13672,7 +15136,7 @@ Partial Class Main
         '
         'Button168
         '
-        Me.Button168.Location = New System.Drawing.Point(322, 70)
+        Me.Button168.Location = New System.Drawing.Point(6, 70)
         Me.Button168.Name = "Button168"
         Me.Button168.Size = New System.Drawing.Size(150, 26)
         Me.Button168.TabIndex = 16
@@ -13680,7 +15144,7 @@ Partial Class Main
         '
         'Button210
         '
-        Me.Button210.Location = New System.Drawing.Point(480, 70)
+        Me.Button210.Location = New System.Drawing.Point(164, 70)
         Me.Button210.Name = "Button210"
         Me.Button210.Size = New System.Drawing.Size(150, 26)
         Me.Button210.TabIndex = 17
@@ -13688,7 +15152,7 @@ Partial Class Main
         '
         'Button211
         '
-        Me.Button211.Location = New System.Drawing.Point(638, 70)
+        Me.Button211.Location = New System.Drawing.Point(322, 70)
         Me.Button211.Name = "Button211"
         Me.Button211.Size = New System.Drawing.Size(150, 26)
         Me.Button211.TabIndex = 18
@@ -13696,7 +15160,7 @@ Partial Class Main
         '
         'Button212
         '
-        Me.Button212.Location = New System.Drawing.Point(796, 70)
+        Me.Button212.Location = New System.Drawing.Point(480, 70)
         Me.Button212.Name = "Button212"
         Me.Button212.Size = New System.Drawing.Size(150, 26)
         Me.Button212.TabIndex = 19
@@ -13704,7 +15168,7 @@ Partial Class Main
         '
         'Button213
         '
-        Me.Button213.Location = New System.Drawing.Point(954, 70)
+        Me.Button213.Location = New System.Drawing.Point(638, 70)
         Me.Button213.Name = "Button213"
         Me.Button213.Size = New System.Drawing.Size(150, 26)
         Me.Button213.TabIndex = 20
@@ -13712,7 +15176,7 @@ Partial Class Main
         '
         'Button214
         '
-        Me.Button214.Location = New System.Drawing.Point(6, 102)
+        Me.Button214.Location = New System.Drawing.Point(796, 70)
         Me.Button214.Name = "Button214"
         Me.Button214.Size = New System.Drawing.Size(150, 26)
         Me.Button214.TabIndex = 21
@@ -13720,7 +15184,7 @@ Partial Class Main
         '
         'Button215
         '
-        Me.Button215.Location = New System.Drawing.Point(164, 102)
+        Me.Button215.Location = New System.Drawing.Point(954, 70)
         Me.Button215.Name = "Button215"
         Me.Button215.Size = New System.Drawing.Size(150, 26)
         Me.Button215.TabIndex = 22
@@ -13728,7 +15192,7 @@ Partial Class Main
         '
         'Button216
         '
-        Me.Button216.Location = New System.Drawing.Point(322, 102)
+        Me.Button216.Location = New System.Drawing.Point(1112, 70)
         Me.Button216.Name = "Button216"
         Me.Button216.Size = New System.Drawing.Size(150, 26)
         Me.Button216.TabIndex = 23
@@ -13736,7 +15200,7 @@ Partial Class Main
         '
         'Button217
         '
-        Me.Button217.Location = New System.Drawing.Point(480, 102)
+        Me.Button217.Location = New System.Drawing.Point(6, 102)
         Me.Button217.Name = "Button217"
         Me.Button217.Size = New System.Drawing.Size(150, 26)
         Me.Button217.TabIndex = 24
@@ -13744,7 +15208,7 @@ Partial Class Main
         '
         'Button218
         '
-        Me.Button218.Location = New System.Drawing.Point(638, 102)
+        Me.Button218.Location = New System.Drawing.Point(164, 102)
         Me.Button218.Name = "Button218"
         Me.Button218.Size = New System.Drawing.Size(150, 26)
         Me.Button218.TabIndex = 25
@@ -13752,7 +15216,7 @@ Partial Class Main
         '
         'Button219
         '
-        Me.Button219.Location = New System.Drawing.Point(796, 102)
+        Me.Button219.Location = New System.Drawing.Point(322, 102)
         Me.Button219.Name = "Button219"
         Me.Button219.Size = New System.Drawing.Size(150, 26)
         Me.Button219.TabIndex = 26
@@ -13760,7 +15224,7 @@ Partial Class Main
         '
         'Button220
         '
-        Me.Button220.Location = New System.Drawing.Point(954, 102)
+        Me.Button220.Location = New System.Drawing.Point(480, 102)
         Me.Button220.Name = "Button220"
         Me.Button220.Size = New System.Drawing.Size(150, 26)
         Me.Button220.TabIndex = 27
@@ -13768,7 +15232,7 @@ Partial Class Main
         '
         'Button221
         '
-        Me.Button221.Location = New System.Drawing.Point(6, 134)
+        Me.Button221.Location = New System.Drawing.Point(638, 102)
         Me.Button221.Name = "Button221"
         Me.Button221.Size = New System.Drawing.Size(150, 26)
         Me.Button221.TabIndex = 28
@@ -13776,7 +15240,7 @@ Partial Class Main
         '
         'Button222
         '
-        Me.Button222.Location = New System.Drawing.Point(164, 134)
+        Me.Button222.Location = New System.Drawing.Point(796, 102)
         Me.Button222.Name = "Button222"
         Me.Button222.Size = New System.Drawing.Size(150, 26)
         Me.Button222.TabIndex = 29
@@ -13784,7 +15248,7 @@ Partial Class Main
         '
         'Button223
         '
-        Me.Button223.Location = New System.Drawing.Point(322, 134)
+        Me.Button223.Location = New System.Drawing.Point(954, 102)
         Me.Button223.Name = "Button223"
         Me.Button223.Size = New System.Drawing.Size(150, 26)
         Me.Button223.TabIndex = 30
@@ -13792,7 +15256,7 @@ Partial Class Main
         '
         'Label335
         '
-        Me.Label335.Location = New System.Drawing.Point(480, 137)
+        Me.Label335.Location = New System.Drawing.Point(6, 137)
         Me.Label335.Name = "Label335"
         Me.Label335.Size = New System.Drawing.Size(110, 20)
         Me.Label335.TabIndex = 31
@@ -13800,7 +15264,7 @@ Partial Class Main
         '
         'Label432
         '
-        Me.Label432.Location = New System.Drawing.Point(594, 134)
+        Me.Label432.Location = New System.Drawing.Point(120, 134)
         Me.Label432.Name = "Label432"
         Me.Label432.Size = New System.Drawing.Size(150, 20)
         Me.Label432.TabIndex = 32
@@ -13808,7 +15272,7 @@ Partial Class Main
         '
         'Label336
         '
-        Me.Label336.Location = New System.Drawing.Point(752, 137)
+        Me.Label336.Location = New System.Drawing.Point(278, 137)
         Me.Label336.Name = "Label336"
         Me.Label336.Size = New System.Drawing.Size(110, 20)
         Me.Label336.TabIndex = 33
@@ -13816,7 +15280,7 @@ Partial Class Main
         '
         'Label339
         '
-        Me.Label339.Location = New System.Drawing.Point(866, 134)
+        Me.Label339.Location = New System.Drawing.Point(392, 134)
         Me.Label339.Name = "Label339"
         Me.Label339.Size = New System.Drawing.Size(150, 20)
         Me.Label339.TabIndex = 34
@@ -13824,7 +15288,7 @@ Partial Class Main
         '
         'Label337
         '
-        Me.Label337.Location = New System.Drawing.Point(6, 169)
+        Me.Label337.Location = New System.Drawing.Point(550, 137)
         Me.Label337.Name = "Label337"
         Me.Label337.Size = New System.Drawing.Size(110, 20)
         Me.Label337.TabIndex = 35
@@ -13832,7 +15296,7 @@ Partial Class Main
         '
         'Label433
         '
-        Me.Label433.Location = New System.Drawing.Point(120, 166)
+        Me.Label433.Location = New System.Drawing.Point(664, 134)
         Me.Label433.Name = "Label433"
         Me.Label433.Size = New System.Drawing.Size(150, 20)
         Me.Label433.TabIndex = 36
@@ -13840,7 +15304,7 @@ Partial Class Main
         '
         'Label338
         '
-        Me.Label338.Location = New System.Drawing.Point(278, 169)
+        Me.Label338.Location = New System.Drawing.Point(822, 137)
         Me.Label338.Name = "Label338"
         Me.Label338.Size = New System.Drawing.Size(110, 20)
         Me.Label338.TabIndex = 37
@@ -13848,7 +15312,7 @@ Partial Class Main
         '
         'Label434
         '
-        Me.Label434.Location = New System.Drawing.Point(392, 166)
+        Me.Label434.Location = New System.Drawing.Point(936, 134)
         Me.Label434.Name = "Label434"
         Me.Label434.Size = New System.Drawing.Size(150, 20)
         Me.Label434.TabIndex = 38
@@ -13898,16 +15362,16 @@ Partial Class Main
         Me.TabPage13.AutoScroll = True
         Me.TabPage13.Location = New System.Drawing.Point(4, 22)
         Me.TabPage13.Name = "TabPage13"
-        Me.TabPage13.Size = New System.Drawing.Size(1208, 198)
+        Me.TabPage13.Size = New System.Drawing.Size(1324, 166)
         Me.TabPage13.TabIndex = 0
         Me.TabPage13.Text = "KEYS"
         '
         'TabControl5
         '
         Me.TabControl5.Controls.Add(Me.TabPage13)
-        Me.TabControl5.Location = New System.Drawing.Point(6, 414)
+        Me.TabControl5.Location = New System.Drawing.Point(6, 270)
         Me.TabControl5.Name = "TabControl5"
-        Me.TabControl5.Size = New System.Drawing.Size(1216, 224)
+        Me.TabControl5.Size = New System.Drawing.Size(1332, 192)
         Me.TabControl5.TabIndex = 8
         '
         'TabPage27
@@ -13947,13 +15411,13 @@ Partial Class Main
         '
         Me.Label247.Location = New System.Drawing.Point(8, 49)
         Me.Label247.Name = "Label247"
-        Me.Label247.Size = New System.Drawing.Size(110, 20)
+        Me.Label247.Size = New System.Drawing.Size(111, 20)
         Me.Label247.TabIndex = 2
-        Me.Label247.Text = "Text Box 35"
+        Me.Label247.Text = "NAV1 STBY (MHz)"
         '
         'TextBox35
         '
-        Me.TextBox35.Location = New System.Drawing.Point(122, 46)
+        Me.TextBox35.Location = New System.Drawing.Point(123, 46)
         Me.TextBox35.Name = "TextBox35"
         Me.TextBox35.Size = New System.Drawing.Size(110, 20)
         Me.TextBox35.TabIndex = 3
@@ -14035,13 +15499,13 @@ Partial Class Main
         '
         Me.Label255.Location = New System.Drawing.Point(8, 49)
         Me.Label255.Name = "Label255"
-        Me.Label255.Size = New System.Drawing.Size(110, 20)
+        Me.Label255.Size = New System.Drawing.Size(111, 20)
         Me.Label255.TabIndex = 2
-        Me.Label255.Text = "Text Box 39"
+        Me.Label255.Text = "NAV2 STBY (MHz)"
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(122, 46)
+        Me.TextBox39.Location = New System.Drawing.Point(123, 46)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(110, 20)
         Me.TextBox39.TabIndex = 3
@@ -14114,13 +15578,13 @@ Partial Class Main
         '
         Me.Label249.Location = New System.Drawing.Point(8, 49)
         Me.Label249.Name = "Label249"
-        Me.Label249.Size = New System.Drawing.Size(110, 20)
+        Me.Label249.Size = New System.Drawing.Size(111, 20)
         Me.Label249.TabIndex = 2
-        Me.Label249.Text = "Text Box 50"
+        Me.Label249.Text = "COM1 STBY (MHz)"
         '
         'TextBox50
         '
-        Me.TextBox50.Location = New System.Drawing.Point(122, 46)
+        Me.TextBox50.Location = New System.Drawing.Point(123, 46)
         Me.TextBox50.Name = "TextBox50"
         Me.TextBox50.Size = New System.Drawing.Size(110, 20)
         Me.TextBox50.TabIndex = 3
@@ -14181,29 +15645,38 @@ Partial Class Main
         Me.lblADF1.TabIndex = 0
         Me.lblADF1.Text = "---"
         '
+        'Label1021
+        '
+        Me.Label1021.Location = New System.Drawing.Point(8, 49)
+        Me.Label1021.Name = "Label1021"
+        Me.Label1021.Size = New System.Drawing.Size(110, 20)
+        Me.Label1021.TabIndex = 1
+        Me.Label1021.Text = "ADF (kHz)"
+        '
         'TextBox49
         '
-        Me.TextBox49.Location = New System.Drawing.Point(8, 46)
+        Me.TextBox49.Location = New System.Drawing.Point(122, 46)
         Me.TextBox49.Name = "TextBox49"
         Me.TextBox49.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox49.TabIndex = 1
+        Me.TextBox49.TabIndex = 2
         '
         'Button131
         '
         Me.Button131.Location = New System.Drawing.Point(8, 72)
         Me.Button131.Name = "Button131"
         Me.Button131.Size = New System.Drawing.Size(150, 26)
-        Me.Button131.TabIndex = 2
+        Me.Button131.TabIndex = 3
         Me.Button131.Text = "SET ADF"
         '
         'GroupBox36
         '
         Me.GroupBox36.Controls.Add(Me.lblADF1)
         Me.GroupBox36.Controls.Add(Me.TextBox49)
+        Me.GroupBox36.Controls.Add(Me.Label1021)
         Me.GroupBox36.Controls.Add(Me.Button131)
         Me.GroupBox36.Location = New System.Drawing.Point(870, 6)
         Me.GroupBox36.Name = "GroupBox36"
-        Me.GroupBox36.Size = New System.Drawing.Size(166, 106)
+        Me.GroupBox36.Size = New System.Drawing.Size(240, 106)
         Me.GroupBox36.TabIndex = 3
         Me.GroupBox36.Text = "ADF"
         '
@@ -14215,38 +15688,56 @@ Partial Class Main
         Me.lblXPNDR.TabIndex = 0
         Me.lblXPNDR.Text = "---"
         '
+        'Label1022
+        '
+        Me.Label1022.Location = New System.Drawing.Point(8, 49)
+        Me.Label1022.Name = "Label1022"
+        Me.Label1022.Size = New System.Drawing.Size(110, 20)
+        Me.Label1022.TabIndex = 1
+        Me.Label1022.Text = "SQUAWK"
+        '
         'TextBox51
         '
-        Me.TextBox51.Location = New System.Drawing.Point(8, 46)
+        Me.TextBox51.Location = New System.Drawing.Point(122, 46)
         Me.TextBox51.Name = "TextBox51"
         Me.TextBox51.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox51.TabIndex = 1
+        Me.TextBox51.TabIndex = 2
+        '
+        'Label1004
+        '
+        Me.Label1004.Location = New System.Drawing.Point(8, 75)
+        Me.Label1004.Name = "Label1004"
+        Me.Label1004.Size = New System.Drawing.Size(110, 20)
+        Me.Label1004.TabIndex = 3
+        Me.Label1004.Text = "PRESET SQUAWK"
         '
         'ComboBox8
         '
         Me.ComboBox8.Items.AddRange(New Object() {"1200 (VFR US)", "7000 (VFR JAR)", "7500 (Hijack)", "7600 (Comm Loss)", "7700 (Emergency)"})
-        Me.ComboBox8.Location = New System.Drawing.Point(8, 72)
+        Me.ComboBox8.Location = New System.Drawing.Point(122, 72)
         Me.ComboBox8.Name = "ComboBox8"
         Me.ComboBox8.Size = New System.Drawing.Size(140, 21)
-        Me.ComboBox8.TabIndex = 2
+        Me.ComboBox8.TabIndex = 4
         '
         'Button134
         '
         Me.Button134.Location = New System.Drawing.Point(8, 99)
         Me.Button134.Name = "Button134"
         Me.Button134.Size = New System.Drawing.Size(150, 26)
-        Me.Button134.TabIndex = 3
+        Me.Button134.TabIndex = 5
         Me.Button134.Text = "SET XPDR"
         '
         'GroupBox37
         '
         Me.GroupBox37.Controls.Add(Me.lblXPNDR)
         Me.GroupBox37.Controls.Add(Me.TextBox51)
+        Me.GroupBox37.Controls.Add(Me.Label1022)
         Me.GroupBox37.Controls.Add(Me.ComboBox8)
+        Me.GroupBox37.Controls.Add(Me.Label1004)
         Me.GroupBox37.Controls.Add(Me.Button134)
-        Me.GroupBox37.Location = New System.Drawing.Point(6, 208)
+        Me.GroupBox37.Location = New System.Drawing.Point(870, 118)
         Me.GroupBox37.Name = "GroupBox37"
-        Me.GroupBox37.Size = New System.Drawing.Size(166, 133)
+        Me.GroupBox37.Size = New System.Drawing.Size(270, 133)
         Me.GroupBox37.TabIndex = 4
         Me.GroupBox37.Text = "TRANSPONDER"
         '
@@ -14316,7 +15807,7 @@ Partial Class Main
         Me.GroupBox38.Controls.Add(Me.Button35)
         Me.GroupBox38.Controls.Add(Me.Button119)
         Me.GroupBox38.Controls.Add(Me.Button24)
-        Me.GroupBox38.Location = New System.Drawing.Point(180, 208)
+        Me.GroupBox38.Location = New System.Drawing.Point(6, 208)
         Me.GroupBox38.Name = "GroupBox38"
         Me.GroupBox38.Size = New System.Drawing.Size(364, 150)
         Me.GroupBox38.TabIndex = 5
@@ -14342,13 +15833,13 @@ Partial Class Main
         '
         Me.Label318.Location = New System.Drawing.Point(8, 49)
         Me.Label318.Name = "Label318"
-        Me.Label318.Size = New System.Drawing.Size(110, 20)
+        Me.Label318.Size = New System.Drawing.Size(111, 20)
         Me.Label318.TabIndex = 2
-        Me.Label318.Text = "Text Box 89"
+        Me.Label318.Text = "COM2 STBY (MHz)"
         '
         'TextBox89
         '
-        Me.TextBox89.Location = New System.Drawing.Point(122, 46)
+        Me.TextBox89.Location = New System.Drawing.Point(123, 46)
         Me.TextBox89.Name = "TextBox89"
         Me.TextBox89.Size = New System.Drawing.Size(110, 20)
         Me.TextBox89.TabIndex = 3
@@ -14395,7 +15886,7 @@ Partial Class Main
         Me.GroupBox4.Controls.Add(Me.Button174)
         Me.GroupBox4.Controls.Add(Me.Button176)
         Me.GroupBox4.Controls.Add(Me.Label315)
-        Me.GroupBox4.Location = New System.Drawing.Point(552, 208)
+        Me.GroupBox4.Location = New System.Drawing.Point(378, 208)
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(280, 196)
         Me.GroupBox4.TabIndex = 6
@@ -14413,7 +15904,7 @@ Partial Class Main
         Me.TabPage20.AutoScroll = True
         Me.TabPage20.Location = New System.Drawing.Point(4, 22)
         Me.TabPage20.Name = "TabPage20"
-        Me.TabPage20.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage20.Size = New System.Drawing.Size(1324, 416)
         Me.TabPage20.TabIndex = 0
         Me.TabPage20.Text = "RADIOS"
         '
@@ -14431,7 +15922,7 @@ Partial Class Main
         Me.Label393.Name = "Label393"
         Me.Label393.Size = New System.Drawing.Size(110, 20)
         Me.Label393.TabIndex = 1
-        Me.Label393.Text = "Combo Box 6"
+        Me.Label393.Text = "NAVAID TYPE"
         '
         'ComboBox6
         '
@@ -14447,7 +15938,7 @@ Partial Class Main
         Me.Label228.Name = "Label228"
         Me.Label228.Size = New System.Drawing.Size(110, 20)
         Me.Label228.TabIndex = 3
-        Me.Label228.Text = "ID"
+        Me.Label228.Text = "IDENT"
         '
         'ID
         '
@@ -14460,20 +15951,20 @@ Partial Class Main
         '
         Me.Label227.Location = New System.Drawing.Point(728, 9)
         Me.Label227.Name = "Label227"
-        Me.Label227.Size = New System.Drawing.Size(110, 20)
+        Me.Label227.Size = New System.Drawing.Size(111, 20)
         Me.Label227.TabIndex = 5
-        Me.Label227.Text = "Combo Box 7"
+        Me.Label227.Text = "AIRPORT RUNWAYS"
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(842, 6)
+        Me.ComboBox7.Location = New System.Drawing.Point(843, 6)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox7.TabIndex = 6
         '
         'Button127
         '
-        Me.Button127.Location = New System.Drawing.Point(990, 6)
+        Me.Button127.Location = New System.Drawing.Point(991, 6)
         Me.Button127.Name = "Button127"
         Me.Button127.Size = New System.Drawing.Size(150, 26)
         Me.Button127.TabIndex = 7
@@ -14481,7 +15972,7 @@ Partial Class Main
         '
         'Label233
         '
-        Me.Label233.Location = New System.Drawing.Point(6, 41)
+        Me.Label233.Location = New System.Drawing.Point(6, 36)
         Me.Label233.Name = "Label233"
         Me.Label233.Size = New System.Drawing.Size(110, 20)
         Me.Label233.TabIndex = 8
@@ -14489,7 +15980,7 @@ Partial Class Main
         '
         'lblName
         '
-        Me.lblName.Location = New System.Drawing.Point(120, 38)
+        Me.lblName.Location = New System.Drawing.Point(120, 33)
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(150, 20)
         Me.lblName.TabIndex = 9
@@ -14497,7 +15988,7 @@ Partial Class Main
         '
         'Label234
         '
-        Me.Label234.Location = New System.Drawing.Point(278, 41)
+        Me.Label234.Location = New System.Drawing.Point(278, 36)
         Me.Label234.Name = "Label234"
         Me.Label234.Size = New System.Drawing.Size(110, 20)
         Me.Label234.TabIndex = 10
@@ -14505,7 +15996,7 @@ Partial Class Main
         '
         'lblFREQ
         '
-        Me.lblFREQ.Location = New System.Drawing.Point(392, 38)
+        Me.lblFREQ.Location = New System.Drawing.Point(392, 33)
         Me.lblFREQ.Name = "lblFREQ"
         Me.lblFREQ.Size = New System.Drawing.Size(150, 20)
         Me.lblFREQ.TabIndex = 11
@@ -14513,7 +16004,7 @@ Partial Class Main
         '
         'Label236
         '
-        Me.Label236.Location = New System.Drawing.Point(550, 41)
+        Me.Label236.Location = New System.Drawing.Point(550, 36)
         Me.Label236.Name = "Label236"
         Me.Label236.Size = New System.Drawing.Size(110, 20)
         Me.Label236.TabIndex = 12
@@ -14521,7 +16012,7 @@ Partial Class Main
         '
         'lblDIST
         '
-        Me.lblDIST.Location = New System.Drawing.Point(664, 38)
+        Me.lblDIST.Location = New System.Drawing.Point(664, 33)
         Me.lblDIST.Name = "lblDIST"
         Me.lblDIST.Size = New System.Drawing.Size(150, 20)
         Me.lblDIST.TabIndex = 13
@@ -14545,7 +16036,7 @@ Partial Class Main
         '
         'Label225
         '
-        Me.Label225.Location = New System.Drawing.Point(6, 67)
+        Me.Label225.Location = New System.Drawing.Point(6, 62)
         Me.Label225.Name = "Label225"
         Me.Label225.Size = New System.Drawing.Size(110, 20)
         Me.Label225.TabIndex = 16
@@ -14553,7 +16044,7 @@ Partial Class Main
         '
         'lblELEV
         '
-        Me.lblELEV.Location = New System.Drawing.Point(120, 64)
+        Me.lblELEV.Location = New System.Drawing.Point(120, 59)
         Me.lblELEV.Name = "lblELEV"
         Me.lblELEV.Size = New System.Drawing.Size(150, 20)
         Me.lblELEV.TabIndex = 17
@@ -14561,7 +16052,7 @@ Partial Class Main
         '
         'Label229
         '
-        Me.Label229.Location = New System.Drawing.Point(278, 67)
+        Me.Label229.Location = New System.Drawing.Point(278, 62)
         Me.Label229.Name = "Label229"
         Me.Label229.Size = New System.Drawing.Size(110, 20)
         Me.Label229.TabIndex = 18
@@ -14569,7 +16060,7 @@ Partial Class Main
         '
         'lblBEAR
         '
-        Me.lblBEAR.Location = New System.Drawing.Point(392, 64)
+        Me.lblBEAR.Location = New System.Drawing.Point(392, 59)
         Me.lblBEAR.Name = "lblBEAR"
         Me.lblBEAR.Size = New System.Drawing.Size(150, 20)
         Me.lblBEAR.TabIndex = 19
@@ -14577,7 +16068,7 @@ Partial Class Main
         '
         'Label226
         '
-        Me.Label226.Location = New System.Drawing.Point(550, 67)
+        Me.Label226.Location = New System.Drawing.Point(550, 62)
         Me.Label226.Name = "Label226"
         Me.Label226.Size = New System.Drawing.Size(110, 20)
         Me.Label226.TabIndex = 20
@@ -14585,7 +16076,7 @@ Partial Class Main
         '
         'lblRWY
         '
-        Me.lblRWY.Location = New System.Drawing.Point(664, 64)
+        Me.lblRWY.Location = New System.Drawing.Point(664, 59)
         Me.lblRWY.Name = "lblRWY"
         Me.lblRWY.Size = New System.Drawing.Size(150, 20)
         Me.lblRWY.TabIndex = 21
@@ -14609,7 +16100,7 @@ Partial Class Main
         '
         'Label232
         '
-        Me.Label232.Location = New System.Drawing.Point(6, 93)
+        Me.Label232.Location = New System.Drawing.Point(6, 88)
         Me.Label232.Name = "Label232"
         Me.Label232.Size = New System.Drawing.Size(110, 20)
         Me.Label232.TabIndex = 24
@@ -14617,7 +16108,7 @@ Partial Class Main
         '
         'Label240
         '
-        Me.Label240.Location = New System.Drawing.Point(120, 90)
+        Me.Label240.Location = New System.Drawing.Point(120, 85)
         Me.Label240.Name = "Label240"
         Me.Label240.Size = New System.Drawing.Size(150, 20)
         Me.Label240.TabIndex = 25
@@ -14625,7 +16116,7 @@ Partial Class Main
         '
         'Label243
         '
-        Me.Label243.Location = New System.Drawing.Point(278, 93)
+        Me.Label243.Location = New System.Drawing.Point(278, 88)
         Me.Label243.Name = "Label243"
         Me.Label243.Size = New System.Drawing.Size(110, 20)
         Me.Label243.TabIndex = 26
@@ -14633,7 +16124,7 @@ Partial Class Main
         '
         'Label242
         '
-        Me.Label242.Location = New System.Drawing.Point(392, 90)
+        Me.Label242.Location = New System.Drawing.Point(392, 85)
         Me.Label242.Name = "Label242"
         Me.Label242.Size = New System.Drawing.Size(150, 20)
         Me.Label242.TabIndex = 27
@@ -14641,7 +16132,7 @@ Partial Class Main
         '
         'Label241
         '
-        Me.Label241.Location = New System.Drawing.Point(550, 93)
+        Me.Label241.Location = New System.Drawing.Point(550, 88)
         Me.Label241.Name = "Label241"
         Me.Label241.Size = New System.Drawing.Size(110, 20)
         Me.Label241.TabIndex = 28
@@ -14649,7 +16140,7 @@ Partial Class Main
         '
         'Label244
         '
-        Me.Label244.Location = New System.Drawing.Point(664, 90)
+        Me.Label244.Location = New System.Drawing.Point(664, 85)
         Me.Label244.Name = "Label244"
         Me.Label244.Size = New System.Drawing.Size(150, 20)
         Me.Label244.TabIndex = 29
@@ -14673,7 +16164,7 @@ Partial Class Main
         '
         'Label235
         '
-        Me.Label235.Location = New System.Drawing.Point(6, 119)
+        Me.Label235.Location = New System.Drawing.Point(6, 114)
         Me.Label235.Name = "Label235"
         Me.Label235.Size = New System.Drawing.Size(110, 20)
         Me.Label235.TabIndex = 32
@@ -14681,7 +16172,7 @@ Partial Class Main
         '
         'Label431
         '
-        Me.Label431.Location = New System.Drawing.Point(120, 116)
+        Me.Label431.Location = New System.Drawing.Point(120, 111)
         Me.Label431.Name = "Label431"
         Me.Label431.Size = New System.Drawing.Size(150, 20)
         Me.Label431.TabIndex = 33
@@ -14689,7 +16180,7 @@ Partial Class Main
         '
         'Button128
         '
-        Me.Button128.Location = New System.Drawing.Point(278, 116)
+        Me.Button128.Location = New System.Drawing.Point(1149, 6)
         Me.Button128.Name = "Button128"
         Me.Button128.Size = New System.Drawing.Size(150, 26)
         Me.Button128.TabIndex = 34
@@ -14697,7 +16188,7 @@ Partial Class Main
         '
         'RadioButton12
         '
-        Me.RadioButton12.Location = New System.Drawing.Point(436, 116)
+        Me.RadioButton12.Location = New System.Drawing.Point(1094, 38)
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton12.TabIndex = 35
@@ -14705,7 +16196,7 @@ Partial Class Main
         '
         'RadioButton13
         '
-        Me.RadioButton13.Location = New System.Drawing.Point(634, 116)
+        Me.RadioButton13.Location = New System.Drawing.Point(1094, 64)
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton13.TabIndex = 36
@@ -14713,7 +16204,7 @@ Partial Class Main
         '
         'Button133
         '
-        Me.Button133.Location = New System.Drawing.Point(832, 116)
+        Me.Button133.Location = New System.Drawing.Point(1094, 90)
         Me.Button133.Name = "Button133"
         Me.Button133.Size = New System.Drawing.Size(150, 26)
         Me.Button133.TabIndex = 37
@@ -14721,7 +16212,7 @@ Partial Class Main
         '
         'Label239
         '
-        Me.Label239.Location = New System.Drawing.Point(6, 151)
+        Me.Label239.Location = New System.Drawing.Point(278, 114)
         Me.Label239.Name = "Label239"
         Me.Label239.Size = New System.Drawing.Size(110, 20)
         Me.Label239.TabIndex = 38
@@ -14729,7 +16220,7 @@ Partial Class Main
         '
         'Label230
         '
-        Me.Label230.Location = New System.Drawing.Point(120, 148)
+        Me.Label230.Location = New System.Drawing.Point(392, 111)
         Me.Label230.Name = "Label230"
         Me.Label230.Size = New System.Drawing.Size(150, 20)
         Me.Label230.TabIndex = 39
@@ -14737,7 +16228,7 @@ Partial Class Main
         '
         'Label222
         '
-        Me.Label222.Location = New System.Drawing.Point(278, 151)
+        Me.Label222.Location = New System.Drawing.Point(550, 114)
         Me.Label222.Name = "Label222"
         Me.Label222.Size = New System.Drawing.Size(110, 20)
         Me.Label222.TabIndex = 40
@@ -14745,7 +16236,7 @@ Partial Class Main
         '
         'Label294
         '
-        Me.Label294.Location = New System.Drawing.Point(392, 148)
+        Me.Label294.Location = New System.Drawing.Point(664, 111)
         Me.Label294.Name = "Label294"
         Me.Label294.Size = New System.Drawing.Size(150, 20)
         Me.Label294.TabIndex = 41
@@ -14753,7 +16244,7 @@ Partial Class Main
         '
         'Label298
         '
-        Me.Label298.Location = New System.Drawing.Point(550, 148)
+        Me.Label298.Location = New System.Drawing.Point(822, 116)
         Me.Label298.Name = "Label298"
         Me.Label298.Size = New System.Drawing.Size(150, 20)
         Me.Label298.TabIndex = 42
@@ -14807,7 +16298,7 @@ Partial Class Main
         Me.TabPage11.AutoScroll = True
         Me.TabPage11.Location = New System.Drawing.Point(4, 22)
         Me.TabPage11.Name = "TabPage11"
-        Me.TabPage11.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage11.Size = New System.Drawing.Size(1324, 416)
         Me.TabPage11.TabIndex = 1
         Me.TabPage11.Text = "NAVAIDS"
         '
@@ -14914,7 +16405,7 @@ Partial Class Main
         Me.Label407.Name = "Label407"
         Me.Label407.Size = New System.Drawing.Size(110, 20)
         Me.Label407.TabIndex = 1
-        Me.Label407.Text = "Combo Box 12"
+        Me.Label407.Text = "COM AUDIO"
         '
         'ComboBox12
         '
@@ -14930,7 +16421,7 @@ Partial Class Main
         Me.Label408.Name = "Label408"
         Me.Label408.Size = New System.Drawing.Size(110, 20)
         Me.Label408.TabIndex = 3
-        Me.Label408.Text = "Combo Box 13"
+        Me.Label408.Text = "NAV AUDIO"
         '
         'ComboBox13
         '
@@ -14969,7 +16460,7 @@ Partial Class Main
         Me.TabPage21.AutoScroll = True
         Me.TabPage21.Location = New System.Drawing.Point(4, 22)
         Me.TabPage21.Name = "TabPage21"
-        Me.TabPage21.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage21.Size = New System.Drawing.Size(1324, 416)
         Me.TabPage21.TabIndex = 2
         Me.TabPage21.Text = "AUDIO PANEL"
         '
@@ -14987,7 +16478,7 @@ Partial Class Main
         Me.TabPage22.AutoScroll = True
         Me.TabPage22.Location = New System.Drawing.Point(4, 22)
         Me.TabPage22.Name = "TabPage22"
-        Me.TabPage22.Size = New System.Drawing.Size(1208, 416)
+        Me.TabPage22.Size = New System.Drawing.Size(1324, 416)
         Me.TabPage22.TabIndex = 3
         Me.TabPage22.Text = "LIST"
         '
@@ -15001,7 +16492,7 @@ Partial Class Main
         Me.TabControl7.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl7.Location = New System.Drawing.Point(6, 6)
         Me.TabControl7.Name = "TabControl7"
-        Me.TabControl7.Size = New System.Drawing.Size(1216, 442)
+        Me.TabControl7.Size = New System.Drawing.Size(1332, 442)
         Me.TabControl7.TabIndex = 0
         '
         'NAVCOM
@@ -15043,7 +16534,7 @@ Partial Class Main
         Me.Label394.Name = "Label394"
         Me.Label394.Size = New System.Drawing.Size(110, 20)
         Me.Label394.TabIndex = 3
-        Me.Label394.Text = "Radar Range"
+        Me.Label394.Text = "RANGE (NM)"
         '
         'cbxRadarRange
         '
@@ -15071,7 +16562,7 @@ Partial Class Main
         '
         'pnlAIRadar
         '
-        Me.pnlAIRadar.Location = New System.Drawing.Point(6, 33)
+        Me.pnlAIRadar.Location = New System.Drawing.Point(6, 32)
         Me.pnlAIRadar.Name = "pnlAIRadar"
         Me.pnlAIRadar.Size = New System.Drawing.Size(420, 420)
         Me.pnlAIRadar.TabIndex = 7
@@ -15080,28 +16571,28 @@ Partial Class Main
         '
         Me.Label296.Location = New System.Drawing.Point(8, 23)
         Me.Label296.Name = "Label296"
-        Me.Label296.Size = New System.Drawing.Size(110, 20)
+        Me.Label296.Size = New System.Drawing.Size(111, 20)
         Me.Label296.TabIndex = 0
-        Me.Label296.Text = "Text Box 82"
+        Me.Label296.Text = "TARGET CALLSIGN"
         '
         'TextBox82
         '
-        Me.TextBox82.Location = New System.Drawing.Point(122, 20)
+        Me.TextBox82.Location = New System.Drawing.Point(123, 20)
         Me.TextBox82.Name = "TextBox82"
         Me.TextBox82.Size = New System.Drawing.Size(110, 20)
         Me.TextBox82.TabIndex = 1
         '
         'Label283
         '
-        Me.Label283.Location = New System.Drawing.Point(240, 23)
+        Me.Label283.Location = New System.Drawing.Point(241, 23)
         Me.Label283.Name = "Label283"
         Me.Label283.Size = New System.Drawing.Size(110, 20)
         Me.Label283.TabIndex = 2
-        Me.Label283.Text = "Text Box 83"
+        Me.Label283.Text = "DISTANCE (NM)"
         '
         'TextBox83
         '
-        Me.TextBox83.Location = New System.Drawing.Point(354, 20)
+        Me.TextBox83.Location = New System.Drawing.Point(355, 20)
         Me.TextBox83.Name = "TextBox83"
         Me.TextBox83.Size = New System.Drawing.Size(110, 20)
         Me.TextBox83.TabIndex = 3
@@ -15112,7 +16603,7 @@ Partial Class Main
         Me.Label282.Name = "Label282"
         Me.Label282.Size = New System.Drawing.Size(110, 20)
         Me.Label282.TabIndex = 4
-        Me.Label282.Text = "Text Box 84"
+        Me.Label282.Text = "BEARING"
         '
         'TextBox84
         '
@@ -15127,7 +16618,7 @@ Partial Class Main
         Me.Label286.Name = "Label286"
         Me.Label286.Size = New System.Drawing.Size(110, 20)
         Me.Label286.TabIndex = 6
-        Me.Label286.Text = "Text Box 78"
+        Me.Label286.Text = "TRACK"
         '
         'TextBox78
         '
@@ -15142,7 +16633,7 @@ Partial Class Main
         Me.Label285.Name = "Label285"
         Me.Label285.Size = New System.Drawing.Size(110, 20)
         Me.Label285.TabIndex = 8
-        Me.Label285.Text = "Text Box 79"
+        Me.Label285.Text = "GS (kt)"
         '
         'TextBox79
         '
@@ -15157,7 +16648,7 @@ Partial Class Main
         Me.Label288.Name = "Label288"
         Me.Label288.Size = New System.Drawing.Size(110, 20)
         Me.Label288.TabIndex = 10
-        Me.Label288.Text = "Text Box 80"
+        Me.Label288.Text = "ALT (ft)"
         '
         'TextBox80
         '
@@ -15172,7 +16663,7 @@ Partial Class Main
         Me.Label287.Name = "Label287"
         Me.Label287.Size = New System.Drawing.Size(110, 20)
         Me.Label287.TabIndex = 12
-        Me.Label287.Text = "Text Box 81"
+        Me.Label287.Text = "V/S (ft/min)"
         '
         'TextBox81
         '
@@ -15208,13 +16699,13 @@ Partial Class Main
         Me.GroupBox39.Controls.Add(Me.CheckBox126)
         Me.GroupBox39.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox39.Name = "GroupBox39"
-        Me.GroupBox39.Size = New System.Drawing.Size(472, 126)
+        Me.GroupBox39.Size = New System.Drawing.Size(473, 126)
         Me.GroupBox39.TabIndex = 0
         Me.GroupBox39.Text = "TCAS TARGET"
         '
         'RadioButton21
         '
-        Me.RadioButton21.Location = New System.Drawing.Point(486, 6)
+        Me.RadioButton21.Location = New System.Drawing.Point(487, 6)
         Me.RadioButton21.Name = "RadioButton21"
         Me.RadioButton21.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton21.TabIndex = 1
@@ -15222,7 +16713,7 @@ Partial Class Main
         '
         'RadioButton22
         '
-        Me.RadioButton22.Location = New System.Drawing.Point(684, 6)
+        Me.RadioButton22.Location = New System.Drawing.Point(685, 6)
         Me.RadioButton22.Name = "RadioButton22"
         Me.RadioButton22.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton22.TabIndex = 2
@@ -15230,7 +16721,7 @@ Partial Class Main
         '
         'RadioButton23
         '
-        Me.RadioButton23.Location = New System.Drawing.Point(882, 6)
+        Me.RadioButton23.Location = New System.Drawing.Point(883, 6)
         Me.RadioButton23.Name = "RadioButton23"
         Me.RadioButton23.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton23.TabIndex = 3
@@ -15238,38 +16729,38 @@ Partial Class Main
         '
         'Label374
         '
-        Me.Label374.Location = New System.Drawing.Point(6, 141)
+        Me.Label374.Location = New System.Drawing.Point(1081, 9)
         Me.Label374.Name = "Label374"
         Me.Label374.Size = New System.Drawing.Size(110, 20)
         Me.Label374.TabIndex = 4
-        Me.Label374.Text = "Text Box 105"
+        Me.Label374.Text = "ALT DIFF (ft)"
         '
         'TextBox105
         '
-        Me.TextBox105.Location = New System.Drawing.Point(120, 138)
+        Me.TextBox105.Location = New System.Drawing.Point(1195, 6)
         Me.TextBox105.Name = "TextBox105"
         Me.TextBox105.Size = New System.Drawing.Size(110, 20)
         Me.TextBox105.TabIndex = 5
         '
         'Label284
         '
-        Me.Label284.Location = New System.Drawing.Point(238, 141)
+        Me.Label284.Location = New System.Drawing.Point(487, 35)
         Me.Label284.Name = "Label284"
-        Me.Label284.Size = New System.Drawing.Size(110, 20)
+        Me.Label284.Size = New System.Drawing.Size(153, 20)
         Me.Label284.TabIndex = 6
-        Me.Label284.Text = "Track Bar 6"
+        Me.Label284.Text = "TARGET DIST (x0.5 NM)"
         '
         'TrackBar6
         '
         Me.TrackBar6.Maximum = 40
-        Me.TrackBar6.Location = New System.Drawing.Point(352, 138)
+        Me.TrackBar6.Location = New System.Drawing.Point(644, 32)
         Me.TrackBar6.Name = "TrackBar6"
         Me.TrackBar6.Size = New System.Drawing.Size(150, 45)
         Me.TrackBar6.TabIndex = 7
         '
         'Label377
         '
-        Me.Label377.Location = New System.Drawing.Point(510, 141)
+        Me.Label377.Location = New System.Drawing.Point(802, 35)
         Me.Label377.Name = "Label377"
         Me.Label377.Size = New System.Drawing.Size(110, 20)
         Me.Label377.TabIndex = 8
@@ -15277,26 +16768,34 @@ Partial Class Main
         '
         'Label376
         '
-        Me.Label376.Location = New System.Drawing.Point(624, 138)
+        Me.Label376.Location = New System.Drawing.Point(916, 32)
         Me.Label376.Name = "Label376"
         Me.Label376.Size = New System.Drawing.Size(150, 20)
         Me.Label376.TabIndex = 9
         Me.Label376.Text = "0 nm"
         '
+        'Label1038
+        '
+        Me.Label1038.Location = New System.Drawing.Point(802, 61)
+        Me.Label1038.Name = "Label1038"
+        Me.Label1038.Size = New System.Drawing.Size(132, 20)
+        Me.Label1038.TabIndex = 10
+        Me.Label1038.Text = "CLOSURE (x0.5 min)"
+        '
         'TrackBar7
         '
         Me.TrackBar7.Maximum = 20
-        Me.TrackBar7.Location = New System.Drawing.Point(782, 138)
+        Me.TrackBar7.Location = New System.Drawing.Point(938, 58)
         Me.TrackBar7.Name = "TrackBar7"
         Me.TrackBar7.Size = New System.Drawing.Size(150, 45)
-        Me.TrackBar7.TabIndex = 10
+        Me.TrackBar7.TabIndex = 11
         '
         'Label378
         '
-        Me.Label378.Location = New System.Drawing.Point(940, 138)
+        Me.Label378.Location = New System.Drawing.Point(1096, 32)
         Me.Label378.Name = "Label378"
         Me.Label378.Size = New System.Drawing.Size(150, 20)
-        Me.Label378.TabIndex = 11
+        Me.Label378.TabIndex = 12
         Me.Label378.Text = "0 min"
         '
         'PictureBox50
@@ -15405,17 +16904,17 @@ Partial Class Main
         Me.Panel9.Controls.Add(Me.PictureBox60)
         Me.Panel9.Controls.Add(Me.PictureBox61)
         Me.Panel9.Controls.Add(Me.PictureBox62)
-        Me.Panel9.Location = New System.Drawing.Point(6, 189)
+        Me.Panel9.Location = New System.Drawing.Point(487, 83)
         Me.Panel9.Name = "Panel9"
         Me.Panel9.Size = New System.Drawing.Size(228, 224)
-        Me.Panel9.TabIndex = 12
+        Me.Panel9.TabIndex = 13
         '
         'CheckBox133
         '
-        Me.CheckBox133.Location = New System.Drawing.Point(242, 189)
+        Me.CheckBox133.Location = New System.Drawing.Point(1096, 58)
         Me.CheckBox133.Name = "CheckBox133"
         Me.CheckBox133.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox133.TabIndex = 13
+        Me.CheckBox133.TabIndex = 14
         Me.CheckBox133.Text = "COMPUTE TARGET"
         '
         'TabPage24
@@ -15431,13 +16930,14 @@ Partial Class Main
         Me.TabPage24.Controls.Add(Me.Label376)
         Me.TabPage24.Controls.Add(Me.Label377)
         Me.TabPage24.Controls.Add(Me.TrackBar7)
+        Me.TabPage24.Controls.Add(Me.Label1038)
         Me.TabPage24.Controls.Add(Me.Label378)
         Me.TabPage24.Controls.Add(Me.Panel9)
         Me.TabPage24.Controls.Add(Me.CheckBox133)
         Me.TabPage24.AutoScroll = True
         Me.TabPage24.Location = New System.Drawing.Point(4, 22)
         Me.TabPage24.Name = "TabPage24"
-        Me.TabPage24.Size = New System.Drawing.Size(1208, 425)
+        Me.TabPage24.Size = New System.Drawing.Size(1324, 319)
         Me.TabPage24.TabIndex = 0
         Me.TabPage24.Text = "TCAS TARGET"
         '
@@ -15445,7 +16945,7 @@ Partial Class Main
         '
         Me.GroupBox41.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox41.Name = "GroupBox41"
-        Me.GroupBox41.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox41.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox41.TabIndex = 0
         Me.GroupBox41.Text = ""
         '
@@ -15453,7 +16953,7 @@ Partial Class Main
         '
         Me.GroupBox44.Location = New System.Drawing.Point(74, 6)
         Me.GroupBox44.Name = "GroupBox44"
-        Me.GroupBox44.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox44.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox44.TabIndex = 1
         Me.GroupBox44.Text = ""
         '
@@ -15461,7 +16961,7 @@ Partial Class Main
         '
         Me.GroupBox45.Location = New System.Drawing.Point(142, 6)
         Me.GroupBox45.Name = "GroupBox45"
-        Me.GroupBox45.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox45.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox45.TabIndex = 2
         Me.GroupBox45.Text = ""
         '
@@ -15473,7 +16973,7 @@ Partial Class Main
         Me.TabPage25.AutoScroll = True
         Me.TabPage25.Location = New System.Drawing.Point(4, 22)
         Me.TabPage25.Name = "TabPage25"
-        Me.TabPage25.Size = New System.Drawing.Size(1208, 425)
+        Me.TabPage25.Size = New System.Drawing.Size(1324, 319)
         Me.TabPage25.TabIndex = 1
         Me.TabPage25.Text = "MORE"
         '
@@ -15481,14 +16981,14 @@ Partial Class Main
         '
         Me.TabControl8.Controls.Add(Me.TabPage24)
         Me.TabControl8.Controls.Add(Me.TabPage25)
-        Me.TabControl8.Location = New System.Drawing.Point(6, 459)
+        Me.TabControl8.Location = New System.Drawing.Point(6, 458)
         Me.TabControl8.Name = "TabControl8"
-        Me.TabControl8.Size = New System.Drawing.Size(1216, 451)
+        Me.TabControl8.Size = New System.Drawing.Size(1332, 345)
         Me.TabControl8.TabIndex = 8
         '
         'Label395
         '
-        Me.Label395.Location = New System.Drawing.Point(6, 919)
+        Me.Label395.Location = New System.Drawing.Point(6, 812)
         Me.Label395.Name = "Label395"
         Me.Label395.Size = New System.Drawing.Size(110, 20)
         Me.Label395.TabIndex = 9
@@ -15496,7 +16996,7 @@ Partial Class Main
         '
         'Label295
         '
-        Me.Label295.Location = New System.Drawing.Point(120, 916)
+        Me.Label295.Location = New System.Drawing.Point(120, 809)
         Me.Label295.Name = "Label295"
         Me.Label295.Size = New System.Drawing.Size(150, 20)
         Me.Label295.TabIndex = 10
@@ -15504,15 +17004,15 @@ Partial Class Main
         '
         'Label396
         '
-        Me.Label396.Location = New System.Drawing.Point(278, 919)
+        Me.Label396.Location = New System.Drawing.Point(278, 812)
         Me.Label396.Name = "Label396"
         Me.Label396.Size = New System.Drawing.Size(110, 20)
         Me.Label396.TabIndex = 11
-        Me.Label396.Text = "Text Box 113"
+        Me.Label396.Text = "SIM DATE/TIME"
         '
         'TextBox113
         '
-        Me.TextBox113.Location = New System.Drawing.Point(392, 916)
+        Me.TextBox113.Location = New System.Drawing.Point(392, 809)
         Me.TextBox113.Name = "TextBox113"
         Me.TextBox113.Size = New System.Drawing.Size(110, 20)
         Me.TextBox113.TabIndex = 12
@@ -15613,7 +17113,7 @@ Partial Class Main
         '
         Me.GroupBox43.Location = New System.Drawing.Point(338, 6)
         Me.GroupBox43.Name = "GroupBox43"
-        Me.GroupBox43.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox43.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox43.TabIndex = 1
         Me.GroupBox43.Text = ""
         '
@@ -15621,7 +17121,7 @@ Partial Class Main
         '
         Me.GroupBox49.Location = New System.Drawing.Point(406, 6)
         Me.GroupBox49.Name = "GroupBox49"
-        Me.GroupBox49.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox49.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox49.TabIndex = 2
         Me.GroupBox49.Text = ""
         '
@@ -15629,7 +17129,7 @@ Partial Class Main
         '
         Me.GroupBox50.Location = New System.Drawing.Point(474, 6)
         Me.GroupBox50.Name = "GroupBox50"
-        Me.GroupBox50.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox50.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox50.TabIndex = 3
         Me.GroupBox50.Text = ""
         '
@@ -15637,7 +17137,7 @@ Partial Class Main
         '
         Me.GroupBox51.Location = New System.Drawing.Point(542, 6)
         Me.GroupBox51.Name = "GroupBox51"
-        Me.GroupBox51.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox51.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox51.TabIndex = 4
         Me.GroupBox51.Text = ""
         '
@@ -15645,7 +17145,7 @@ Partial Class Main
         '
         Me.GroupBox52.Location = New System.Drawing.Point(610, 6)
         Me.GroupBox52.Name = "GroupBox52"
-        Me.GroupBox52.Size = New System.Drawing.Size(60, 28)
+        Me.GroupBox52.Size = New System.Drawing.Size(60, 8)
         Me.GroupBox52.TabIndex = 5
         Me.GroupBox52.Text = ""
         '
@@ -15678,7 +17178,7 @@ Partial Class Main
         Me.LabelProductName.Name = "LabelProductName"
         Me.LabelProductName.Size = New System.Drawing.Size(400, 20)
         Me.LabelProductName.TabIndex = 3
-        Me.LabelProductName.Text = "Text Box Description"
+        Me.LabelProductName.Text = "DESCRIPTION"
         '
         'TextBoxDescription
         '
@@ -15746,7 +17246,7 @@ Partial Class Main
         Me.TabPage57.AutoScroll = True
         Me.TabPage57.Location = New System.Drawing.Point(4, 22)
         Me.TabPage57.Name = "TabPage57"
-        Me.TabPage57.Size = New System.Drawing.Size(1208, 332)
+        Me.TabPage57.Size = New System.Drawing.Size(1324, 332)
         Me.TabPage57.TabIndex = 0
         Me.TabPage57.Text = "ABOUT"
         '
@@ -15755,7 +17255,7 @@ Partial Class Main
         Me.TabPage14.AutoScroll = True
         Me.TabPage14.Location = New System.Drawing.Point(4, 22)
         Me.TabPage14.Name = "TabPage14"
-        Me.TabPage14.Size = New System.Drawing.Size(1208, 332)
+        Me.TabPage14.Size = New System.Drawing.Size(1324, 332)
         Me.TabPage14.TabIndex = 1
         Me.TabPage14.Text = "HELP"
         '
@@ -15764,7 +17264,7 @@ Partial Class Main
         Me.TabPage16.AutoScroll = True
         Me.TabPage16.Location = New System.Drawing.Point(4, 22)
         Me.TabPage16.Name = "TabPage16"
-        Me.TabPage16.Size = New System.Drawing.Size(1208, 332)
+        Me.TabPage16.Size = New System.Drawing.Size(1324, 332)
         Me.TabPage16.TabIndex = 2
         Me.TabPage16.Text = "LINKS"
         '
@@ -15773,7 +17273,7 @@ Partial Class Main
         Me.TabPage33.AutoScroll = True
         Me.TabPage33.Location = New System.Drawing.Point(4, 22)
         Me.TabPage33.Name = "TabPage33"
-        Me.TabPage33.Size = New System.Drawing.Size(1208, 332)
+        Me.TabPage33.Size = New System.Drawing.Size(1324, 332)
         Me.TabPage33.TabIndex = 3
         Me.TabPage33.Text = "NOTES"
         '
@@ -15787,7 +17287,7 @@ Partial Class Main
         Me.TabControl16.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl16.Location = New System.Drawing.Point(6, 162)
         Me.TabControl16.Name = "TabControl16"
-        Me.TabControl16.Size = New System.Drawing.Size(1216, 358)
+        Me.TabControl16.Size = New System.Drawing.Size(1332, 358)
         Me.TabControl16.TabIndex = 6
         '
         'TabPage26
@@ -15818,10 +17318,12 @@ Partial Class Main
         Me.TabControl1.Controls.Add(Me.NAVCOM)
         Me.TabControl1.Controls.Add(Me.TabPage12)
         Me.TabControl1.Controls.Add(Me.TabPage26)
-        Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
-        Me.TabControl1.ItemSize = New System.Drawing.Size(0, 22)
+        Me.TabControl1.ItemSize = New System.Drawing.Size(0, 20)
+        Me.TabControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabControl1.Location = New System.Drawing.Point(0, 44)
         Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.Size = New System.Drawing.Size(1384, 872)
         Me.TabControl1.TabIndex = 2
         '
         'Timer1
@@ -15920,7 +17422,7 @@ Partial Class Main
         '
         'Main
         '
-        Me.ClientSize = New System.Drawing.Size(1264, 822)
+        Me.ClientSize = New System.Drawing.Size(1384, 940)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.MenuStrip1)
