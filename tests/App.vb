@@ -107,11 +107,6 @@ Public Module App
         Return Member(MainForm, name)
     End Function
 
-    ''' <summary>Clicks a control of Main on the UI thread.</summary>
-    Public Sub Click(name As String)
-        Ui(Sub() C(name).PerformClick())
-    End Sub
-
     ''' <summary>Reads the simulator stand-in's memory at an offset, as the program's next Process sees it.</summary>
     Public Function Sim(Of T)(address As Integer, Optional length As Integer = 0) As T
         Dim o = If(length = 0, New FSUIPC.Offset(Of T)("test", address), New FSUIPC.Offset(Of T)("test", address, length))
@@ -132,4 +127,39 @@ Public Module App
     Public Function Program(typeName As String) As Type
         Return Exe.GetType("INSTRUCTOR_STATION." & typeName)
     End Function
+
+    ''' <summary>Brings the tab pages holding a control to the front, as a user does.</summary>
+    Public Sub Reveal(ctl As Control)
+        Dim p = ctl
+        Do While p IsNot Nothing
+            If TypeOf p Is TabPage Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
+            p = p.Parent
+        Loop
+    End Sub
+
+    ''' <summary>Clicks a button, menu item or picture of Main after showing its page.</summary>
+    Public Sub Press(name As String)
+        Ui(Sub()
+               Dim o = C(name)
+               If TypeOf o Is Control Then Reveal(o)
+               If TypeOf o Is PictureBox Then
+                   o.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, {EventArgs.Empty})
+               Else
+                   o.PerformClick()
+               End If
+           End Sub)
+    End Sub
+
+    ''' <summary>The program started and linked to a running simulator, whose clock holds a real date.</summary>
+    Public Sub Live()
+        Start()
+        If Not Ui(Function() C("Timer1").Enabled AndAlso C("Button119").Enabled) Then
+            If Ui(Function() C("Timer1").Enabled) Then
+                Answer = DialogResult.Yes : Press("Button112") : Answer = DialogResult.OK
+            End If
+            Press("btnStart")
+        End If
+        SetSim(Of Short)(&H23E, 100S) : SetSim(Of Short)(&H240, 2020S)
+        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains("2020")))
+    End Sub
 End Module

@@ -5,13 +5,10 @@ Public Class AtcVoiceTests
     ''' <summary>Shows the tab pages holding a control, as a user would, and clicks it.</summary>
     Friend Shared Sub Press(ctl As Object)
         Ui(Sub()
-               Dim p As Control = ctl
-               Do While p IsNot Nothing
-                   If TypeOf p Is TabPage Then DirectCast(p.Parent, TabControl).SelectedTab = p
-                   p = p.Parent
-               Loop
+               Reveal(ctl)
                ctl.PerformClick()
            End Sub)
+    End Sub)
     End Sub
 
     Private Shared Function Atc() As Form

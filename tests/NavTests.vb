@@ -18,7 +18,7 @@ Public Class NavTests
 
     <Fact>
     Public Sub J22_NavaidLookupGivesDistanceBearingAndHandsOver()
-        PosReady()
+        Live()
         Lookup("VOR", "PRA")
         Assert.StartsWith("AIRAC INFORMATION - ", TextOf("Label298"))
         Assert.Equal("114.3|41.283200|N|2.093200|E", String.Join("|", {TextOf("lblFREQ"), TextOf("Label240"), TextOf("Label244"), TextOf("Label242"), TextOf("Label245")}))
@@ -41,7 +41,7 @@ Public Class NavTests
     <InlineData("Glideslope", "IRR", 51.478658, -0.436154)>
     <InlineData("INTERSECTION or FIX", "SENIA", 41.35, 1.85)>
     Public Sub DistanceAndBearingToTheLookedUpNavaid(type As String, id As String, lat As Double, lon As Double)
-        PosReady()
+        Live()
         Lookup(type, id)
         Dim here = LatLon(lat, lon).OffsetByNauticalMiles(225, 10)
         PlaceAircraft(here)
@@ -51,7 +51,7 @@ Public Class NavTests
 
     <Fact>
     Public Sub J23_RadiosTuneSwapAndSquawk()
-        PosReady()
+        Live()
         SetTexts("TextBox35", "113.70", "TextBox39", "110.50", "TextBox50", "121.80", "TextBox89", "118.05", "TextBox49", "345.5")
         For Each b In {"Button129", "Button136", "Button130", "Button137", "Button139", "Button132", "Button175", "Button174", "Button131"}
             PressOn(b)
@@ -77,7 +77,7 @@ Public Class NavTests
     <InlineData("TextBox49", "Button131", "1234.7", &H234, &H107)>
     <InlineData("TextBox49", "Button131", "ADF", &H7777, &H7777)>
     Public Sub FrequenciesGoOutAsBcd(box As String, button As String, text As String, main As Integer, up As Integer)
-        PosReady()
+        Live()
         Dim addr = If(button = "Button130", &H3120, &H34C)
         SetSim(Of Short)(addr, &H7777S) : SetSim(Of Short)(&H356, &H7777S)
         SetTexts(box, text)
@@ -89,7 +89,7 @@ Public Class NavTests
 
     <Fact>
     Public Sub J24_HoldingEntryPictureAndKml()
-        PosReady()
+        Live()
         Lookup("VOR", "PRA")
         PlaceAircraft(LatLon(41.2832, 2.0932).OffsetByNauticalMiles(270, 10))
         SetSim(Of Integer)(&H2BC, 0)
@@ -117,7 +117,7 @@ Public Class NavTests
     <InlineData("090", "", "210", "LEFT", "PARALLEL", "270")>
     <InlineData("", "N - NORTH", "030", "RIGHT", "PARALLEL", "0")>
     Public Sub HoldingEntryFollowsTheSector(course As String, compass As String, heading As String, turn As String, entry As String, outbound As String)
-        PosReady()
+        Live()
         Ui(Sub() C("chkNAV").Checked = False)
         SetTexts("TextBox128", "", "ComboBox15", compass, "TextBox121", If(course = "", "1", course), "TextBox126", heading, "ComboBox16", turn)
         PressOn("Button207")
@@ -126,7 +126,7 @@ Public Class NavTests
 
     <Fact>
     Public Sub J25_TcasTargetShowsOnTheAIRadarWithinRange()
-        PosReady()
+        Live()
         PlaceAircraft(LatLon(41, 2)) : SetSim(Of Integer)(&H580, 0) : SetSim(Of Short)(&H2A0, 0) : SetSim(Of Integer)(&H574, 1524) : SetSim(Of Integer)(&H2B8, 240 * 128)
         WaitFor(Function() TextOf("txtTAS") = "240" And TextOf("txtHDG") = "000")
         Scroll("TrackBar6", 20) : Scroll("TrackBar7", 4)
@@ -160,7 +160,7 @@ Public Class NavTests
     <InlineData("PictureBox56")>
     <InlineData("PictureBox59")>
     Public Sub TcasGeometryMeetsTheAircraft(box As String)
-        PosReady()
+        Live()
         SetSim(Of Integer)(&H580, CInt(30 / 360.0 * 4294967296.0)) : SetSim(Of Short)(&H2A0, 0) : SetSim(Of Integer)(&H2B8, 240 * 128)
         WaitFor(Function() TextOf("txtTAS") = "240" And TextOf("txtHDG") = "030")
         Scroll("TrackBar6", 6) : Scroll("TrackBar7", 4)

@@ -1,22 +1,10 @@
 ' J07-J10: setting the position, the start-position picker, situation files, automatic situation and start-up.
 Public Module PosKit
-    ''' <summary>Starts the program, connected, with a simulator date so the live monitor runs.</summary>
-    Public Sub PosReady()
-        Start()
-        If Not Ui(Function() C("Timer1").Enabled) Then PressOn("btnStart")
-        SetSim(Of Short)(&H23E, 100S) : SetSim(Of Short)(&H240, 2020S)
-        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains("2020")))
-    End Sub
-
     ''' <summary>Brings the control's tab pages to the front, as a user does, then clicks it.</summary>
     Public Sub PressOn(name As String, Optional owner As Object = Nothing)
         Ui(Sub()
                Dim b As Control = Member(If(owner, MainForm), name)
-               Dim p = b.Parent
-               While p IsNot Nothing
-                   If TypeOf p Is TabPage Then DirectCast(p.Parent, TabControl).SelectedTab = p
-                   p = p.Parent
-               End While
+               Reveal(b)
                DirectCast(b, IButtonControl).PerformClick()
            End Sub)
     End Sub
@@ -83,7 +71,7 @@ End Module
 Public Class PositionTests
     <Fact>
     Public Sub J07_Button21CopiesCurrentPositionAndButton2SetsTheEnteredOne()
-        PosReady()
+        Live()
         SetTexts("cbxDECIMAL", "No")
         PlaceAircraft(LatLon(41.5, -2.25))
         WaitFor(Function() TextOf("txtLAT") = "41" And TextOf("Label79") = "W")
@@ -109,7 +97,7 @@ Public Class PositionTests
     <InlineData("L Downwind", 8, 45, 225)>
     <InlineData("R Downwind", 8, 135, 315)>
     Public Sub CbxDistModesPlaceAndTurnTheAircraft(mode As String, nm As Double, bearing As Double, heading As Double)
-        PosReady()
+        Live()
         SetTexts("cbxDECIMAL", "No")
         Ui(Sub() C("chkGND").Checked = False)
         SetTexts("txtLATin", "40", "txtLAT1in", "0", "ComboBox4", "N", "txtLONGin", "3", "txtLONG1in", "0", "ComboBox5", "W", "txtHDGin", "090", "txtALTIN", "3000", "cbxDIST", mode)
@@ -124,7 +112,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub Button2WithBadDistanceWarnsAndLeavesThePosition()
-        PosReady()
+        Live()
         SetTexts("cbxDECIMAL", "No")
         SetTexts("txtLATin", "40", "txtLAT1in", "0", "txtLONGin", "3", "txtLONG1in", "0", "txtHDGin", "090", "txtALTIN", "3000", "cbxDIST", "far")
         SetSim(Of Long)(&H560, 0)
@@ -135,7 +123,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub J08_StartPositionPickerFillsThePositionFields()
-        PosReady()
+        Live()
         Ui(Sub() C("ICAO").SelectedItem = "LEBL")
         Assert.Equal("07L|25R|07R|25L|02|20", ListOf(C("RWY")))
         Assert.StartsWith("A12", ListOf(C("GATE")))
@@ -160,7 +148,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub J08_Button93OpensRwygateForTheSameChoice()
-        PosReady()
+        Live()
         PressOn("Button93")
         Dim g = WaitFor(Function() Ui(Function() OpenForm("rwygate")))
         Assert.Contains("LEPA", ListOf(Member(g, "ICAO")))
@@ -174,7 +162,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub J09_SituationFileSavedAndLoadedBack()
-        PosReady()
+        Live()
         Dim f = IO.Path.Combine(IO.Path.GetTempPath(), "j09.sit")
         IO.File.Delete(f)
         Ui(Sub()
@@ -198,7 +186,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub Button206WithoutAChosenFileAsksForOne()
-        PosReady()
+        Live()
         SetTexts("TextBox119", "** Select .SIT file **", "txtLATin", "7")
         PressOn("Button206")
         WaitFor(Function() Messages.Exists(Function(m) m.StartsWith("Please select a situation file")))
@@ -207,7 +195,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub J10_AutomaticSituationRunsGeneralStartUpAndCancels()
-        PosReady()
+        Live()
         Ui(Sub()
                C("RadioButton7").Checked = True
                C("TabControl1").SelectedTab = C("GENERAL")
@@ -229,7 +217,7 @@ Public Class PositionTests
 
     <Fact>
     Public Sub J10_A320StartUpPanelChecksEachStepUntilEnginesRun()
-        PosReady()
+        Live()
         SetSim(Of Double)(&H2000, 0) : SetSim(Of Double)(&H2100, 0) : SetSim(Of Byte)(&H5600, 0)
         Ui(Sub()
                C("RadioButton1").Checked = True
