@@ -1869,8 +1869,6 @@ Partial Class Main
         Me.Label1146 = New System.Windows.Forms.Label()
         Me.Label1147 = New System.Windows.Forms.Label()
         Me.Label1148 = New System.Windows.Forms.Label()
-        Me.Label1149 = New System.Windows.Forms.Label()
-        Me.Label1150 = New System.Windows.Forms.Label()
         Me.GENERAL.SuspendLayout()
         Me.POSITION.SuspendLayout()
         Me.FAILURES.SuspendLayout()
@@ -2567,45 +2565,45 @@ Partial Class Main
         '
         Me.RadioButton7.Location = New System.Drawing.Point(8, 20)
         Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(190, 20)
+        Me.RadioButton7.Size = New System.Drawing.Size(90, 20)
         Me.RadioButton7.TabIndex = 0
         Me.RadioButton7.Text = "GENERAL"
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(206, 20)
+        Me.RadioButton1.Location = New System.Drawing.Point(106, 20)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(190, 20)
+        Me.RadioButton1.Size = New System.Drawing.Size(90, 20)
         Me.RadioButton1.TabIndex = 1
         Me.RadioButton1.Text = "A320"
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(8, 46)
+        Me.RadioButton2.Location = New System.Drawing.Point(204, 20)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(190, 20)
+        Me.RadioButton2.Size = New System.Drawing.Size(90, 20)
         Me.RadioButton2.TabIndex = 2
         Me.RadioButton2.Text = "B737"
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(206, 46)
+        Me.RadioButton3.Location = New System.Drawing.Point(302, 20)
         Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(190, 20)
+        Me.RadioButton3.Size = New System.Drawing.Size(90, 20)
         Me.RadioButton3.TabIndex = 3
         Me.RadioButton3.Text = "AST"
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(8, 72)
+        Me.RadioButton4.Location = New System.Drawing.Point(400, 20)
         Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(190, 20)
+        Me.RadioButton4.Size = New System.Drawing.Size(90, 20)
         Me.RadioButton4.TabIndex = 4
         Me.RadioButton4.Text = "A340"
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(206, 75)
+        Me.Label207.Location = New System.Drawing.Point(8, 49)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(110, 20)
         Me.Label207.TabIndex = 5
@@ -2613,35 +2611,35 @@ Partial Class Main
         '
         'txtAircraftType
         '
-        Me.txtAircraftType.Location = New System.Drawing.Point(320, 72)
+        Me.txtAircraftType.Location = New System.Drawing.Point(122, 46)
         Me.txtAircraftType.Name = "txtAircraftType"
         Me.txtAircraftType.Size = New System.Drawing.Size(110, 20)
         Me.txtAircraftType.TabIndex = 6
         '
         'pbGENERAL
         '
-        Me.pbGENERAL.Location = New System.Drawing.Point(8, 98)
+        Me.pbGENERAL.Location = New System.Drawing.Point(240, 46)
         Me.pbGENERAL.Name = "pbGENERAL"
-        Me.pbGENERAL.Size = New System.Drawing.Size(120, 60)
+        Me.pbGENERAL.Size = New System.Drawing.Size(90, 30)
         Me.pbGENERAL.TabIndex = 7
         '
         'pbA320
         '
-        Me.pbA320.Location = New System.Drawing.Point(8, 98)
+        Me.pbA320.Location = New System.Drawing.Point(240, 46)
         Me.pbA320.Name = "pbA320"
-        Me.pbA320.Size = New System.Drawing.Size(120, 60)
+        Me.pbA320.Size = New System.Drawing.Size(90, 30)
         Me.pbA320.TabIndex = 8
         '
         'pbB737
         '
-        Me.pbB737.Location = New System.Drawing.Point(8, 98)
+        Me.pbB737.Location = New System.Drawing.Point(240, 46)
         Me.pbB737.Name = "pbB737"
-        Me.pbB737.Size = New System.Drawing.Size(120, 60)
+        Me.pbB737.Size = New System.Drawing.Size(90, 30)
         Me.pbB737.TabIndex = 9
         '
         'Label208
         '
-        Me.Label208.Location = New System.Drawing.Point(136, 98)
+        Me.Label208.Location = New System.Drawing.Point(338, 46)
         Me.Label208.Name = "Label208"
         Me.Label208.Size = New System.Drawing.Size(150, 20)
         Me.Label208.TabIndex = 10
@@ -2649,7 +2647,7 @@ Partial Class Main
         '
         'Label211
         '
-        Me.Label211.Location = New System.Drawing.Point(136, 98)
+        Me.Label211.Location = New System.Drawing.Point(338, 46)
         Me.Label211.Name = "Label211"
         Me.Label211.Size = New System.Drawing.Size(150, 20)
         Me.Label211.TabIndex = 11
@@ -2657,7 +2655,7 @@ Partial Class Main
         '
         'Label210
         '
-        Me.Label210.Location = New System.Drawing.Point(136, 98)
+        Me.Label210.Location = New System.Drawing.Point(338, 46)
         Me.Label210.Name = "Label210"
         Me.Label210.Size = New System.Drawing.Size(150, 20)
         Me.Label210.TabIndex = 12
@@ -2665,7 +2663,7 @@ Partial Class Main
         '
         'Label209
         '
-        Me.Label209.Location = New System.Drawing.Point(136, 98)
+        Me.Label209.Location = New System.Drawing.Point(338, 46)
         Me.Label209.Name = "Label209"
         Me.Label209.Size = New System.Drawing.Size(150, 20)
         Me.Label209.TabIndex = 13
@@ -2673,9 +2671,9 @@ Partial Class Main
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(294, 98)
+        Me.PictureBox4.Location = New System.Drawing.Point(496, 46)
         Me.PictureBox4.Name = "PictureBox4"
-        Me.PictureBox4.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox4.Size = New System.Drawing.Size(30, 30)
         Me.PictureBox4.TabIndex = 14
         '
         'GroupBox17
@@ -2695,9 +2693,9 @@ Partial Class Main
         Me.GroupBox17.Controls.Add(Me.Label210)
         Me.GroupBox17.Controls.Add(Me.Label209)
         Me.GroupBox17.Controls.Add(Me.PictureBox4)
-        Me.GroupBox17.Location = New System.Drawing.Point(870, 32)
+        Me.GroupBox17.Location = New System.Drawing.Point(6, 58)
         Me.GroupBox17.Name = "GroupBox17"
-        Me.GroupBox17.Size = New System.Drawing.Size(438, 166)
+        Me.GroupBox17.Size = New System.Drawing.Size(534, 84)
         Me.GroupBox17.TabIndex = 13
         Me.GroupBox17.Text = "AIRCRAFT TYPE"
         '
@@ -2713,7 +2711,7 @@ Partial Class Main
         '
         Me.gbxGENERALSU.Controls.Add(Me.ButtonGeneralSU)
         Me.gbxGENERALSU.Enabled = False
-        Me.gbxGENERALSU.Location = New System.Drawing.Point(238, 38)
+        Me.gbxGENERALSU.Location = New System.Drawing.Point(870, 32)
         Me.gbxGENERALSU.Name = "gbxGENERALSU"
         Me.gbxGENERALSU.Size = New System.Drawing.Size(166, 54)
         Me.gbxGENERALSU.TabIndex = 14
@@ -2767,7 +2765,7 @@ Partial Class Main
         Me.gbxPMSYSTEMSa320.Controls.Add(Me.chkSU)
         Me.gbxPMSYSTEMSa320.Controls.Add(Me.chkENG)
         Me.gbxPMSYSTEMSa320.Enabled = False
-        Me.gbxPMSYSTEMSa320.Location = New System.Drawing.Point(412, 58)
+        Me.gbxPMSYSTEMSa320.Location = New System.Drawing.Point(1044, 32)
         Me.gbxPMSYSTEMSa320.Name = "gbxPMSYSTEMSa320"
         Me.gbxPMSYSTEMSa320.Size = New System.Drawing.Size(206, 152)
         Me.gbxPMSYSTEMSa320.TabIndex = 15
@@ -2783,7 +2781,7 @@ Partial Class Main
         '
         'chkBat737
         '
-        Me.chkBat737.Location = New System.Drawing.Point(166, 20)
+        Me.chkBat737.Location = New System.Drawing.Point(8, 46)
         Me.chkBat737.Name = "chkBat737"
         Me.chkBat737.Size = New System.Drawing.Size(190, 20)
         Me.chkBat737.TabIndex = 1
@@ -2791,7 +2789,7 @@ Partial Class Main
         '
         'ChkAPU737
         '
-        Me.ChkAPU737.Location = New System.Drawing.Point(8, 46)
+        Me.ChkAPU737.Location = New System.Drawing.Point(8, 72)
         Me.ChkAPU737.Name = "ChkAPU737"
         Me.ChkAPU737.Size = New System.Drawing.Size(190, 20)
         Me.ChkAPU737.TabIndex = 2
@@ -2799,7 +2797,7 @@ Partial Class Main
         '
         'ChkSU737
         '
-        Me.ChkSU737.Location = New System.Drawing.Point(206, 46)
+        Me.ChkSU737.Location = New System.Drawing.Point(8, 98)
         Me.ChkSU737.Name = "ChkSU737"
         Me.ChkSU737.Size = New System.Drawing.Size(190, 20)
         Me.ChkSU737.TabIndex = 3
@@ -2807,25 +2805,19 @@ Partial Class Main
         '
         'ChkENG737
         '
-        Me.ChkENG737.Location = New System.Drawing.Point(8, 72)
+        Me.ChkENG737.Location = New System.Drawing.Point(8, 124)
         Me.ChkENG737.Name = "ChkENG737"
         Me.ChkENG737.Size = New System.Drawing.Size(190, 20)
         Me.ChkENG737.TabIndex = 4
         Me.ChkENG737.Text = "ENG"
         '
-        'PictureBox12
+        'Button53
         '
-        Me.PictureBox12.Location = New System.Drawing.Point(206, 72)
-        Me.PictureBox12.Name = "PictureBox12"
-        Me.PictureBox12.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox12.TabIndex = 5
-        '
-        'PictureBox32
-        '
-        Me.PictureBox32.Location = New System.Drawing.Point(262, 72)
-        Me.PictureBox32.Name = "PictureBox32"
-        Me.PictureBox32.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox32.TabIndex = 6
+        Me.Button53.Location = New System.Drawing.Point(8, 150)
+        Me.Button53.Name = "Button53"
+        Me.Button53.Size = New System.Drawing.Size(150, 26)
+        Me.Button53.TabIndex = 5
+        Me.Button53.Text = "AUTO START 737"
         '
         'start737
         '
@@ -2834,11 +2826,10 @@ Partial Class Main
         Me.start737.Controls.Add(Me.ChkAPU737)
         Me.start737.Controls.Add(Me.ChkSU737)
         Me.start737.Controls.Add(Me.ChkENG737)
-        Me.start737.Controls.Add(Me.PictureBox12)
-        Me.start737.Controls.Add(Me.PictureBox32)
-        Me.start737.Location = New System.Drawing.Point(412, 58)
+        Me.start737.Controls.Add(Me.Button53)
+        Me.start737.Location = New System.Drawing.Point(1044, 32)
         Me.start737.Name = "start737"
-        Me.start737.Size = New System.Drawing.Size(404, 128)
+        Me.start737.Size = New System.Drawing.Size(206, 184)
         Me.start737.TabIndex = 16
         Me.start737.Text = "B737 START-UP"
         '
@@ -2898,7 +2889,7 @@ Partial Class Main
         Me.startAST.Controls.Add(Me.chkSUast)
         Me.startAST.Controls.Add(Me.chkENGast)
         Me.startAST.Controls.Add(Me.Button120)
-        Me.startAST.Location = New System.Drawing.Point(412, 58)
+        Me.startAST.Location = New System.Drawing.Point(1044, 32)
         Me.startAST.Name = "startAST"
         Me.startAST.Size = New System.Drawing.Size(206, 184)
         Me.startAST.TabIndex = 17
@@ -2924,7 +2915,7 @@ Partial Class Main
         Me.gbxAP.Controls.Add(Me.Button55)
         Me.gbxAP.Controls.Add(Me.PictureBox2)
         Me.gbxAP.Enabled = False
-        Me.gbxAP.Location = New System.Drawing.Point(6, 58)
+        Me.gbxAP.Location = New System.Drawing.Point(548, 58)
         Me.gbxAP.Name = "gbxAP"
         Me.gbxAP.Size = New System.Drawing.Size(166, 108)
         Me.gbxAP.TabIndex = 18
@@ -2959,7 +2950,7 @@ Partial Class Main
         Me.gbxMCP.Controls.Add(Me.Button14)
         Me.gbxMCP.Controls.Add(Me.chkfcuAP1)
         Me.gbxMCP.Controls.Add(Me.chkfcufd1)
-        Me.gbxMCP.Location = New System.Drawing.Point(6, 58)
+        Me.gbxMCP.Location = New System.Drawing.Point(548, 58)
         Me.gbxMCP.Name = "gbxMCP"
         Me.gbxMCP.Size = New System.Drawing.Size(206, 106)
         Me.gbxMCP.TabIndex = 19
@@ -2994,7 +2985,7 @@ Partial Class Main
         Me.gbxFCUast.Controls.Add(Me.Button122)
         Me.gbxFCUast.Controls.Add(Me.CheckBox109)
         Me.gbxFCUast.Controls.Add(Me.CheckBox110)
-        Me.gbxFCUast.Location = New System.Drawing.Point(6, 58)
+        Me.gbxFCUast.Location = New System.Drawing.Point(548, 58)
         Me.gbxFCUast.Name = "gbxFCUast"
         Me.gbxFCUast.Size = New System.Drawing.Size(206, 106)
         Me.gbxFCUast.TabIndex = 20
@@ -3039,7 +3030,7 @@ Partial Class Main
         Me.GroupBox6.Controls.Add(Me.CheckBox69)
         Me.GroupBox6.Controls.Add(Me.CheckBox70)
         Me.GroupBox6.Enabled = False
-        Me.GroupBox6.Location = New System.Drawing.Point(6, 58)
+        Me.GroupBox6.Location = New System.Drawing.Point(548, 58)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(206, 132)
         Me.GroupBox6.TabIndex = 21
@@ -3084,7 +3075,7 @@ Partial Class Main
         Me.GroupBox1.Controls.Add(Me.Button125)
         Me.GroupBox1.Controls.Add(Me.Label224)
         Me.GroupBox1.Enabled = False
-        Me.GroupBox1.Location = New System.Drawing.Point(220, 98)
+        Me.GroupBox1.Location = New System.Drawing.Point(762, 92)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(166, 138)
         Me.GroupBox1.TabIndex = 22
@@ -3140,7 +3131,7 @@ Partial Class Main
         Me.GroupBox14.Controls.Add(Me.Label77)
         Me.GroupBox14.Controls.Add(Me.Label2)
         Me.GroupBox14.Enabled = False
-        Me.GroupBox14.Location = New System.Drawing.Point(6, 196)
+        Me.GroupBox14.Location = New System.Drawing.Point(6, 148)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(166, 170)
         Me.GroupBox14.TabIndex = 23
@@ -3152,84 +3143,84 @@ Partial Class Main
         Me.pboff.Name = "pboff"
         Me.pboff.Size = New System.Drawing.Size(150, 20)
         Me.pboff.TabIndex = 0
-        Me.pboff.Text = ""
+        Me.pboff.Text = "PUSHBACK OFF"
         '
         'pbstraight
         '
-        Me.pbstraight.Location = New System.Drawing.Point(166, 20)
+        Me.pbstraight.Location = New System.Drawing.Point(8, 20)
         Me.pbstraight.Name = "pbstraight"
         Me.pbstraight.Size = New System.Drawing.Size(150, 20)
         Me.pbstraight.TabIndex = 1
-        Me.pbstraight.Text = ""
+        Me.pbstraight.Text = "PUSHING STRAIGHT"
         '
         'pbright
         '
-        Me.pbright.Location = New System.Drawing.Point(324, 20)
+        Me.pbright.Location = New System.Drawing.Point(8, 20)
         Me.pbright.Name = "pbright"
         Me.pbright.Size = New System.Drawing.Size(150, 20)
         Me.pbright.TabIndex = 2
-        Me.pbright.Text = ""
+        Me.pbright.Text = "PUSHING TAIL LEFT"
         '
         'pbleft
         '
-        Me.pbleft.Location = New System.Drawing.Point(482, 20)
+        Me.pbleft.Location = New System.Drawing.Point(8, 20)
         Me.pbleft.Name = "pbleft"
         Me.pbleft.Size = New System.Drawing.Size(150, 20)
         Me.pbleft.TabIndex = 3
-        Me.pbleft.Text = ""
+        Me.pbleft.Text = "PUSHING TAIL RIGHT"
+        '
+        'Panel2
+        '
+        Me.Panel2.Location = New System.Drawing.Point(166, 20)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(60, 8)
+        Me.Panel2.TabIndex = 4
+        '
+        'Panel3
+        '
+        Me.Panel3.Location = New System.Drawing.Point(166, 20)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(60, 8)
+        Me.Panel3.TabIndex = 5
+        '
+        'Panel4
+        '
+        Me.Panel4.Location = New System.Drawing.Point(166, 20)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(60, 8)
+        Me.Panel4.TabIndex = 6
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(640, 20)
+        Me.Button15.Location = New System.Drawing.Point(234, 20)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(150, 26)
-        Me.Button15.TabIndex = 4
+        Me.Button15.TabIndex = 7
         Me.Button15.Text = "PUSH STRAIGHT"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(798, 20)
+        Me.Button16.Location = New System.Drawing.Point(8, 52)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(150, 26)
-        Me.Button16.TabIndex = 5
+        Me.Button16.TabIndex = 8
         Me.Button16.Text = "PUSH LEFT"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(956, 20)
+        Me.Button17.Location = New System.Drawing.Point(166, 52)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(150, 26)
-        Me.Button17.TabIndex = 6
+        Me.Button17.TabIndex = 9
         Me.Button17.Text = "PUSH RIGHT"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(1114, 20)
+        Me.Button18.Location = New System.Drawing.Point(324, 52)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(150, 26)
-        Me.Button18.TabIndex = 7
+        Me.Button18.TabIndex = 10
         Me.Button18.Text = "STOP PUSHBACK"
-        '
-        'Panel2
-        '
-        Me.Panel2.Location = New System.Drawing.Point(8, 46)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(60, 8)
-        Me.Panel2.TabIndex = 8
-        '
-        'Panel3
-        '
-        Me.Panel3.Location = New System.Drawing.Point(76, 46)
-        Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(60, 8)
-        Me.Panel3.TabIndex = 9
-        '
-        'Panel4
-        '
-        Me.Panel4.Location = New System.Drawing.Point(144, 46)
-        Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(60, 8)
-        Me.Panel4.TabIndex = 10
         '
         'GroupBox11
         '
@@ -3237,17 +3228,17 @@ Partial Class Main
         Me.GroupBox11.Controls.Add(Me.pbstraight)
         Me.GroupBox11.Controls.Add(Me.pbright)
         Me.GroupBox11.Controls.Add(Me.pbleft)
+        Me.GroupBox11.Controls.Add(Me.Panel2)
+        Me.GroupBox11.Controls.Add(Me.Panel3)
+        Me.GroupBox11.Controls.Add(Me.Panel4)
         Me.GroupBox11.Controls.Add(Me.Button15)
         Me.GroupBox11.Controls.Add(Me.Button16)
         Me.GroupBox11.Controls.Add(Me.Button17)
         Me.GroupBox11.Controls.Add(Me.Button18)
-        Me.GroupBox11.Controls.Add(Me.Panel2)
-        Me.GroupBox11.Controls.Add(Me.Panel3)
-        Me.GroupBox11.Controls.Add(Me.Panel4)
         Me.GroupBox11.Enabled = False
-        Me.GroupBox11.Location = New System.Drawing.Point(6, 372)
+        Me.GroupBox11.Location = New System.Drawing.Point(180, 196)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(1272, 62)
+        Me.GroupBox11.Size = New System.Drawing.Size(482, 86)
         Me.GroupBox11.TabIndex = 24
         Me.GroupBox11.Text = "PUSHBACK"
         '
@@ -3290,7 +3281,7 @@ Partial Class Main
         Me.Panel1.Controls.Add(Me.lblwxrhdg)
         Me.Panel1.Controls.Add(Me.lblTAT)
         Me.Panel1.Enabled = False
-        Me.Panel1.Location = New System.Drawing.Point(6, 440)
+        Me.Panel1.Location = New System.Drawing.Point(936, 222)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(162, 112)
         Me.Panel1.TabIndex = 25
@@ -3311,7 +3302,7 @@ Partial Class Main
         Me.Label387.Name = "Label387"
         Me.Label387.Size = New System.Drawing.Size(110, 20)
         Me.Label387.TabIndex = 1
-        Me.Label387.Text = "Label Fail"
+        Me.Label387.Text = "FAILURES"
         '
         'LabelFail
         '
@@ -3411,18 +3402,18 @@ Partial Class Main
         Me.Panel10.Controls.Add(Me.Label390)
         Me.Panel10.Controls.Add(Me.ProgressBar8)
         Me.Panel10.Controls.Add(Me.Label398)
-        Me.Panel10.Location = New System.Drawing.Point(176, 440)
+        Me.Panel10.Location = New System.Drawing.Point(6, 324)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(856, 86)
         Me.Panel10.TabIndex = 26
         '
-        'Label55
+        'Label61
         '
-        Me.Label55.Location = New System.Drawing.Point(6, 9)
-        Me.Label55.Name = "Label55"
-        Me.Label55.Size = New System.Drawing.Size(110, 20)
-        Me.Label55.TabIndex = 0
-        Me.Label55.Text = "IAS (kt)"
+        Me.Label61.Location = New System.Drawing.Point(6, 9)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(110, 20)
+        Me.Label61.TabIndex = 0
+        Me.Label61.Text = "IAS (kt)"
         '
         'txtIAS
         '
@@ -3431,13 +3422,13 @@ Partial Class Main
         Me.txtIAS.Size = New System.Drawing.Size(110, 20)
         Me.txtIAS.TabIndex = 1
         '
-        'Label56
+        'Label60
         '
-        Me.Label56.Location = New System.Drawing.Point(238, 9)
-        Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(110, 20)
-        Me.Label56.TabIndex = 2
-        Me.Label56.Text = "TAS (kt)"
+        Me.Label60.Location = New System.Drawing.Point(238, 9)
+        Me.Label60.Name = "Label60"
+        Me.Label60.Size = New System.Drawing.Size(110, 20)
+        Me.Label60.TabIndex = 2
+        Me.Label60.Text = "TAS (kt)"
         '
         'txtTAS
         '
@@ -3446,13 +3437,13 @@ Partial Class Main
         Me.txtTAS.Size = New System.Drawing.Size(110, 20)
         Me.txtTAS.TabIndex = 3
         '
-        'Label61
+        'Label221
         '
-        Me.Label61.Location = New System.Drawing.Point(470, 9)
-        Me.Label61.Name = "Label61"
-        Me.Label61.Size = New System.Drawing.Size(110, 20)
-        Me.Label61.TabIndex = 4
-        Me.Label61.Text = "GS (kt)"
+        Me.Label221.Location = New System.Drawing.Point(470, 9)
+        Me.Label221.Name = "Label221"
+        Me.Label221.Size = New System.Drawing.Size(110, 20)
+        Me.Label221.TabIndex = 4
+        Me.Label221.Text = "GS (kt)"
         '
         'txtGS
         '
@@ -3461,13 +3452,13 @@ Partial Class Main
         Me.txtGS.Size = New System.Drawing.Size(110, 20)
         Me.txtGS.TabIndex = 5
         '
-        'Label60
+        'Label220
         '
-        Me.Label60.Location = New System.Drawing.Point(702, 9)
-        Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(110, 20)
-        Me.Label60.TabIndex = 6
-        Me.Label60.Text = "ALT (ft)"
+        Me.Label220.Location = New System.Drawing.Point(702, 9)
+        Me.Label220.Name = "Label220"
+        Me.Label220.Size = New System.Drawing.Size(110, 20)
+        Me.Label220.TabIndex = 6
+        Me.Label220.Text = "ALT (ft)"
         '
         'txtALT
         '
@@ -3476,13 +3467,13 @@ Partial Class Main
         Me.txtALT.Size = New System.Drawing.Size(110, 20)
         Me.txtALT.TabIndex = 7
         '
-        'Label221
+        'Label202
         '
-        Me.Label221.Location = New System.Drawing.Point(934, 9)
-        Me.Label221.Name = "Label221"
-        Me.Label221.Size = New System.Drawing.Size(110, 20)
-        Me.Label221.TabIndex = 8
-        Me.Label221.Text = "AGL (ft)"
+        Me.Label202.Location = New System.Drawing.Point(934, 9)
+        Me.Label202.Name = "Label202"
+        Me.Label202.Size = New System.Drawing.Size(110, 20)
+        Me.Label202.TabIndex = 8
+        Me.Label202.Text = "AGL (ft)"
         '
         'txtAGL
         '
@@ -3491,13 +3482,13 @@ Partial Class Main
         Me.txtAGL.Size = New System.Drawing.Size(110, 20)
         Me.txtAGL.TabIndex = 9
         '
-        'Label220
+        'Label204
         '
-        Me.Label220.Location = New System.Drawing.Point(6, 35)
-        Me.Label220.Name = "Label220"
-        Me.Label220.Size = New System.Drawing.Size(110, 20)
-        Me.Label220.TabIndex = 10
-        Me.Label220.Text = "V/S (ft/min)"
+        Me.Label204.Location = New System.Drawing.Point(6, 35)
+        Me.Label204.Name = "Label204"
+        Me.Label204.Size = New System.Drawing.Size(110, 20)
+        Me.Label204.TabIndex = 10
+        Me.Label204.Text = "V/S (ft/min)"
         '
         'txtVS
         '
@@ -3506,13 +3497,13 @@ Partial Class Main
         Me.txtVS.Size = New System.Drawing.Size(110, 20)
         Me.txtVS.TabIndex = 11
         '
-        'Label202
+        'Label203
         '
-        Me.Label202.Location = New System.Drawing.Point(238, 35)
-        Me.Label202.Name = "Label202"
-        Me.Label202.Size = New System.Drawing.Size(110, 20)
-        Me.Label202.TabIndex = 12
-        Me.Label202.Text = "TRUE HDG"
+        Me.Label203.Location = New System.Drawing.Point(238, 35)
+        Me.Label203.Name = "Label203"
+        Me.Label203.Size = New System.Drawing.Size(110, 20)
+        Me.Label203.TabIndex = 12
+        Me.Label203.Text = "TRUE HDG"
         '
         'txtHDG
         '
@@ -3521,13 +3512,13 @@ Partial Class Main
         Me.txtHDG.Size = New System.Drawing.Size(110, 20)
         Me.txtHDG.TabIndex = 13
         '
-        'Label204
+        'Label205
         '
-        Me.Label204.Location = New System.Drawing.Point(470, 35)
-        Me.Label204.Name = "Label204"
-        Me.Label204.Size = New System.Drawing.Size(110, 20)
-        Me.Label204.TabIndex = 14
-        Me.Label204.Text = "MAG HDG"
+        Me.Label205.Location = New System.Drawing.Point(470, 35)
+        Me.Label205.Name = "Label205"
+        Me.Label205.Size = New System.Drawing.Size(110, 20)
+        Me.Label205.TabIndex = 14
+        Me.Label205.Text = "MAG HDG"
         '
         'txtMHDG
         '
@@ -3536,13 +3527,13 @@ Partial Class Main
         Me.txtMHDG.Size = New System.Drawing.Size(110, 20)
         Me.txtMHDG.TabIndex = 15
         '
-        'Label203
+        'Label72
         '
-        Me.Label203.Location = New System.Drawing.Point(702, 35)
-        Me.Label203.Name = "Label203"
-        Me.Label203.Size = New System.Drawing.Size(110, 20)
-        Me.Label203.TabIndex = 16
-        Me.Label203.Text = "BANK (deg)"
+        Me.Label72.Location = New System.Drawing.Point(702, 35)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(110, 20)
+        Me.Label72.TabIndex = 16
+        Me.Label72.Text = "BANK (deg)"
         '
         'txtBANK
         '
@@ -3551,13 +3542,13 @@ Partial Class Main
         Me.txtBANK.Size = New System.Drawing.Size(110, 20)
         Me.txtBANK.TabIndex = 17
         '
-        'Label205
+        'Label71
         '
-        Me.Label205.Location = New System.Drawing.Point(934, 35)
-        Me.Label205.Name = "Label205"
-        Me.Label205.Size = New System.Drawing.Size(110, 20)
-        Me.Label205.TabIndex = 18
-        Me.Label205.Text = "PITCH (deg)"
+        Me.Label71.Location = New System.Drawing.Point(934, 35)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(110, 20)
+        Me.Label71.TabIndex = 18
+        Me.Label71.Text = "PITCH (deg)"
         '
         'txtPITCH
         '
@@ -3566,13 +3557,13 @@ Partial Class Main
         Me.txtPITCH.Size = New System.Drawing.Size(110, 20)
         Me.txtPITCH.TabIndex = 19
         '
-        'Label72
+        'Label94
         '
-        Me.Label72.Location = New System.Drawing.Point(6, 61)
-        Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(110, 20)
-        Me.Label72.TabIndex = 20
-        Me.Label72.Text = "STALL SPEED"
+        Me.Label94.Location = New System.Drawing.Point(6, 61)
+        Me.Label94.Name = "Label94"
+        Me.Label94.Size = New System.Drawing.Size(110, 20)
+        Me.Label94.TabIndex = 20
+        Me.Label94.Text = "STALL SPEED"
         '
         'txtSS
         '
@@ -3581,13 +3572,13 @@ Partial Class Main
         Me.txtSS.Size = New System.Drawing.Size(110, 20)
         Me.txtSS.TabIndex = 21
         '
-        'Label71
+        'Label143
         '
-        Me.Label71.Location = New System.Drawing.Point(238, 61)
-        Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(110, 20)
-        Me.Label71.TabIndex = 22
-        Me.Label71.Text = "G FORCE"
+        Me.Label143.Location = New System.Drawing.Point(238, 61)
+        Me.Label143.Name = "Label143"
+        Me.Label143.Size = New System.Drawing.Size(110, 20)
+        Me.Label143.TabIndex = 22
+        Me.Label143.Text = "G FORCE"
         '
         'txtgforce
         '
@@ -3596,13 +3587,13 @@ Partial Class Main
         Me.txtgforce.Size = New System.Drawing.Size(110, 20)
         Me.txtgforce.TabIndex = 23
         '
-        'Label94
+        'Label147
         '
-        Me.Label94.Location = New System.Drawing.Point(470, 61)
-        Me.Label94.Name = "Label94"
-        Me.Label94.Size = New System.Drawing.Size(110, 20)
-        Me.Label94.TabIndex = 24
-        Me.Label94.Text = "ELEV TRIM"
+        Me.Label147.Location = New System.Drawing.Point(470, 61)
+        Me.Label147.Name = "Label147"
+        Me.Label147.Size = New System.Drawing.Size(110, 20)
+        Me.Label147.TabIndex = 24
+        Me.Label147.Text = "ELEV TRIM"
         '
         'txtelevtrim
         '
@@ -3611,13 +3602,13 @@ Partial Class Main
         Me.txtelevtrim.Size = New System.Drawing.Size(110, 20)
         Me.txtelevtrim.TabIndex = 25
         '
-        'Label143
+        'Label96
         '
-        Me.Label143.Location = New System.Drawing.Point(702, 61)
-        Me.Label143.Name = "Label143"
-        Me.Label143.Size = New System.Drawing.Size(111, 20)
-        Me.Label143.TabIndex = 26
-        Me.Label143.Text = "FULL FLAP STALL"
+        Me.Label96.Location = New System.Drawing.Point(702, 61)
+        Me.Label96.Name = "Label96"
+        Me.Label96.Size = New System.Drawing.Size(111, 20)
+        Me.Label96.TabIndex = 26
+        Me.Label96.Text = "FULL FLAP STALL"
         '
         'txtFFStll
         '
@@ -3626,13 +3617,13 @@ Partial Class Main
         Me.txtFFStll.Size = New System.Drawing.Size(110, 20)
         Me.txtFFStll.TabIndex = 27
         '
-        'Label147
+        'Label63
         '
-        Me.Label147.Location = New System.Drawing.Point(935, 61)
-        Me.Label147.Name = "Label147"
-        Me.Label147.Size = New System.Drawing.Size(110, 20)
-        Me.Label147.TabIndex = 28
-        Me.Label147.Text = "CLEAN STALL"
+        Me.Label63.Location = New System.Drawing.Point(935, 61)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(110, 20)
+        Me.Label63.TabIndex = 28
+        Me.Label63.Text = "CLEAN STALL"
         '
         'txtClnStll
         '
@@ -3641,13 +3632,13 @@ Partial Class Main
         Me.txtClnStll.Size = New System.Drawing.Size(110, 20)
         Me.txtClnStll.TabIndex = 29
         '
-        'Label96
+        'Label111
         '
-        Me.Label96.Location = New System.Drawing.Point(6, 87)
-        Me.Label96.Name = "Label96"
-        Me.Label96.Size = New System.Drawing.Size(110, 20)
-        Me.Label96.TabIndex = 30
-        Me.Label96.Text = "LAT (deg)"
+        Me.Label111.Location = New System.Drawing.Point(6, 87)
+        Me.Label111.Name = "Label111"
+        Me.Label111.Size = New System.Drawing.Size(110, 20)
+        Me.Label111.TabIndex = 30
+        Me.Label111.Text = "LAT (deg)"
         '
         'txtLAT
         '
@@ -3656,13 +3647,13 @@ Partial Class Main
         Me.txtLAT.Size = New System.Drawing.Size(110, 20)
         Me.txtLAT.TabIndex = 31
         '
-        'Label63
+        'Label110
         '
-        Me.Label63.Location = New System.Drawing.Point(238, 87)
-        Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(110, 20)
-        Me.Label63.TabIndex = 32
-        Me.Label63.Text = "LAT (min)"
+        Me.Label110.Location = New System.Drawing.Point(238, 87)
+        Me.Label110.Name = "Label110"
+        Me.Label110.Size = New System.Drawing.Size(110, 20)
+        Me.Label110.TabIndex = 32
+        Me.Label110.Text = "LAT (min)"
         '
         'txtLAT1
         '
@@ -3671,13 +3662,13 @@ Partial Class Main
         Me.txtLAT1.Size = New System.Drawing.Size(110, 20)
         Me.txtLAT1.TabIndex = 33
         '
-        'Label111
+        'Label109
         '
-        Me.Label111.Location = New System.Drawing.Point(470, 87)
-        Me.Label111.Name = "Label111"
-        Me.Label111.Size = New System.Drawing.Size(110, 20)
-        Me.Label111.TabIndex = 34
-        Me.Label111.Text = "LON (deg)"
+        Me.Label109.Location = New System.Drawing.Point(470, 87)
+        Me.Label109.Name = "Label109"
+        Me.Label109.Size = New System.Drawing.Size(110, 20)
+        Me.Label109.TabIndex = 34
+        Me.Label109.Text = "LON (deg)"
         '
         'txtLONG
         '
@@ -3686,13 +3677,13 @@ Partial Class Main
         Me.txtLONG.Size = New System.Drawing.Size(110, 20)
         Me.txtLONG.TabIndex = 35
         '
-        'Label110
+        'Label206
         '
-        Me.Label110.Location = New System.Drawing.Point(702, 87)
-        Me.Label110.Name = "Label110"
-        Me.Label110.Size = New System.Drawing.Size(110, 20)
-        Me.Label110.TabIndex = 36
-        Me.Label110.Text = "LON (min)"
+        Me.Label206.Location = New System.Drawing.Point(702, 87)
+        Me.Label206.Name = "Label206"
+        Me.Label206.Size = New System.Drawing.Size(110, 20)
+        Me.Label206.TabIndex = 36
+        Me.Label206.Text = "LON (min)"
         '
         'txtLONG1
         '
@@ -3701,13 +3692,13 @@ Partial Class Main
         Me.txtLONG1.Size = New System.Drawing.Size(110, 20)
         Me.txtLONG1.TabIndex = 37
         '
-        'Label109
+        'Label64
         '
-        Me.Label109.Location = New System.Drawing.Point(934, 87)
-        Me.Label109.Name = "Label109"
-        Me.Label109.Size = New System.Drawing.Size(110, 20)
-        Me.Label109.TabIndex = 38
-        Me.Label109.Text = "SEASON"
+        Me.Label64.Location = New System.Drawing.Point(934, 87)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(110, 20)
+        Me.Label64.TabIndex = 38
+        Me.Label64.Text = "SEASON"
         '
         'txtSEASON
         '
@@ -3716,13 +3707,13 @@ Partial Class Main
         Me.txtSEASON.Size = New System.Drawing.Size(110, 20)
         Me.txtSEASON.TabIndex = 39
         '
-        'Label206
+        'Label76
         '
-        Me.Label206.Location = New System.Drawing.Point(6, 113)
-        Me.Label206.Name = "Label206"
-        Me.Label206.Size = New System.Drawing.Size(110, 20)
-        Me.Label206.TabIndex = 40
-        Me.Label206.Text = "RUNWAY STATE"
+        Me.Label76.Location = New System.Drawing.Point(6, 113)
+        Me.Label76.Name = "Label76"
+        Me.Label76.Size = New System.Drawing.Size(110, 20)
+        Me.Label76.TabIndex = 40
+        Me.Label76.Text = "RUNWAY STATE"
         '
         'txtRWYcond
         '
@@ -3731,114 +3722,54 @@ Partial Class Main
         Me.txtRWYcond.Size = New System.Drawing.Size(110, 20)
         Me.txtRWYcond.TabIndex = 41
         '
-        'Button5
-        '
-        Me.Button5.Location = New System.Drawing.Point(238, 110)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(150, 26)
-        Me.Button5.TabIndex = 42
-        Me.Button5.Text = "Button 5"
-        '
-        'Label64
-        '
-        Me.Label64.Location = New System.Drawing.Point(396, 113)
-        Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(110, 20)
-        Me.Label64.TabIndex = 43
-        Me.Label64.Text = "(not used)"
-        '
-        'TextBox28
-        '
-        Me.TextBox28.Location = New System.Drawing.Point(510, 110)
-        Me.TextBox28.Name = "TextBox28"
-        Me.TextBox28.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox28.TabIndex = 44
-        '
-        'Label76
-        '
-        Me.Label76.Location = New System.Drawing.Point(628, 113)
-        Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(110, 20)
-        Me.Label76.TabIndex = 45
-        Me.Label76.Text = "(not used)"
-        '
-        'TextBox29
-        '
-        Me.TextBox29.Location = New System.Drawing.Point(742, 110)
-        Me.TextBox29.Name = "TextBox29"
-        Me.TextBox29.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox29.TabIndex = 46
-        '
-        'Label75
-        '
-        Me.Label75.Location = New System.Drawing.Point(860, 113)
-        Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(110, 20)
-        Me.Label75.TabIndex = 47
-        Me.Label75.Text = "(not used)"
-        '
-        'TextBox30
-        '
-        Me.TextBox30.Location = New System.Drawing.Point(974, 110)
-        Me.TextBox30.Name = "TextBox30"
-        Me.TextBox30.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox30.TabIndex = 48
-        '
         'TabPage8
         '
         Me.TabPage8.Controls.Add(Me.txtIAS)
-        Me.TabPage8.Controls.Add(Me.Label55)
-        Me.TabPage8.Controls.Add(Me.txtTAS)
-        Me.TabPage8.Controls.Add(Me.Label56)
-        Me.TabPage8.Controls.Add(Me.txtGS)
         Me.TabPage8.Controls.Add(Me.Label61)
-        Me.TabPage8.Controls.Add(Me.txtALT)
+        Me.TabPage8.Controls.Add(Me.txtTAS)
         Me.TabPage8.Controls.Add(Me.Label60)
-        Me.TabPage8.Controls.Add(Me.txtAGL)
+        Me.TabPage8.Controls.Add(Me.txtGS)
         Me.TabPage8.Controls.Add(Me.Label221)
-        Me.TabPage8.Controls.Add(Me.txtVS)
+        Me.TabPage8.Controls.Add(Me.txtALT)
         Me.TabPage8.Controls.Add(Me.Label220)
-        Me.TabPage8.Controls.Add(Me.txtHDG)
+        Me.TabPage8.Controls.Add(Me.txtAGL)
         Me.TabPage8.Controls.Add(Me.Label202)
-        Me.TabPage8.Controls.Add(Me.txtMHDG)
+        Me.TabPage8.Controls.Add(Me.txtVS)
         Me.TabPage8.Controls.Add(Me.Label204)
-        Me.TabPage8.Controls.Add(Me.txtBANK)
+        Me.TabPage8.Controls.Add(Me.txtHDG)
         Me.TabPage8.Controls.Add(Me.Label203)
-        Me.TabPage8.Controls.Add(Me.txtPITCH)
+        Me.TabPage8.Controls.Add(Me.txtMHDG)
         Me.TabPage8.Controls.Add(Me.Label205)
-        Me.TabPage8.Controls.Add(Me.txtSS)
+        Me.TabPage8.Controls.Add(Me.txtBANK)
         Me.TabPage8.Controls.Add(Me.Label72)
-        Me.TabPage8.Controls.Add(Me.txtgforce)
+        Me.TabPage8.Controls.Add(Me.txtPITCH)
         Me.TabPage8.Controls.Add(Me.Label71)
-        Me.TabPage8.Controls.Add(Me.txtelevtrim)
+        Me.TabPage8.Controls.Add(Me.txtSS)
         Me.TabPage8.Controls.Add(Me.Label94)
-        Me.TabPage8.Controls.Add(Me.txtFFStll)
+        Me.TabPage8.Controls.Add(Me.txtgforce)
         Me.TabPage8.Controls.Add(Me.Label143)
-        Me.TabPage8.Controls.Add(Me.txtClnStll)
+        Me.TabPage8.Controls.Add(Me.txtelevtrim)
         Me.TabPage8.Controls.Add(Me.Label147)
-        Me.TabPage8.Controls.Add(Me.txtLAT)
+        Me.TabPage8.Controls.Add(Me.txtFFStll)
         Me.TabPage8.Controls.Add(Me.Label96)
-        Me.TabPage8.Controls.Add(Me.txtLAT1)
+        Me.TabPage8.Controls.Add(Me.txtClnStll)
         Me.TabPage8.Controls.Add(Me.Label63)
-        Me.TabPage8.Controls.Add(Me.txtLONG)
+        Me.TabPage8.Controls.Add(Me.txtLAT)
         Me.TabPage8.Controls.Add(Me.Label111)
-        Me.TabPage8.Controls.Add(Me.txtLONG1)
+        Me.TabPage8.Controls.Add(Me.txtLAT1)
         Me.TabPage8.Controls.Add(Me.Label110)
-        Me.TabPage8.Controls.Add(Me.txtSEASON)
+        Me.TabPage8.Controls.Add(Me.txtLONG)
         Me.TabPage8.Controls.Add(Me.Label109)
-        Me.TabPage8.Controls.Add(Me.txtRWYcond)
+        Me.TabPage8.Controls.Add(Me.txtLONG1)
         Me.TabPage8.Controls.Add(Me.Label206)
-        Me.TabPage8.Controls.Add(Me.Button5)
-        Me.TabPage8.Controls.Add(Me.TextBox28)
+        Me.TabPage8.Controls.Add(Me.txtSEASON)
         Me.TabPage8.Controls.Add(Me.Label64)
-        Me.TabPage8.Controls.Add(Me.TextBox29)
+        Me.TabPage8.Controls.Add(Me.txtRWYcond)
         Me.TabPage8.Controls.Add(Me.Label76)
-        Me.TabPage8.Controls.Add(Me.TextBox30)
-        Me.TabPage8.Controls.Add(Me.Label75)
         Me.TabPage8.AutoScroll = True
         Me.TabPage8.Location = New System.Drawing.Point(4, 22)
         Me.TabPage8.Name = "TabPage8"
-        Me.TabPage8.Size = New System.Drawing.Size(1324, 148)
+        Me.TabPage8.Size = New System.Drawing.Size(1324, 142)
         Me.TabPage8.TabIndex = 0
         Me.TabPage8.Text = "FLIGHT"
         '
@@ -3872,13 +3803,13 @@ Partial Class Main
         Me.txtENG2N1.Size = New System.Drawing.Size(110, 20)
         Me.txtENG2N1.TabIndex = 3
         '
-        'Label397
+        'Label75
         '
-        Me.Label397.Location = New System.Drawing.Point(470, 9)
-        Me.Label397.Name = "Label397"
-        Me.Label397.Size = New System.Drawing.Size(110, 20)
-        Me.Label397.TabIndex = 4
-        Me.Label397.Text = "ENG3 N1 %"
+        Me.Label75.Location = New System.Drawing.Point(470, 9)
+        Me.Label75.Name = "Label75"
+        Me.Label75.Size = New System.Drawing.Size(110, 20)
+        Me.Label75.TabIndex = 4
+        Me.Label75.Text = "ENG3 N1 %"
         '
         'txtENG3N1
         '
@@ -3887,13 +3818,13 @@ Partial Class Main
         Me.txtENG3N1.Size = New System.Drawing.Size(110, 20)
         Me.txtENG3N1.TabIndex = 5
         '
-        'Label401
+        'Label397
         '
-        Me.Label401.Location = New System.Drawing.Point(702, 9)
-        Me.Label401.Name = "Label401"
-        Me.Label401.Size = New System.Drawing.Size(110, 20)
-        Me.Label401.TabIndex = 6
-        Me.Label401.Text = "ENG4 N1 %"
+        Me.Label397.Location = New System.Drawing.Point(702, 9)
+        Me.Label397.Name = "Label397"
+        Me.Label397.Size = New System.Drawing.Size(110, 20)
+        Me.Label397.TabIndex = 6
+        Me.Label397.Text = "ENG4 N1 %"
         '
         'txtENG4N1
         '
@@ -3902,13 +3833,13 @@ Partial Class Main
         Me.txtENG4N1.Size = New System.Drawing.Size(110, 20)
         Me.txtENG4N1.TabIndex = 7
         '
-        'Label400
+        'Label401
         '
-        Me.Label400.Location = New System.Drawing.Point(934, 9)
-        Me.Label400.Name = "Label400"
-        Me.Label400.Size = New System.Drawing.Size(110, 20)
-        Me.Label400.TabIndex = 8
-        Me.Label400.Text = "ENG1 N2 %"
+        Me.Label401.Location = New System.Drawing.Point(934, 9)
+        Me.Label401.Name = "Label401"
+        Me.Label401.Size = New System.Drawing.Size(110, 20)
+        Me.Label401.TabIndex = 8
+        Me.Label401.Text = "ENG1 N2 %"
         '
         'txtENG1N2
         '
@@ -3917,13 +3848,13 @@ Partial Class Main
         Me.txtENG1N2.Size = New System.Drawing.Size(110, 20)
         Me.txtENG1N2.TabIndex = 9
         '
-        'Label399
+        'Label400
         '
-        Me.Label399.Location = New System.Drawing.Point(6, 35)
-        Me.Label399.Name = "Label399"
-        Me.Label399.Size = New System.Drawing.Size(110, 20)
-        Me.Label399.TabIndex = 10
-        Me.Label399.Text = "ENG2 N2 %"
+        Me.Label400.Location = New System.Drawing.Point(6, 35)
+        Me.Label400.Name = "Label400"
+        Me.Label400.Size = New System.Drawing.Size(110, 20)
+        Me.Label400.TabIndex = 10
+        Me.Label400.Text = "ENG2 N2 %"
         '
         'txtENG2N2
         '
@@ -3932,13 +3863,13 @@ Partial Class Main
         Me.txtENG2N2.Size = New System.Drawing.Size(110, 20)
         Me.txtENG2N2.TabIndex = 11
         '
-        'Label333
+        'Label399
         '
-        Me.Label333.Location = New System.Drawing.Point(238, 35)
-        Me.Label333.Name = "Label333"
-        Me.Label333.Size = New System.Drawing.Size(110, 20)
-        Me.Label333.TabIndex = 12
-        Me.Label333.Text = "ENG3 N2 %"
+        Me.Label399.Location = New System.Drawing.Point(238, 35)
+        Me.Label399.Name = "Label399"
+        Me.Label399.Size = New System.Drawing.Size(110, 20)
+        Me.Label399.TabIndex = 12
+        Me.Label399.Text = "ENG3 N2 %"
         '
         'txtENG3N2
         '
@@ -3947,13 +3878,13 @@ Partial Class Main
         Me.txtENG3N2.Size = New System.Drawing.Size(110, 20)
         Me.txtENG3N2.TabIndex = 13
         '
-        'Label330
+        'Label333
         '
-        Me.Label330.Location = New System.Drawing.Point(470, 35)
-        Me.Label330.Name = "Label330"
-        Me.Label330.Size = New System.Drawing.Size(110, 20)
-        Me.Label330.TabIndex = 14
-        Me.Label330.Text = "ENG4 N2 %"
+        Me.Label333.Location = New System.Drawing.Point(470, 35)
+        Me.Label333.Name = "Label333"
+        Me.Label333.Size = New System.Drawing.Size(110, 20)
+        Me.Label333.TabIndex = 14
+        Me.Label333.Text = "ENG4 N2 %"
         '
         'txtENG4N2
         '
@@ -3962,13 +3893,13 @@ Partial Class Main
         Me.txtENG4N2.Size = New System.Drawing.Size(110, 20)
         Me.txtENG4N2.TabIndex = 15
         '
-        'Label85
+        'Label330
         '
-        Me.Label85.Location = New System.Drawing.Point(702, 35)
-        Me.Label85.Name = "Label85"
-        Me.Label85.Size = New System.Drawing.Size(110, 20)
-        Me.Label85.TabIndex = 16
-        Me.Label85.Text = "ENG1 RPM"
+        Me.Label330.Location = New System.Drawing.Point(702, 35)
+        Me.Label330.Name = "Label330"
+        Me.Label330.Size = New System.Drawing.Size(110, 20)
+        Me.Label330.TabIndex = 16
+        Me.Label330.Text = "ENG1 RPM"
         '
         'eng1RPM
         '
@@ -3977,13 +3908,13 @@ Partial Class Main
         Me.eng1RPM.Size = New System.Drawing.Size(110, 20)
         Me.eng1RPM.TabIndex = 17
         '
-        'Label386
+        'Label85
         '
-        Me.Label386.Location = New System.Drawing.Point(934, 35)
-        Me.Label386.Name = "Label386"
-        Me.Label386.Size = New System.Drawing.Size(110, 20)
-        Me.Label386.TabIndex = 18
-        Me.Label386.Text = "ENG2 RPM"
+        Me.Label85.Location = New System.Drawing.Point(934, 35)
+        Me.Label85.Name = "Label85"
+        Me.Label85.Size = New System.Drawing.Size(110, 20)
+        Me.Label85.TabIndex = 18
+        Me.Label85.Text = "ENG2 RPM"
         '
         'eng2RPM
         '
@@ -3992,13 +3923,13 @@ Partial Class Main
         Me.eng2RPM.Size = New System.Drawing.Size(110, 20)
         Me.eng2RPM.TabIndex = 19
         '
-        'Label385
+        'Label386
         '
-        Me.Label385.Location = New System.Drawing.Point(6, 61)
-        Me.Label385.Name = "Label385"
-        Me.Label385.Size = New System.Drawing.Size(110, 20)
-        Me.Label385.TabIndex = 20
-        Me.Label385.Text = "ENG3 RPM"
+        Me.Label386.Location = New System.Drawing.Point(6, 61)
+        Me.Label386.Name = "Label386"
+        Me.Label386.Size = New System.Drawing.Size(110, 20)
+        Me.Label386.TabIndex = 20
+        Me.Label386.Text = "ENG3 RPM"
         '
         'eng3RPM
         '
@@ -4007,13 +3938,13 @@ Partial Class Main
         Me.eng3RPM.Size = New System.Drawing.Size(110, 20)
         Me.eng3RPM.TabIndex = 21
         '
-        'Label352
+        'Label385
         '
-        Me.Label352.Location = New System.Drawing.Point(238, 61)
-        Me.Label352.Name = "Label352"
-        Me.Label352.Size = New System.Drawing.Size(110, 20)
-        Me.Label352.TabIndex = 22
-        Me.Label352.Text = "ENG4 RPM"
+        Me.Label385.Location = New System.Drawing.Point(238, 61)
+        Me.Label385.Name = "Label385"
+        Me.Label385.Size = New System.Drawing.Size(110, 20)
+        Me.Label385.TabIndex = 22
+        Me.Label385.Text = "ENG4 RPM"
         '
         'eng4RPM
         '
@@ -4022,13 +3953,13 @@ Partial Class Main
         Me.eng4RPM.Size = New System.Drawing.Size(110, 20)
         Me.eng4RPM.TabIndex = 23
         '
-        'Label351
+        'Label352
         '
-        Me.Label351.Location = New System.Drawing.Point(470, 61)
-        Me.Label351.Name = "Label351"
-        Me.Label351.Size = New System.Drawing.Size(110, 20)
-        Me.Label351.TabIndex = 24
-        Me.Label351.Text = "ENG1 MANIFOLD"
+        Me.Label352.Location = New System.Drawing.Point(470, 61)
+        Me.Label352.Name = "Label352"
+        Me.Label352.Size = New System.Drawing.Size(110, 20)
+        Me.Label352.TabIndex = 24
+        Me.Label352.Text = "ENG1 MANIFOLD"
         '
         'eng1man
         '
@@ -4037,13 +3968,13 @@ Partial Class Main
         Me.eng1man.Size = New System.Drawing.Size(110, 20)
         Me.eng1man.TabIndex = 25
         '
-        'Label345
+        'Label351
         '
-        Me.Label345.Location = New System.Drawing.Point(702, 61)
-        Me.Label345.Name = "Label345"
-        Me.Label345.Size = New System.Drawing.Size(110, 20)
-        Me.Label345.TabIndex = 26
-        Me.Label345.Text = "ENG2 MANIFOLD"
+        Me.Label351.Location = New System.Drawing.Point(702, 61)
+        Me.Label351.Name = "Label351"
+        Me.Label351.Size = New System.Drawing.Size(110, 20)
+        Me.Label351.TabIndex = 26
+        Me.Label351.Text = "ENG2 MANIFOLD"
         '
         'eng2man
         '
@@ -4059,33 +3990,33 @@ Partial Class Main
         Me.TabPage9.Controls.Add(Me.txtENG2N1)
         Me.TabPage9.Controls.Add(Me.Label257)
         Me.TabPage9.Controls.Add(Me.txtENG3N1)
-        Me.TabPage9.Controls.Add(Me.Label397)
+        Me.TabPage9.Controls.Add(Me.Label75)
         Me.TabPage9.Controls.Add(Me.txtENG4N1)
-        Me.TabPage9.Controls.Add(Me.Label401)
+        Me.TabPage9.Controls.Add(Me.Label397)
         Me.TabPage9.Controls.Add(Me.txtENG1N2)
-        Me.TabPage9.Controls.Add(Me.Label400)
+        Me.TabPage9.Controls.Add(Me.Label401)
         Me.TabPage9.Controls.Add(Me.txtENG2N2)
-        Me.TabPage9.Controls.Add(Me.Label399)
+        Me.TabPage9.Controls.Add(Me.Label400)
         Me.TabPage9.Controls.Add(Me.txtENG3N2)
-        Me.TabPage9.Controls.Add(Me.Label333)
+        Me.TabPage9.Controls.Add(Me.Label399)
         Me.TabPage9.Controls.Add(Me.txtENG4N2)
-        Me.TabPage9.Controls.Add(Me.Label330)
+        Me.TabPage9.Controls.Add(Me.Label333)
         Me.TabPage9.Controls.Add(Me.eng1RPM)
-        Me.TabPage9.Controls.Add(Me.Label85)
+        Me.TabPage9.Controls.Add(Me.Label330)
         Me.TabPage9.Controls.Add(Me.eng2RPM)
-        Me.TabPage9.Controls.Add(Me.Label386)
+        Me.TabPage9.Controls.Add(Me.Label85)
         Me.TabPage9.Controls.Add(Me.eng3RPM)
-        Me.TabPage9.Controls.Add(Me.Label385)
+        Me.TabPage9.Controls.Add(Me.Label386)
         Me.TabPage9.Controls.Add(Me.eng4RPM)
-        Me.TabPage9.Controls.Add(Me.Label352)
+        Me.TabPage9.Controls.Add(Me.Label385)
         Me.TabPage9.Controls.Add(Me.eng1man)
-        Me.TabPage9.Controls.Add(Me.Label351)
+        Me.TabPage9.Controls.Add(Me.Label352)
         Me.TabPage9.Controls.Add(Me.eng2man)
-        Me.TabPage9.Controls.Add(Me.Label345)
+        Me.TabPage9.Controls.Add(Me.Label351)
         Me.TabPage9.AutoScroll = True
         Me.TabPage9.Location = New System.Drawing.Point(4, 22)
         Me.TabPage9.Name = "TabPage9"
-        Me.TabPage9.Size = New System.Drawing.Size(1324, 148)
+        Me.TabPage9.Size = New System.Drawing.Size(1324, 142)
         Me.TabPage9.TabIndex = 1
         Me.TabPage9.Text = "ENGINES"
         '
@@ -4093,10 +4024,40 @@ Partial Class Main
         '
         Me.TabControl4.Controls.Add(Me.TabPage8)
         Me.TabControl4.Controls.Add(Me.TabPage9)
-        Me.TabControl4.Location = New System.Drawing.Point(6, 558)
+        Me.TabControl4.Location = New System.Drawing.Point(6, 416)
         Me.TabControl4.Name = "TabControl4"
-        Me.TabControl4.Size = New System.Drawing.Size(1332, 174)
+        Me.TabControl4.Size = New System.Drawing.Size(1332, 168)
         Me.TabControl4.TabIndex = 27
+        '
+        'Label57
+        '
+        Me.Label57.Location = New System.Drawing.Point(6, 6)
+        Me.Label57.Name = "Label57"
+        Me.Label57.Size = New System.Drawing.Size(150, 20)
+        Me.Label57.TabIndex = 0
+        Me.Label57.Text = "FSUIPC version:"
+        '
+        'txtFSUIPC
+        '
+        Me.txtFSUIPC.Location = New System.Drawing.Point(164, 6)
+        Me.txtFSUIPC.Name = "txtFSUIPC"
+        Me.txtFSUIPC.Size = New System.Drawing.Size(110, 20)
+        Me.txtFSUIPC.TabIndex = 1
+        '
+        'Label345
+        '
+        Me.Label345.Location = New System.Drawing.Point(282, 9)
+        Me.Label345.Name = "Label345"
+        Me.Label345.Size = New System.Drawing.Size(110, 20)
+        Me.Label345.TabIndex = 2
+        Me.Label345.Text = "SIMULATOR"
+        '
+        'txtMSFS
+        '
+        Me.txtMSFS.Location = New System.Drawing.Point(396, 6)
+        Me.txtMSFS.Name = "txtMSFS"
+        Me.txtMSFS.Size = New System.Drawing.Size(110, 20)
+        Me.txtMSFS.TabIndex = 3
         '
         'Label59
         '
@@ -4126,890 +4087,23 @@ Partial Class Main
         Me.GroupBox2.Controls.Add(Me.txtWIDEFS)
         Me.GroupBox2.Controls.Add(Me.Label59)
         Me.GroupBox2.Controls.Add(Me.Labelwidefs)
-        Me.GroupBox2.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox2.Location = New System.Drawing.Point(514, 6)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(240, 74)
-        Me.GroupBox2.TabIndex = 0
+        Me.GroupBox2.TabIndex = 4
         Me.GroupBox2.Text = "WIDEFS"
-        '
-        'Label21
-        '
-        Me.Label21.Location = New System.Drawing.Point(254, 9)
-        Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(110, 20)
-        Me.Label21.TabIndex = 1
-        Me.Label21.Text = "LINK VERSION"
-        '
-        'txtFSUIPC
-        '
-        Me.txtFSUIPC.Location = New System.Drawing.Point(368, 6)
-        Me.txtFSUIPC.Name = "txtFSUIPC"
-        Me.txtFSUIPC.Size = New System.Drawing.Size(110, 20)
-        Me.txtFSUIPC.TabIndex = 2
-        '
-        'Label22
-        '
-        Me.Label22.Location = New System.Drawing.Point(486, 9)
-        Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(110, 20)
-        Me.Label22.TabIndex = 3
-        Me.Label22.Text = "SIMULATOR"
-        '
-        'txtMSFS
-        '
-        Me.txtMSFS.Location = New System.Drawing.Point(600, 6)
-        Me.txtMSFS.Name = "txtMSFS"
-        Me.txtMSFS.Size = New System.Drawing.Size(110, 20)
-        Me.txtMSFS.TabIndex = 4
-        '
-        'Label23
-        '
-        Me.Label23.Location = New System.Drawing.Point(718, 9)
-        Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(110, 20)
-        Me.Label23.TabIndex = 5
-        Me.Label23.Text = "Label 57"
-        '
-        'Label57
-        '
-        Me.Label57.Location = New System.Drawing.Point(832, 6)
-        Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(150, 20)
-        Me.Label57.TabIndex = 6
-        Me.Label57.Text = "---"
-        '
-        'Label24
-        '
-        Me.Label24.Location = New System.Drawing.Point(990, 9)
-        Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(110, 20)
-        Me.Label24.TabIndex = 7
-        Me.Label24.Text = "(not used)"
-        '
-        'TextBox1
-        '
-        Me.TextBox1.Location = New System.Drawing.Point(1104, 6)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox1.TabIndex = 8
-        '
-        'Label25
-        '
-        Me.Label25.Location = New System.Drawing.Point(254, 35)
-        Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(110, 20)
-        Me.Label25.TabIndex = 9
-        Me.Label25.Text = "(not used)"
-        '
-        'TextBox2
-        '
-        Me.TextBox2.Location = New System.Drawing.Point(368, 32)
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox2.TabIndex = 10
-        '
-        'Label26
-        '
-        Me.Label26.Location = New System.Drawing.Point(486, 35)
-        Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(110, 20)
-        Me.Label26.TabIndex = 11
-        Me.Label26.Text = "(not used)"
-        '
-        'TextBox3
-        '
-        Me.TextBox3.Location = New System.Drawing.Point(600, 32)
-        Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox3.TabIndex = 12
-        '
-        'Label27
-        '
-        Me.Label27.Location = New System.Drawing.Point(718, 35)
-        Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(110, 20)
-        Me.Label27.TabIndex = 13
-        Me.Label27.Text = "(not used)"
-        '
-        'TextBox4
-        '
-        Me.TextBox4.Location = New System.Drawing.Point(832, 32)
-        Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox4.TabIndex = 14
-        '
-        'Label28
-        '
-        Me.Label28.Location = New System.Drawing.Point(950, 35)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(110, 20)
-        Me.Label28.TabIndex = 15
-        Me.Label28.Text = "(not used)"
-        '
-        'TextBox5
-        '
-        Me.TextBox5.Location = New System.Drawing.Point(1064, 32)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox5.TabIndex = 16
-        '
-        'Label29
-        '
-        Me.Label29.Location = New System.Drawing.Point(254, 61)
-        Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(110, 20)
-        Me.Label29.TabIndex = 17
-        Me.Label29.Text = "(not used)"
-        '
-        'TextBox6
-        '
-        Me.TextBox6.Location = New System.Drawing.Point(368, 58)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox6.TabIndex = 18
-        '
-        'Label30
-        '
-        Me.Label30.Location = New System.Drawing.Point(486, 61)
-        Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(110, 20)
-        Me.Label30.TabIndex = 19
-        Me.Label30.Text = "(not used)"
-        '
-        'TextBox7
-        '
-        Me.TextBox7.Location = New System.Drawing.Point(600, 58)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox7.TabIndex = 20
-        '
-        'CheckBox1
-        '
-        Me.CheckBox1.Location = New System.Drawing.Point(718, 58)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox1.TabIndex = 21
-        Me.CheckBox1.Text = "Check Box 1"
-        '
-        'Button3
-        '
-        Me.Button3.Location = New System.Drawing.Point(916, 58)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(150, 26)
-        Me.Button3.TabIndex = 22
-        Me.Button3.Text = "Button 3"
-        '
-        'Label31
-        '
-        Me.Label31.Location = New System.Drawing.Point(1074, 61)
-        Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(110, 20)
-        Me.Label31.TabIndex = 23
-        Me.Label31.Text = "(not used)"
-        '
-        'TextBox8
-        '
-        Me.TextBox8.Location = New System.Drawing.Point(1188, 58)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox8.TabIndex = 24
-        '
-        'Label32
-        '
-        Me.Label32.Location = New System.Drawing.Point(254, 87)
-        Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(110, 20)
-        Me.Label32.TabIndex = 25
-        Me.Label32.Text = "(not used)"
-        '
-        'TextBox9
-        '
-        Me.TextBox9.Location = New System.Drawing.Point(368, 84)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox9.TabIndex = 26
-        '
-        'Label33
-        '
-        Me.Label33.Location = New System.Drawing.Point(486, 87)
-        Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(110, 20)
-        Me.Label33.TabIndex = 27
-        Me.Label33.Text = "(not used)"
-        '
-        'TextBox10
-        '
-        Me.TextBox10.Location = New System.Drawing.Point(600, 84)
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox10.TabIndex = 28
-        '
-        'Label34
-        '
-        Me.Label34.Location = New System.Drawing.Point(1074, 87)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(110, 20)
-        Me.Label34.TabIndex = 29
-        Me.Label34.Text = "(not used)"
-        '
-        'TextBox11
-        '
-        Me.TextBox11.Location = New System.Drawing.Point(1188, 84)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox11.TabIndex = 30
-        '
-        'Label35
-        '
-        Me.Label35.Location = New System.Drawing.Point(6, 89)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(110, 20)
-        Me.Label35.TabIndex = 31
-        Me.Label35.Text = "(not used)"
-        '
-        'TextBox12
-        '
-        Me.TextBox12.Location = New System.Drawing.Point(120, 86)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox12.TabIndex = 32
-        '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(718, 93)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(110, 20)
-        Me.Label36.TabIndex = 33
-        Me.Label36.Text = "(not used)"
-        '
-        'TextBox13
-        '
-        Me.TextBox13.Location = New System.Drawing.Point(832, 90)
-        Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox13.TabIndex = 34
-        '
-        'Label37
-        '
-        Me.Label37.Location = New System.Drawing.Point(238, 113)
-        Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(110, 20)
-        Me.Label37.TabIndex = 35
-        Me.Label37.Text = "(not used)"
-        '
-        'TextBox14
-        '
-        Me.TextBox14.Location = New System.Drawing.Point(352, 110)
-        Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox14.TabIndex = 36
-        '
-        'Label38
-        '
-        Me.Label38.Location = New System.Drawing.Point(470, 113)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(110, 20)
-        Me.Label38.TabIndex = 37
-        Me.Label38.Text = "(not used)"
-        '
-        'TextBox15
-        '
-        Me.TextBox15.Location = New System.Drawing.Point(584, 110)
-        Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox15.TabIndex = 38
-        '
-        'Label39
-        '
-        Me.Label39.Location = New System.Drawing.Point(950, 113)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(110, 20)
-        Me.Label39.TabIndex = 39
-        Me.Label39.Text = "(not used)"
-        '
-        'TextBox16
-        '
-        Me.TextBox16.Location = New System.Drawing.Point(1064, 110)
-        Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox16.TabIndex = 40
-        '
-        'Label40
-        '
-        Me.Label40.Location = New System.Drawing.Point(6, 115)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(110, 20)
-        Me.Label40.TabIndex = 41
-        Me.Label40.Text = "(not used)"
-        '
-        'TextBox17
-        '
-        Me.TextBox17.Location = New System.Drawing.Point(120, 112)
-        Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox17.TabIndex = 42
-        '
-        'CheckBox2
-        '
-        Me.CheckBox2.Location = New System.Drawing.Point(702, 116)
-        Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox2.TabIndex = 43
-        Me.CheckBox2.Text = "Check Box 2"
-        '
-        'Button4
-        '
-        Me.Button4.Location = New System.Drawing.Point(238, 136)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(150, 26)
-        Me.Button4.TabIndex = 44
-        Me.Button4.Text = "Button 4"
-        '
-        'Label41
-        '
-        Me.Label41.Location = New System.Drawing.Point(396, 139)
-        Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(110, 20)
-        Me.Label41.TabIndex = 45
-        Me.Label41.Text = "(not used)"
-        '
-        'TextBox18
-        '
-        Me.TextBox18.Location = New System.Drawing.Point(510, 136)
-        Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox18.TabIndex = 46
-        '
-        'Label42
-        '
-        Me.Label42.Location = New System.Drawing.Point(900, 139)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(110, 20)
-        Me.Label42.TabIndex = 47
-        Me.Label42.Text = "(not used)"
-        '
-        'TextBox19
-        '
-        Me.TextBox19.Location = New System.Drawing.Point(1014, 136)
-        Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox19.TabIndex = 48
-        '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(6, 141)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(110, 20)
-        Me.Label43.TabIndex = 49
-        Me.Label43.Text = "(not used)"
-        '
-        'TextBox20
-        '
-        Me.TextBox20.Location = New System.Drawing.Point(120, 138)
-        Me.TextBox20.Name = "TextBox20"
-        Me.TextBox20.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox20.TabIndex = 50
-        '
-        'Label44
-        '
-        Me.Label44.Location = New System.Drawing.Point(628, 145)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(110, 20)
-        Me.Label44.TabIndex = 51
-        Me.Label44.Text = "(not used)"
-        '
-        'TextBox21
-        '
-        Me.TextBox21.Location = New System.Drawing.Point(742, 142)
-        Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox21.TabIndex = 52
-        '
-        'Label45
-        '
-        Me.Label45.Location = New System.Drawing.Point(396, 165)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(110, 20)
-        Me.Label45.TabIndex = 53
-        Me.Label45.Text = "(not used)"
-        '
-        'TextBox22
-        '
-        Me.TextBox22.Location = New System.Drawing.Point(510, 162)
-        Me.TextBox22.Name = "TextBox22"
-        Me.TextBox22.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox22.TabIndex = 54
-        '
-        'Label46
-        '
-        Me.Label46.Location = New System.Drawing.Point(860, 165)
-        Me.Label46.Name = "Label46"
-        Me.Label46.Size = New System.Drawing.Size(110, 20)
-        Me.Label46.TabIndex = 55
-        Me.Label46.Text = "(not used)"
-        '
-        'TextBox23
-        '
-        Me.TextBox23.Location = New System.Drawing.Point(974, 162)
-        Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox23.TabIndex = 56
-        '
-        'Label47
-        '
-        Me.Label47.Location = New System.Drawing.Point(6, 167)
-        Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(110, 20)
-        Me.Label47.TabIndex = 57
-        Me.Label47.Text = "(not used)"
-        '
-        'TextBox24
-        '
-        Me.TextBox24.Location = New System.Drawing.Point(120, 164)
-        Me.TextBox24.Name = "TextBox24"
-        Me.TextBox24.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox24.TabIndex = 58
-        '
-        'Label48
-        '
-        Me.Label48.Location = New System.Drawing.Point(628, 171)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(110, 20)
-        Me.Label48.TabIndex = 59
-        Me.Label48.Text = "(not used)"
-        '
-        'TextBox25
-        '
-        Me.TextBox25.Location = New System.Drawing.Point(742, 168)
-        Me.TextBox25.Name = "TextBox25"
-        Me.TextBox25.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox25.TabIndex = 60
-        '
-        'Label49
-        '
-        Me.Label49.Location = New System.Drawing.Point(238, 191)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(110, 20)
-        Me.Label49.TabIndex = 61
-        Me.Label49.Text = "(not used)"
-        '
-        'TextBox26
-        '
-        Me.TextBox26.Location = New System.Drawing.Point(352, 188)
-        Me.TextBox26.Name = "TextBox26"
-        Me.TextBox26.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox26.TabIndex = 62
-        '
-        'Label50
-        '
-        Me.Label50.Location = New System.Drawing.Point(860, 191)
-        Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(110, 20)
-        Me.Label50.TabIndex = 63
-        Me.Label50.Text = "(not used)"
-        '
-        'TextBox27
-        '
-        Me.TextBox27.Location = New System.Drawing.Point(974, 188)
-        Me.TextBox27.Name = "TextBox27"
-        Me.TextBox27.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox27.TabIndex = 64
-        '
-        'CheckBox3
-        '
-        Me.CheckBox3.Location = New System.Drawing.Point(1092, 162)
-        Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox3.TabIndex = 65
-        Me.CheckBox3.Text = "Check Box 3"
-        '
-        'Label51
-        '
-        Me.Label51.Location = New System.Drawing.Point(470, 197)
-        Me.Label51.Name = "Label51"
-        Me.Label51.Size = New System.Drawing.Size(110, 20)
-        Me.Label51.TabIndex = 66
-        Me.Label51.Text = "STN17"
-        '
-        'lblSTN17
-        '
-        Me.lblSTN17.Location = New System.Drawing.Point(584, 194)
-        Me.lblSTN17.Name = "lblSTN17"
-        Me.lblSTN17.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN17.TabIndex = 67
-        Me.lblSTN17.Text = "---"
-        '
-        'Label52
-        '
-        Me.Label52.Location = New System.Drawing.Point(6, 217)
-        Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(110, 20)
-        Me.Label52.TabIndex = 68
-        Me.Label52.Text = "STNwt 16"
-        '
-        'lblSTNwt16
-        '
-        Me.lblSTNwt16.Location = New System.Drawing.Point(120, 214)
-        Me.lblSTNwt16.Name = "lblSTNwt16"
-        Me.lblSTNwt16.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt16.TabIndex = 69
-        Me.lblSTNwt16.Text = "---"
-        '
-        'Label53
-        '
-        Me.Label53.Location = New System.Drawing.Point(742, 217)
-        Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(110, 20)
-        Me.Label53.TabIndex = 70
-        Me.Label53.Text = "STN16"
-        '
-        'lblSTN16
-        '
-        Me.lblSTN16.Location = New System.Drawing.Point(856, 214)
-        Me.lblSTN16.Name = "lblSTN16"
-        Me.lblSTN16.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN16.TabIndex = 71
-        Me.lblSTN16.Text = "---"
-        '
-        'Label54
-        '
-        Me.Label54.Location = New System.Drawing.Point(1014, 217)
-        Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(110, 20)
-        Me.Label54.TabIndex = 72
-        Me.Label54.Text = "STNwt 15"
-        '
-        'lblSTNwt15
-        '
-        Me.lblSTNwt15.Location = New System.Drawing.Point(1128, 214)
-        Me.lblSTNwt15.Name = "lblSTNwt15"
-        Me.lblSTNwt15.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt15.TabIndex = 73
-        Me.lblSTNwt15.Text = "---"
-        '
-        'lblSTN15
-        '
-        Me.lblSTN15.Location = New System.Drawing.Point(278, 214)
-        Me.lblSTN15.Name = "lblSTN15"
-        Me.lblSTN15.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN15.TabIndex = 74
-        Me.lblSTN15.Text = "---"
-        '
-        'lblSTNwt14
-        '
-        Me.lblSTNwt14.Location = New System.Drawing.Point(436, 220)
-        Me.lblSTNwt14.Name = "lblSTNwt14"
-        Me.lblSTNwt14.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt14.TabIndex = 75
-        Me.lblSTNwt14.Text = "---"
-        '
-        'lblSTN14
-        '
-        Me.lblSTN14.Location = New System.Drawing.Point(6, 240)
-        Me.lblSTN14.Name = "lblSTN14"
-        Me.lblSTN14.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN14.TabIndex = 76
-        Me.lblSTN14.Text = "---"
-        '
-        'lblSTNwt13
-        '
-        Me.lblSTNwt13.Location = New System.Drawing.Point(164, 240)
-        Me.lblSTNwt13.Name = "lblSTNwt13"
-        Me.lblSTNwt13.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt13.TabIndex = 77
-        Me.lblSTNwt13.Text = "---"
-        '
-        'lblSTN13
-        '
-        Me.lblSTN13.Location = New System.Drawing.Point(594, 240)
-        Me.lblSTN13.Name = "lblSTN13"
-        Me.lblSTN13.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN13.TabIndex = 78
-        Me.lblSTN13.Text = "---"
-        '
-        'lblSTNwt12
-        '
-        Me.lblSTNwt12.Location = New System.Drawing.Point(752, 240)
-        Me.lblSTNwt12.Name = "lblSTNwt12"
-        Me.lblSTNwt12.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt12.TabIndex = 79
-        Me.lblSTNwt12.Text = "---"
-        '
-        'lblSTN12
-        '
-        Me.lblSTN12.Location = New System.Drawing.Point(910, 240)
-        Me.lblSTN12.Name = "lblSTN12"
-        Me.lblSTN12.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN12.TabIndex = 80
-        Me.lblSTN12.Text = "---"
-        '
-        'lblSTNwt11
-        '
-        Me.lblSTNwt11.Location = New System.Drawing.Point(1068, 240)
-        Me.lblSTNwt11.Name = "lblSTNwt11"
-        Me.lblSTNwt11.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt11.TabIndex = 81
-        Me.lblSTNwt11.Text = "---"
-        '
-        'lblSTN11
-        '
-        Me.lblSTN11.Location = New System.Drawing.Point(322, 246)
-        Me.lblSTN11.Name = "lblSTN11"
-        Me.lblSTN11.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN11.TabIndex = 82
-        Me.lblSTN11.Text = "---"
-        '
-        'lblSTNwt10
-        '
-        Me.lblSTNwt10.Location = New System.Drawing.Point(6, 266)
-        Me.lblSTNwt10.Name = "lblSTNwt10"
-        Me.lblSTNwt10.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt10.TabIndex = 83
-        Me.lblSTNwt10.Text = "---"
-        '
-        'lblSTN10
-        '
-        Me.lblSTN10.Location = New System.Drawing.Point(164, 266)
-        Me.lblSTN10.Name = "lblSTN10"
-        Me.lblSTN10.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN10.TabIndex = 84
-        Me.lblSTN10.Text = "---"
-        '
-        'lblSTNwt9
-        '
-        Me.lblSTNwt9.Location = New System.Drawing.Point(480, 266)
-        Me.lblSTNwt9.Name = "lblSTNwt9"
-        Me.lblSTNwt9.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt9.TabIndex = 85
-        Me.lblSTNwt9.Text = "---"
-        '
-        'lblSTN9
-        '
-        Me.lblSTN9.Location = New System.Drawing.Point(638, 266)
-        Me.lblSTN9.Name = "lblSTN9"
-        Me.lblSTN9.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN9.TabIndex = 86
-        Me.lblSTN9.Text = "---"
-        '
-        'lblSTNwt8
-        '
-        Me.lblSTNwt8.Location = New System.Drawing.Point(796, 266)
-        Me.lblSTNwt8.Name = "lblSTNwt8"
-        Me.lblSTNwt8.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt8.TabIndex = 87
-        Me.lblSTNwt8.Text = "---"
-        '
-        'lblSTN8
-        '
-        Me.lblSTN8.Location = New System.Drawing.Point(954, 266)
-        Me.lblSTN8.Name = "lblSTN8"
-        Me.lblSTN8.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN8.TabIndex = 88
-        Me.lblSTN8.Text = "---"
-        '
-        'lblSTNwt7
-        '
-        Me.lblSTNwt7.Location = New System.Drawing.Point(1112, 266)
-        Me.lblSTNwt7.Name = "lblSTNwt7"
-        Me.lblSTNwt7.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt7.TabIndex = 89
-        Me.lblSTNwt7.Text = "---"
-        '
-        'lblSTN7
-        '
-        Me.lblSTN7.Location = New System.Drawing.Point(322, 272)
-        Me.lblSTN7.Name = "lblSTN7"
-        Me.lblSTN7.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN7.TabIndex = 90
-        Me.lblSTN7.Text = "---"
-        '
-        'lblSTNwt6
-        '
-        Me.lblSTNwt6.Location = New System.Drawing.Point(6, 292)
-        Me.lblSTNwt6.Name = "lblSTNwt6"
-        Me.lblSTNwt6.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt6.TabIndex = 91
-        Me.lblSTNwt6.Text = "---"
-        '
-        'lblSTN6
-        '
-        Me.lblSTN6.Location = New System.Drawing.Point(164, 292)
-        Me.lblSTN6.Name = "lblSTN6"
-        Me.lblSTN6.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN6.TabIndex = 92
-        Me.lblSTN6.Text = "---"
-        '
-        'lblSTNwt5
-        '
-        Me.lblSTNwt5.Location = New System.Drawing.Point(480, 292)
-        Me.lblSTNwt5.Name = "lblSTNwt5"
-        Me.lblSTNwt5.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt5.TabIndex = 93
-        Me.lblSTNwt5.Text = "---"
-        '
-        'lblSTN5
-        '
-        Me.lblSTN5.Location = New System.Drawing.Point(638, 292)
-        Me.lblSTN5.Name = "lblSTN5"
-        Me.lblSTN5.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN5.TabIndex = 94
-        Me.lblSTN5.Text = "---"
-        '
-        'lblSTNwt4
-        '
-        Me.lblSTNwt4.Location = New System.Drawing.Point(796, 292)
-        Me.lblSTNwt4.Name = "lblSTNwt4"
-        Me.lblSTNwt4.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt4.TabIndex = 95
-        Me.lblSTNwt4.Text = "---"
-        '
-        'lblSTN4
-        '
-        Me.lblSTN4.Location = New System.Drawing.Point(954, 292)
-        Me.lblSTN4.Name = "lblSTN4"
-        Me.lblSTN4.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN4.TabIndex = 96
-        Me.lblSTN4.Text = "---"
-        '
-        'lblSTNwt3
-        '
-        Me.lblSTNwt3.Location = New System.Drawing.Point(1112, 292)
-        Me.lblSTNwt3.Name = "lblSTNwt3"
-        Me.lblSTNwt3.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt3.TabIndex = 97
-        Me.lblSTNwt3.Text = "---"
-        '
-        'lblSTN3
-        '
-        Me.lblSTN3.Location = New System.Drawing.Point(322, 298)
-        Me.lblSTN3.Name = "lblSTN3"
-        Me.lblSTN3.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN3.TabIndex = 98
-        Me.lblSTN3.Text = "---"
-        '
-        'lblSTNwt2
-        '
-        Me.lblSTNwt2.Location = New System.Drawing.Point(6, 318)
-        Me.lblSTNwt2.Name = "lblSTNwt2"
-        Me.lblSTNwt2.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt2.TabIndex = 99
-        Me.lblSTNwt2.Text = "---"
-        '
-        'lblSTN2
-        '
-        Me.lblSTN2.Location = New System.Drawing.Point(164, 318)
-        Me.lblSTN2.Name = "lblSTN2"
-        Me.lblSTN2.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN2.TabIndex = 100
-        Me.lblSTN2.Text = "---"
         '
         'TabPage34
         '
-        Me.TabPage34.Controls.Add(Me.GroupBox2)
-        Me.TabPage34.Controls.Add(Me.txtFSUIPC)
-        Me.TabPage34.Controls.Add(Me.Label21)
-        Me.TabPage34.Controls.Add(Me.txtMSFS)
-        Me.TabPage34.Controls.Add(Me.Label22)
         Me.TabPage34.Controls.Add(Me.Label57)
-        Me.TabPage34.Controls.Add(Me.Label23)
-        Me.TabPage34.Controls.Add(Me.TextBox1)
-        Me.TabPage34.Controls.Add(Me.Label24)
-        Me.TabPage34.Controls.Add(Me.TextBox2)
-        Me.TabPage34.Controls.Add(Me.Label25)
-        Me.TabPage34.Controls.Add(Me.TextBox3)
-        Me.TabPage34.Controls.Add(Me.Label26)
-        Me.TabPage34.Controls.Add(Me.TextBox4)
-        Me.TabPage34.Controls.Add(Me.Label27)
-        Me.TabPage34.Controls.Add(Me.TextBox5)
-        Me.TabPage34.Controls.Add(Me.Label28)
-        Me.TabPage34.Controls.Add(Me.TextBox6)
-        Me.TabPage34.Controls.Add(Me.Label29)
-        Me.TabPage34.Controls.Add(Me.TextBox7)
-        Me.TabPage34.Controls.Add(Me.Label30)
-        Me.TabPage34.Controls.Add(Me.CheckBox1)
-        Me.TabPage34.Controls.Add(Me.Button3)
-        Me.TabPage34.Controls.Add(Me.TextBox8)
-        Me.TabPage34.Controls.Add(Me.Label31)
-        Me.TabPage34.Controls.Add(Me.TextBox9)
-        Me.TabPage34.Controls.Add(Me.Label32)
-        Me.TabPage34.Controls.Add(Me.TextBox10)
-        Me.TabPage34.Controls.Add(Me.Label33)
-        Me.TabPage34.Controls.Add(Me.TextBox11)
-        Me.TabPage34.Controls.Add(Me.Label34)
-        Me.TabPage34.Controls.Add(Me.TextBox12)
-        Me.TabPage34.Controls.Add(Me.Label35)
-        Me.TabPage34.Controls.Add(Me.TextBox13)
-        Me.TabPage34.Controls.Add(Me.Label36)
-        Me.TabPage34.Controls.Add(Me.TextBox14)
-        Me.TabPage34.Controls.Add(Me.Label37)
-        Me.TabPage34.Controls.Add(Me.TextBox15)
-        Me.TabPage34.Controls.Add(Me.Label38)
-        Me.TabPage34.Controls.Add(Me.TextBox16)
-        Me.TabPage34.Controls.Add(Me.Label39)
-        Me.TabPage34.Controls.Add(Me.TextBox17)
-        Me.TabPage34.Controls.Add(Me.Label40)
-        Me.TabPage34.Controls.Add(Me.CheckBox2)
-        Me.TabPage34.Controls.Add(Me.Button4)
-        Me.TabPage34.Controls.Add(Me.TextBox18)
-        Me.TabPage34.Controls.Add(Me.Label41)
-        Me.TabPage34.Controls.Add(Me.TextBox19)
-        Me.TabPage34.Controls.Add(Me.Label42)
-        Me.TabPage34.Controls.Add(Me.TextBox20)
-        Me.TabPage34.Controls.Add(Me.Label43)
-        Me.TabPage34.Controls.Add(Me.TextBox21)
-        Me.TabPage34.Controls.Add(Me.Label44)
-        Me.TabPage34.Controls.Add(Me.TextBox22)
-        Me.TabPage34.Controls.Add(Me.Label45)
-        Me.TabPage34.Controls.Add(Me.TextBox23)
-        Me.TabPage34.Controls.Add(Me.Label46)
-        Me.TabPage34.Controls.Add(Me.TextBox24)
-        Me.TabPage34.Controls.Add(Me.Label47)
-        Me.TabPage34.Controls.Add(Me.TextBox25)
-        Me.TabPage34.Controls.Add(Me.Label48)
-        Me.TabPage34.Controls.Add(Me.TextBox26)
-        Me.TabPage34.Controls.Add(Me.Label49)
-        Me.TabPage34.Controls.Add(Me.TextBox27)
-        Me.TabPage34.Controls.Add(Me.Label50)
-        Me.TabPage34.Controls.Add(Me.CheckBox3)
-        Me.TabPage34.Controls.Add(Me.lblSTN17)
-        Me.TabPage34.Controls.Add(Me.Label51)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt16)
-        Me.TabPage34.Controls.Add(Me.Label52)
-        Me.TabPage34.Controls.Add(Me.lblSTN16)
-        Me.TabPage34.Controls.Add(Me.Label53)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt15)
-        Me.TabPage34.Controls.Add(Me.Label54)
-        Me.TabPage34.Controls.Add(Me.lblSTN15)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt14)
-        Me.TabPage34.Controls.Add(Me.lblSTN14)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt13)
-        Me.TabPage34.Controls.Add(Me.lblSTN13)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt12)
-        Me.TabPage34.Controls.Add(Me.lblSTN12)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt11)
-        Me.TabPage34.Controls.Add(Me.lblSTN11)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt10)
-        Me.TabPage34.Controls.Add(Me.lblSTN10)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt9)
-        Me.TabPage34.Controls.Add(Me.lblSTN9)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt8)
-        Me.TabPage34.Controls.Add(Me.lblSTN8)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt7)
-        Me.TabPage34.Controls.Add(Me.lblSTN7)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt6)
-        Me.TabPage34.Controls.Add(Me.lblSTN6)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt5)
-        Me.TabPage34.Controls.Add(Me.lblSTN5)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt4)
-        Me.TabPage34.Controls.Add(Me.lblSTN4)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt3)
-        Me.TabPage34.Controls.Add(Me.lblSTN3)
-        Me.TabPage34.Controls.Add(Me.lblSTNwt2)
-        Me.TabPage34.Controls.Add(Me.lblSTN2)
+        Me.TabPage34.Controls.Add(Me.txtFSUIPC)
+        Me.TabPage34.Controls.Add(Me.txtMSFS)
+        Me.TabPage34.Controls.Add(Me.Label345)
+        Me.TabPage34.Controls.Add(Me.GroupBox2)
         Me.TabPage34.AutoScroll = True
         Me.TabPage34.Location = New System.Drawing.Point(4, 22)
         Me.TabPage34.Name = "TabPage34"
-        Me.TabPage34.Size = New System.Drawing.Size(1324, 350)
+        Me.TabPage34.Size = New System.Drawing.Size(1324, 200)
         Me.TabPage34.TabIndex = 0
         Me.TabPage34.Text = "SIM LINK"
         '
@@ -5112,7 +4206,7 @@ Partial Class Main
         Me.TabPage41.AutoScroll = True
         Me.TabPage41.Location = New System.Drawing.Point(4, 22)
         Me.TabPage41.Name = "TabPage41"
-        Me.TabPage41.Size = New System.Drawing.Size(1324, 350)
+        Me.TabPage41.Size = New System.Drawing.Size(1324, 200)
         Me.TabPage41.TabIndex = 1
         Me.TabPage41.Text = "VERSIONS"
         '
@@ -5134,7 +4228,7 @@ Partial Class Main
         '
         'CheckBox16
         '
-        Me.CheckBox16.Location = New System.Drawing.Point(404, 20)
+        Me.CheckBox16.Location = New System.Drawing.Point(8, 46)
         Me.CheckBox16.Name = "CheckBox16"
         Me.CheckBox16.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox16.TabIndex = 2
@@ -5142,7 +4236,7 @@ Partial Class Main
         '
         'CheckBox17
         '
-        Me.CheckBox17.Location = New System.Drawing.Point(8, 46)
+        Me.CheckBox17.Location = New System.Drawing.Point(206, 46)
         Me.CheckBox17.Name = "CheckBox17"
         Me.CheckBox17.Size = New System.Drawing.Size(190, 20)
         Me.CheckBox17.TabIndex = 3
@@ -5150,7 +4244,7 @@ Partial Class Main
         '
         'chkFOqnh
         '
-        Me.chkFOqnh.Location = New System.Drawing.Point(206, 46)
+        Me.chkFOqnh.Location = New System.Drawing.Point(8, 72)
         Me.chkFOqnh.Name = "chkFOqnh"
         Me.chkFOqnh.Size = New System.Drawing.Size(190, 20)
         Me.chkFOqnh.TabIndex = 4
@@ -5158,226 +4252,31 @@ Partial Class Main
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(404, 46)
+        Me.PictureBox1.Location = New System.Drawing.Point(206, 72)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox1.TabIndex = 5
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(460, 46)
+        Me.PictureBox5.Location = New System.Drawing.Point(262, 72)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox5.TabIndex = 6
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(516, 46)
+        Me.PictureBox8.Location = New System.Drawing.Point(318, 72)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox8.TabIndex = 7
         '
         'PictureBox15
         '
-        Me.PictureBox15.Location = New System.Drawing.Point(572, 46)
+        Me.PictureBox15.Location = New System.Drawing.Point(8, 126)
         Me.PictureBox15.Name = "PictureBox15"
         Me.PictureBox15.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox15.TabIndex = 8
-        '
-        'Label353
-        '
-        Me.Label353.Location = New System.Drawing.Point(8, 103)
-        Me.Label353.Name = "Label353"
-        Me.Label353.Size = New System.Drawing.Size(110, 20)
-        Me.Label353.TabIndex = 9
-        Me.Label353.Text = "STN 14 MOMENT"
-        '
-        'mom14
-        '
-        Me.mom14.Location = New System.Drawing.Point(122, 100)
-        Me.mom14.Name = "mom14"
-        Me.mom14.Size = New System.Drawing.Size(110, 20)
-        Me.mom14.TabIndex = 10
-        '
-        'Label350
-        '
-        Me.Label350.Location = New System.Drawing.Point(240, 103)
-        Me.Label350.Name = "Label350"
-        Me.Label350.Size = New System.Drawing.Size(110, 20)
-        Me.Label350.TabIndex = 11
-        Me.Label350.Text = "STN 13 MOMENT"
-        '
-        'mom13
-        '
-        Me.mom13.Location = New System.Drawing.Point(354, 100)
-        Me.mom13.Name = "mom13"
-        Me.mom13.Size = New System.Drawing.Size(110, 20)
-        Me.mom13.TabIndex = 12
-        '
-        'Label354
-        '
-        Me.Label354.Location = New System.Drawing.Point(472, 103)
-        Me.Label354.Name = "Label354"
-        Me.Label354.Size = New System.Drawing.Size(110, 20)
-        Me.Label354.TabIndex = 13
-        Me.Label354.Text = "STN 12 MOMENT"
-        '
-        'mom12
-        '
-        Me.mom12.Location = New System.Drawing.Point(586, 100)
-        Me.mom12.Name = "mom12"
-        Me.mom12.Size = New System.Drawing.Size(110, 20)
-        Me.mom12.TabIndex = 14
-        '
-        'Label349
-        '
-        Me.Label349.Location = New System.Drawing.Point(8, 129)
-        Me.Label349.Name = "Label349"
-        Me.Label349.Size = New System.Drawing.Size(110, 20)
-        Me.Label349.TabIndex = 15
-        Me.Label349.Text = "STN 11 MOMENT"
-        '
-        'mom11
-        '
-        Me.mom11.Location = New System.Drawing.Point(122, 126)
-        Me.mom11.Name = "mom11"
-        Me.mom11.Size = New System.Drawing.Size(110, 20)
-        Me.mom11.TabIndex = 16
-        '
-        'Label355
-        '
-        Me.Label355.Location = New System.Drawing.Point(240, 129)
-        Me.Label355.Name = "Label355"
-        Me.Label355.Size = New System.Drawing.Size(110, 20)
-        Me.Label355.TabIndex = 17
-        Me.Label355.Text = "STN 10 MOMENT"
-        '
-        'mom10
-        '
-        Me.mom10.Location = New System.Drawing.Point(354, 126)
-        Me.mom10.Name = "mom10"
-        Me.mom10.Size = New System.Drawing.Size(110, 20)
-        Me.mom10.TabIndex = 18
-        '
-        'Label348
-        '
-        Me.Label348.Location = New System.Drawing.Point(472, 129)
-        Me.Label348.Name = "Label348"
-        Me.Label348.Size = New System.Drawing.Size(110, 20)
-        Me.Label348.TabIndex = 19
-        Me.Label348.Text = "STN 9 MOMENT"
-        '
-        'mom9
-        '
-        Me.mom9.Location = New System.Drawing.Point(586, 126)
-        Me.mom9.Name = "mom9"
-        Me.mom9.Size = New System.Drawing.Size(110, 20)
-        Me.mom9.TabIndex = 20
-        '
-        'Label356
-        '
-        Me.Label356.Location = New System.Drawing.Point(8, 155)
-        Me.Label356.Name = "Label356"
-        Me.Label356.Size = New System.Drawing.Size(110, 20)
-        Me.Label356.TabIndex = 21
-        Me.Label356.Text = "STN 8 MOMENT"
-        '
-        'mom8
-        '
-        Me.mom8.Location = New System.Drawing.Point(122, 152)
-        Me.mom8.Name = "mom8"
-        Me.mom8.Size = New System.Drawing.Size(110, 20)
-        Me.mom8.TabIndex = 22
-        '
-        'Label347
-        '
-        Me.Label347.Location = New System.Drawing.Point(240, 155)
-        Me.Label347.Name = "Label347"
-        Me.Label347.Size = New System.Drawing.Size(110, 20)
-        Me.Label347.TabIndex = 23
-        Me.Label347.Text = "STN 7 MOMENT"
-        '
-        'mom7
-        '
-        Me.mom7.Location = New System.Drawing.Point(354, 152)
-        Me.mom7.Name = "mom7"
-        Me.mom7.Size = New System.Drawing.Size(110, 20)
-        Me.mom7.TabIndex = 24
-        '
-        'Label346
-        '
-        Me.Label346.Location = New System.Drawing.Point(472, 155)
-        Me.Label346.Name = "Label346"
-        Me.Label346.Size = New System.Drawing.Size(110, 20)
-        Me.Label346.TabIndex = 25
-        Me.Label346.Text = "STN 6 MOMENT"
-        '
-        'mom6
-        '
-        Me.mom6.Location = New System.Drawing.Point(586, 152)
-        Me.mom6.Name = "mom6"
-        Me.mom6.Size = New System.Drawing.Size(110, 20)
-        Me.mom6.TabIndex = 26
-        '
-        'Label357
-        '
-        Me.Label357.Location = New System.Drawing.Point(8, 181)
-        Me.Label357.Name = "Label357"
-        Me.Label357.Size = New System.Drawing.Size(110, 20)
-        Me.Label357.TabIndex = 27
-        Me.Label357.Text = "STN 5 MOMENT"
-        '
-        'mom5
-        '
-        Me.mom5.Location = New System.Drawing.Point(122, 178)
-        Me.mom5.Name = "mom5"
-        Me.mom5.Size = New System.Drawing.Size(110, 20)
-        Me.mom5.TabIndex = 28
-        '
-        'Label415
-        '
-        Me.Label415.Location = New System.Drawing.Point(240, 181)
-        Me.Label415.Name = "Label415"
-        Me.Label415.Size = New System.Drawing.Size(110, 20)
-        Me.Label415.TabIndex = 29
-        Me.Label415.Text = "STN 4 MOMENT"
-        '
-        'mom4
-        '
-        Me.mom4.Location = New System.Drawing.Point(354, 178)
-        Me.mom4.Name = "mom4"
-        Me.mom4.Size = New System.Drawing.Size(110, 20)
-        Me.mom4.TabIndex = 30
-        '
-        'Label427
-        '
-        Me.Label427.Location = New System.Drawing.Point(472, 181)
-        Me.Label427.Name = "Label427"
-        Me.Label427.Size = New System.Drawing.Size(110, 20)
-        Me.Label427.TabIndex = 31
-        Me.Label427.Text = "STN 3 MOMENT"
-        '
-        'mom3
-        '
-        Me.mom3.Location = New System.Drawing.Point(586, 178)
-        Me.mom3.Name = "mom3"
-        Me.mom3.Size = New System.Drawing.Size(110, 20)
-        Me.mom3.TabIndex = 32
-        '
-        'Label430
-        '
-        Me.Label430.Location = New System.Drawing.Point(8, 207)
-        Me.Label430.Name = "Label430"
-        Me.Label430.Size = New System.Drawing.Size(110, 20)
-        Me.Label430.TabIndex = 33
-        Me.Label430.Text = "STN 2 MOMENT"
-        '
-        'mom2
-        '
-        Me.mom2.Location = New System.Drawing.Point(122, 204)
-        Me.mom2.Name = "mom2"
-        Me.mom2.Size = New System.Drawing.Size(110, 20)
-        Me.mom2.TabIndex = 34
         '
         'GroupBox15
         '
@@ -5390,35 +4289,9 @@ Partial Class Main
         Me.GroupBox15.Controls.Add(Me.PictureBox5)
         Me.GroupBox15.Controls.Add(Me.PictureBox8)
         Me.GroupBox15.Controls.Add(Me.PictureBox15)
-        Me.GroupBox15.Controls.Add(Me.mom14)
-        Me.GroupBox15.Controls.Add(Me.Label353)
-        Me.GroupBox15.Controls.Add(Me.mom13)
-        Me.GroupBox15.Controls.Add(Me.Label350)
-        Me.GroupBox15.Controls.Add(Me.mom12)
-        Me.GroupBox15.Controls.Add(Me.Label354)
-        Me.GroupBox15.Controls.Add(Me.mom11)
-        Me.GroupBox15.Controls.Add(Me.Label349)
-        Me.GroupBox15.Controls.Add(Me.mom10)
-        Me.GroupBox15.Controls.Add(Me.Label355)
-        Me.GroupBox15.Controls.Add(Me.mom9)
-        Me.GroupBox15.Controls.Add(Me.Label348)
-        Me.GroupBox15.Controls.Add(Me.mom8)
-        Me.GroupBox15.Controls.Add(Me.Label356)
-        Me.GroupBox15.Controls.Add(Me.mom7)
-        Me.GroupBox15.Controls.Add(Me.Label347)
-        Me.GroupBox15.Controls.Add(Me.mom6)
-        Me.GroupBox15.Controls.Add(Me.Label346)
-        Me.GroupBox15.Controls.Add(Me.mom5)
-        Me.GroupBox15.Controls.Add(Me.Label357)
-        Me.GroupBox15.Controls.Add(Me.mom4)
-        Me.GroupBox15.Controls.Add(Me.Label415)
-        Me.GroupBox15.Controls.Add(Me.mom3)
-        Me.GroupBox15.Controls.Add(Me.Label427)
-        Me.GroupBox15.Controls.Add(Me.mom2)
-        Me.GroupBox15.Controls.Add(Me.Label430)
         Me.GroupBox15.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox15.Name = "GroupBox15"
-        Me.GroupBox15.Size = New System.Drawing.Size(704, 232)
+        Me.GroupBox15.Size = New System.Drawing.Size(404, 182)
         Me.GroupBox15.TabIndex = 0
         Me.GroupBox15.Text = "OPTIONS"
         '
@@ -5496,7 +4369,7 @@ Partial Class Main
         Me.GroupBox53.Controls.Add(Me.CheckBox145)
         Me.GroupBox53.Controls.Add(Me.CheckBox146)
         Me.GroupBox53.Controls.Add(Me.Button209)
-        Me.GroupBox53.Location = New System.Drawing.Point(718, 6)
+        Me.GroupBox53.Location = New System.Drawing.Point(418, 6)
         Me.GroupBox53.Name = "GroupBox53"
         Me.GroupBox53.Size = New System.Drawing.Size(404, 132)
         Me.GroupBox53.TabIndex = 1
@@ -5509,7 +4382,7 @@ Partial Class Main
         Me.TabPage42.AutoScroll = True
         Me.TabPage42.Location = New System.Drawing.Point(4, 22)
         Me.TabPage42.Name = "TabPage42"
-        Me.TabPage42.Size = New System.Drawing.Size(1324, 350)
+        Me.TabPage42.Size = New System.Drawing.Size(1324, 200)
         Me.TabPage42.TabIndex = 2
         Me.TabPage42.Text = "OPTIONS"
         '
@@ -5545,7 +4418,7 @@ Partial Class Main
         Me.TabPage43.AutoScroll = True
         Me.TabPage43.Location = New System.Drawing.Point(4, 22)
         Me.TabPage43.Name = "TabPage43"
-        Me.TabPage43.Size = New System.Drawing.Size(1324, 350)
+        Me.TabPage43.Size = New System.Drawing.Size(1324, 200)
         Me.TabPage43.TabIndex = 3
         Me.TabPage43.Text = "IS.CFG"
         '
@@ -5617,7 +4490,7 @@ Partial Class Main
         Me.TabPage44.AutoScroll = True
         Me.TabPage44.Location = New System.Drawing.Point(4, 22)
         Me.TabPage44.Name = "TabPage44"
-        Me.TabPage44.Size = New System.Drawing.Size(1324, 350)
+        Me.TabPage44.Size = New System.Drawing.Size(1324, 200)
         Me.TabPage44.TabIndex = 4
         Me.TabPage44.Text = "SWITCHES"
         '
@@ -5630,14 +4503,14 @@ Partial Class Main
         Me.TabControl12.Controls.Add(Me.TabPage44)
         Me.TabControl12.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
         Me.TabControl12.ItemSize = New System.Drawing.Size(0, 22)
-        Me.TabControl12.Location = New System.Drawing.Point(6, 738)
+        Me.TabControl12.Location = New System.Drawing.Point(6, 590)
         Me.TabControl12.Name = "TabControl12"
-        Me.TabControl12.Size = New System.Drawing.Size(1332, 376)
+        Me.TabControl12.Size = New System.Drawing.Size(1332, 226)
         Me.TabControl12.TabIndex = 28
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(6, 1120)
+        Me.Button19.Location = New System.Drawing.Point(6, 822)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(150, 26)
         Me.Button19.TabIndex = 29
@@ -5680,6 +4553,20 @@ Partial Class Main
         Me.GENERAL.Name = "GENERAL"
         Me.GENERAL.TabIndex = 0
         Me.GENERAL.Text = "GENERAL"
+        '
+        'PictureBox11
+        '
+        Me.PictureBox11.Location = New System.Drawing.Point(6, 6)
+        Me.PictureBox11.Name = "PictureBox11"
+        Me.PictureBox11.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox11.TabIndex = 0
+        '
+        'PictureBox12
+        '
+        Me.PictureBox12.Location = New System.Drawing.Point(62, 6)
+        Me.PictureBox12.Name = "PictureBox12"
+        Me.PictureBox12.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox12.TabIndex = 1
         '
         'ListBox1
         '
@@ -5726,10 +4613,10 @@ Partial Class Main
         Me.GroupBox7.Controls.Add(Me.Label65)
         Me.GroupBox7.Controls.Add(Me.Button12)
         Me.GroupBox7.Controls.Add(Me.Button13)
-        Me.GroupBox7.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox7.Location = New System.Drawing.Point(118, 6)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(324, 236)
-        Me.GroupBox7.TabIndex = 0
+        Me.GroupBox7.TabIndex = 2
         Me.GroupBox7.Text = "WAKE ON LAN"
         '
         'Button7
@@ -5752,10 +4639,10 @@ Partial Class Main
         '
         Me.GroupBox12.Controls.Add(Me.Button7)
         Me.GroupBox12.Controls.Add(Me.Button9)
-        Me.GroupBox12.Location = New System.Drawing.Point(338, 6)
+        Me.GroupBox12.Location = New System.Drawing.Point(450, 6)
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(166, 86)
-        Me.GroupBox12.TabIndex = 1
+        Me.GroupBox12.TabIndex = 3
         Me.GroupBox12.Text = "WIDECLIENT"
         '
         'Button11
@@ -5787,33 +4674,33 @@ Partial Class Main
         Me.GroupBox13.Controls.Add(Me.Button11)
         Me.GroupBox13.Controls.Add(Me.Button23)
         Me.GroupBox13.Controls.Add(Me.Button22)
-        Me.GroupBox13.Location = New System.Drawing.Point(512, 6)
+        Me.GroupBox13.Location = New System.Drawing.Point(624, 6)
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(166, 118)
-        Me.GroupBox13.TabIndex = 2
+        Me.GroupBox13.TabIndex = 4
         Me.GroupBox13.Text = "SIMULATOR PCs"
         '
         'lbxNETWORK
         '
-        Me.lbxNETWORK.Location = New System.Drawing.Point(686, 6)
+        Me.lbxNETWORK.Location = New System.Drawing.Point(450, 130)
         Me.lbxNETWORK.Name = "lbxNETWORK"
         Me.lbxNETWORK.Size = New System.Drawing.Size(600, 220)
-        Me.lbxNETWORK.TabIndex = 3
+        Me.lbxNETWORK.TabIndex = 5
         '
         'Button32
         '
-        Me.Button32.Location = New System.Drawing.Point(338, 98)
+        Me.Button32.Location = New System.Drawing.Point(1058, 6)
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(150, 26)
-        Me.Button32.TabIndex = 4
+        Me.Button32.TabIndex = 6
         Me.Button32.Text = "SAVE LOG"
         '
         'Button33
         '
-        Me.Button33.Location = New System.Drawing.Point(338, 130)
+        Me.Button33.Location = New System.Drawing.Point(1058, 38)
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(150, 26)
-        Me.Button33.TabIndex = 5
+        Me.Button33.TabIndex = 7
         Me.Button33.Text = "CLEAR LOG"
         '
         'CheckBox128
@@ -5871,60 +4758,55 @@ Partial Class Main
         Me.GroupBox40.Controls.Add(Me.txtIP)
         Me.GroupBox40.Controls.Add(Me.Label118)
         Me.GroupBox40.Controls.Add(Me.Label292)
-        Me.GroupBox40.Location = New System.Drawing.Point(338, 162)
+        Me.GroupBox40.Location = New System.Drawing.Point(1058, 70)
         Me.GroupBox40.Name = "GroupBox40"
         Me.GroupBox40.Size = New System.Drawing.Size(240, 152)
-        Me.GroupBox40.TabIndex = 6
+        Me.GroupBox40.TabIndex = 8
         Me.GroupBox40.Text = "FOREFLIGHT GPS"
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(586, 235)
+        Me.Label90.Location = New System.Drawing.Point(1058, 231)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(110, 20)
-        Me.Label90.TabIndex = 7
+        Me.Label90.TabIndex = 9
         Me.Label90.Text = "UDP FROM"
         '
         'TextBox85
         '
-        Me.TextBox85.Location = New System.Drawing.Point(700, 232)
+        Me.TextBox85.Location = New System.Drawing.Point(1172, 228)
         Me.TextBox85.Name = "TextBox85"
         Me.TextBox85.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox85.TabIndex = 8
+        Me.TextBox85.TabIndex = 10
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(818, 235)
+        Me.Label91.Location = New System.Drawing.Point(6, 251)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(110, 20)
-        Me.Label91.TabIndex = 9
+        Me.Label91.TabIndex = 11
         Me.Label91.Text = "UDP DATA"
         '
         'TextBox86
         '
         Me.TextBox86.Multiline = True
-        Me.TextBox86.Location = New System.Drawing.Point(932, 232)
+        Me.TextBox86.Location = New System.Drawing.Point(120, 248)
         Me.TextBox86.Name = "TextBox86"
         Me.TextBox86.Size = New System.Drawing.Size(300, 60)
-        Me.TextBox86.TabIndex = 10
+        Me.TextBox86.TabIndex = 12
         '
         'CheckBox107
         '
-        Me.CheckBox107.Location = New System.Drawing.Point(6, 248)
+        Me.CheckBox107.Location = New System.Drawing.Point(1058, 254)
         Me.CheckBox107.Name = "CheckBox107"
         Me.CheckBox107.Size = New System.Drawing.Size(190, 20)
-        Me.CheckBox107.TabIndex = 11
+        Me.CheckBox107.TabIndex = 13
         Me.CheckBox107.Text = "UDP RECEIVE"
-        '
-        'PictureBox11
-        '
-        Me.PictureBox11.Location = New System.Drawing.Point(1294, 6)
-        Me.PictureBox11.Name = "PictureBox11"
-        Me.PictureBox11.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox11.TabIndex = 12
         '
         'NETWORK
         '
+        Me.NETWORK.Controls.Add(Me.PictureBox11)
+        Me.NETWORK.Controls.Add(Me.PictureBox12)
         Me.NETWORK.Controls.Add(Me.GroupBox7)
         Me.NETWORK.Controls.Add(Me.GroupBox12)
         Me.NETWORK.Controls.Add(Me.GroupBox13)
@@ -5937,7 +4819,6 @@ Partial Class Main
         Me.NETWORK.Controls.Add(Me.TextBox86)
         Me.NETWORK.Controls.Add(Me.Label91)
         Me.NETWORK.Controls.Add(Me.CheckBox107)
-        Me.NETWORK.Controls.Add(Me.PictureBox11)
         Me.NETWORK.AutoScroll = True
         Me.NETWORK.Location = New System.Drawing.Point(4, 22)
         Me.NETWORK.Name = "NETWORK"
@@ -5965,7 +4846,7 @@ Partial Class Main
         Me.Label359.Name = "Label359"
         Me.Label359.Size = New System.Drawing.Size(110, 20)
         Me.Label359.TabIndex = 2
-        Me.Label359.Text = "Label 368"
+        Me.Label359.Text = "AIRPORT NAME"
         '
         'Label368
         '
@@ -6012,7 +4893,7 @@ Partial Class Main
         Me.Label366.Name = "Label366"
         Me.Label366.Size = New System.Drawing.Size(110, 20)
         Me.Label366.TabIndex = 8
-        Me.Label366.Text = "Label 365"
+        Me.Label366.Text = "RWY HDG"
         '
         'Label365
         '
@@ -6028,7 +4909,7 @@ Partial Class Main
         Me.Label369.Name = "Label369"
         Me.Label369.Size = New System.Drawing.Size(110, 20)
         Me.Label369.TabIndex = 10
-        Me.Label369.Text = "Label 367"
+        Me.Label369.Text = "ILS FREQ"
         '
         'Label367
         '
@@ -6129,13 +5010,13 @@ Partial Class Main
         '
         Me.Label364.Location = New System.Drawing.Point(6, 35)
         Me.Label364.Name = "Label364"
-        Me.Label364.Size = New System.Drawing.Size(110, 20)
+        Me.Label364.Size = New System.Drawing.Size(132, 20)
         Me.Label364.TabIndex = 2
-        Me.Label364.Text = "Label 362"
+        Me.Label364.Text = "RWY ALT +3000 (ft)"
         '
         'Label362
         '
-        Me.Label362.Location = New System.Drawing.Point(120, 32)
+        Me.Label362.Location = New System.Drawing.Point(142, 32)
         Me.Label362.Name = "Label362"
         Me.Label362.Size = New System.Drawing.Size(150, 20)
         Me.Label362.TabIndex = 3
@@ -6149,12 +5030,12 @@ Partial Class Main
         Me.Panel6.Controls.Add(Me.Label364)
         Me.Panel6.Location = New System.Drawing.Point(562, 6)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(276, 60)
+        Me.Panel6.Size = New System.Drawing.Size(298, 60)
         Me.Panel6.TabIndex = 1
         '
         'OK_Button
         '
-        Me.OK_Button.Location = New System.Drawing.Point(846, 6)
+        Me.OK_Button.Location = New System.Drawing.Point(868, 6)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(150, 26)
         Me.OK_Button.TabIndex = 2
@@ -6162,7 +5043,7 @@ Partial Class Main
         '
         'Button93
         '
-        Me.Button93.Location = New System.Drawing.Point(1004, 6)
+        Me.Button93.Location = New System.Drawing.Point(1026, 6)
         Me.Button93.Name = "Button93"
         Me.Button93.Size = New System.Drawing.Size(150, 26)
         Me.Button93.TabIndex = 3
@@ -6170,7 +5051,7 @@ Partial Class Main
         '
         'Button188
         '
-        Me.Button188.Location = New System.Drawing.Point(846, 38)
+        Me.Button188.Location = New System.Drawing.Point(868, 38)
         Me.Button188.Name = "Button188"
         Me.Button188.Size = New System.Drawing.Size(150, 26)
         Me.Button188.TabIndex = 4
@@ -6178,7 +5059,7 @@ Partial Class Main
         '
         'Button189
         '
-        Me.Button189.Location = New System.Drawing.Point(1004, 38)
+        Me.Button189.Location = New System.Drawing.Point(1026, 38)
         Me.Button189.Name = "Button189"
         Me.Button189.Size = New System.Drawing.Size(150, 26)
         Me.Button189.TabIndex = 5
@@ -6186,7 +5067,7 @@ Partial Class Main
         '
         'PictureBox47
         '
-        Me.PictureBox47.Location = New System.Drawing.Point(1162, 6)
+        Me.PictureBox47.Location = New System.Drawing.Point(1184, 6)
         Me.PictureBox47.Name = "PictureBox47"
         Me.PictureBox47.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox47.TabIndex = 6
@@ -6725,7 +5606,7 @@ Partial Class Main
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(110, 20)
         Me.Label9.TabIndex = 36
-        Me.Label9.Text = "Label 79"
+        Me.Label9.Text = "E/W"
         '
         'Label79
         '
@@ -6741,7 +5622,7 @@ Partial Class Main
         Me.Label223.Name = "Label223"
         Me.Label223.Size = New System.Drawing.Size(110, 20)
         Me.Label223.TabIndex = 38
-        Me.Label223.Text = "Label 78"
+        Me.Label223.Text = "N/S"
         '
         'Label78
         '
@@ -6809,19 +5690,27 @@ Partial Class Main
         Me.TabPage50.TabIndex = 1
         Me.TabPage50.Text = "MANUAL POSITION"
         '
+        'CheckBox1
+        '
+        Me.CheckBox1.Location = New System.Drawing.Point(6, 6)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(190, 20)
+        Me.CheckBox1.TabIndex = 0
+        Me.CheckBox1.Text = "SAVED TIME FROM LISTS"
+        '
         'PictureBox28
         '
-        Me.PictureBox28.Location = New System.Drawing.Point(6, 6)
+        Me.PictureBox28.Location = New System.Drawing.Point(204, 6)
         Me.PictureBox28.Name = "PictureBox28"
         Me.PictureBox28.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox28.TabIndex = 0
+        Me.PictureBox28.TabIndex = 1
         '
         'PictureBox29
         '
-        Me.PictureBox29.Location = New System.Drawing.Point(62, 6)
+        Me.PictureBox29.Location = New System.Drawing.Point(260, 6)
         Me.PictureBox29.Name = "PictureBox29"
         Me.PictureBox29.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox29.TabIndex = 1
+        Me.PictureBox29.TabIndex = 2
         '
         'RadioButton26
         '
@@ -6853,128 +5742,129 @@ Partial Class Main
         Me.GroupBox48.Controls.Add(Me.RadioButton27)
         Me.GroupBox48.Controls.Add(Me.CheckBox144)
         Me.GroupBox48.Enabled = False
-        Me.GroupBox48.Location = New System.Drawing.Point(118, 6)
+        Me.GroupBox48.Location = New System.Drawing.Point(316, 6)
         Me.GroupBox48.Name = "GroupBox48"
         Me.GroupBox48.Size = New System.Drawing.Size(206, 100)
-        Me.GroupBox48.TabIndex = 2
+        Me.GroupBox48.TabIndex = 3
         Me.GroupBox48.Text = "LOAD OPTIONS"
         '
         'Label409
         '
-        Me.Label409.Location = New System.Drawing.Point(332, 9)
+        Me.Label409.Location = New System.Drawing.Point(530, 9)
         Me.Label409.Name = "Label409"
         Me.Label409.Size = New System.Drawing.Size(110, 20)
-        Me.Label409.TabIndex = 3
+        Me.Label409.TabIndex = 4
         Me.Label409.Text = "SAVED TIME"
         '
         'TextBox114
         '
-        Me.TextBox114.Location = New System.Drawing.Point(446, 6)
+        Me.TextBox114.Location = New System.Drawing.Point(644, 6)
         Me.TextBox114.Name = "TextBox114"
         Me.TextBox114.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox114.TabIndex = 4
+        Me.TextBox114.TabIndex = 5
         '
         'Label410
         '
-        Me.Label410.Location = New System.Drawing.Point(564, 9)
+        Me.Label410.Location = New System.Drawing.Point(762, 9)
         Me.Label410.Name = "Label410"
         Me.Label410.Size = New System.Drawing.Size(110, 20)
-        Me.Label410.TabIndex = 5
+        Me.Label410.TabIndex = 6
         Me.Label410.Text = "SIT NAME"
         '
         'TextBox115
         '
-        Me.TextBox115.Location = New System.Drawing.Point(678, 6)
+        Me.TextBox115.Location = New System.Drawing.Point(876, 6)
         Me.TextBox115.Name = "TextBox115"
         Me.TextBox115.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox115.TabIndex = 6
+        Me.TextBox115.TabIndex = 7
         '
         'Label411
         '
-        Me.Label411.Location = New System.Drawing.Point(796, 9)
+        Me.Label411.Location = New System.Drawing.Point(994, 9)
         Me.Label411.Name = "Label411"
         Me.Label411.Size = New System.Drawing.Size(111, 20)
-        Me.Label411.TabIndex = 7
+        Me.Label411.TabIndex = 8
         Me.Label411.Text = "SIT DESCRIPTION"
         '
         'TextBox116
         '
-        Me.TextBox116.Location = New System.Drawing.Point(911, 6)
+        Me.TextBox116.Location = New System.Drawing.Point(1109, 6)
         Me.TextBox116.Name = "TextBox116"
         Me.TextBox116.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox116.TabIndex = 8
+        Me.TextBox116.TabIndex = 9
         '
         'Label412
         '
-        Me.Label412.Location = New System.Drawing.Point(1029, 9)
+        Me.Label412.Location = New System.Drawing.Point(530, 35)
         Me.Label412.Name = "Label412"
         Me.Label412.Size = New System.Drawing.Size(110, 20)
-        Me.Label412.TabIndex = 9
+        Me.Label412.TabIndex = 10
         Me.Label412.Text = "SIT LINE 1"
         '
         'TextBox117
         '
-        Me.TextBox117.Location = New System.Drawing.Point(1143, 6)
+        Me.TextBox117.Location = New System.Drawing.Point(644, 32)
         Me.TextBox117.Name = "TextBox117"
         Me.TextBox117.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox117.TabIndex = 10
+        Me.TextBox117.TabIndex = 11
         '
         'Label413
         '
-        Me.Label413.Location = New System.Drawing.Point(332, 35)
+        Me.Label413.Location = New System.Drawing.Point(762, 35)
         Me.Label413.Name = "Label413"
         Me.Label413.Size = New System.Drawing.Size(110, 20)
-        Me.Label413.TabIndex = 11
+        Me.Label413.TabIndex = 12
         Me.Label413.Text = "SIT LINE 2"
         '
         'TextBox118
         '
-        Me.TextBox118.Location = New System.Drawing.Point(446, 32)
+        Me.TextBox118.Location = New System.Drawing.Point(876, 32)
         Me.TextBox118.Name = "TextBox118"
         Me.TextBox118.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox118.TabIndex = 12
+        Me.TextBox118.TabIndex = 13
         '
         'Label414
         '
-        Me.Label414.Location = New System.Drawing.Point(564, 35)
+        Me.Label414.Location = New System.Drawing.Point(994, 35)
         Me.Label414.Name = "Label414"
         Me.Label414.Size = New System.Drawing.Size(110, 20)
-        Me.Label414.TabIndex = 13
+        Me.Label414.TabIndex = 14
         Me.Label414.Text = ".SIT FILE"
         '
         'TextBox119
         '
-        Me.TextBox119.Location = New System.Drawing.Point(678, 32)
+        Me.TextBox119.Location = New System.Drawing.Point(1108, 32)
         Me.TextBox119.Name = "TextBox119"
         Me.TextBox119.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox119.TabIndex = 14
+        Me.TextBox119.TabIndex = 15
         '
         'Button204
         '
-        Me.Button204.Location = New System.Drawing.Point(796, 32)
+        Me.Button204.Location = New System.Drawing.Point(6, 32)
         Me.Button204.Name = "Button204"
         Me.Button204.Size = New System.Drawing.Size(150, 26)
-        Me.Button204.TabIndex = 15
+        Me.Button204.TabIndex = 16
         Me.Button204.Text = "OPEN .SIT"
         '
         'Button205
         '
-        Me.Button205.Location = New System.Drawing.Point(954, 32)
+        Me.Button205.Location = New System.Drawing.Point(530, 58)
         Me.Button205.Name = "Button205"
         Me.Button205.Size = New System.Drawing.Size(150, 26)
-        Me.Button205.TabIndex = 16
+        Me.Button205.TabIndex = 17
         Me.Button205.Text = "SAVE .SIT"
         '
         'Button206
         '
-        Me.Button206.Location = New System.Drawing.Point(1112, 32)
+        Me.Button206.Location = New System.Drawing.Point(688, 58)
         Me.Button206.Name = "Button206"
         Me.Button206.Size = New System.Drawing.Size(150, 26)
-        Me.Button206.TabIndex = 17
+        Me.Button206.TabIndex = 18
         Me.Button206.Text = "LOAD .SIT"
         '
         'TabPage51
         '
+        Me.TabPage51.Controls.Add(Me.CheckBox1)
         Me.TabPage51.Controls.Add(Me.PictureBox28)
         Me.TabPage51.Controls.Add(Me.PictureBox29)
         Me.TabPage51.Controls.Add(Me.GroupBox48)
@@ -7344,12 +6234,19 @@ Partial Class Main
         Me.PictureBox31.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox31.TabIndex = 12
         '
+        'PictureBox32
+        '
+        Me.PictureBox32.Location = New System.Drawing.Point(694, 38)
+        Me.PictureBox32.Name = "PictureBox32"
+        Me.PictureBox32.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox32.TabIndex = 13
+        '
         'PictureBox33
         '
-        Me.PictureBox33.Location = New System.Drawing.Point(694, 38)
+        Me.PictureBox33.Location = New System.Drawing.Point(750, 38)
         Me.PictureBox33.Name = "PictureBox33"
         Me.PictureBox33.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox33.TabIndex = 13
+        Me.PictureBox33.TabIndex = 14
         '
         'TabPage53
         '
@@ -7366,6 +6263,7 @@ Partial Class Main
         Me.TabPage53.Controls.Add(Me.Button110)
         Me.TabPage53.Controls.Add(Me.Button111)
         Me.TabPage53.Controls.Add(Me.PictureBox31)
+        Me.TabPage53.Controls.Add(Me.PictureBox32)
         Me.TabPage53.Controls.Add(Me.PictureBox33)
         Me.TabPage53.AutoScroll = True
         Me.TabPage53.Location = New System.Drawing.Point(4, 22)
@@ -7412,7 +6310,7 @@ Partial Class Main
         Me.Label392.Name = "Label392"
         Me.Label392.Size = New System.Drawing.Size(110, 20)
         Me.Label392.TabIndex = 1
-        Me.Label392.Text = "Label 291"
+        Me.Label392.Text = "WX ENGINE"
         '
         'Label291
         '
@@ -7438,13 +6336,13 @@ Partial Class Main
         Me.RadioButton6.TabIndex = 4
         Me.RadioButton6.Text = "STATION"
         '
-        'Label328
+        'Label353
         '
-        Me.Label328.Location = New System.Drawing.Point(872, 9)
-        Me.Label328.Name = "Label328"
-        Me.Label328.Size = New System.Drawing.Size(110, 20)
-        Me.Label328.TabIndex = 5
-        Me.Label328.Text = "STATION"
+        Me.Label353.Location = New System.Drawing.Point(872, 9)
+        Me.Label353.Name = "Label353"
+        Me.Label353.Size = New System.Drawing.Size(110, 20)
+        Me.Label353.TabIndex = 5
+        Me.Label353.Text = "STATION"
         '
         'txtICAO
         '
@@ -7588,13 +6486,13 @@ Partial Class Main
         Me.Button186.TabIndex = 10
         Me.Button186.Text = "SYNC UTC TIME (internet)"
         '
-        'Label196
+        'Label350
         '
-        Me.Label196.Location = New System.Drawing.Point(322, 35)
-        Me.Label196.Name = "Label196"
-        Me.Label196.Size = New System.Drawing.Size(110, 20)
-        Me.Label196.TabIndex = 11
-        Me.Label196.Text = "TIME SERVER"
+        Me.Label350.Location = New System.Drawing.Point(322, 35)
+        Me.Label350.Name = "Label350"
+        Me.Label350.Size = New System.Drawing.Size(110, 20)
+        Me.Label350.TabIndex = 11
+        Me.Label350.Text = "TIME SERVER"
         '
         'ProgressBar3
         '
@@ -7610,13 +6508,13 @@ Partial Class Main
         Me.PictureBox65.Size = New System.Drawing.Size(48, 48)
         Me.PictureBox65.TabIndex = 13
         '
-        'Label7
+        'Label354
         '
-        Me.Label7.Location = New System.Drawing.Point(594, 41)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(111, 20)
-        Me.Label7.TabIndex = 14
-        Me.Label7.Text = "TIME SERVER LOG"
+        Me.Label354.Location = New System.Drawing.Point(594, 41)
+        Me.Label354.Name = "Label354"
+        Me.Label354.Size = New System.Drawing.Size(111, 20)
+        Me.Label354.TabIndex = 14
+        Me.Label354.Text = "TIME SERVER LOG"
         '
         'TextBox112
         '
@@ -7627,13 +6525,13 @@ Partial Class Main
         Me.TextBox112.Size = New System.Drawing.Size(400, 80)
         Me.TextBox112.TabIndex = 15
         '
-        'Label404
+        'Label349
         '
-        Me.Label404.Location = New System.Drawing.Point(8, 23)
-        Me.Label404.Name = "Label404"
-        Me.Label404.Size = New System.Drawing.Size(110, 20)
-        Me.Label404.TabIndex = 0
-        Me.Label404.Text = "TIME OF DAY"
+        Me.Label349.Location = New System.Drawing.Point(8, 23)
+        Me.Label349.Name = "Label349"
+        Me.Label349.Size = New System.Drawing.Size(110, 20)
+        Me.Label349.TabIndex = 0
+        Me.Label349.Text = "TIME OF DAY"
         '
         'cbxtod
         '
@@ -7686,7 +6584,7 @@ Partial Class Main
         'gbx5
         '
         Me.gbx5.Controls.Add(Me.cbxtod)
-        Me.gbx5.Controls.Add(Me.Label404)
+        Me.gbx5.Controls.Add(Me.Label349)
         Me.gbx5.Controls.Add(Me.Button54)
         Me.gbx5.Controls.Add(Me.Button200)
         Me.gbx5.Controls.Add(Me.Button201)
@@ -7698,13 +6596,13 @@ Partial Class Main
         Me.gbx5.TabIndex = 16
         Me.gbx5.Text = "TIME OF DAY"
         '
-        'Label405
+        'Label355
         '
-        Me.Label405.Location = New System.Drawing.Point(8, 23)
-        Me.Label405.Name = "Label405"
-        Me.Label405.Size = New System.Drawing.Size(110, 20)
-        Me.Label405.TabIndex = 0
-        Me.Label405.Text = "MOON PHASE"
+        Me.Label355.Location = New System.Drawing.Point(8, 23)
+        Me.Label355.Name = "Label355"
+        Me.Label355.Size = New System.Drawing.Size(110, 20)
+        Me.Label355.TabIndex = 0
+        Me.Label355.Text = "MOON PHASE"
         '
         'ComboBox11
         '
@@ -7730,13 +6628,13 @@ Partial Class Main
         Me.Button184.TabIndex = 3
         Me.Button184.Text = "MOON (SIM DATE)"
         '
-        'Label406
+        'Label348
         '
-        Me.Label406.Location = New System.Drawing.Point(166, 55)
-        Me.Label406.Name = "Label406"
-        Me.Label406.Size = New System.Drawing.Size(110, 20)
-        Me.Label406.TabIndex = 4
-        Me.Label406.Text = "MOON"
+        Me.Label348.Location = New System.Drawing.Point(166, 55)
+        Me.Label348.Name = "Label348"
+        Me.Label348.Size = New System.Drawing.Size(110, 20)
+        Me.Label348.TabIndex = 4
+        Me.Label348.Text = "MOON"
         '
         'TextBox106
         '
@@ -7745,13 +6643,13 @@ Partial Class Main
         Me.TextBox106.Size = New System.Drawing.Size(110, 20)
         Me.TextBox106.TabIndex = 5
         '
-        'Label275
+        'Label356
         '
-        Me.Label275.Location = New System.Drawing.Point(8, 87)
-        Me.Label275.Name = "Label275"
-        Me.Label275.Size = New System.Drawing.Size(110, 20)
-        Me.Label275.TabIndex = 6
-        Me.Label275.Text = "MOONRISE"
+        Me.Label356.Location = New System.Drawing.Point(8, 87)
+        Me.Label356.Name = "Label356"
+        Me.Label356.Size = New System.Drawing.Size(110, 20)
+        Me.Label356.TabIndex = 6
+        Me.Label356.Text = "MOONRISE"
         '
         'TextBox107
         '
@@ -7760,13 +6658,13 @@ Partial Class Main
         Me.TextBox107.Size = New System.Drawing.Size(110, 20)
         Me.TextBox107.TabIndex = 7
         '
-        'Label274
+        'Label347
         '
-        Me.Label274.Location = New System.Drawing.Point(240, 87)
-        Me.Label274.Name = "Label274"
-        Me.Label274.Size = New System.Drawing.Size(110, 20)
-        Me.Label274.TabIndex = 8
-        Me.Label274.Text = "MOONSET"
+        Me.Label347.Location = New System.Drawing.Point(240, 87)
+        Me.Label347.Name = "Label347"
+        Me.Label347.Size = New System.Drawing.Size(110, 20)
+        Me.Label347.TabIndex = 8
+        Me.Label347.Text = "MOONSET"
         '
         'TextBox108
         '
@@ -7775,13 +6673,13 @@ Partial Class Main
         Me.TextBox108.Size = New System.Drawing.Size(110, 20)
         Me.TextBox108.TabIndex = 9
         '
-        'Label155
+        'Label346
         '
-        Me.Label155.Location = New System.Drawing.Point(8, 113)
-        Me.Label155.Name = "Label155"
-        Me.Label155.Size = New System.Drawing.Size(110, 20)
-        Me.Label155.TabIndex = 10
-        Me.Label155.Text = "MOON UP"
+        Me.Label346.Location = New System.Drawing.Point(8, 113)
+        Me.Label346.Name = "Label346"
+        Me.Label346.Size = New System.Drawing.Size(110, 20)
+        Me.Label346.TabIndex = 10
+        Me.Label346.Text = "MOON UP"
         '
         'TextBox109
         '
@@ -7793,17 +6691,17 @@ Partial Class Main
         'GroupBox16
         '
         Me.GroupBox16.Controls.Add(Me.ComboBox11)
-        Me.GroupBox16.Controls.Add(Me.Label405)
+        Me.GroupBox16.Controls.Add(Me.Label355)
         Me.GroupBox16.Controls.Add(Me.Button183)
         Me.GroupBox16.Controls.Add(Me.Button184)
         Me.GroupBox16.Controls.Add(Me.TextBox106)
-        Me.GroupBox16.Controls.Add(Me.Label406)
+        Me.GroupBox16.Controls.Add(Me.Label348)
         Me.GroupBox16.Controls.Add(Me.TextBox107)
-        Me.GroupBox16.Controls.Add(Me.Label275)
+        Me.GroupBox16.Controls.Add(Me.Label356)
         Me.GroupBox16.Controls.Add(Me.TextBox108)
-        Me.GroupBox16.Controls.Add(Me.Label274)
+        Me.GroupBox16.Controls.Add(Me.Label347)
         Me.GroupBox16.Controls.Add(Me.TextBox109)
-        Me.GroupBox16.Controls.Add(Me.Label155)
+        Me.GroupBox16.Controls.Add(Me.Label346)
         Me.GroupBox16.Location = New System.Drawing.Point(284, 124)
         Me.GroupBox16.Name = "GroupBox16"
         Me.GroupBox16.Size = New System.Drawing.Size(472, 138)
@@ -7824,10 +6722,10 @@ Partial Class Main
         Me.TabPage54.Controls.Add(Me.Button187)
         Me.TabPage54.Controls.Add(Me.Button186)
         Me.TabPage54.Controls.Add(Me.ProgressBar3)
-        Me.TabPage54.Controls.Add(Me.Label196)
+        Me.TabPage54.Controls.Add(Me.Label350)
         Me.TabPage54.Controls.Add(Me.PictureBox65)
         Me.TabPage54.Controls.Add(Me.TextBox112)
-        Me.TabPage54.Controls.Add(Me.Label7)
+        Me.TabPage54.Controls.Add(Me.Label354)
         Me.TabPage54.Controls.Add(Me.gbx5)
         Me.TabPage54.Controls.Add(Me.GroupBox16)
         Me.TabPage54.AutoScroll = True
@@ -7837,13 +6735,13 @@ Partial Class Main
         Me.TabPage54.TabIndex = 0
         Me.TabPage54.Text = "TIME & DATE"
         '
-        'Label172
+        'Label357
         '
-        Me.Label172.Location = New System.Drawing.Point(8, 23)
-        Me.Label172.Name = "Label172"
-        Me.Label172.Size = New System.Drawing.Size(110, 20)
-        Me.Label172.TabIndex = 0
-        Me.Label172.Text = "WIND TOP (ft)"
+        Me.Label357.Location = New System.Drawing.Point(8, 23)
+        Me.Label357.Name = "Label357"
+        Me.Label357.Size = New System.Drawing.Size(110, 20)
+        Me.Label357.TabIndex = 0
+        Me.Label357.Text = "WIND TOP (ft)"
         '
         'txtW1UPALT
         '
@@ -7852,13 +6750,13 @@ Partial Class Main
         Me.txtW1UPALT.Size = New System.Drawing.Size(110, 20)
         Me.txtW1UPALT.TabIndex = 1
         '
-        'Label98
+        'Label415
         '
-        Me.Label98.Location = New System.Drawing.Point(240, 23)
-        Me.Label98.Name = "Label98"
-        Me.Label98.Size = New System.Drawing.Size(110, 20)
-        Me.Label98.TabIndex = 2
-        Me.Label98.Text = "WIND DIR"
+        Me.Label415.Location = New System.Drawing.Point(240, 23)
+        Me.Label415.Name = "Label415"
+        Me.Label415.Size = New System.Drawing.Size(110, 20)
+        Me.Label415.TabIndex = 2
+        Me.Label415.Text = "WIND DIR"
         '
         'txtW1DIR
         '
@@ -7867,13 +6765,13 @@ Partial Class Main
         Me.txtW1DIR.Size = New System.Drawing.Size(110, 20)
         Me.txtW1DIR.TabIndex = 3
         '
-        'Label102
+        'Label427
         '
-        Me.Label102.Location = New System.Drawing.Point(472, 23)
-        Me.Label102.Name = "Label102"
-        Me.Label102.Size = New System.Drawing.Size(110, 20)
-        Me.Label102.TabIndex = 4
-        Me.Label102.Text = "WIND SPD (kt)"
+        Me.Label427.Location = New System.Drawing.Point(472, 23)
+        Me.Label427.Name = "Label427"
+        Me.Label427.Size = New System.Drawing.Size(110, 20)
+        Me.Label427.TabIndex = 4
+        Me.Label427.Text = "WIND SPD (kt)"
         '
         'txtW1SPD
         '
@@ -7882,13 +6780,13 @@ Partial Class Main
         Me.txtW1SPD.Size = New System.Drawing.Size(110, 20)
         Me.txtW1SPD.TabIndex = 5
         '
-        'Label106
+        'Label430
         '
-        Me.Label106.Location = New System.Drawing.Point(8, 49)
-        Me.Label106.Name = "Label106"
-        Me.Label106.Size = New System.Drawing.Size(110, 20)
-        Me.Label106.TabIndex = 6
-        Me.Label106.Text = "GUST (kt)"
+        Me.Label430.Location = New System.Drawing.Point(8, 49)
+        Me.Label430.Name = "Label430"
+        Me.Label430.Size = New System.Drawing.Size(110, 20)
+        Me.Label430.TabIndex = 6
+        Me.Label430.Text = "GUST (kt)"
         '
         'txtW1GUST
         '
@@ -7897,13 +6795,13 @@ Partial Class Main
         Me.txtW1GUST.Size = New System.Drawing.Size(110, 20)
         Me.txtW1GUST.TabIndex = 7
         '
-        'Label105
+        'Label328
         '
-        Me.Label105.Location = New System.Drawing.Point(240, 49)
-        Me.Label105.Name = "Label105"
-        Me.Label105.Size = New System.Drawing.Size(110, 20)
-        Me.Label105.TabIndex = 8
-        Me.Label105.Text = "WIND TURB"
+        Me.Label328.Location = New System.Drawing.Point(240, 49)
+        Me.Label328.Name = "Label328"
+        Me.Label328.Size = New System.Drawing.Size(110, 20)
+        Me.Label328.TabIndex = 8
+        Me.Label328.Text = "WIND TURB"
         '
         'txtW1TURB
         '
@@ -7912,13 +6810,13 @@ Partial Class Main
         Me.txtW1TURB.Size = New System.Drawing.Size(110, 20)
         Me.txtW1TURB.TabIndex = 9
         '
-        'Label104
+        'Label196
         '
-        Me.Label104.Location = New System.Drawing.Point(472, 49)
-        Me.Label104.Name = "Label104"
-        Me.Label104.Size = New System.Drawing.Size(110, 20)
-        Me.Label104.TabIndex = 10
-        Me.Label104.Text = "WIND SHEAR"
+        Me.Label196.Location = New System.Drawing.Point(472, 49)
+        Me.Label196.Name = "Label196"
+        Me.Label196.Size = New System.Drawing.Size(110, 20)
+        Me.Label196.TabIndex = 10
+        Me.Label196.Text = "WIND SHEAR"
         '
         'txtW1SHEAR
         '
@@ -7927,13 +6825,13 @@ Partial Class Main
         Me.txtW1SHEAR.Size = New System.Drawing.Size(110, 20)
         Me.txtW1SHEAR.TabIndex = 11
         '
-        'Label103
+        'Label7
         '
-        Me.Label103.Location = New System.Drawing.Point(8, 75)
-        Me.Label103.Name = "Label103"
-        Me.Label103.Size = New System.Drawing.Size(110, 20)
-        Me.Label103.TabIndex = 12
-        Me.Label103.Text = "DIR VARIANCE"
+        Me.Label7.Location = New System.Drawing.Point(8, 75)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(110, 20)
+        Me.Label7.TabIndex = 12
+        Me.Label7.Text = "DIR VARIANCE"
         '
         'txtW1VARIANCE
         '
@@ -7942,13 +6840,13 @@ Partial Class Main
         Me.txtW1VARIANCE.Size = New System.Drawing.Size(110, 20)
         Me.txtW1VARIANCE.TabIndex = 13
         '
-        'Label107
+        'Label404
         '
-        Me.Label107.Location = New System.Drawing.Point(240, 75)
-        Me.Label107.Name = "Label107"
-        Me.Label107.Size = New System.Drawing.Size(110, 20)
-        Me.Label107.TabIndex = 14
-        Me.Label107.Text = "VIS TOP (ft)"
+        Me.Label404.Location = New System.Drawing.Point(240, 75)
+        Me.Label404.Name = "Label404"
+        Me.Label404.Size = New System.Drawing.Size(110, 20)
+        Me.Label404.TabIndex = 14
+        Me.Label404.Text = "VIS TOP (ft)"
         '
         'txtV1UP
         '
@@ -7957,13 +6855,13 @@ Partial Class Main
         Me.txtV1UP.Size = New System.Drawing.Size(110, 20)
         Me.txtV1UP.TabIndex = 15
         '
-        'Label108
+        'Label405
         '
-        Me.Label108.Location = New System.Drawing.Point(472, 75)
-        Me.Label108.Name = "Label108"
-        Me.Label108.Size = New System.Drawing.Size(110, 20)
-        Me.Label108.TabIndex = 16
-        Me.Label108.Text = "VIS BASE (ft)"
+        Me.Label405.Location = New System.Drawing.Point(472, 75)
+        Me.Label405.Name = "Label405"
+        Me.Label405.Size = New System.Drawing.Size(110, 20)
+        Me.Label405.TabIndex = 16
+        Me.Label405.Text = "VIS BASE (ft)"
         '
         'txtV1LOW
         '
@@ -7972,13 +6870,13 @@ Partial Class Main
         Me.txtV1LOW.Size = New System.Drawing.Size(110, 20)
         Me.txtV1LOW.TabIndex = 17
         '
-        'Label200
+        'Label406
         '
-        Me.Label200.Location = New System.Drawing.Point(8, 101)
-        Me.Label200.Name = "Label200"
-        Me.Label200.Size = New System.Drawing.Size(111, 20)
-        Me.Label200.TabIndex = 18
-        Me.Label200.Text = "VISIBILITY (SM)"
+        Me.Label406.Location = New System.Drawing.Point(8, 101)
+        Me.Label406.Name = "Label406"
+        Me.Label406.Size = New System.Drawing.Size(111, 20)
+        Me.Label406.TabIndex = 18
+        Me.Label406.Text = "VISIBILITY (SM)"
         '
         'txtV1RANGE
         '
@@ -7987,13 +6885,13 @@ Partial Class Main
         Me.txtV1RANGE.Size = New System.Drawing.Size(110, 20)
         Me.txtV1RANGE.TabIndex = 19
         '
-        'Label201
+        'Label275
         '
-        Me.Label201.Location = New System.Drawing.Point(241, 101)
-        Me.Label201.Name = "Label201"
-        Me.Label201.Size = New System.Drawing.Size(110, 20)
-        Me.Label201.TabIndex = 20
-        Me.Label201.Text = "CLOUD COVER"
+        Me.Label275.Location = New System.Drawing.Point(241, 101)
+        Me.Label275.Name = "Label275"
+        Me.Label275.Size = New System.Drawing.Size(110, 20)
+        Me.Label275.TabIndex = 20
+        Me.Label275.Text = "CLOUD COVER"
         '
         'txtC1COV
         '
@@ -8002,13 +6900,13 @@ Partial Class Main
         Me.txtC1COV.Size = New System.Drawing.Size(110, 20)
         Me.txtC1COV.TabIndex = 21
         '
-        'Label326
+        'Label274
         '
-        Me.Label326.Location = New System.Drawing.Point(473, 101)
-        Me.Label326.Name = "Label326"
-        Me.Label326.Size = New System.Drawing.Size(110, 20)
-        Me.Label326.TabIndex = 22
-        Me.Label326.Text = "CLOUD TYPE"
+        Me.Label274.Location = New System.Drawing.Point(473, 101)
+        Me.Label274.Name = "Label274"
+        Me.Label274.Size = New System.Drawing.Size(110, 20)
+        Me.Label274.TabIndex = 22
+        Me.Label274.Text = "CLOUD TYPE"
         '
         'txtC1TYPE
         '
@@ -8017,13 +6915,13 @@ Partial Class Main
         Me.txtC1TYPE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1TYPE.TabIndex = 23
         '
-        'Label218
+        'Label155
         '
-        Me.Label218.Location = New System.Drawing.Point(8, 127)
-        Me.Label218.Name = "Label218"
-        Me.Label218.Size = New System.Drawing.Size(111, 20)
-        Me.Label218.TabIndex = 24
-        Me.Label218.Text = "CLOUD BASE (ft)"
+        Me.Label155.Location = New System.Drawing.Point(8, 127)
+        Me.Label155.Name = "Label155"
+        Me.Label155.Size = New System.Drawing.Size(111, 20)
+        Me.Label155.TabIndex = 24
+        Me.Label155.Text = "CLOUD BASE (ft)"
         '
         'txtC1LOW
         '
@@ -8032,13 +6930,13 @@ Partial Class Main
         Me.txtC1LOW.Size = New System.Drawing.Size(110, 20)
         Me.txtC1LOW.TabIndex = 25
         '
-        'Label219
+        'Label172
         '
-        Me.Label219.Location = New System.Drawing.Point(241, 127)
-        Me.Label219.Name = "Label219"
-        Me.Label219.Size = New System.Drawing.Size(110, 20)
-        Me.Label219.TabIndex = 26
-        Me.Label219.Text = "CLOUD TURB"
+        Me.Label172.Location = New System.Drawing.Point(241, 127)
+        Me.Label172.Name = "Label172"
+        Me.Label172.Size = New System.Drawing.Size(110, 20)
+        Me.Label172.TabIndex = 26
+        Me.Label172.Text = "CLOUD TURB"
         '
         'txtC1TURB
         '
@@ -8047,13 +6945,13 @@ Partial Class Main
         Me.txtC1TURB.Size = New System.Drawing.Size(110, 20)
         Me.txtC1TURB.TabIndex = 27
         '
-        'Label216
+        'Label98
         '
-        Me.Label216.Location = New System.Drawing.Point(473, 127)
-        Me.Label216.Name = "Label216"
-        Me.Label216.Size = New System.Drawing.Size(110, 20)
-        Me.Label216.TabIndex = 28
-        Me.Label216.Text = "ICING"
+        Me.Label98.Location = New System.Drawing.Point(473, 127)
+        Me.Label98.Name = "Label98"
+        Me.Label98.Size = New System.Drawing.Size(110, 20)
+        Me.Label98.TabIndex = 28
+        Me.Label98.Text = "ICING"
         '
         'txtC1ICE
         '
@@ -8062,13 +6960,13 @@ Partial Class Main
         Me.txtC1ICE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1ICE.TabIndex = 29
         '
-        'Label217
+        'Label102
         '
-        Me.Label217.Location = New System.Drawing.Point(8, 153)
-        Me.Label217.Name = "Label217"
-        Me.Label217.Size = New System.Drawing.Size(110, 20)
-        Me.Label217.TabIndex = 30
-        Me.Label217.Text = "PRECIP"
+        Me.Label102.Location = New System.Drawing.Point(8, 153)
+        Me.Label102.Name = "Label102"
+        Me.Label102.Size = New System.Drawing.Size(110, 20)
+        Me.Label102.TabIndex = 30
+        Me.Label102.Text = "PRECIP"
         '
         'txtC1PTYPE
         '
@@ -8077,13 +6975,13 @@ Partial Class Main
         Me.txtC1PTYPE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1PTYPE.TabIndex = 31
         '
-        'Label212
+        'Label106
         '
-        Me.Label212.Location = New System.Drawing.Point(240, 153)
-        Me.Label212.Name = "Label212"
-        Me.Label212.Size = New System.Drawing.Size(110, 20)
-        Me.Label212.TabIndex = 32
-        Me.Label212.Text = "PRECIP RATE"
+        Me.Label106.Location = New System.Drawing.Point(240, 153)
+        Me.Label106.Name = "Label106"
+        Me.Label106.Size = New System.Drawing.Size(110, 20)
+        Me.Label106.TabIndex = 32
+        Me.Label106.Text = "PRECIP RATE"
         '
         'txtC1PRATE
         '
@@ -8092,13 +6990,13 @@ Partial Class Main
         Me.txtC1PRATE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1PRATE.TabIndex = 33
         '
-        'Label213
+        'Label105
         '
-        Me.Label213.Location = New System.Drawing.Point(472, 153)
-        Me.Label213.Name = "Label213"
-        Me.Label213.Size = New System.Drawing.Size(118, 20)
-        Me.Label213.TabIndex = 34
-        Me.Label213.Text = "PRECIP BASE (ft)"
+        Me.Label105.Location = New System.Drawing.Point(472, 153)
+        Me.Label105.Name = "Label105"
+        Me.Label105.Size = New System.Drawing.Size(118, 20)
+        Me.Label105.TabIndex = 34
+        Me.Label105.Text = "PRECIP BASE (ft)"
         '
         'txtC1PBASE
         '
@@ -8107,13 +7005,13 @@ Partial Class Main
         Me.txtC1PBASE.Size = New System.Drawing.Size(110, 20)
         Me.txtC1PBASE.TabIndex = 35
         '
-        'Label435
+        'Label104
         '
-        Me.Label435.Location = New System.Drawing.Point(8, 179)
-        Me.Label435.Name = "Label435"
-        Me.Label435.Size = New System.Drawing.Size(110, 20)
-        Me.Label435.TabIndex = 36
-        Me.Label435.Text = "TEMP (C)"
+        Me.Label104.Location = New System.Drawing.Point(8, 179)
+        Me.Label104.Name = "Label104"
+        Me.Label104.Size = New System.Drawing.Size(110, 20)
+        Me.Label104.TabIndex = 36
+        Me.Label104.Text = "TEMP (C)"
         '
         'txtT1DAY
         '
@@ -8122,13 +7020,13 @@ Partial Class Main
         Me.txtT1DAY.Size = New System.Drawing.Size(110, 20)
         Me.txtT1DAY.TabIndex = 37
         '
-        'Label301
+        'Label103
         '
-        Me.Label301.Location = New System.Drawing.Point(240, 179)
-        Me.Label301.Name = "Label301"
-        Me.Label301.Size = New System.Drawing.Size(110, 20)
-        Me.Label301.TabIndex = 38
-        Me.Label301.Text = "DEWPOINT (C)"
+        Me.Label103.Location = New System.Drawing.Point(240, 179)
+        Me.Label103.Name = "Label103"
+        Me.Label103.Size = New System.Drawing.Size(110, 20)
+        Me.Label103.TabIndex = 38
+        Me.Label103.Text = "DEWPOINT (C)"
         '
         'txtT1DEW
         '
@@ -8137,13 +7035,13 @@ Partial Class Main
         Me.txtT1DEW.Size = New System.Drawing.Size(110, 20)
         Me.txtT1DEW.TabIndex = 39
         '
-        'Label300
+        'Label107
         '
-        Me.Label300.Location = New System.Drawing.Point(472, 179)
-        Me.Label300.Name = "Label300"
-        Me.Label300.Size = New System.Drawing.Size(110, 20)
-        Me.Label300.TabIndex = 40
-        Me.Label300.Text = "QNH (hPa)"
+        Me.Label107.Location = New System.Drawing.Point(472, 179)
+        Me.Label107.Name = "Label107"
+        Me.Label107.Size = New System.Drawing.Size(110, 20)
+        Me.Label107.TabIndex = 40
+        Me.Label107.Text = "QNH (hPa)"
         '
         'txtP1QNH
         '
@@ -8152,13 +7050,13 @@ Partial Class Main
         Me.txtP1QNH.Size = New System.Drawing.Size(110, 20)
         Me.txtP1QNH.TabIndex = 41
         '
-        'Label299
+        'Label108
         '
-        Me.Label299.Location = New System.Drawing.Point(8, 205)
-        Me.Label299.Name = "Label299"
-        Me.Label299.Size = New System.Drawing.Size(110, 20)
-        Me.Label299.TabIndex = 42
-        Me.Label299.Text = "DYNAMICS"
+        Me.Label108.Location = New System.Drawing.Point(8, 205)
+        Me.Label108.Name = "Label108"
+        Me.Label108.Size = New System.Drawing.Size(110, 20)
+        Me.Label108.TabIndex = 42
+        Me.Label108.Text = "DYNAMICS"
         '
         'txtD1DYN
         '
@@ -8167,13 +7065,13 @@ Partial Class Main
         Me.txtD1DYN.Size = New System.Drawing.Size(110, 20)
         Me.txtD1DYN.TabIndex = 43
         '
-        'Label113
+        'Label200
         '
-        Me.Label113.Location = New System.Drawing.Point(240, 205)
-        Me.Label113.Name = "Label113"
-        Me.Label113.Size = New System.Drawing.Size(110, 20)
-        Me.Label113.TabIndex = 44
-        Me.Label113.Text = "CLOUD TOP (ft)"
+        Me.Label200.Location = New System.Drawing.Point(240, 205)
+        Me.Label200.Name = "Label200"
+        Me.Label200.Size = New System.Drawing.Size(110, 20)
+        Me.Label200.TabIndex = 44
+        Me.Label200.Text = "CLOUD TOP (ft)"
         '
         'txtC1UP
         '
@@ -8185,51 +7083,51 @@ Partial Class Main
         'gbx1
         '
         Me.gbx1.Controls.Add(Me.txtW1UPALT)
-        Me.gbx1.Controls.Add(Me.Label172)
+        Me.gbx1.Controls.Add(Me.Label357)
         Me.gbx1.Controls.Add(Me.txtW1DIR)
-        Me.gbx1.Controls.Add(Me.Label98)
+        Me.gbx1.Controls.Add(Me.Label415)
         Me.gbx1.Controls.Add(Me.txtW1SPD)
-        Me.gbx1.Controls.Add(Me.Label102)
+        Me.gbx1.Controls.Add(Me.Label427)
         Me.gbx1.Controls.Add(Me.txtW1GUST)
-        Me.gbx1.Controls.Add(Me.Label106)
+        Me.gbx1.Controls.Add(Me.Label430)
         Me.gbx1.Controls.Add(Me.txtW1TURB)
-        Me.gbx1.Controls.Add(Me.Label105)
+        Me.gbx1.Controls.Add(Me.Label328)
         Me.gbx1.Controls.Add(Me.txtW1SHEAR)
-        Me.gbx1.Controls.Add(Me.Label104)
+        Me.gbx1.Controls.Add(Me.Label196)
         Me.gbx1.Controls.Add(Me.txtW1VARIANCE)
-        Me.gbx1.Controls.Add(Me.Label103)
+        Me.gbx1.Controls.Add(Me.Label7)
         Me.gbx1.Controls.Add(Me.txtV1UP)
-        Me.gbx1.Controls.Add(Me.Label107)
+        Me.gbx1.Controls.Add(Me.Label404)
         Me.gbx1.Controls.Add(Me.txtV1LOW)
-        Me.gbx1.Controls.Add(Me.Label108)
+        Me.gbx1.Controls.Add(Me.Label405)
         Me.gbx1.Controls.Add(Me.txtV1RANGE)
-        Me.gbx1.Controls.Add(Me.Label200)
+        Me.gbx1.Controls.Add(Me.Label406)
         Me.gbx1.Controls.Add(Me.txtC1COV)
-        Me.gbx1.Controls.Add(Me.Label201)
+        Me.gbx1.Controls.Add(Me.Label275)
         Me.gbx1.Controls.Add(Me.txtC1TYPE)
-        Me.gbx1.Controls.Add(Me.Label326)
+        Me.gbx1.Controls.Add(Me.Label274)
         Me.gbx1.Controls.Add(Me.txtC1LOW)
-        Me.gbx1.Controls.Add(Me.Label218)
+        Me.gbx1.Controls.Add(Me.Label155)
         Me.gbx1.Controls.Add(Me.txtC1TURB)
-        Me.gbx1.Controls.Add(Me.Label219)
+        Me.gbx1.Controls.Add(Me.Label172)
         Me.gbx1.Controls.Add(Me.txtC1ICE)
-        Me.gbx1.Controls.Add(Me.Label216)
+        Me.gbx1.Controls.Add(Me.Label98)
         Me.gbx1.Controls.Add(Me.txtC1PTYPE)
-        Me.gbx1.Controls.Add(Me.Label217)
+        Me.gbx1.Controls.Add(Me.Label102)
         Me.gbx1.Controls.Add(Me.txtC1PRATE)
-        Me.gbx1.Controls.Add(Me.Label212)
+        Me.gbx1.Controls.Add(Me.Label106)
         Me.gbx1.Controls.Add(Me.txtC1PBASE)
-        Me.gbx1.Controls.Add(Me.Label213)
+        Me.gbx1.Controls.Add(Me.Label105)
         Me.gbx1.Controls.Add(Me.txtT1DAY)
-        Me.gbx1.Controls.Add(Me.Label435)
+        Me.gbx1.Controls.Add(Me.Label104)
         Me.gbx1.Controls.Add(Me.txtT1DEW)
-        Me.gbx1.Controls.Add(Me.Label301)
+        Me.gbx1.Controls.Add(Me.Label103)
         Me.gbx1.Controls.Add(Me.txtP1QNH)
-        Me.gbx1.Controls.Add(Me.Label300)
+        Me.gbx1.Controls.Add(Me.Label107)
         Me.gbx1.Controls.Add(Me.txtD1DYN)
-        Me.gbx1.Controls.Add(Me.Label299)
+        Me.gbx1.Controls.Add(Me.Label108)
         Me.gbx1.Controls.Add(Me.txtC1UP)
-        Me.gbx1.Controls.Add(Me.Label113)
+        Me.gbx1.Controls.Add(Me.Label200)
         Me.gbx1.Location = New System.Drawing.Point(6, 6)
         Me.gbx1.Name = "gbx1"
         Me.gbx1.Size = New System.Drawing.Size(712, 230)
@@ -8246,13 +7144,13 @@ Partial Class Main
         Me.TabPage45.TabIndex = 0
         Me.TabPage45.Text = "CURRENT"
         '
-        'Label312
+        'Label201
         '
-        Me.Label312.Location = New System.Drawing.Point(8, 23)
-        Me.Label312.Name = "Label312"
-        Me.Label312.Size = New System.Drawing.Size(110, 20)
-        Me.Label312.TabIndex = 0
-        Me.Label312.Text = "WIND TOP (ft)"
+        Me.Label201.Location = New System.Drawing.Point(8, 23)
+        Me.Label201.Name = "Label201"
+        Me.Label201.Size = New System.Drawing.Size(110, 20)
+        Me.Label201.TabIndex = 0
+        Me.Label201.Text = "WIND TOP (ft)"
         '
         'txtW2ALT
         '
@@ -8261,13 +7159,13 @@ Partial Class Main
         Me.txtW2ALT.Size = New System.Drawing.Size(110, 20)
         Me.txtW2ALT.TabIndex = 1
         '
-        'Label281
+        'Label326
         '
-        Me.Label281.Location = New System.Drawing.Point(240, 23)
-        Me.Label281.Name = "Label281"
-        Me.Label281.Size = New System.Drawing.Size(110, 20)
-        Me.Label281.TabIndex = 2
-        Me.Label281.Text = "WIND DIR"
+        Me.Label326.Location = New System.Drawing.Point(240, 23)
+        Me.Label326.Name = "Label326"
+        Me.Label326.Size = New System.Drawing.Size(110, 20)
+        Me.Label326.TabIndex = 2
+        Me.Label326.Text = "WIND DIR"
         '
         'txtW2DIR
         '
@@ -8276,13 +7174,13 @@ Partial Class Main
         Me.txtW2DIR.Size = New System.Drawing.Size(110, 20)
         Me.txtW2DIR.TabIndex = 3
         '
-        'Label375
+        'Label218
         '
-        Me.Label375.Location = New System.Drawing.Point(8, 49)
-        Me.Label375.Name = "Label375"
-        Me.Label375.Size = New System.Drawing.Size(110, 20)
-        Me.Label375.TabIndex = 4
-        Me.Label375.Text = "WIND SPD (kt)"
+        Me.Label218.Location = New System.Drawing.Point(8, 49)
+        Me.Label218.Name = "Label218"
+        Me.Label218.Size = New System.Drawing.Size(110, 20)
+        Me.Label218.TabIndex = 4
+        Me.Label218.Text = "WIND SPD (kt)"
         '
         'txtW2SPD
         '
@@ -8291,13 +7189,13 @@ Partial Class Main
         Me.txtW2SPD.Size = New System.Drawing.Size(110, 20)
         Me.txtW2SPD.TabIndex = 5
         '
-        'Label381
+        'Label219
         '
-        Me.Label381.Location = New System.Drawing.Point(240, 49)
-        Me.Label381.Name = "Label381"
-        Me.Label381.Size = New System.Drawing.Size(110, 20)
-        Me.Label381.TabIndex = 6
-        Me.Label381.Text = "GUST (kt)"
+        Me.Label219.Location = New System.Drawing.Point(240, 49)
+        Me.Label219.Name = "Label219"
+        Me.Label219.Size = New System.Drawing.Size(110, 20)
+        Me.Label219.TabIndex = 6
+        Me.Label219.Text = "GUST (kt)"
         '
         'txtW2GUST
         '
@@ -8306,13 +7204,13 @@ Partial Class Main
         Me.txtW2GUST.Size = New System.Drawing.Size(110, 20)
         Me.txtW2GUST.TabIndex = 7
         '
-        'Label402
+        'Label216
         '
-        Me.Label402.Location = New System.Drawing.Point(8, 75)
-        Me.Label402.Name = "Label402"
-        Me.Label402.Size = New System.Drawing.Size(110, 20)
-        Me.Label402.TabIndex = 8
-        Me.Label402.Text = "DIR VARIANCE"
+        Me.Label216.Location = New System.Drawing.Point(8, 75)
+        Me.Label216.Name = "Label216"
+        Me.Label216.Size = New System.Drawing.Size(110, 20)
+        Me.Label216.TabIndex = 8
+        Me.Label216.Text = "DIR VARIANCE"
         '
         'txtW2VAR
         '
@@ -8321,13 +7219,13 @@ Partial Class Main
         Me.txtW2VAR.Size = New System.Drawing.Size(110, 20)
         Me.txtW2VAR.TabIndex = 9
         '
-        'Label1033
+        'Label217
         '
-        Me.Label1033.Location = New System.Drawing.Point(240, 75)
-        Me.Label1033.Name = "Label1033"
-        Me.Label1033.Size = New System.Drawing.Size(111, 20)
-        Me.Label1033.TabIndex = 10
-        Me.Label1033.Text = "WIND TURBULENCE"
+        Me.Label217.Location = New System.Drawing.Point(240, 75)
+        Me.Label217.Name = "Label217"
+        Me.Label217.Size = New System.Drawing.Size(111, 20)
+        Me.Label217.TabIndex = 10
+        Me.Label217.Text = "WIND TURBULENCE"
         '
         'TrackBar1
         '
@@ -8345,13 +7243,13 @@ Partial Class Main
         Me.Label141.TabIndex = 12
         Me.Label141.Text = "---"
         '
-        'Label1034
+        'Label212
         '
-        Me.Label1034.Location = New System.Drawing.Point(166, 126)
-        Me.Label1034.Name = "Label1034"
-        Me.Label1034.Size = New System.Drawing.Size(110, 20)
-        Me.Label1034.TabIndex = 13
-        Me.Label1034.Text = "WIND SHEAR"
+        Me.Label212.Location = New System.Drawing.Point(166, 126)
+        Me.Label212.Name = "Label212"
+        Me.Label212.Size = New System.Drawing.Size(110, 20)
+        Me.Label212.TabIndex = 13
+        Me.Label212.Text = "WIND SHEAR"
         '
         'TrackBar2
         '
@@ -8369,13 +7267,13 @@ Partial Class Main
         Me.Label69.TabIndex = 15
         Me.Label69.Text = "---"
         '
-        'Label1146
+        'Label213
         '
-        Me.Label1146.Location = New System.Drawing.Point(166, 177)
-        Me.Label1146.Name = "Label1146"
-        Me.Label1146.Size = New System.Drawing.Size(110, 20)
-        Me.Label1146.TabIndex = 16
-        Me.Label1146.Text = "TEMP (C)"
+        Me.Label213.Location = New System.Drawing.Point(166, 177)
+        Me.Label213.Name = "Label213"
+        Me.Label213.Size = New System.Drawing.Size(110, 20)
+        Me.Label213.TabIndex = 16
+        Me.Label213.Text = "TEMP (C)"
         '
         'txtT2TEMP
         '
@@ -8384,13 +7282,13 @@ Partial Class Main
         Me.txtT2TEMP.Size = New System.Drawing.Size(110, 20)
         Me.txtT2TEMP.TabIndex = 17
         '
-        'Label1143
+        'Label435
         '
-        Me.Label1143.Location = New System.Drawing.Point(8, 203)
-        Me.Label1143.Name = "Label1143"
-        Me.Label1143.Size = New System.Drawing.Size(110, 20)
-        Me.Label1143.TabIndex = 18
-        Me.Label1143.Text = "QNH (hPa)"
+        Me.Label435.Location = New System.Drawing.Point(8, 203)
+        Me.Label435.Name = "Label435"
+        Me.Label435.Size = New System.Drawing.Size(110, 20)
+        Me.Label435.TabIndex = 18
+        Me.Label435.Text = "QNH (hPa)"
         '
         'txtP2QNH
         '
@@ -8399,13 +7297,13 @@ Partial Class Main
         Me.txtP2QNH.Size = New System.Drawing.Size(110, 20)
         Me.txtP2QNH.TabIndex = 19
         '
-        'Label1036
+        'Label301
         '
-        Me.Label1036.Location = New System.Drawing.Point(240, 203)
-        Me.Label1036.Name = "Label1036"
-        Me.Label1036.Size = New System.Drawing.Size(110, 20)
-        Me.Label1036.TabIndex = 20
-        Me.Label1036.Text = "DYNAMICS"
+        Me.Label301.Location = New System.Drawing.Point(240, 203)
+        Me.Label301.Name = "Label301"
+        Me.Label301.Size = New System.Drawing.Size(110, 20)
+        Me.Label301.TabIndex = 20
+        Me.Label301.Text = "DYNAMICS"
         '
         'TrackBar4
         '
@@ -8426,27 +7324,27 @@ Partial Class Main
         'gbx2
         '
         Me.gbx2.Controls.Add(Me.txtW2ALT)
-        Me.gbx2.Controls.Add(Me.Label312)
+        Me.gbx2.Controls.Add(Me.Label201)
         Me.gbx2.Controls.Add(Me.txtW2DIR)
-        Me.gbx2.Controls.Add(Me.Label281)
+        Me.gbx2.Controls.Add(Me.Label326)
         Me.gbx2.Controls.Add(Me.txtW2SPD)
-        Me.gbx2.Controls.Add(Me.Label375)
+        Me.gbx2.Controls.Add(Me.Label218)
         Me.gbx2.Controls.Add(Me.txtW2GUST)
-        Me.gbx2.Controls.Add(Me.Label381)
+        Me.gbx2.Controls.Add(Me.Label219)
         Me.gbx2.Controls.Add(Me.txtW2VAR)
-        Me.gbx2.Controls.Add(Me.Label402)
+        Me.gbx2.Controls.Add(Me.Label216)
         Me.gbx2.Controls.Add(Me.TrackBar1)
-        Me.gbx2.Controls.Add(Me.Label1033)
+        Me.gbx2.Controls.Add(Me.Label217)
         Me.gbx2.Controls.Add(Me.Label141)
         Me.gbx2.Controls.Add(Me.TrackBar2)
-        Me.gbx2.Controls.Add(Me.Label1034)
+        Me.gbx2.Controls.Add(Me.Label212)
         Me.gbx2.Controls.Add(Me.Label69)
         Me.gbx2.Controls.Add(Me.txtT2TEMP)
-        Me.gbx2.Controls.Add(Me.Label1146)
+        Me.gbx2.Controls.Add(Me.Label213)
         Me.gbx2.Controls.Add(Me.txtP2QNH)
-        Me.gbx2.Controls.Add(Me.Label1143)
+        Me.gbx2.Controls.Add(Me.Label435)
         Me.gbx2.Controls.Add(Me.TrackBar4)
-        Me.gbx2.Controls.Add(Me.Label1036)
+        Me.gbx2.Controls.Add(Me.Label301)
         Me.gbx2.Controls.Add(Me.Label144)
         Me.gbx2.Location = New System.Drawing.Point(6, 6)
         Me.gbx2.Name = "gbx2"
@@ -8454,13 +7352,13 @@ Partial Class Main
         Me.gbx2.TabIndex = 0
         Me.gbx2.Text = "WIND / TEMP / QNH"
         '
-        'Label1035
+        'Label300
         '
-        Me.Label1035.Location = New System.Drawing.Point(8, 23)
-        Me.Label1035.Name = "Label1035"
-        Me.Label1035.Size = New System.Drawing.Size(110, 20)
-        Me.Label1035.TabIndex = 0
-        Me.Label1035.Text = "VISIBILITY"
+        Me.Label300.Location = New System.Drawing.Point(8, 23)
+        Me.Label300.Name = "Label300"
+        Me.Label300.Size = New System.Drawing.Size(110, 20)
+        Me.Label300.TabIndex = 0
+        Me.Label300.Text = "VISIBILITY"
         '
         'TrackBar3
         '
@@ -8478,13 +7376,13 @@ Partial Class Main
         Me.Label145.TabIndex = 2
         Me.Label145.Text = "---"
         '
-        'Label1150
+        'Label299
         '
-        Me.Label1150.Location = New System.Drawing.Point(8, 100)
-        Me.Label1150.Name = "Label1150"
-        Me.Label1150.Size = New System.Drawing.Size(110, 20)
-        Me.Label1150.TabIndex = 3
-        Me.Label1150.Text = "VIS TOP (ft)"
+        Me.Label299.Location = New System.Drawing.Point(8, 100)
+        Me.Label299.Name = "Label299"
+        Me.Label299.Size = New System.Drawing.Size(110, 20)
+        Me.Label299.TabIndex = 3
+        Me.Label299.Text = "VIS TOP (ft)"
         '
         'txtV2UP
         '
@@ -8493,13 +7391,13 @@ Partial Class Main
         Me.txtV2UP.Size = New System.Drawing.Size(110, 20)
         Me.txtV2UP.TabIndex = 4
         '
-        'Label1149
+        'Label113
         '
-        Me.Label1149.Location = New System.Drawing.Point(8, 126)
-        Me.Label1149.Name = "Label1149"
-        Me.Label1149.Size = New System.Drawing.Size(110, 20)
-        Me.Label1149.TabIndex = 5
-        Me.Label1149.Text = "VIS BASE (ft)"
+        Me.Label113.Location = New System.Drawing.Point(8, 126)
+        Me.Label113.Name = "Label113"
+        Me.Label113.Size = New System.Drawing.Size(110, 20)
+        Me.Label113.TabIndex = 5
+        Me.Label113.Text = "VIS BASE (ft)"
         '
         'txtV2LOW
         '
@@ -8511,25 +7409,25 @@ Partial Class Main
         'gbx3
         '
         Me.gbx3.Controls.Add(Me.TrackBar3)
-        Me.gbx3.Controls.Add(Me.Label1035)
+        Me.gbx3.Controls.Add(Me.Label300)
         Me.gbx3.Controls.Add(Me.Label145)
         Me.gbx3.Controls.Add(Me.txtV2UP)
-        Me.gbx3.Controls.Add(Me.Label1150)
+        Me.gbx3.Controls.Add(Me.Label299)
         Me.gbx3.Controls.Add(Me.txtV2LOW)
-        Me.gbx3.Controls.Add(Me.Label1149)
+        Me.gbx3.Controls.Add(Me.Label113)
         Me.gbx3.Location = New System.Drawing.Point(527, 6)
         Me.gbx3.Name = "gbx3"
         Me.gbx3.Size = New System.Drawing.Size(280, 151)
         Me.gbx3.TabIndex = 1
         Me.gbx3.Text = "VISIBILITY"
         '
-        'Label1058
+        'Label312
         '
-        Me.Label1058.Location = New System.Drawing.Point(8, 23)
-        Me.Label1058.Name = "Label1058"
-        Me.Label1058.Size = New System.Drawing.Size(110, 20)
-        Me.Label1058.TabIndex = 0
-        Me.Label1058.Text = "L1 COVER"
+        Me.Label312.Location = New System.Drawing.Point(8, 23)
+        Me.Label312.Name = "Label312"
+        Me.Label312.Size = New System.Drawing.Size(110, 20)
+        Me.Label312.TabIndex = 0
+        Me.Label312.Text = "L1 COVER"
         '
         'cbxC2COV
         '
@@ -8539,13 +7437,13 @@ Partial Class Main
         Me.cbxC2COV.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2COV.TabIndex = 1
         '
-        'Label1064
+        'Label281
         '
-        Me.Label1064.Location = New System.Drawing.Point(270, 23)
-        Me.Label1064.Name = "Label1064"
-        Me.Label1064.Size = New System.Drawing.Size(110, 20)
-        Me.Label1064.TabIndex = 2
-        Me.Label1064.Text = "L2 COVER"
+        Me.Label281.Location = New System.Drawing.Point(270, 23)
+        Me.Label281.Name = "Label281"
+        Me.Label281.Size = New System.Drawing.Size(110, 20)
+        Me.Label281.TabIndex = 2
+        Me.Label281.Text = "L2 COVER"
         '
         'cbxC2_1COV
         '
@@ -8555,13 +7453,13 @@ Partial Class Main
         Me.cbxC2_1COV.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_1COV.TabIndex = 3
         '
-        'Label1070
+        'Label375
         '
-        Me.Label1070.Location = New System.Drawing.Point(532, 23)
-        Me.Label1070.Name = "Label1070"
-        Me.Label1070.Size = New System.Drawing.Size(110, 20)
-        Me.Label1070.TabIndex = 4
-        Me.Label1070.Text = "L3 COVER"
+        Me.Label375.Location = New System.Drawing.Point(532, 23)
+        Me.Label375.Name = "Label375"
+        Me.Label375.Size = New System.Drawing.Size(110, 20)
+        Me.Label375.TabIndex = 4
+        Me.Label375.Text = "L3 COVER"
         '
         'cbxC2_2COV
         '
@@ -8571,13 +7469,13 @@ Partial Class Main
         Me.cbxC2_2COV.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_2COV.TabIndex = 5
         '
-        'Label1063
+        'Label381
         '
-        Me.Label1063.Location = New System.Drawing.Point(8, 50)
-        Me.Label1063.Name = "Label1063"
-        Me.Label1063.Size = New System.Drawing.Size(110, 20)
-        Me.Label1063.TabIndex = 6
-        Me.Label1063.Text = "L1 TYPE"
+        Me.Label381.Location = New System.Drawing.Point(8, 50)
+        Me.Label381.Name = "Label381"
+        Me.Label381.Size = New System.Drawing.Size(110, 20)
+        Me.Label381.TabIndex = 6
+        Me.Label381.Text = "L1 TYPE"
         '
         'cbxC2TYP
         '
@@ -8587,13 +7485,13 @@ Partial Class Main
         Me.cbxC2TYP.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2TYP.TabIndex = 7
         '
-        'Label1069
+        'Label402
         '
-        Me.Label1069.Location = New System.Drawing.Point(270, 50)
-        Me.Label1069.Name = "Label1069"
-        Me.Label1069.Size = New System.Drawing.Size(110, 20)
-        Me.Label1069.TabIndex = 8
-        Me.Label1069.Text = "L2 TYPE"
+        Me.Label402.Location = New System.Drawing.Point(270, 50)
+        Me.Label402.Name = "Label402"
+        Me.Label402.Size = New System.Drawing.Size(110, 20)
+        Me.Label402.TabIndex = 8
+        Me.Label402.Text = "L2 TYPE"
         '
         'cbxC2_1TYP
         '
@@ -8603,13 +7501,13 @@ Partial Class Main
         Me.cbxC2_1TYP.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_1TYP.TabIndex = 9
         '
-        'Label1075
+        'Label51
         '
-        Me.Label1075.Location = New System.Drawing.Point(532, 50)
-        Me.Label1075.Name = "Label1075"
-        Me.Label1075.Size = New System.Drawing.Size(110, 20)
-        Me.Label1075.TabIndex = 10
-        Me.Label1075.Text = "L3 TYPE"
+        Me.Label51.Location = New System.Drawing.Point(532, 50)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(110, 20)
+        Me.Label51.TabIndex = 10
+        Me.Label51.Text = "L3 TYPE"
         '
         'cbxC2_2TYP
         '
@@ -8619,13 +7517,13 @@ Partial Class Main
         Me.cbxC2_2TYP.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_2TYP.TabIndex = 11
         '
-        'Label1105
+        'Label52
         '
-        Me.Label1105.Location = New System.Drawing.Point(8, 77)
-        Me.Label1105.Name = "Label1105"
-        Me.Label1105.Size = New System.Drawing.Size(110, 20)
-        Me.Label1105.TabIndex = 12
-        Me.Label1105.Text = "L1 BASE (ft)"
+        Me.Label52.Location = New System.Drawing.Point(8, 77)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(110, 20)
+        Me.Label52.TabIndex = 12
+        Me.Label52.Text = "L1 BASE (ft)"
         '
         'txtC2LOW
         '
@@ -8634,13 +7532,13 @@ Partial Class Main
         Me.txtC2LOW.Size = New System.Drawing.Size(110, 20)
         Me.txtC2LOW.TabIndex = 13
         '
-        'Label1108
+        'Label53
         '
-        Me.Label1108.Location = New System.Drawing.Point(240, 77)
-        Me.Label1108.Name = "Label1108"
-        Me.Label1108.Size = New System.Drawing.Size(110, 20)
-        Me.Label1108.TabIndex = 14
-        Me.Label1108.Text = "L2 BASE (ft)"
+        Me.Label53.Location = New System.Drawing.Point(240, 77)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(110, 20)
+        Me.Label53.TabIndex = 14
+        Me.Label53.Text = "L2 BASE (ft)"
         '
         'txtC2_1LOW
         '
@@ -8649,13 +7547,13 @@ Partial Class Main
         Me.txtC2_1LOW.Size = New System.Drawing.Size(110, 20)
         Me.txtC2_1LOW.TabIndex = 15
         '
-        'Label1111
+        'Label54
         '
-        Me.Label1111.Location = New System.Drawing.Point(472, 77)
-        Me.Label1111.Name = "Label1111"
-        Me.Label1111.Size = New System.Drawing.Size(110, 20)
-        Me.Label1111.TabIndex = 16
-        Me.Label1111.Text = "L3 BASE (ft)"
+        Me.Label54.Location = New System.Drawing.Point(472, 77)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(110, 20)
+        Me.Label54.TabIndex = 16
+        Me.Label54.Text = "L3 BASE (ft)"
         '
         'txtC2_2LOW
         '
@@ -8664,13 +7562,13 @@ Partial Class Main
         Me.txtC2_2LOW.Size = New System.Drawing.Size(110, 20)
         Me.txtC2_2LOW.TabIndex = 17
         '
-        'Label1107
+        'Label55
         '
-        Me.Label1107.Location = New System.Drawing.Point(8, 103)
-        Me.Label1107.Name = "Label1107"
-        Me.Label1107.Size = New System.Drawing.Size(110, 20)
-        Me.Label1107.TabIndex = 18
-        Me.Label1107.Text = "L1 TOP (ft)"
+        Me.Label55.Location = New System.Drawing.Point(8, 103)
+        Me.Label55.Name = "Label55"
+        Me.Label55.Size = New System.Drawing.Size(110, 20)
+        Me.Label55.TabIndex = 18
+        Me.Label55.Text = "L1 TOP (ft)"
         '
         'txtC2UP
         '
@@ -8679,13 +7577,13 @@ Partial Class Main
         Me.txtC2UP.Size = New System.Drawing.Size(110, 20)
         Me.txtC2UP.TabIndex = 19
         '
-        'Label1110
+        'Label56
         '
-        Me.Label1110.Location = New System.Drawing.Point(240, 103)
-        Me.Label1110.Name = "Label1110"
-        Me.Label1110.Size = New System.Drawing.Size(110, 20)
-        Me.Label1110.TabIndex = 20
-        Me.Label1110.Text = "L2 TOP (ft)"
+        Me.Label56.Location = New System.Drawing.Point(240, 103)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(110, 20)
+        Me.Label56.TabIndex = 20
+        Me.Label56.Text = "L2 TOP (ft)"
         '
         'txtC2_1UP
         '
@@ -8694,13 +7592,13 @@ Partial Class Main
         Me.txtC2_1UP.Size = New System.Drawing.Size(110, 20)
         Me.txtC2_1UP.TabIndex = 21
         '
-        'Label1113
+        'Label1114
         '
-        Me.Label1113.Location = New System.Drawing.Point(472, 103)
-        Me.Label1113.Name = "Label1113"
-        Me.Label1113.Size = New System.Drawing.Size(110, 20)
-        Me.Label1113.TabIndex = 22
-        Me.Label1113.Text = "L3 TOP (ft)"
+        Me.Label1114.Location = New System.Drawing.Point(472, 103)
+        Me.Label1114.Name = "Label1114"
+        Me.Label1114.Size = New System.Drawing.Size(110, 20)
+        Me.Label1114.TabIndex = 22
+        Me.Label1114.Text = "L3 TOP (ft)"
         '
         'txtC2_2UP
         '
@@ -8709,13 +7607,13 @@ Partial Class Main
         Me.txtC2_2UP.Size = New System.Drawing.Size(110, 20)
         Me.txtC2_2UP.TabIndex = 23
         '
-        'Label1062
+        'Label1061
         '
-        Me.Label1062.Location = New System.Drawing.Point(8, 129)
-        Me.Label1062.Name = "Label1062"
-        Me.Label1062.Size = New System.Drawing.Size(110, 20)
-        Me.Label1062.TabIndex = 24
-        Me.Label1062.Text = "L1 TURB"
+        Me.Label1061.Location = New System.Drawing.Point(8, 129)
+        Me.Label1061.Name = "Label1061"
+        Me.Label1061.Size = New System.Drawing.Size(110, 20)
+        Me.Label1061.TabIndex = 24
+        Me.Label1061.Text = "L1 TURB"
         '
         'cbxC2TURB
         '
@@ -8725,13 +7623,13 @@ Partial Class Main
         Me.cbxC2TURB.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2TURB.TabIndex = 25
         '
-        'Label1068
+        'Label1065
         '
-        Me.Label1068.Location = New System.Drawing.Point(270, 129)
-        Me.Label1068.Name = "Label1068"
-        Me.Label1068.Size = New System.Drawing.Size(110, 20)
-        Me.Label1068.TabIndex = 26
-        Me.Label1068.Text = "L2 TURB"
+        Me.Label1065.Location = New System.Drawing.Point(270, 129)
+        Me.Label1065.Name = "Label1065"
+        Me.Label1065.Size = New System.Drawing.Size(110, 20)
+        Me.Label1065.TabIndex = 26
+        Me.Label1065.Text = "L2 TURB"
         '
         'cbxC2_1TURB
         '
@@ -8741,13 +7639,13 @@ Partial Class Main
         Me.cbxC2_1TURB.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_1TURB.TabIndex = 27
         '
-        'Label1074
+        'Label1069
         '
-        Me.Label1074.Location = New System.Drawing.Point(532, 129)
-        Me.Label1074.Name = "Label1074"
-        Me.Label1074.Size = New System.Drawing.Size(110, 20)
-        Me.Label1074.TabIndex = 28
-        Me.Label1074.Text = "L3 TURB"
+        Me.Label1069.Location = New System.Drawing.Point(532, 129)
+        Me.Label1069.Name = "Label1069"
+        Me.Label1069.Size = New System.Drawing.Size(110, 20)
+        Me.Label1069.TabIndex = 28
+        Me.Label1069.Text = "L3 TURB"
         '
         'cbxC2_2TURB
         '
@@ -8757,13 +7655,13 @@ Partial Class Main
         Me.cbxC2_2TURB.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_2TURB.TabIndex = 29
         '
-        'Label1059
+        'Label1058
         '
-        Me.Label1059.Location = New System.Drawing.Point(8, 156)
-        Me.Label1059.Name = "Label1059"
-        Me.Label1059.Size = New System.Drawing.Size(110, 20)
-        Me.Label1059.TabIndex = 30
-        Me.Label1059.Text = "L1 ICING"
+        Me.Label1058.Location = New System.Drawing.Point(8, 156)
+        Me.Label1058.Name = "Label1058"
+        Me.Label1058.Size = New System.Drawing.Size(110, 20)
+        Me.Label1058.TabIndex = 30
+        Me.Label1058.Text = "L1 ICING"
         '
         'cbxC2ICE
         '
@@ -8773,13 +7671,13 @@ Partial Class Main
         Me.cbxC2ICE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2ICE.TabIndex = 31
         '
-        'Label1065
+        'Label1062
         '
-        Me.Label1065.Location = New System.Drawing.Point(270, 156)
-        Me.Label1065.Name = "Label1065"
-        Me.Label1065.Size = New System.Drawing.Size(110, 20)
-        Me.Label1065.TabIndex = 32
-        Me.Label1065.Text = "L2 ICING"
+        Me.Label1062.Location = New System.Drawing.Point(270, 156)
+        Me.Label1062.Name = "Label1062"
+        Me.Label1062.Size = New System.Drawing.Size(110, 20)
+        Me.Label1062.TabIndex = 32
+        Me.Label1062.Text = "L2 ICING"
         '
         'cbxC2_1ICE
         '
@@ -8789,13 +7687,13 @@ Partial Class Main
         Me.cbxC2_1ICE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_1ICE.TabIndex = 33
         '
-        'Label1071
+        'Label1066
         '
-        Me.Label1071.Location = New System.Drawing.Point(532, 156)
-        Me.Label1071.Name = "Label1071"
-        Me.Label1071.Size = New System.Drawing.Size(110, 20)
-        Me.Label1071.TabIndex = 34
-        Me.Label1071.Text = "L3 ICING"
+        Me.Label1066.Location = New System.Drawing.Point(532, 156)
+        Me.Label1066.Name = "Label1066"
+        Me.Label1066.Size = New System.Drawing.Size(110, 20)
+        Me.Label1066.TabIndex = 34
+        Me.Label1066.Text = "L3 ICING"
         '
         'cbxC2_2ICE
         '
@@ -8805,13 +7703,13 @@ Partial Class Main
         Me.cbxC2_2ICE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_2ICE.TabIndex = 35
         '
-        'Label1061
+        'Label1060
         '
-        Me.Label1061.Location = New System.Drawing.Point(8, 183)
-        Me.Label1061.Name = "Label1061"
-        Me.Label1061.Size = New System.Drawing.Size(110, 20)
-        Me.Label1061.TabIndex = 36
-        Me.Label1061.Text = "L1 PRECIP"
+        Me.Label1060.Location = New System.Drawing.Point(8, 183)
+        Me.Label1060.Name = "Label1060"
+        Me.Label1060.Size = New System.Drawing.Size(110, 20)
+        Me.Label1060.TabIndex = 36
+        Me.Label1060.Text = "L1 PRECIP"
         '
         'cbxC2PTYPE
         '
@@ -8821,13 +7719,13 @@ Partial Class Main
         Me.cbxC2PTYPE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2PTYPE.TabIndex = 37
         '
-        'Label1067
+        'Label1064
         '
-        Me.Label1067.Location = New System.Drawing.Point(270, 183)
-        Me.Label1067.Name = "Label1067"
-        Me.Label1067.Size = New System.Drawing.Size(110, 20)
-        Me.Label1067.TabIndex = 38
-        Me.Label1067.Text = "L2 PRECIP"
+        Me.Label1064.Location = New System.Drawing.Point(270, 183)
+        Me.Label1064.Name = "Label1064"
+        Me.Label1064.Size = New System.Drawing.Size(110, 20)
+        Me.Label1064.TabIndex = 38
+        Me.Label1064.Text = "L2 PRECIP"
         '
         'cbxC2_1PTYPE
         '
@@ -8837,13 +7735,13 @@ Partial Class Main
         Me.cbxC2_1PTYPE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_1PTYPE.TabIndex = 39
         '
-        'Label1073
+        'Label1068
         '
-        Me.Label1073.Location = New System.Drawing.Point(532, 183)
-        Me.Label1073.Name = "Label1073"
-        Me.Label1073.Size = New System.Drawing.Size(110, 20)
-        Me.Label1073.TabIndex = 40
-        Me.Label1073.Text = "L3 PRECIP"
+        Me.Label1068.Location = New System.Drawing.Point(532, 183)
+        Me.Label1068.Name = "Label1068"
+        Me.Label1068.Size = New System.Drawing.Size(110, 20)
+        Me.Label1068.TabIndex = 40
+        Me.Label1068.Text = "L3 PRECIP"
         '
         'cbxC2_2PTYPE
         '
@@ -8853,13 +7751,13 @@ Partial Class Main
         Me.cbxC2_2PTYPE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_2PTYPE.TabIndex = 41
         '
-        'Label1060
+        'Label1059
         '
-        Me.Label1060.Location = New System.Drawing.Point(8, 210)
-        Me.Label1060.Name = "Label1060"
-        Me.Label1060.Size = New System.Drawing.Size(110, 20)
-        Me.Label1060.TabIndex = 42
-        Me.Label1060.Text = "L1 RATE"
+        Me.Label1059.Location = New System.Drawing.Point(8, 210)
+        Me.Label1059.Name = "Label1059"
+        Me.Label1059.Size = New System.Drawing.Size(110, 20)
+        Me.Label1059.TabIndex = 42
+        Me.Label1059.Text = "L1 RATE"
         '
         'cbxC2PRATE
         '
@@ -8869,13 +7767,13 @@ Partial Class Main
         Me.cbxC2PRATE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2PRATE.TabIndex = 43
         '
-        'Label1066
+        'Label1063
         '
-        Me.Label1066.Location = New System.Drawing.Point(270, 210)
-        Me.Label1066.Name = "Label1066"
-        Me.Label1066.Size = New System.Drawing.Size(110, 20)
-        Me.Label1066.TabIndex = 44
-        Me.Label1066.Text = "L2 RATE"
+        Me.Label1063.Location = New System.Drawing.Point(270, 210)
+        Me.Label1063.Name = "Label1063"
+        Me.Label1063.Size = New System.Drawing.Size(110, 20)
+        Me.Label1063.TabIndex = 44
+        Me.Label1063.Text = "L2 RATE"
         '
         'cbxC2_1PRATE
         '
@@ -8885,13 +7783,13 @@ Partial Class Main
         Me.cbxC2_1PRATE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_1PRATE.TabIndex = 45
         '
-        'Label1072
+        'Label1067
         '
-        Me.Label1072.Location = New System.Drawing.Point(532, 210)
-        Me.Label1072.Name = "Label1072"
-        Me.Label1072.Size = New System.Drawing.Size(110, 20)
-        Me.Label1072.TabIndex = 46
-        Me.Label1072.Text = "L3 RATE"
+        Me.Label1067.Location = New System.Drawing.Point(532, 210)
+        Me.Label1067.Name = "Label1067"
+        Me.Label1067.Size = New System.Drawing.Size(110, 20)
+        Me.Label1067.TabIndex = 46
+        Me.Label1067.Text = "L3 RATE"
         '
         'cbxC2_2PRATE
         '
@@ -8901,13 +7799,13 @@ Partial Class Main
         Me.cbxC2_2PRATE.Size = New System.Drawing.Size(140, 21)
         Me.cbxC2_2PRATE.TabIndex = 47
         '
-        'Label1106
+        'Label1111
         '
-        Me.Label1106.Location = New System.Drawing.Point(8, 237)
-        Me.Label1106.Name = "Label1106"
-        Me.Label1106.Size = New System.Drawing.Size(110, 20)
-        Me.Label1106.TabIndex = 48
-        Me.Label1106.Text = "L1 PRECIP BASE"
+        Me.Label1111.Location = New System.Drawing.Point(8, 237)
+        Me.Label1111.Name = "Label1111"
+        Me.Label1111.Size = New System.Drawing.Size(110, 20)
+        Me.Label1111.TabIndex = 48
+        Me.Label1111.Text = "L1 PRECIP BASE"
         '
         'txtC2PBASE
         '
@@ -8916,13 +7814,13 @@ Partial Class Main
         Me.txtC2PBASE.Size = New System.Drawing.Size(110, 20)
         Me.txtC2PBASE.TabIndex = 49
         '
-        'Label1109
+        'Label1112
         '
-        Me.Label1109.Location = New System.Drawing.Point(240, 237)
-        Me.Label1109.Name = "Label1109"
-        Me.Label1109.Size = New System.Drawing.Size(110, 20)
-        Me.Label1109.TabIndex = 50
-        Me.Label1109.Text = "L2 PRECIP BASE"
+        Me.Label1112.Location = New System.Drawing.Point(240, 237)
+        Me.Label1112.Name = "Label1112"
+        Me.Label1112.Size = New System.Drawing.Size(110, 20)
+        Me.Label1112.TabIndex = 50
+        Me.Label1112.Text = "L2 PRECIP BASE"
         '
         'txtC2_1PBASE
         '
@@ -8931,13 +7829,13 @@ Partial Class Main
         Me.txtC2_1PBASE.Size = New System.Drawing.Size(110, 20)
         Me.txtC2_1PBASE.TabIndex = 51
         '
-        'Label1112
+        'Label1113
         '
-        Me.Label1112.Location = New System.Drawing.Point(472, 237)
-        Me.Label1112.Name = "Label1112"
-        Me.Label1112.Size = New System.Drawing.Size(110, 20)
-        Me.Label1112.TabIndex = 52
-        Me.Label1112.Text = "L3 PRECIP BASE"
+        Me.Label1113.Location = New System.Drawing.Point(472, 237)
+        Me.Label1113.Name = "Label1113"
+        Me.Label1113.Size = New System.Drawing.Size(110, 20)
+        Me.Label1113.TabIndex = 52
+        Me.Label1113.Text = "L3 PRECIP BASE"
         '
         'txtC2_2PBASE
         '
@@ -8946,13 +7844,13 @@ Partial Class Main
         Me.txtC2_2PBASE.Size = New System.Drawing.Size(110, 20)
         Me.txtC2_2PBASE.TabIndex = 53
         '
-        'Label1037
+        'Label1038
         '
-        Me.Label1037.Location = New System.Drawing.Point(8, 263)
-        Me.Label1037.Name = "Label1037"
-        Me.Label1037.Size = New System.Drawing.Size(110, 20)
-        Me.Label1037.TabIndex = 54
-        Me.Label1037.Text = "WIND DIR (x10)"
+        Me.Label1038.Location = New System.Drawing.Point(8, 263)
+        Me.Label1038.Name = "Label1038"
+        Me.Label1038.Size = New System.Drawing.Size(110, 20)
+        Me.Label1038.TabIndex = 54
+        Me.Label1038.Text = "WIND DIR (x10)"
         '
         'TrackBar5
         '
@@ -8965,61 +7863,61 @@ Partial Class Main
         'gbx4
         '
         Me.gbx4.Controls.Add(Me.cbxC2COV)
-        Me.gbx4.Controls.Add(Me.Label1058)
+        Me.gbx4.Controls.Add(Me.Label312)
         Me.gbx4.Controls.Add(Me.cbxC2_1COV)
-        Me.gbx4.Controls.Add(Me.Label1064)
+        Me.gbx4.Controls.Add(Me.Label281)
         Me.gbx4.Controls.Add(Me.cbxC2_2COV)
-        Me.gbx4.Controls.Add(Me.Label1070)
+        Me.gbx4.Controls.Add(Me.Label375)
         Me.gbx4.Controls.Add(Me.cbxC2TYP)
-        Me.gbx4.Controls.Add(Me.Label1063)
+        Me.gbx4.Controls.Add(Me.Label381)
         Me.gbx4.Controls.Add(Me.cbxC2_1TYP)
-        Me.gbx4.Controls.Add(Me.Label1069)
+        Me.gbx4.Controls.Add(Me.Label402)
         Me.gbx4.Controls.Add(Me.cbxC2_2TYP)
-        Me.gbx4.Controls.Add(Me.Label1075)
+        Me.gbx4.Controls.Add(Me.Label51)
         Me.gbx4.Controls.Add(Me.txtC2LOW)
-        Me.gbx4.Controls.Add(Me.Label1105)
+        Me.gbx4.Controls.Add(Me.Label52)
         Me.gbx4.Controls.Add(Me.txtC2_1LOW)
-        Me.gbx4.Controls.Add(Me.Label1108)
+        Me.gbx4.Controls.Add(Me.Label53)
         Me.gbx4.Controls.Add(Me.txtC2_2LOW)
-        Me.gbx4.Controls.Add(Me.Label1111)
+        Me.gbx4.Controls.Add(Me.Label54)
         Me.gbx4.Controls.Add(Me.txtC2UP)
-        Me.gbx4.Controls.Add(Me.Label1107)
+        Me.gbx4.Controls.Add(Me.Label55)
         Me.gbx4.Controls.Add(Me.txtC2_1UP)
-        Me.gbx4.Controls.Add(Me.Label1110)
+        Me.gbx4.Controls.Add(Me.Label56)
         Me.gbx4.Controls.Add(Me.txtC2_2UP)
-        Me.gbx4.Controls.Add(Me.Label1113)
+        Me.gbx4.Controls.Add(Me.Label1114)
         Me.gbx4.Controls.Add(Me.cbxC2TURB)
-        Me.gbx4.Controls.Add(Me.Label1062)
-        Me.gbx4.Controls.Add(Me.cbxC2_1TURB)
-        Me.gbx4.Controls.Add(Me.Label1068)
-        Me.gbx4.Controls.Add(Me.cbxC2_2TURB)
-        Me.gbx4.Controls.Add(Me.Label1074)
-        Me.gbx4.Controls.Add(Me.cbxC2ICE)
-        Me.gbx4.Controls.Add(Me.Label1059)
-        Me.gbx4.Controls.Add(Me.cbxC2_1ICE)
-        Me.gbx4.Controls.Add(Me.Label1065)
-        Me.gbx4.Controls.Add(Me.cbxC2_2ICE)
-        Me.gbx4.Controls.Add(Me.Label1071)
-        Me.gbx4.Controls.Add(Me.cbxC2PTYPE)
         Me.gbx4.Controls.Add(Me.Label1061)
-        Me.gbx4.Controls.Add(Me.cbxC2_1PTYPE)
-        Me.gbx4.Controls.Add(Me.Label1067)
-        Me.gbx4.Controls.Add(Me.cbxC2_2PTYPE)
-        Me.gbx4.Controls.Add(Me.Label1073)
-        Me.gbx4.Controls.Add(Me.cbxC2PRATE)
-        Me.gbx4.Controls.Add(Me.Label1060)
-        Me.gbx4.Controls.Add(Me.cbxC2_1PRATE)
+        Me.gbx4.Controls.Add(Me.cbxC2_1TURB)
+        Me.gbx4.Controls.Add(Me.Label1065)
+        Me.gbx4.Controls.Add(Me.cbxC2_2TURB)
+        Me.gbx4.Controls.Add(Me.Label1069)
+        Me.gbx4.Controls.Add(Me.cbxC2ICE)
+        Me.gbx4.Controls.Add(Me.Label1058)
+        Me.gbx4.Controls.Add(Me.cbxC2_1ICE)
+        Me.gbx4.Controls.Add(Me.Label1062)
+        Me.gbx4.Controls.Add(Me.cbxC2_2ICE)
         Me.gbx4.Controls.Add(Me.Label1066)
+        Me.gbx4.Controls.Add(Me.cbxC2PTYPE)
+        Me.gbx4.Controls.Add(Me.Label1060)
+        Me.gbx4.Controls.Add(Me.cbxC2_1PTYPE)
+        Me.gbx4.Controls.Add(Me.Label1064)
+        Me.gbx4.Controls.Add(Me.cbxC2_2PTYPE)
+        Me.gbx4.Controls.Add(Me.Label1068)
+        Me.gbx4.Controls.Add(Me.cbxC2PRATE)
+        Me.gbx4.Controls.Add(Me.Label1059)
+        Me.gbx4.Controls.Add(Me.cbxC2_1PRATE)
+        Me.gbx4.Controls.Add(Me.Label1063)
         Me.gbx4.Controls.Add(Me.cbxC2_2PRATE)
-        Me.gbx4.Controls.Add(Me.Label1072)
+        Me.gbx4.Controls.Add(Me.Label1067)
         Me.gbx4.Controls.Add(Me.txtC2PBASE)
-        Me.gbx4.Controls.Add(Me.Label1106)
+        Me.gbx4.Controls.Add(Me.Label1111)
         Me.gbx4.Controls.Add(Me.txtC2_1PBASE)
-        Me.gbx4.Controls.Add(Me.Label1109)
-        Me.gbx4.Controls.Add(Me.txtC2_2PBASE)
         Me.gbx4.Controls.Add(Me.Label1112)
+        Me.gbx4.Controls.Add(Me.txtC2_2PBASE)
+        Me.gbx4.Controls.Add(Me.Label1113)
         Me.gbx4.Controls.Add(Me.TrackBar5)
-        Me.gbx4.Controls.Add(Me.Label1037)
+        Me.gbx4.Controls.Add(Me.Label1038)
         Me.gbx4.Location = New System.Drawing.Point(6, 291)
         Me.gbx4.Name = "gbx4"
         Me.gbx4.Size = New System.Drawing.Size(794, 313)
@@ -9119,7 +8017,7 @@ Partial Class Main
         Me.Button118.Name = "Button118"
         Me.Button118.Size = New System.Drawing.Size(150, 26)
         Me.Button118.TabIndex = 5
-        Me.Button118.Text = "Button 118"
+        Me.Button118.Text = "(not used)"
         '
         'TabPage47
         '
@@ -9242,13 +8140,13 @@ Partial Class Main
         Me.Button179.TabIndex = 5
         Me.Button179.Text = "GET NEARBY"
         '
-        'Label1005
+        'Label1010
         '
-        Me.Label1005.Location = New System.Drawing.Point(818, 23)
-        Me.Label1005.Name = "Label1005"
-        Me.Label1005.Size = New System.Drawing.Size(110, 20)
-        Me.Label1005.TabIndex = 6
-        Me.Label1005.Text = "DOWNLOAD"
+        Me.Label1010.Location = New System.Drawing.Point(818, 23)
+        Me.Label1010.Name = "Label1010"
+        Me.Label1010.Size = New System.Drawing.Size(110, 20)
+        Me.Label1010.TabIndex = 6
+        Me.Label1010.Text = "DOWNLOAD"
         '
         'ProgressBar2
         '
@@ -9306,7 +8204,7 @@ Partial Class Main
         Me.GroupBox3.Controls.Add(Me.Label416)
         Me.GroupBox3.Controls.Add(Me.Button179)
         Me.GroupBox3.Controls.Add(Me.ProgressBar2)
-        Me.GroupBox3.Controls.Add(Me.Label1005)
+        Me.GroupBox3.Controls.Add(Me.Label1010)
         Me.GroupBox3.Controls.Add(Me.lbMETARS)
         Me.GroupBox3.Controls.Add(Me.lbMETARSl)
         Me.GroupBox3.Controls.Add(Me.Label313)
@@ -9340,7 +8238,7 @@ Partial Class Main
         Me.Label324.Name = "Label324"
         Me.Label324.Size = New System.Drawing.Size(110, 20)
         Me.Label324.TabIndex = 2
-        Me.Label324.Text = "Label 323"
+        Me.Label324.Text = "AIRPORT NAME"
         '
         'Label323
         '
@@ -9388,13 +8286,13 @@ Partial Class Main
         Me.Button177.TabIndex = 8
         Me.Button177.Text = "USE METAR"
         '
-        'Label1031
+        'Label1036
         '
-        Me.Label1031.Location = New System.Drawing.Point(398, 115)
-        Me.Label1031.Name = "Label1031"
-        Me.Label1031.Size = New System.Drawing.Size(118, 20)
-        Me.Label1031.TabIndex = 9
-        Me.Label1031.Text = "ALTIMETER (inHg)"
+        Me.Label1036.Location = New System.Drawing.Point(398, 115)
+        Me.Label1036.Name = "Label1036"
+        Me.Label1036.Size = New System.Drawing.Size(118, 20)
+        Me.Label1036.TabIndex = 9
+        Me.Label1036.Text = "ALTIMETER (inHg)"
         '
         'TextBox91
         '
@@ -9403,13 +8301,13 @@ Partial Class Main
         Me.TextBox91.Size = New System.Drawing.Size(110, 20)
         Me.TextBox91.TabIndex = 10
         '
-        'Label1032
+        'Label1037
         '
-        Me.Label1032.Location = New System.Drawing.Point(638, 115)
-        Me.Label1032.Name = "Label1032"
-        Me.Label1032.Size = New System.Drawing.Size(110, 20)
-        Me.Label1032.TabIndex = 11
-        Me.Label1032.Text = "STATION (ICAO)"
+        Me.Label1037.Location = New System.Drawing.Point(638, 115)
+        Me.Label1037.Name = "Label1037"
+        Me.Label1037.Size = New System.Drawing.Size(110, 20)
+        Me.Label1037.TabIndex = 11
+        Me.Label1037.Text = "STATION (ICAO)"
         '
         'TextBox92
         '
@@ -9430,9 +8328,9 @@ Partial Class Main
         Me.GroupBox31.Controls.Add(Me.Label380)
         Me.GroupBox31.Controls.Add(Me.Button177)
         Me.GroupBox31.Controls.Add(Me.TextBox91)
-        Me.GroupBox31.Controls.Add(Me.Label1031)
+        Me.GroupBox31.Controls.Add(Me.Label1036)
         Me.GroupBox31.Controls.Add(Me.TextBox92)
-        Me.GroupBox31.Controls.Add(Me.Label1032)
+        Me.GroupBox31.Controls.Add(Me.Label1037)
         Me.GroupBox31.Location = New System.Drawing.Point(6, 326)
         Me.GroupBox31.Name = "GroupBox31"
         Me.GroupBox31.Size = New System.Drawing.Size(1220, 146)
@@ -9614,7 +8512,7 @@ Partial Class Main
         Me.ENVIRONMENT.Controls.Add(Me.RadioButton5)
         Me.ENVIRONMENT.Controls.Add(Me.RadioButton6)
         Me.ENVIRONMENT.Controls.Add(Me.txtICAO)
-        Me.ENVIRONMENT.Controls.Add(Me.Label328)
+        Me.ENVIRONMENT.Controls.Add(Me.Label353)
         Me.ENVIRONMENT.Controls.Add(Me.Button37)
         Me.ENVIRONMENT.Controls.Add(Me.Button38)
         Me.ENVIRONMENT.Controls.Add(Me.Button36)
@@ -9669,695 +8567,682 @@ Partial Class Main
         Me.TextBox55.TabIndex = 4
         Me.TextBox55.Text = "6.7"
         '
+        'Label100
+        '
+        Me.Label100.Location = New System.Drawing.Point(6, 6)
+        Me.Label100.Name = "Label100"
+        Me.Label100.Size = New System.Drawing.Size(220, 20)
+        Me.Label100.TabIndex = 0
+        Me.Label100.Text = "TOTAL FUEL ON BOARD:"
+        '
+        'Label101
+        '
+        Me.Label101.Location = New System.Drawing.Point(234, 6)
+        Me.Label101.Name = "Label101"
+        Me.Label101.Size = New System.Drawing.Size(150, 20)
+        Me.Label101.TabIndex = 1
+        Me.Label101.Text = "---"
+        '
         'Label259
         '
-        Me.Label259.Location = New System.Drawing.Point(6, 9)
+        Me.Label259.Location = New System.Drawing.Point(392, 9)
         Me.Label259.Name = "Label259"
         Me.Label259.Size = New System.Drawing.Size(110, 20)
-        Me.Label259.TabIndex = 0
+        Me.Label259.TabIndex = 2
         Me.Label259.Text = "L OUTER CAP"
         '
         'txtOUTLcap
         '
-        Me.txtOUTLcap.Location = New System.Drawing.Point(120, 6)
+        Me.txtOUTLcap.Location = New System.Drawing.Point(506, 6)
         Me.txtOUTLcap.Name = "txtOUTLcap"
         Me.txtOUTLcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLcap.TabIndex = 1
+        Me.txtOUTLcap.TabIndex = 3
         '
         'Label260
         '
-        Me.Label260.Location = New System.Drawing.Point(238, 9)
+        Me.Label260.Location = New System.Drawing.Point(624, 9)
         Me.Label260.Name = "Label260"
         Me.Label260.Size = New System.Drawing.Size(110, 20)
-        Me.Label260.TabIndex = 2
+        Me.Label260.TabIndex = 4
         Me.Label260.Text = "L INNER CAP"
         '
         'txtINLcap
         '
-        Me.txtINLcap.Location = New System.Drawing.Point(352, 6)
+        Me.txtINLcap.Location = New System.Drawing.Point(738, 6)
         Me.txtINLcap.Name = "txtINLcap"
         Me.txtINLcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLcap.TabIndex = 3
-        '
-        'Label1116
-        '
-        Me.Label1116.Location = New System.Drawing.Point(470, 9)
-        Me.Label1116.Name = "Label1116"
-        Me.Label1116.Size = New System.Drawing.Size(110, 20)
-        Me.Label1116.TabIndex = 4
-        Me.Label1116.Text = "CENTER CAP"
-        '
-        'txtCTRcap
-        '
-        Me.txtCTRcap.Location = New System.Drawing.Point(584, 6)
-        Me.txtCTRcap.Name = "txtCTRcap"
-        Me.txtCTRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRcap.TabIndex = 5
-        '
-        'Label1133
-        '
-        Me.Label1133.Location = New System.Drawing.Point(702, 9)
-        Me.Label1133.Name = "Label1133"
-        Me.Label1133.Size = New System.Drawing.Size(110, 20)
-        Me.Label1133.TabIndex = 6
-        Me.Label1133.Text = "R INNER CAP"
-        '
-        'txtINRcap
-        '
-        Me.txtINRcap.Location = New System.Drawing.Point(816, 6)
-        Me.txtINRcap.Name = "txtINRcap"
-        Me.txtINRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRcap.TabIndex = 7
-        '
-        'Label1141
-        '
-        Me.Label1141.Location = New System.Drawing.Point(934, 9)
-        Me.Label1141.Name = "Label1141"
-        Me.Label1141.Size = New System.Drawing.Size(110, 20)
-        Me.Label1141.TabIndex = 8
-        Me.Label1141.Text = "R OUTER CAP"
-        '
-        'txtOUTRcap
-        '
-        Me.txtOUTRcap.Location = New System.Drawing.Point(1048, 6)
-        Me.txtOUTRcap.Name = "txtOUTRcap"
-        Me.txtOUTRcap.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRcap.TabIndex = 9
-        '
-        'Label1136
-        '
-        Me.Label1136.Location = New System.Drawing.Point(6, 35)
-        Me.Label1136.Name = "Label1136"
-        Me.Label1136.Size = New System.Drawing.Size(110, 20)
-        Me.Label1136.TabIndex = 10
-        Me.Label1136.Text = "L OUTER %"
-        '
-        'txtOUTL
-        '
-        Me.txtOUTL.Location = New System.Drawing.Point(120, 32)
-        Me.txtOUTL.Name = "txtOUTL"
-        Me.txtOUTL.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTL.TabIndex = 11
-        '
-        'Label1128
-        '
-        Me.Label1128.Location = New System.Drawing.Point(238, 35)
-        Me.Label1128.Name = "Label1128"
-        Me.Label1128.Size = New System.Drawing.Size(110, 20)
-        Me.Label1128.TabIndex = 12
-        Me.Label1128.Text = "L INNER %"
-        '
-        'txtINL
-        '
-        Me.txtINL.Location = New System.Drawing.Point(352, 32)
-        Me.txtINL.Name = "txtINL"
-        Me.txtINL.Size = New System.Drawing.Size(110, 20)
-        Me.txtINL.TabIndex = 13
-        '
-        'Label1114
-        '
-        Me.Label1114.Location = New System.Drawing.Point(470, 35)
-        Me.Label1114.Name = "Label1114"
-        Me.Label1114.Size = New System.Drawing.Size(110, 20)
-        Me.Label1114.TabIndex = 14
-        Me.Label1114.Text = "CENTER %"
-        '
-        'txtCTR
-        '
-        Me.txtCTR.Location = New System.Drawing.Point(584, 32)
-        Me.txtCTR.Name = "txtCTR"
-        Me.txtCTR.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTR.TabIndex = 15
-        '
-        'Label1131
-        '
-        Me.Label1131.Location = New System.Drawing.Point(702, 35)
-        Me.Label1131.Name = "Label1131"
-        Me.Label1131.Size = New System.Drawing.Size(110, 20)
-        Me.Label1131.TabIndex = 16
-        Me.Label1131.Text = "R INNER %"
-        '
-        'txtINR
-        '
-        Me.txtINR.Location = New System.Drawing.Point(816, 32)
-        Me.txtINR.Name = "txtINR"
-        Me.txtINR.Size = New System.Drawing.Size(110, 20)
-        Me.txtINR.TabIndex = 17
-        '
-        'Label1139
-        '
-        Me.Label1139.Location = New System.Drawing.Point(934, 35)
-        Me.Label1139.Name = "Label1139"
-        Me.Label1139.Size = New System.Drawing.Size(110, 20)
-        Me.Label1139.TabIndex = 18
-        Me.Label1139.Text = "R OUTER %"
-        '
-        'txtOUTR
-        '
-        Me.txtOUTR.Location = New System.Drawing.Point(1048, 32)
-        Me.txtOUTR.Name = "txtOUTR"
-        Me.txtOUTR.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTR.TabIndex = 19
-        '
-        'Label1138
-        '
-        Me.Label1138.Location = New System.Drawing.Point(6, 61)
-        Me.Label1138.Name = "Label1138"
-        Me.Label1138.Size = New System.Drawing.Size(110, 20)
-        Me.Label1138.TabIndex = 20
-        Me.Label1138.Text = "SET L OUTER"
-        '
-        'txtOUTLinput
-        '
-        Me.txtOUTLinput.Location = New System.Drawing.Point(120, 58)
-        Me.txtOUTLinput.Name = "txtOUTLinput"
-        Me.txtOUTLinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLinput.TabIndex = 21
-        '
-        'Label1130
-        '
-        Me.Label1130.Location = New System.Drawing.Point(238, 61)
-        Me.Label1130.Name = "Label1130"
-        Me.Label1130.Size = New System.Drawing.Size(110, 20)
-        Me.Label1130.TabIndex = 22
-        Me.Label1130.Text = "SET L INNER"
-        '
-        'txtINLinput
-        '
-        Me.txtINLinput.Location = New System.Drawing.Point(352, 58)
-        Me.txtINLinput.Name = "txtINLinput"
-        Me.txtINLinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLinput.TabIndex = 23
+        Me.txtINLcap.TabIndex = 5
         '
         'Label1117
         '
-        Me.Label1117.Location = New System.Drawing.Point(470, 61)
+        Me.Label1117.Location = New System.Drawing.Point(856, 9)
         Me.Label1117.Name = "Label1117"
         Me.Label1117.Size = New System.Drawing.Size(110, 20)
-        Me.Label1117.TabIndex = 24
-        Me.Label1117.Text = "SET CENTER"
+        Me.Label1117.TabIndex = 6
+        Me.Label1117.Text = "CENTER CAP"
         '
-        'txtCTRinput
+        'txtCTRcap
         '
-        Me.txtCTRinput.Location = New System.Drawing.Point(584, 58)
-        Me.txtCTRinput.Name = "txtCTRinput"
-        Me.txtCTRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRinput.TabIndex = 25
+        Me.txtCTRcap.Location = New System.Drawing.Point(970, 6)
+        Me.txtCTRcap.Name = "txtCTRcap"
+        Me.txtCTRcap.Size = New System.Drawing.Size(110, 20)
+        Me.txtCTRcap.TabIndex = 7
         '
         'Label1134
         '
-        Me.Label1134.Location = New System.Drawing.Point(702, 61)
+        Me.Label1134.Location = New System.Drawing.Point(1088, 9)
         Me.Label1134.Name = "Label1134"
         Me.Label1134.Size = New System.Drawing.Size(110, 20)
-        Me.Label1134.TabIndex = 26
-        Me.Label1134.Text = "SET R INNER"
+        Me.Label1134.TabIndex = 8
+        Me.Label1134.Text = "R INNER CAP"
         '
-        'txtINRinput
+        'txtINRcap
         '
-        Me.txtINRinput.Location = New System.Drawing.Point(816, 58)
-        Me.txtINRinput.Name = "txtINRinput"
-        Me.txtINRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRinput.TabIndex = 27
+        Me.txtINRcap.Location = New System.Drawing.Point(1202, 6)
+        Me.txtINRcap.Name = "txtINRcap"
+        Me.txtINRcap.Size = New System.Drawing.Size(110, 20)
+        Me.txtINRcap.TabIndex = 9
         '
         'Label1142
         '
-        Me.Label1142.Location = New System.Drawing.Point(934, 61)
+        Me.Label1142.Location = New System.Drawing.Point(6, 35)
         Me.Label1142.Name = "Label1142"
         Me.Label1142.Size = New System.Drawing.Size(110, 20)
-        Me.Label1142.TabIndex = 28
-        Me.Label1142.Text = "SET R OUTER"
+        Me.Label1142.TabIndex = 10
+        Me.Label1142.Text = "R OUTER CAP"
         '
-        'txtOUTRinput
+        'txtOUTRcap
         '
-        Me.txtOUTRinput.Location = New System.Drawing.Point(1048, 58)
-        Me.txtOUTRinput.Name = "txtOUTRinput"
-        Me.txtOUTRinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRinput.TabIndex = 29
+        Me.txtOUTRcap.Location = New System.Drawing.Point(120, 32)
+        Me.txtOUTRcap.Name = "txtOUTRcap"
+        Me.txtOUTRcap.Size = New System.Drawing.Size(110, 20)
+        Me.txtOUTRcap.TabIndex = 11
+        '
+        'Label1137
+        '
+        Me.Label1137.Location = New System.Drawing.Point(238, 35)
+        Me.Label1137.Name = "Label1137"
+        Me.Label1137.Size = New System.Drawing.Size(110, 20)
+        Me.Label1137.TabIndex = 12
+        Me.Label1137.Text = "L OUTER %"
+        '
+        'txtOUTL
+        '
+        Me.txtOUTL.Location = New System.Drawing.Point(352, 32)
+        Me.txtOUTL.Name = "txtOUTL"
+        Me.txtOUTL.Size = New System.Drawing.Size(110, 20)
+        Me.txtOUTL.TabIndex = 13
         '
         'Label1129
         '
-        Me.Label1129.Location = New System.Drawing.Point(6, 87)
+        Me.Label1129.Location = New System.Drawing.Point(470, 35)
         Me.Label1129.Name = "Label1129"
         Me.Label1129.Size = New System.Drawing.Size(110, 20)
-        Me.Label1129.TabIndex = 30
-        Me.Label1129.Text = "L INNER QTY"
+        Me.Label1129.TabIndex = 14
+        Me.Label1129.Text = "L INNER %"
         '
-        'txtINLK
+        'txtINL
         '
-        Me.txtINLK.Location = New System.Drawing.Point(120, 84)
-        Me.txtINLK.Name = "txtINLK"
-        Me.txtINLK.Size = New System.Drawing.Size(110, 20)
-        Me.txtINLK.TabIndex = 31
+        Me.txtINL.Location = New System.Drawing.Point(584, 32)
+        Me.txtINL.Name = "txtINL"
+        Me.txtINL.Size = New System.Drawing.Size(110, 20)
+        Me.txtINL.TabIndex = 15
         '
         'Label1115
         '
-        Me.Label1115.Location = New System.Drawing.Point(238, 87)
+        Me.Label1115.Location = New System.Drawing.Point(702, 35)
         Me.Label1115.Name = "Label1115"
         Me.Label1115.Size = New System.Drawing.Size(110, 20)
-        Me.Label1115.TabIndex = 32
-        Me.Label1115.Text = "CENTER QTY"
+        Me.Label1115.TabIndex = 16
+        Me.Label1115.Text = "CENTER %"
         '
-        'txtCTRK
+        'txtCTR
         '
-        Me.txtCTRK.Location = New System.Drawing.Point(352, 84)
-        Me.txtCTRK.Name = "txtCTRK"
-        Me.txtCTRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtCTRK.TabIndex = 33
+        Me.txtCTR.Location = New System.Drawing.Point(816, 32)
+        Me.txtCTR.Name = "txtCTR"
+        Me.txtCTR.Size = New System.Drawing.Size(110, 20)
+        Me.txtCTR.TabIndex = 17
         '
         'Label1132
         '
-        Me.Label1132.Location = New System.Drawing.Point(470, 87)
+        Me.Label1132.Location = New System.Drawing.Point(934, 35)
         Me.Label1132.Name = "Label1132"
         Me.Label1132.Size = New System.Drawing.Size(110, 20)
-        Me.Label1132.TabIndex = 34
-        Me.Label1132.Text = "R INNER QTY"
+        Me.Label1132.TabIndex = 18
+        Me.Label1132.Text = "R INNER %"
         '
-        'txtINRK
+        'txtINR
         '
-        Me.txtINRK.Location = New System.Drawing.Point(584, 84)
-        Me.txtINRK.Name = "txtINRK"
-        Me.txtINRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtINRK.TabIndex = 35
+        Me.txtINR.Location = New System.Drawing.Point(1048, 32)
+        Me.txtINR.Name = "txtINR"
+        Me.txtINR.Size = New System.Drawing.Size(110, 20)
+        Me.txtINR.TabIndex = 19
         '
         'Label1140
         '
-        Me.Label1140.Location = New System.Drawing.Point(702, 87)
+        Me.Label1140.Location = New System.Drawing.Point(6, 61)
         Me.Label1140.Name = "Label1140"
         Me.Label1140.Size = New System.Drawing.Size(110, 20)
-        Me.Label1140.TabIndex = 36
-        Me.Label1140.Text = "R OUTER QTY"
+        Me.Label1140.TabIndex = 20
+        Me.Label1140.Text = "R OUTER %"
+        '
+        'txtOUTR
+        '
+        Me.txtOUTR.Location = New System.Drawing.Point(120, 58)
+        Me.txtOUTR.Name = "txtOUTR"
+        Me.txtOUTR.Size = New System.Drawing.Size(110, 20)
+        Me.txtOUTR.TabIndex = 21
+        '
+        'Label1139
+        '
+        Me.Label1139.Location = New System.Drawing.Point(238, 61)
+        Me.Label1139.Name = "Label1139"
+        Me.Label1139.Size = New System.Drawing.Size(110, 20)
+        Me.Label1139.TabIndex = 22
+        Me.Label1139.Text = "SET L OUTER"
+        '
+        'txtOUTLinput
+        '
+        Me.txtOUTLinput.Location = New System.Drawing.Point(352, 58)
+        Me.txtOUTLinput.Name = "txtOUTLinput"
+        Me.txtOUTLinput.Size = New System.Drawing.Size(110, 20)
+        Me.txtOUTLinput.TabIndex = 23
+        '
+        'Label1131
+        '
+        Me.Label1131.Location = New System.Drawing.Point(470, 61)
+        Me.Label1131.Name = "Label1131"
+        Me.Label1131.Size = New System.Drawing.Size(110, 20)
+        Me.Label1131.TabIndex = 24
+        Me.Label1131.Text = "SET L INNER"
+        '
+        'txtINLinput
+        '
+        Me.txtINLinput.Location = New System.Drawing.Point(584, 58)
+        Me.txtINLinput.Name = "txtINLinput"
+        Me.txtINLinput.Size = New System.Drawing.Size(110, 20)
+        Me.txtINLinput.TabIndex = 25
+        '
+        'Label1118
+        '
+        Me.Label1118.Location = New System.Drawing.Point(702, 61)
+        Me.Label1118.Name = "Label1118"
+        Me.Label1118.Size = New System.Drawing.Size(110, 20)
+        Me.Label1118.TabIndex = 26
+        Me.Label1118.Text = "SET CENTER"
+        '
+        'txtCTRinput
+        '
+        Me.txtCTRinput.Location = New System.Drawing.Point(816, 58)
+        Me.txtCTRinput.Name = "txtCTRinput"
+        Me.txtCTRinput.Size = New System.Drawing.Size(110, 20)
+        Me.txtCTRinput.TabIndex = 27
+        '
+        'Label1135
+        '
+        Me.Label1135.Location = New System.Drawing.Point(934, 61)
+        Me.Label1135.Name = "Label1135"
+        Me.Label1135.Size = New System.Drawing.Size(110, 20)
+        Me.Label1135.TabIndex = 28
+        Me.Label1135.Text = "SET R INNER"
+        '
+        'txtINRinput
+        '
+        Me.txtINRinput.Location = New System.Drawing.Point(1048, 58)
+        Me.txtINRinput.Name = "txtINRinput"
+        Me.txtINRinput.Size = New System.Drawing.Size(110, 20)
+        Me.txtINRinput.TabIndex = 29
+        '
+        'Label1143
+        '
+        Me.Label1143.Location = New System.Drawing.Point(6, 87)
+        Me.Label1143.Name = "Label1143"
+        Me.Label1143.Size = New System.Drawing.Size(110, 20)
+        Me.Label1143.TabIndex = 30
+        Me.Label1143.Text = "SET R OUTER"
+        '
+        'txtOUTRinput
+        '
+        Me.txtOUTRinput.Location = New System.Drawing.Point(120, 84)
+        Me.txtOUTRinput.Name = "txtOUTRinput"
+        Me.txtOUTRinput.Size = New System.Drawing.Size(110, 20)
+        Me.txtOUTRinput.TabIndex = 31
+        '
+        'Label1138
+        '
+        Me.Label1138.Location = New System.Drawing.Point(238, 87)
+        Me.Label1138.Name = "Label1138"
+        Me.Label1138.Size = New System.Drawing.Size(110, 20)
+        Me.Label1138.TabIndex = 32
+        Me.Label1138.Text = "L OUTER QTY"
+        '
+        'txtOUTLK
+        '
+        Me.txtOUTLK.Location = New System.Drawing.Point(352, 84)
+        Me.txtOUTLK.Name = "txtOUTLK"
+        Me.txtOUTLK.Size = New System.Drawing.Size(110, 20)
+        Me.txtOUTLK.TabIndex = 33
+        '
+        'Label1130
+        '
+        Me.Label1130.Location = New System.Drawing.Point(470, 87)
+        Me.Label1130.Name = "Label1130"
+        Me.Label1130.Size = New System.Drawing.Size(110, 20)
+        Me.Label1130.TabIndex = 34
+        Me.Label1130.Text = "L INNER QTY"
+        '
+        'txtINLK
+        '
+        Me.txtINLK.Location = New System.Drawing.Point(584, 84)
+        Me.txtINLK.Name = "txtINLK"
+        Me.txtINLK.Size = New System.Drawing.Size(110, 20)
+        Me.txtINLK.TabIndex = 35
+        '
+        'Label1116
+        '
+        Me.Label1116.Location = New System.Drawing.Point(702, 87)
+        Me.Label1116.Name = "Label1116"
+        Me.Label1116.Size = New System.Drawing.Size(110, 20)
+        Me.Label1116.TabIndex = 36
+        Me.Label1116.Text = "CENTER QTY"
+        '
+        'txtCTRK
+        '
+        Me.txtCTRK.Location = New System.Drawing.Point(816, 84)
+        Me.txtCTRK.Name = "txtCTRK"
+        Me.txtCTRK.Size = New System.Drawing.Size(110, 20)
+        Me.txtCTRK.TabIndex = 37
+        '
+        'Label1133
+        '
+        Me.Label1133.Location = New System.Drawing.Point(934, 87)
+        Me.Label1133.Name = "Label1133"
+        Me.Label1133.Size = New System.Drawing.Size(110, 20)
+        Me.Label1133.TabIndex = 38
+        Me.Label1133.Text = "R INNER QTY"
+        '
+        'txtINRK
+        '
+        Me.txtINRK.Location = New System.Drawing.Point(1048, 84)
+        Me.txtINRK.Name = "txtINRK"
+        Me.txtINRK.Size = New System.Drawing.Size(110, 20)
+        Me.txtINRK.TabIndex = 39
+        '
+        'Label1141
+        '
+        Me.Label1141.Location = New System.Drawing.Point(6, 113)
+        Me.Label1141.Name = "Label1141"
+        Me.Label1141.Size = New System.Drawing.Size(110, 20)
+        Me.Label1141.TabIndex = 40
+        Me.Label1141.Text = "R OUTER QTY"
         '
         'txtOUTRK
         '
-        Me.txtOUTRK.Location = New System.Drawing.Point(816, 84)
+        Me.txtOUTRK.Location = New System.Drawing.Point(120, 110)
         Me.txtOUTRK.Name = "txtOUTRK"
         Me.txtOUTRK.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTRK.TabIndex = 37
+        Me.txtOUTRK.TabIndex = 41
         '
         'Label1148
         '
-        Me.Label1148.Location = New System.Drawing.Point(934, 87)
+        Me.Label1148.Location = New System.Drawing.Point(238, 113)
         Me.Label1148.Name = "Label1148"
         Me.Label1148.Size = New System.Drawing.Size(110, 20)
-        Me.Label1148.TabIndex = 38
+        Me.Label1148.TabIndex = 42
         Me.Label1148.Text = "TOTAL TO LOAD"
         '
         'txtTOTALinput
         '
-        Me.txtTOTALinput.Location = New System.Drawing.Point(1048, 84)
+        Me.txtTOTALinput.Location = New System.Drawing.Point(352, 110)
         Me.txtTOTALinput.Name = "txtTOTALinput"
         Me.txtTOTALinput.Size = New System.Drawing.Size(110, 20)
-        Me.txtTOTALinput.TabIndex = 39
+        Me.txtTOTALinput.TabIndex = 43
         '
         'Button40
         '
-        Me.Button40.Location = New System.Drawing.Point(6, 110)
+        Me.Button40.Location = New System.Drawing.Point(470, 110)
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(150, 26)
-        Me.Button40.TabIndex = 40
+        Me.Button40.TabIndex = 44
         Me.Button40.Text = "LOAD FUEL"
         '
         'Button42
         '
-        Me.Button42.Location = New System.Drawing.Point(164, 110)
+        Me.Button42.Location = New System.Drawing.Point(628, 110)
         Me.Button42.Name = "Button42"
         Me.Button42.Size = New System.Drawing.Size(150, 26)
-        Me.Button42.TabIndex = 41
+        Me.Button42.TabIndex = 45
         Me.Button42.Text = "SPLIT TOTAL"
         '
         'Button121
         '
-        Me.Button121.Location = New System.Drawing.Point(322, 110)
+        Me.Button121.Location = New System.Drawing.Point(786, 110)
         Me.Button121.Name = "Button121"
         Me.Button121.Size = New System.Drawing.Size(150, 26)
-        Me.Button121.TabIndex = 42
+        Me.Button121.TabIndex = 46
         Me.Button121.Text = "LOAD TOTAL"
         '
         'Button148
         '
-        Me.Button148.Location = New System.Drawing.Point(480, 110)
+        Me.Button148.Location = New System.Drawing.Point(944, 110)
         Me.Button148.Name = "Button148"
         Me.Button148.Size = New System.Drawing.Size(150, 26)
-        Me.Button148.TabIndex = 43
+        Me.Button148.TabIndex = 47
         Me.Button148.Text = "LOAD PLANNED"
         '
         'Button43
         '
-        Me.Button43.Location = New System.Drawing.Point(638, 110)
+        Me.Button43.Location = New System.Drawing.Point(1102, 110)
         Me.Button43.Name = "Button43"
         Me.Button43.Size = New System.Drawing.Size(150, 26)
-        Me.Button43.TabIndex = 44
+        Me.Button43.TabIndex = 48
         Me.Button43.Text = "FULL TANKS"
         '
         'Button44
         '
-        Me.Button44.Location = New System.Drawing.Point(796, 110)
+        Me.Button44.Location = New System.Drawing.Point(6, 136)
         Me.Button44.Name = "Button44"
         Me.Button44.Size = New System.Drawing.Size(150, 26)
-        Me.Button44.TabIndex = 45
+        Me.Button44.TabIndex = 49
         Me.Button44.Text = "EMPTY TANKS"
         '
         'Button197
         '
-        Me.Button197.Location = New System.Drawing.Point(954, 110)
+        Me.Button197.Location = New System.Drawing.Point(164, 136)
         Me.Button197.Name = "Button197"
         Me.Button197.Size = New System.Drawing.Size(150, 26)
-        Me.Button197.TabIndex = 46
+        Me.Button197.TabIndex = 50
         Me.Button197.Text = "FUEL 75%"
         '
         'Button198
         '
-        Me.Button198.Location = New System.Drawing.Point(1112, 110)
+        Me.Button198.Location = New System.Drawing.Point(322, 142)
         Me.Button198.Name = "Button198"
         Me.Button198.Size = New System.Drawing.Size(150, 26)
-        Me.Button198.TabIndex = 47
+        Me.Button198.TabIndex = 51
         Me.Button198.Text = "FUEL 25%"
         '
         'Button199
         '
-        Me.Button199.Location = New System.Drawing.Point(6, 142)
+        Me.Button199.Location = New System.Drawing.Point(480, 142)
         Me.Button199.Name = "Button199"
         Me.Button199.Size = New System.Drawing.Size(150, 26)
-        Me.Button199.TabIndex = 48
+        Me.Button199.TabIndex = 52
         Me.Button199.Text = "FUEL 50%"
-        '
-        'Label100
-        '
-        Me.Label100.Location = New System.Drawing.Point(164, 142)
-        Me.Label100.Name = "Label100"
-        Me.Label100.Size = New System.Drawing.Size(150, 20)
-        Me.Label100.TabIndex = 49
-        Me.Label100.Text = "---"
-        '
-        'Label187
-        '
-        Me.Label187.Location = New System.Drawing.Point(322, 142)
-        Me.Label187.Name = "Label187"
-        Me.Label187.Size = New System.Drawing.Size(150, 20)
-        Me.Label187.TabIndex = 50
-        Me.Label187.Text = "---"
-        '
-        'Label191
-        '
-        Me.Label191.Location = New System.Drawing.Point(480, 142)
-        Me.Label191.Name = "Label191"
-        Me.Label191.Size = New System.Drawing.Size(150, 20)
-        Me.Label191.TabIndex = 51
-        Me.Label191.Text = "---"
-        '
-        'Label194
-        '
-        Me.Label194.Location = New System.Drawing.Point(638, 142)
-        Me.Label194.Name = "Label194"
-        Me.Label194.Size = New System.Drawing.Size(150, 20)
-        Me.Label194.TabIndex = 52
-        Me.Label194.Text = "---"
-        '
-        'Label305
-        '
-        Me.Label305.Location = New System.Drawing.Point(796, 142)
-        Me.Label305.Name = "Label305"
-        Me.Label305.Size = New System.Drawing.Size(150, 20)
-        Me.Label305.TabIndex = 53
-        Me.Label305.Text = "---"
         '
         'Label153
         '
-        Me.Label153.Location = New System.Drawing.Point(954, 142)
+        Me.Label153.Location = New System.Drawing.Point(638, 142)
         Me.Label153.Name = "Label153"
         Me.Label153.Size = New System.Drawing.Size(150, 20)
-        Me.Label153.TabIndex = 54
+        Me.Label153.TabIndex = 53
         Me.Label153.Text = "---"
         '
         'Label154
         '
-        Me.Label154.Location = New System.Drawing.Point(1112, 142)
+        Me.Label154.Location = New System.Drawing.Point(796, 142)
         Me.Label154.Name = "Label154"
         Me.Label154.Size = New System.Drawing.Size(150, 20)
-        Me.Label154.TabIndex = 55
+        Me.Label154.TabIndex = 54
         Me.Label154.Text = "---"
         '
         'Label150
         '
-        Me.Label150.Location = New System.Drawing.Point(164, 168)
+        Me.Label150.Location = New System.Drawing.Point(954, 142)
         Me.Label150.Name = "Label150"
         Me.Label150.Size = New System.Drawing.Size(150, 20)
-        Me.Label150.TabIndex = 56
+        Me.Label150.TabIndex = 55
         Me.Label150.Text = "---"
         '
         'Label151
         '
-        Me.Label151.Location = New System.Drawing.Point(322, 168)
+        Me.Label151.Location = New System.Drawing.Point(1112, 142)
         Me.Label151.Name = "Label151"
         Me.Label151.Size = New System.Drawing.Size(150, 20)
-        Me.Label151.TabIndex = 57
+        Me.Label151.TabIndex = 56
         Me.Label151.Text = "---"
         '
         'Label152
         '
-        Me.Label152.Location = New System.Drawing.Point(480, 168)
+        Me.Label152.Location = New System.Drawing.Point(6, 168)
         Me.Label152.Name = "Label152"
         Me.Label152.Size = New System.Drawing.Size(150, 20)
-        Me.Label152.TabIndex = 58
+        Me.Label152.TabIndex = 57
         Me.Label152.Text = "---"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(638, 168)
+        Me.Label185.Location = New System.Drawing.Point(164, 168)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(150, 20)
-        Me.Label185.TabIndex = 59
+        Me.Label185.TabIndex = 58
         Me.Label185.Text = "---"
         '
-        'Label1019
+        'Label1024
         '
-        Me.Label1019.Location = New System.Drawing.Point(796, 171)
-        Me.Label1019.Name = "Label1019"
-        Me.Label1019.Size = New System.Drawing.Size(110, 20)
-        Me.Label1019.TabIndex = 60
-        Me.Label1019.Text = "UNIT"
+        Me.Label1024.Location = New System.Drawing.Point(638, 171)
+        Me.Label1024.Name = "Label1024"
+        Me.Label1024.Size = New System.Drawing.Size(110, 20)
+        Me.Label1024.TabIndex = 59
+        Me.Label1024.Text = "UNIT"
         '
         'TextBox47
         '
-        Me.TextBox47.Location = New System.Drawing.Point(910, 168)
+        Me.TextBox47.Location = New System.Drawing.Point(752, 168)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox47.TabIndex = 61
+        Me.TextBox47.TabIndex = 60
         '
-        'Label1018
+        'Label1023
         '
-        Me.Label1018.Location = New System.Drawing.Point(1028, 171)
-        Me.Label1018.Name = "Label1018"
-        Me.Label1018.Size = New System.Drawing.Size(110, 20)
-        Me.Label1018.TabIndex = 62
-        Me.Label1018.Text = "UNIT"
+        Me.Label1023.Location = New System.Drawing.Point(870, 171)
+        Me.Label1023.Name = "Label1023"
+        Me.Label1023.Size = New System.Drawing.Size(110, 20)
+        Me.Label1023.TabIndex = 61
+        Me.Label1023.Text = "UNIT"
         '
         'TextBox46
         '
-        Me.TextBox46.Location = New System.Drawing.Point(1142, 168)
+        Me.TextBox46.Location = New System.Drawing.Point(984, 168)
         Me.TextBox46.Name = "TextBox46"
         Me.TextBox46.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox46.TabIndex = 63
+        Me.TextBox46.TabIndex = 62
         '
-        'Label1017
+        'Label1022
         '
-        Me.Label1017.Location = New System.Drawing.Point(6, 197)
-        Me.Label1017.Name = "Label1017"
-        Me.Label1017.Size = New System.Drawing.Size(110, 20)
-        Me.Label1017.TabIndex = 64
-        Me.Label1017.Text = "UNIT"
+        Me.Label1022.Location = New System.Drawing.Point(322, 177)
+        Me.Label1022.Name = "Label1022"
+        Me.Label1022.Size = New System.Drawing.Size(110, 20)
+        Me.Label1022.TabIndex = 63
+        Me.Label1022.Text = "UNIT"
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(120, 194)
+        Me.TextBox45.Location = New System.Drawing.Point(436, 174)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox45.TabIndex = 65
+        Me.TextBox45.TabIndex = 64
         '
-        'Label1016
+        'Label1021
         '
-        Me.Label1016.Location = New System.Drawing.Point(238, 197)
-        Me.Label1016.Name = "Label1016"
-        Me.Label1016.Size = New System.Drawing.Size(110, 20)
-        Me.Label1016.TabIndex = 66
-        Me.Label1016.Text = "UNIT"
+        Me.Label1021.Location = New System.Drawing.Point(6, 197)
+        Me.Label1021.Name = "Label1021"
+        Me.Label1021.Size = New System.Drawing.Size(110, 20)
+        Me.Label1021.TabIndex = 65
+        Me.Label1021.Text = "UNIT"
         '
         'TextBox44
         '
-        Me.TextBox44.Location = New System.Drawing.Point(352, 194)
+        Me.TextBox44.Location = New System.Drawing.Point(120, 194)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox44.TabIndex = 67
+        Me.TextBox44.TabIndex = 66
         '
-        'Label1015
+        'Label1020
         '
-        Me.Label1015.Location = New System.Drawing.Point(470, 197)
-        Me.Label1015.Name = "Label1015"
-        Me.Label1015.Size = New System.Drawing.Size(110, 20)
-        Me.Label1015.TabIndex = 68
-        Me.Label1015.Text = "UNIT"
+        Me.Label1020.Location = New System.Drawing.Point(554, 197)
+        Me.Label1020.Name = "Label1020"
+        Me.Label1020.Size = New System.Drawing.Size(110, 20)
+        Me.Label1020.TabIndex = 67
+        Me.Label1020.Text = "UNIT"
         '
         'TextBox43
         '
-        Me.TextBox43.Location = New System.Drawing.Point(584, 194)
+        Me.TextBox43.Location = New System.Drawing.Point(668, 194)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox43.TabIndex = 69
+        Me.TextBox43.TabIndex = 68
         '
         'Label148
         '
-        Me.Label148.Location = New System.Drawing.Point(702, 194)
+        Me.Label148.Location = New System.Drawing.Point(1102, 168)
         Me.Label148.Name = "Label148"
         Me.Label148.Size = New System.Drawing.Size(150, 20)
-        Me.Label148.TabIndex = 70
+        Me.Label148.TabIndex = 69
         Me.Label148.Text = "---"
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(860, 194)
+        Me.Label92.Location = New System.Drawing.Point(786, 194)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(150, 20)
-        Me.Label92.TabIndex = 71
+        Me.Label92.TabIndex = 70
         Me.Label92.Text = "---"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(1018, 194)
+        Me.Label84.Location = New System.Drawing.Point(944, 194)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(150, 20)
-        Me.Label84.TabIndex = 72
+        Me.Label84.TabIndex = 71
         Me.Label84.Text = "---"
-        '
-        'Label101
-        '
-        Me.Label101.Location = New System.Drawing.Point(6, 220)
-        Me.Label101.Name = "Label101"
-        Me.Label101.Size = New System.Drawing.Size(150, 20)
-        Me.Label101.TabIndex = 73
-        Me.Label101.Text = "---"
         '
         'PictureBox23
         '
         Me.PictureBox23.Location = New System.Drawing.Point(1260, 168)
         Me.PictureBox23.Name = "PictureBox23"
         Me.PictureBox23.Size = New System.Drawing.Size(48, 48)
-        Me.PictureBox23.TabIndex = 74
+        Me.PictureBox23.TabIndex = 72
         '
-        'Label1014
+        'Label1019
         '
-        Me.Label1014.Location = New System.Drawing.Point(164, 223)
-        Me.Label1014.Name = "Label1014"
-        Me.Label1014.Size = New System.Drawing.Size(110, 20)
-        Me.Label1014.TabIndex = 75
-        Me.Label1014.Text = "(not used)"
+        Me.Label1019.Location = New System.Drawing.Point(238, 203)
+        Me.Label1019.Name = "Label1019"
+        Me.Label1019.Size = New System.Drawing.Size(110, 20)
+        Me.Label1019.TabIndex = 73
+        Me.Label1019.Text = "(not used)"
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(278, 220)
+        Me.TextBox42.Location = New System.Drawing.Point(352, 200)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox42.TabIndex = 76
+        Me.TextBox42.TabIndex = 74
         '
-        'Label1012
+        'Label1017
         '
-        Me.Label1012.Location = New System.Drawing.Point(396, 223)
-        Me.Label1012.Name = "Label1012"
-        Me.Label1012.Size = New System.Drawing.Size(110, 20)
-        Me.Label1012.TabIndex = 77
-        Me.Label1012.Text = "(not used)"
+        Me.Label1017.Location = New System.Drawing.Point(6, 223)
+        Me.Label1017.Name = "Label1017"
+        Me.Label1017.Size = New System.Drawing.Size(110, 20)
+        Me.Label1017.TabIndex = 75
+        Me.Label1017.Text = "(not used)"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(510, 220)
+        Me.TextBox40.Location = New System.Drawing.Point(120, 220)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox40.TabIndex = 78
+        Me.TextBox40.TabIndex = 76
         '
-        'Label1011
+        'Label1016
         '
-        Me.Label1011.Location = New System.Drawing.Point(628, 223)
-        Me.Label1011.Name = "Label1011"
-        Me.Label1011.Size = New System.Drawing.Size(110, 20)
-        Me.Label1011.TabIndex = 79
-        Me.Label1011.Text = "(not used)"
+        Me.Label1016.Location = New System.Drawing.Point(470, 223)
+        Me.Label1016.Name = "Label1016"
+        Me.Label1016.Size = New System.Drawing.Size(110, 20)
+        Me.Label1016.TabIndex = 77
+        Me.Label1016.Text = "(not used)"
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(742, 220)
+        Me.TextBox38.Location = New System.Drawing.Point(584, 220)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox38.TabIndex = 80
+        Me.TextBox38.TabIndex = 78
         '
-        'Label1009
+        'Label1014
         '
-        Me.Label1009.Location = New System.Drawing.Point(860, 223)
-        Me.Label1009.Name = "Label1009"
-        Me.Label1009.Size = New System.Drawing.Size(110, 20)
-        Me.Label1009.TabIndex = 81
-        Me.Label1009.Text = "(not used)"
+        Me.Label1014.Location = New System.Drawing.Point(702, 223)
+        Me.Label1014.Name = "Label1014"
+        Me.Label1014.Size = New System.Drawing.Size(110, 20)
+        Me.Label1014.TabIndex = 79
+        Me.Label1014.Text = "(not used)"
         '
         'TextBox36
         '
-        Me.TextBox36.Location = New System.Drawing.Point(974, 220)
+        Me.TextBox36.Location = New System.Drawing.Point(816, 220)
         Me.TextBox36.Name = "TextBox36"
         Me.TextBox36.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox36.TabIndex = 82
+        Me.TextBox36.TabIndex = 80
         '
-        'Label1006
+        'Label1011
         '
-        Me.Label1006.Location = New System.Drawing.Point(6, 249)
-        Me.Label1006.Name = "Label1006"
-        Me.Label1006.Size = New System.Drawing.Size(110, 20)
-        Me.Label1006.TabIndex = 83
-        Me.Label1006.Text = "(not used)"
+        Me.Label1011.Location = New System.Drawing.Point(934, 223)
+        Me.Label1011.Name = "Label1011"
+        Me.Label1011.Size = New System.Drawing.Size(110, 20)
+        Me.Label1011.TabIndex = 81
+        Me.Label1011.Text = "(not used)"
         '
         'TextBox31
         '
-        Me.TextBox31.Location = New System.Drawing.Point(120, 246)
+        Me.TextBox31.Location = New System.Drawing.Point(1048, 220)
         Me.TextBox31.Name = "TextBox31"
         Me.TextBox31.Size = New System.Drawing.Size(110, 20)
-        Me.TextBox31.TabIndex = 84
+        Me.TextBox31.TabIndex = 82
         '
         'TabPage1
         '
+        Me.TabPage1.Controls.Add(Me.Label100)
+        Me.TabPage1.Controls.Add(Me.Label101)
         Me.TabPage1.Controls.Add(Me.txtOUTLcap)
         Me.TabPage1.Controls.Add(Me.Label259)
         Me.TabPage1.Controls.Add(Me.txtINLcap)
         Me.TabPage1.Controls.Add(Me.Label260)
         Me.TabPage1.Controls.Add(Me.txtCTRcap)
-        Me.TabPage1.Controls.Add(Me.Label1116)
-        Me.TabPage1.Controls.Add(Me.txtINRcap)
-        Me.TabPage1.Controls.Add(Me.Label1133)
-        Me.TabPage1.Controls.Add(Me.txtOUTRcap)
-        Me.TabPage1.Controls.Add(Me.Label1141)
-        Me.TabPage1.Controls.Add(Me.txtOUTL)
-        Me.TabPage1.Controls.Add(Me.Label1136)
-        Me.TabPage1.Controls.Add(Me.txtINL)
-        Me.TabPage1.Controls.Add(Me.Label1128)
-        Me.TabPage1.Controls.Add(Me.txtCTR)
-        Me.TabPage1.Controls.Add(Me.Label1114)
-        Me.TabPage1.Controls.Add(Me.txtINR)
-        Me.TabPage1.Controls.Add(Me.Label1131)
-        Me.TabPage1.Controls.Add(Me.txtOUTR)
-        Me.TabPage1.Controls.Add(Me.Label1139)
-        Me.TabPage1.Controls.Add(Me.txtOUTLinput)
-        Me.TabPage1.Controls.Add(Me.Label1138)
-        Me.TabPage1.Controls.Add(Me.txtINLinput)
-        Me.TabPage1.Controls.Add(Me.Label1130)
-        Me.TabPage1.Controls.Add(Me.txtCTRinput)
         Me.TabPage1.Controls.Add(Me.Label1117)
-        Me.TabPage1.Controls.Add(Me.txtINRinput)
+        Me.TabPage1.Controls.Add(Me.txtINRcap)
         Me.TabPage1.Controls.Add(Me.Label1134)
-        Me.TabPage1.Controls.Add(Me.txtOUTRinput)
+        Me.TabPage1.Controls.Add(Me.txtOUTRcap)
         Me.TabPage1.Controls.Add(Me.Label1142)
-        Me.TabPage1.Controls.Add(Me.txtINLK)
+        Me.TabPage1.Controls.Add(Me.txtOUTL)
+        Me.TabPage1.Controls.Add(Me.Label1137)
+        Me.TabPage1.Controls.Add(Me.txtINL)
         Me.TabPage1.Controls.Add(Me.Label1129)
-        Me.TabPage1.Controls.Add(Me.txtCTRK)
+        Me.TabPage1.Controls.Add(Me.txtCTR)
         Me.TabPage1.Controls.Add(Me.Label1115)
-        Me.TabPage1.Controls.Add(Me.txtINRK)
+        Me.TabPage1.Controls.Add(Me.txtINR)
         Me.TabPage1.Controls.Add(Me.Label1132)
-        Me.TabPage1.Controls.Add(Me.txtOUTRK)
+        Me.TabPage1.Controls.Add(Me.txtOUTR)
         Me.TabPage1.Controls.Add(Me.Label1140)
+        Me.TabPage1.Controls.Add(Me.txtOUTLinput)
+        Me.TabPage1.Controls.Add(Me.Label1139)
+        Me.TabPage1.Controls.Add(Me.txtINLinput)
+        Me.TabPage1.Controls.Add(Me.Label1131)
+        Me.TabPage1.Controls.Add(Me.txtCTRinput)
+        Me.TabPage1.Controls.Add(Me.Label1118)
+        Me.TabPage1.Controls.Add(Me.txtINRinput)
+        Me.TabPage1.Controls.Add(Me.Label1135)
+        Me.TabPage1.Controls.Add(Me.txtOUTRinput)
+        Me.TabPage1.Controls.Add(Me.Label1143)
+        Me.TabPage1.Controls.Add(Me.txtOUTLK)
+        Me.TabPage1.Controls.Add(Me.Label1138)
+        Me.TabPage1.Controls.Add(Me.txtINLK)
+        Me.TabPage1.Controls.Add(Me.Label1130)
+        Me.TabPage1.Controls.Add(Me.txtCTRK)
+        Me.TabPage1.Controls.Add(Me.Label1116)
+        Me.TabPage1.Controls.Add(Me.txtINRK)
+        Me.TabPage1.Controls.Add(Me.Label1133)
+        Me.TabPage1.Controls.Add(Me.txtOUTRK)
+        Me.TabPage1.Controls.Add(Me.Label1141)
         Me.TabPage1.Controls.Add(Me.txtTOTALinput)
         Me.TabPage1.Controls.Add(Me.Label1148)
         Me.TabPage1.Controls.Add(Me.Button40)
@@ -10369,11 +9254,6 @@ Partial Class Main
         Me.TabPage1.Controls.Add(Me.Button197)
         Me.TabPage1.Controls.Add(Me.Button198)
         Me.TabPage1.Controls.Add(Me.Button199)
-        Me.TabPage1.Controls.Add(Me.Label100)
-        Me.TabPage1.Controls.Add(Me.Label187)
-        Me.TabPage1.Controls.Add(Me.Label191)
-        Me.TabPage1.Controls.Add(Me.Label194)
-        Me.TabPage1.Controls.Add(Me.Label305)
         Me.TabPage1.Controls.Add(Me.Label153)
         Me.TabPage1.Controls.Add(Me.Label154)
         Me.TabPage1.Controls.Add(Me.Label150)
@@ -10381,34 +9261,33 @@ Partial Class Main
         Me.TabPage1.Controls.Add(Me.Label152)
         Me.TabPage1.Controls.Add(Me.Label185)
         Me.TabPage1.Controls.Add(Me.TextBox47)
-        Me.TabPage1.Controls.Add(Me.Label1019)
+        Me.TabPage1.Controls.Add(Me.Label1024)
         Me.TabPage1.Controls.Add(Me.TextBox46)
-        Me.TabPage1.Controls.Add(Me.Label1018)
+        Me.TabPage1.Controls.Add(Me.Label1023)
         Me.TabPage1.Controls.Add(Me.TextBox45)
-        Me.TabPage1.Controls.Add(Me.Label1017)
+        Me.TabPage1.Controls.Add(Me.Label1022)
         Me.TabPage1.Controls.Add(Me.TextBox44)
-        Me.TabPage1.Controls.Add(Me.Label1016)
+        Me.TabPage1.Controls.Add(Me.Label1021)
         Me.TabPage1.Controls.Add(Me.TextBox43)
-        Me.TabPage1.Controls.Add(Me.Label1015)
+        Me.TabPage1.Controls.Add(Me.Label1020)
         Me.TabPage1.Controls.Add(Me.Label148)
         Me.TabPage1.Controls.Add(Me.Label92)
         Me.TabPage1.Controls.Add(Me.Label84)
-        Me.TabPage1.Controls.Add(Me.Label101)
         Me.TabPage1.Controls.Add(Me.PictureBox23)
         Me.TabPage1.Controls.Add(Me.TextBox42)
-        Me.TabPage1.Controls.Add(Me.Label1014)
+        Me.TabPage1.Controls.Add(Me.Label1019)
         Me.TabPage1.Controls.Add(Me.TextBox40)
-        Me.TabPage1.Controls.Add(Me.Label1012)
+        Me.TabPage1.Controls.Add(Me.Label1017)
         Me.TabPage1.Controls.Add(Me.TextBox38)
-        Me.TabPage1.Controls.Add(Me.Label1011)
+        Me.TabPage1.Controls.Add(Me.Label1016)
         Me.TabPage1.Controls.Add(Me.TextBox36)
-        Me.TabPage1.Controls.Add(Me.Label1009)
+        Me.TabPage1.Controls.Add(Me.Label1014)
         Me.TabPage1.Controls.Add(Me.TextBox31)
-        Me.TabPage1.Controls.Add(Me.Label1006)
+        Me.TabPage1.Controls.Add(Me.Label1011)
         Me.TabPage1.AutoScroll = True
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(1324, 445)
+        Me.TabPage1.Size = New System.Drawing.Size(1324, 584)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "TANKS"
         '
@@ -10689,13 +9568,13 @@ Partial Class Main
         Me.GroupBox10.TabIndex = 0
         Me.GroupBox10.Text = "A32X FUEL"
         '
-        'Label1076
+        'Label1070
         '
-        Me.Label1076.Location = New System.Drawing.Point(8, 23)
-        Me.Label1076.Name = "Label1076"
-        Me.Label1076.Size = New System.Drawing.Size(110, 20)
-        Me.Label1076.TabIndex = 0
-        Me.Label1076.Text = "CRUISE MACH"
+        Me.Label1070.Location = New System.Drawing.Point(8, 23)
+        Me.Label1070.Name = "Label1070"
+        Me.Label1070.Size = New System.Drawing.Size(110, 20)
+        Me.Label1070.TabIndex = 0
+        Me.Label1070.Text = "CRUISE MACH"
         '
         'cbxFUELMACH
         '
@@ -10705,13 +9584,13 @@ Partial Class Main
         Me.cbxFUELMACH.Size = New System.Drawing.Size(140, 21)
         Me.cbxFUELMACH.TabIndex = 1
         '
-        'Label1119
+        'Label1120
         '
-        Me.Label1119.Location = New System.Drawing.Point(270, 23)
-        Me.Label1119.Name = "Label1119"
-        Me.Label1119.Size = New System.Drawing.Size(110, 20)
-        Me.Label1119.TabIndex = 2
-        Me.Label1119.Text = "TRIP FUEL"
+        Me.Label1120.Location = New System.Drawing.Point(270, 23)
+        Me.Label1120.Name = "Label1120"
+        Me.Label1120.Size = New System.Drawing.Size(110, 20)
+        Me.Label1120.TabIndex = 2
+        Me.Label1120.Text = "TRIP FUEL"
         '
         'txtFUEL1a
         '
@@ -10720,13 +9599,13 @@ Partial Class Main
         Me.txtFUEL1a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL1a.TabIndex = 3
         '
-        'Label1120
+        'Label1121
         '
-        Me.Label1120.Location = New System.Drawing.Point(8, 50)
-        Me.Label1120.Name = "Label1120"
-        Me.Label1120.Size = New System.Drawing.Size(110, 20)
-        Me.Label1120.TabIndex = 4
-        Me.Label1120.Text = "FL CORRECTION"
+        Me.Label1121.Location = New System.Drawing.Point(8, 50)
+        Me.Label1121.Name = "Label1121"
+        Me.Label1121.Size = New System.Drawing.Size(110, 20)
+        Me.Label1121.TabIndex = 4
+        Me.Label1121.Text = "FL CORRECTION"
         '
         'txtFUEL2a
         '
@@ -10735,13 +9614,13 @@ Partial Class Main
         Me.txtFUEL2a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL2a.TabIndex = 5
         '
-        'Label1121
+        'Label1122
         '
-        Me.Label1121.Location = New System.Drawing.Point(240, 50)
-        Me.Label1121.Name = "Label1121"
-        Me.Label1121.Size = New System.Drawing.Size(110, 20)
-        Me.Label1121.TabIndex = 6
-        Me.Label1121.Text = "ZFW CORRECTION"
+        Me.Label1122.Location = New System.Drawing.Point(240, 50)
+        Me.Label1122.Name = "Label1122"
+        Me.Label1122.Size = New System.Drawing.Size(110, 20)
+        Me.Label1122.TabIndex = 6
+        Me.Label1122.Text = "ZFW CORRECTION"
         '
         'txtFUEL3a
         '
@@ -10750,13 +9629,13 @@ Partial Class Main
         Me.txtFUEL3a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL3a.TabIndex = 7
         '
-        'Label1122
+        'Label1123
         '
-        Me.Label1122.Location = New System.Drawing.Point(8, 76)
-        Me.Label1122.Name = "Label1122"
-        Me.Label1122.Size = New System.Drawing.Size(110, 20)
-        Me.Label1122.TabIndex = 8
-        Me.Label1122.Text = "TAXI FUEL"
+        Me.Label1123.Location = New System.Drawing.Point(8, 76)
+        Me.Label1123.Name = "Label1123"
+        Me.Label1123.Size = New System.Drawing.Size(110, 20)
+        Me.Label1123.TabIndex = 8
+        Me.Label1123.Text = "TAXI FUEL"
         '
         'txtFUEL4a
         '
@@ -10765,13 +9644,13 @@ Partial Class Main
         Me.txtFUEL4a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL4a.TabIndex = 9
         '
-        'Label1123
+        'Label1124
         '
-        Me.Label1123.Location = New System.Drawing.Point(240, 76)
-        Me.Label1123.Name = "Label1123"
-        Me.Label1123.Size = New System.Drawing.Size(110, 20)
-        Me.Label1123.TabIndex = 10
-        Me.Label1123.Text = "HOLD FUEL"
+        Me.Label1124.Location = New System.Drawing.Point(240, 76)
+        Me.Label1124.Name = "Label1124"
+        Me.Label1124.Size = New System.Drawing.Size(110, 20)
+        Me.Label1124.TabIndex = 10
+        Me.Label1124.Text = "HOLD FUEL"
         '
         'txtFUEL5a
         '
@@ -10780,13 +9659,13 @@ Partial Class Main
         Me.txtFUEL5a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL5a.TabIndex = 11
         '
-        'Label1124
+        'Label1125
         '
-        Me.Label1124.Location = New System.Drawing.Point(8, 102)
-        Me.Label1124.Name = "Label1124"
-        Me.Label1124.Size = New System.Drawing.Size(110, 20)
-        Me.Label1124.TabIndex = 12
-        Me.Label1124.Text = "ALTN FUEL"
+        Me.Label1125.Location = New System.Drawing.Point(8, 102)
+        Me.Label1125.Name = "Label1125"
+        Me.Label1125.Size = New System.Drawing.Size(110, 20)
+        Me.Label1125.TabIndex = 12
+        Me.Label1125.Text = "ALTN FUEL"
         '
         'txtFUEL6a
         '
@@ -10795,13 +9674,13 @@ Partial Class Main
         Me.txtFUEL6a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL6a.TabIndex = 13
         '
-        'Label1125
+        'Label1126
         '
-        Me.Label1125.Location = New System.Drawing.Point(240, 102)
-        Me.Label1125.Name = "Label1125"
-        Me.Label1125.Size = New System.Drawing.Size(118, 20)
-        Me.Label1125.TabIndex = 14
-        Me.Label1125.Text = "CONTINGENCY FUEL"
+        Me.Label1126.Location = New System.Drawing.Point(240, 102)
+        Me.Label1126.Name = "Label1126"
+        Me.Label1126.Size = New System.Drawing.Size(118, 20)
+        Me.Label1126.TabIndex = 14
+        Me.Label1126.Text = "CONTINGENCY FUEL"
         '
         'txtFUEL7a
         '
@@ -10810,13 +9689,13 @@ Partial Class Main
         Me.txtFUEL7a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL7a.TabIndex = 15
         '
-        'Label1126
+        'Label1127
         '
-        Me.Label1126.Location = New System.Drawing.Point(8, 128)
-        Me.Label1126.Name = "Label1126"
-        Me.Label1126.Size = New System.Drawing.Size(110, 20)
-        Me.Label1126.TabIndex = 16
-        Me.Label1126.Text = "EXTRA FUEL"
+        Me.Label1127.Location = New System.Drawing.Point(8, 128)
+        Me.Label1127.Name = "Label1127"
+        Me.Label1127.Size = New System.Drawing.Size(110, 20)
+        Me.Label1127.TabIndex = 16
+        Me.Label1127.Text = "EXTRA FUEL"
         '
         'txtFUEL8a
         '
@@ -10825,13 +9704,13 @@ Partial Class Main
         Me.txtFUEL8a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL8a.TabIndex = 17
         '
-        'Label1127
+        'Label1128
         '
-        Me.Label1127.Location = New System.Drawing.Point(240, 128)
-        Me.Label1127.Name = "Label1127"
-        Me.Label1127.Size = New System.Drawing.Size(111, 20)
-        Me.Label1127.TabIndex = 18
-        Me.Label1127.Text = "WIND CORRECTION"
+        Me.Label1128.Location = New System.Drawing.Point(240, 128)
+        Me.Label1128.Name = "Label1128"
+        Me.Label1128.Size = New System.Drawing.Size(111, 20)
+        Me.Label1128.TabIndex = 18
+        Me.Label1128.Text = "WIND CORRECTION"
         '
         'txtFUEL9a
         '
@@ -10840,13 +9719,13 @@ Partial Class Main
         Me.txtFUEL9a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL9a.TabIndex = 19
         '
-        'Label1118
+        'Label1119
         '
-        Me.Label1118.Location = New System.Drawing.Point(8, 154)
-        Me.Label1118.Name = "Label1118"
-        Me.Label1118.Size = New System.Drawing.Size(110, 20)
-        Me.Label1118.TabIndex = 20
-        Me.Label1118.Text = "ISA CORRECTION"
+        Me.Label1119.Location = New System.Drawing.Point(8, 154)
+        Me.Label1119.Name = "Label1119"
+        Me.Label1119.Size = New System.Drawing.Size(110, 20)
+        Me.Label1119.TabIndex = 20
+        Me.Label1119.Text = "ISA CORRECTION"
         '
         'txtFUEL10a
         '
@@ -10855,13 +9734,13 @@ Partial Class Main
         Me.txtFUEL10a.Size = New System.Drawing.Size(110, 20)
         Me.txtFUEL10a.TabIndex = 21
         '
-        'Label1144
+        'Label1145
         '
-        Me.Label1144.Location = New System.Drawing.Point(240, 154)
-        Me.Label1144.Name = "Label1144"
-        Me.Label1144.Size = New System.Drawing.Size(110, 20)
-        Me.Label1144.TabIndex = 22
-        Me.Label1144.Text = "SAT (C)"
+        Me.Label1145.Location = New System.Drawing.Point(240, 154)
+        Me.Label1145.Name = "Label1145"
+        Me.Label1145.Size = New System.Drawing.Size(110, 20)
+        Me.Label1145.TabIndex = 22
+        Me.Label1145.Text = "SAT (C)"
         '
         'txtSAT
         '
@@ -10881,29 +9760,29 @@ Partial Class Main
         'GroupBox19
         '
         Me.GroupBox19.Controls.Add(Me.cbxFUELMACH)
-        Me.GroupBox19.Controls.Add(Me.Label1076)
+        Me.GroupBox19.Controls.Add(Me.Label1070)
         Me.GroupBox19.Controls.Add(Me.txtFUEL1a)
-        Me.GroupBox19.Controls.Add(Me.Label1119)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL2a)
         Me.GroupBox19.Controls.Add(Me.Label1120)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL3a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL2a)
         Me.GroupBox19.Controls.Add(Me.Label1121)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL4a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL3a)
         Me.GroupBox19.Controls.Add(Me.Label1122)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL5a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL4a)
         Me.GroupBox19.Controls.Add(Me.Label1123)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL6a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL5a)
         Me.GroupBox19.Controls.Add(Me.Label1124)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL7a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL6a)
         Me.GroupBox19.Controls.Add(Me.Label1125)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL8a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL7a)
         Me.GroupBox19.Controls.Add(Me.Label1126)
-        Me.GroupBox19.Controls.Add(Me.txtFUEL9a)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL8a)
         Me.GroupBox19.Controls.Add(Me.Label1127)
+        Me.GroupBox19.Controls.Add(Me.txtFUEL9a)
+        Me.GroupBox19.Controls.Add(Me.Label1128)
         Me.GroupBox19.Controls.Add(Me.txtFUEL10a)
-        Me.GroupBox19.Controls.Add(Me.Label1118)
+        Me.GroupBox19.Controls.Add(Me.Label1119)
         Me.GroupBox19.Controls.Add(Me.txtSAT)
-        Me.GroupBox19.Controls.Add(Me.Label1144)
+        Me.GroupBox19.Controls.Add(Me.Label1145)
         Me.GroupBox19.Controls.Add(Me.Button41)
         Me.GroupBox19.Enabled = False
         Me.GroupBox19.Location = New System.Drawing.Point(770, 6)
@@ -10919,7 +9798,7 @@ Partial Class Main
         Me.TabPage2.AutoScroll = True
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(1324, 445)
+        Me.TabPage2.Size = New System.Drawing.Size(1324, 584)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "A32X PLANNER"
         '
@@ -11195,13 +10074,13 @@ Partial Class Main
         Me.TextBox76.Size = New System.Drawing.Size(110, 20)
         Me.TextBox76.TabIndex = 35
         '
-        'Label1030
+        'Label1035
         '
-        Me.Label1030.Location = New System.Drawing.Point(6, 88)
-        Me.Label1030.Name = "Label1030"
-        Me.Label1030.Size = New System.Drawing.Size(110, 20)
-        Me.Label1030.TabIndex = 36
-        Me.Label1030.Text = "MLW (lb)"
+        Me.Label1035.Location = New System.Drawing.Point(6, 88)
+        Me.Label1035.Name = "Label1035"
+        Me.Label1035.Size = New System.Drawing.Size(110, 20)
+        Me.Label1035.TabIndex = 36
+        Me.Label1035.Text = "MLW (lb)"
         '
         'TextBox77
         '
@@ -11226,55 +10105,79 @@ Partial Class Main
         Me.Label262.TabIndex = 39
         Me.Label262.Text = "---"
         '
+        'Label191
+        '
+        Me.Label191.Location = New System.Drawing.Point(554, 110)
+        Me.Label191.Name = "Label191"
+        Me.Label191.Size = New System.Drawing.Size(150, 20)
+        Me.Label191.TabIndex = 40
+        Me.Label191.Text = "Planned Taxi W"
+        '
         'lblTaxiW
         '
-        Me.lblTaxiW.Location = New System.Drawing.Point(554, 110)
+        Me.lblTaxiW.Location = New System.Drawing.Point(712, 110)
         Me.lblTaxiW.Name = "lblTaxiW"
         Me.lblTaxiW.Size = New System.Drawing.Size(150, 20)
-        Me.lblTaxiW.TabIndex = 40
+        Me.lblTaxiW.TabIndex = 41
         Me.lblTaxiW.Text = "---"
         '
         'TAXIW
         '
         Me.TAXIW.Visible = False
-        Me.TAXIW.Location = New System.Drawing.Point(712, 110)
+        Me.TAXIW.Location = New System.Drawing.Point(870, 110)
         Me.TAXIW.Name = "TAXIW"
         Me.TAXIW.Size = New System.Drawing.Size(150, 20)
-        Me.TAXIW.TabIndex = 41
+        Me.TAXIW.TabIndex = 42
         Me.TAXIW.Text = "---"
+        '
+        'Label187
+        '
+        Me.Label187.Location = New System.Drawing.Point(1028, 110)
+        Me.Label187.Name = "Label187"
+        Me.Label187.Size = New System.Drawing.Size(150, 20)
+        Me.Label187.TabIndex = 43
+        Me.Label187.Text = "Planned TOW"
         '
         'lblTOW
         '
-        Me.lblTOW.Location = New System.Drawing.Point(870, 110)
+        Me.lblTOW.Location = New System.Drawing.Point(6, 111)
         Me.lblTOW.Name = "lblTOW"
         Me.lblTOW.Size = New System.Drawing.Size(150, 20)
-        Me.lblTOW.TabIndex = 42
+        Me.lblTOW.TabIndex = 44
         Me.lblTOW.Text = "---"
         '
         'TOW
         '
         Me.TOW.Visible = False
-        Me.TOW.Location = New System.Drawing.Point(1028, 110)
+        Me.TOW.Location = New System.Drawing.Point(164, 117)
         Me.TOW.Name = "TOW"
         Me.TOW.Size = New System.Drawing.Size(150, 20)
-        Me.TOW.TabIndex = 43
+        Me.TOW.TabIndex = 45
         Me.TOW.Text = "---"
+        '
+        'Label194
+        '
+        Me.Label194.Location = New System.Drawing.Point(322, 136)
+        Me.Label194.Name = "Label194"
+        Me.Label194.Size = New System.Drawing.Size(150, 20)
+        Me.Label194.TabIndex = 46
+        Me.Label194.Text = "Planned LW"
         '
         'lblLW
         '
-        Me.lblLW.Location = New System.Drawing.Point(6, 111)
+        Me.lblLW.Location = New System.Drawing.Point(480, 136)
         Me.lblLW.Name = "lblLW"
         Me.lblLW.Size = New System.Drawing.Size(150, 20)
-        Me.lblLW.TabIndex = 44
+        Me.lblLW.TabIndex = 47
         Me.lblLW.Text = "---"
         '
         'LW
         '
         Me.LW.Visible = False
-        Me.LW.Location = New System.Drawing.Point(164, 117)
+        Me.LW.Location = New System.Drawing.Point(638, 136)
         Me.LW.Name = "LW"
         Me.LW.Size = New System.Drawing.Size(150, 20)
-        Me.LW.TabIndex = 45
+        Me.LW.TabIndex = 48
         Me.LW.Text = "---"
         '
         'Label70
@@ -11314,10 +10217,10 @@ Partial Class Main
         Me.GroupBox8.Controls.Add(Me.Label70)
         Me.GroupBox8.Controls.Add(Me.txtCG)
         Me.GroupBox8.Controls.Add(Me.Label95)
-        Me.GroupBox8.Location = New System.Drawing.Point(322, 136)
+        Me.GroupBox8.Location = New System.Drawing.Point(796, 136)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(280, 74)
-        Me.GroupBox8.TabIndex = 46
+        Me.GroupBox8.TabIndex = 49
         Me.GroupBox8.Text = "ZFW / CG"
         '
         'rd600
@@ -11368,13 +10271,13 @@ Partial Class Main
         Me.ComboBox3.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox3.TabIndex = 5
         '
-        'Label1104
+        'Label1110
         '
-        Me.Label1104.Location = New System.Drawing.Point(270, 49)
-        Me.Label1104.Name = "Label1104"
-        Me.Label1104.Size = New System.Drawing.Size(110, 20)
-        Me.Label1104.TabIndex = 6
-        Me.Label1104.Text = "TRIP FUEL"
+        Me.Label1110.Location = New System.Drawing.Point(270, 49)
+        Me.Label1110.Name = "Label1110"
+        Me.Label1110.Size = New System.Drawing.Size(110, 20)
+        Me.Label1110.TabIndex = 6
+        Me.Label1110.Text = "TRIP FUEL"
         '
         'txtBASEFuel
         '
@@ -11383,13 +10286,13 @@ Partial Class Main
         Me.txtBASEFuel.Size = New System.Drawing.Size(110, 20)
         Me.txtBASEFuel.TabIndex = 7
         '
-        'Label1007
+        'Label1012
         '
-        Me.Label1007.Location = New System.Drawing.Point(502, 49)
-        Me.Label1007.Name = "Label1007"
-        Me.Label1007.Size = New System.Drawing.Size(110, 20)
-        Me.Label1007.TabIndex = 8
-        Me.Label1007.Text = "WIND FACTOR"
+        Me.Label1012.Location = New System.Drawing.Point(502, 49)
+        Me.Label1012.Name = "Label1012"
+        Me.Label1012.Size = New System.Drawing.Size(110, 20)
+        Me.Label1012.TabIndex = 8
+        Me.Label1012.Text = "WIND FACTOR"
         '
         'TextBox32
         '
@@ -11398,13 +10301,13 @@ Partial Class Main
         Me.TextBox32.Size = New System.Drawing.Size(110, 20)
         Me.TextBox32.TabIndex = 9
         '
-        'Label1008
+        'Label1013
         '
-        Me.Label1008.Location = New System.Drawing.Point(8, 76)
-        Me.Label1008.Name = "Label1008"
-        Me.Label1008.Size = New System.Drawing.Size(110, 20)
-        Me.Label1008.TabIndex = 10
-        Me.Label1008.Text = "WIND DIST (NM)"
+        Me.Label1013.Location = New System.Drawing.Point(8, 76)
+        Me.Label1013.Name = "Label1013"
+        Me.Label1013.Size = New System.Drawing.Size(110, 20)
+        Me.Label1013.TabIndex = 10
+        Me.Label1013.Text = "WIND DIST (NM)"
         '
         'TextBox34
         '
@@ -11413,13 +10316,13 @@ Partial Class Main
         Me.TextBox34.Size = New System.Drawing.Size(110, 20)
         Me.TextBox34.TabIndex = 11
         '
-        'Label1010
+        'Label1015
         '
-        Me.Label1010.Location = New System.Drawing.Point(240, 76)
-        Me.Label1010.Name = "Label1010"
-        Me.Label1010.Size = New System.Drawing.Size(110, 20)
-        Me.Label1010.TabIndex = 12
-        Me.Label1010.Text = "TAXI FUEL"
+        Me.Label1015.Location = New System.Drawing.Point(240, 76)
+        Me.Label1015.Name = "Label1015"
+        Me.Label1015.Size = New System.Drawing.Size(110, 20)
+        Me.Label1015.TabIndex = 12
+        Me.Label1015.Text = "TAXI FUEL"
         '
         'TextBox37
         '
@@ -11428,13 +10331,13 @@ Partial Class Main
         Me.TextBox37.Size = New System.Drawing.Size(110, 20)
         Me.TextBox37.TabIndex = 13
         '
-        'Label1013
+        'Label1018
         '
-        Me.Label1013.Location = New System.Drawing.Point(472, 76)
-        Me.Label1013.Name = "Label1013"
-        Me.Label1013.Size = New System.Drawing.Size(110, 20)
-        Me.Label1013.TabIndex = 14
-        Me.Label1013.Text = "HOLD FUEL"
+        Me.Label1018.Location = New System.Drawing.Point(472, 76)
+        Me.Label1018.Name = "Label1018"
+        Me.Label1018.Size = New System.Drawing.Size(110, 20)
+        Me.Label1018.TabIndex = 14
+        Me.Label1018.Text = "HOLD FUEL"
         '
         'TextBox41
         '
@@ -11443,13 +10346,13 @@ Partial Class Main
         Me.TextBox41.Size = New System.Drawing.Size(110, 20)
         Me.TextBox41.TabIndex = 15
         '
-        'Label1020
+        'Label1025
         '
-        Me.Label1020.Location = New System.Drawing.Point(8, 102)
-        Me.Label1020.Name = "Label1020"
-        Me.Label1020.Size = New System.Drawing.Size(110, 20)
-        Me.Label1020.TabIndex = 16
-        Me.Label1020.Text = "ALTN FUEL"
+        Me.Label1025.Location = New System.Drawing.Point(8, 102)
+        Me.Label1025.Name = "Label1025"
+        Me.Label1025.Size = New System.Drawing.Size(110, 20)
+        Me.Label1025.TabIndex = 16
+        Me.Label1025.Text = "ALTN FUEL"
         '
         'TextBox48
         '
@@ -11458,13 +10361,13 @@ Partial Class Main
         Me.TextBox48.Size = New System.Drawing.Size(110, 20)
         Me.TextBox48.TabIndex = 17
         '
-        'Label1023
+        'Label1028
         '
-        Me.Label1023.Location = New System.Drawing.Point(240, 102)
-        Me.Label1023.Name = "Label1023"
-        Me.Label1023.Size = New System.Drawing.Size(110, 20)
-        Me.Label1023.TabIndex = 18
-        Me.Label1023.Text = "WIND (kt)"
+        Me.Label1028.Location = New System.Drawing.Point(240, 102)
+        Me.Label1028.Name = "Label1028"
+        Me.Label1028.Size = New System.Drawing.Size(110, 20)
+        Me.Label1028.TabIndex = 18
+        Me.Label1028.Text = "WIND (kt)"
         '
         'TextBox53
         '
@@ -11473,13 +10376,13 @@ Partial Class Main
         Me.TextBox53.Size = New System.Drawing.Size(110, 20)
         Me.TextBox53.TabIndex = 19
         '
-        'Label1024
+        'Label1029
         '
-        Me.Label1024.Location = New System.Drawing.Point(472, 102)
-        Me.Label1024.Name = "Label1024"
-        Me.Label1024.Size = New System.Drawing.Size(110, 20)
-        Me.Label1024.TabIndex = 20
-        Me.Label1024.Text = "EXTRA FUEL"
+        Me.Label1029.Location = New System.Drawing.Point(472, 102)
+        Me.Label1029.Name = "Label1029"
+        Me.Label1029.Size = New System.Drawing.Size(110, 20)
+        Me.Label1029.TabIndex = 20
+        Me.Label1029.Text = "EXTRA FUEL"
         '
         'TextBox54
         '
@@ -11488,13 +10391,13 @@ Partial Class Main
         Me.TextBox54.Size = New System.Drawing.Size(110, 20)
         Me.TextBox54.TabIndex = 21
         '
-        'Label1025
+        'Label1030
         '
-        Me.Label1025.Location = New System.Drawing.Point(8, 128)
-        Me.Label1025.Name = "Label1025"
-        Me.Label1025.Size = New System.Drawing.Size(110, 20)
-        Me.Label1025.TabIndex = 22
-        Me.Label1025.Text = "HOLD (min)"
+        Me.Label1030.Location = New System.Drawing.Point(8, 128)
+        Me.Label1030.Name = "Label1030"
+        Me.Label1030.Size = New System.Drawing.Size(110, 20)
+        Me.Label1030.TabIndex = 22
+        Me.Label1030.Text = "HOLD (min)"
         '
         'TextBox56
         '
@@ -11503,13 +10406,13 @@ Partial Class Main
         Me.TextBox56.Size = New System.Drawing.Size(110, 20)
         Me.TextBox56.TabIndex = 23
         '
-        'Label1026
+        'Label1031
         '
-        Me.Label1026.Location = New System.Drawing.Point(240, 128)
-        Me.Label1026.Name = "Label1026"
-        Me.Label1026.Size = New System.Drawing.Size(110, 20)
-        Me.Label1026.TabIndex = 24
-        Me.Label1026.Text = "ALTN DIST (NM)"
+        Me.Label1031.Location = New System.Drawing.Point(240, 128)
+        Me.Label1031.Name = "Label1031"
+        Me.Label1031.Size = New System.Drawing.Size(110, 20)
+        Me.Label1031.TabIndex = 24
+        Me.Label1031.Text = "ALTN DIST (NM)"
         '
         'TextBox57
         '
@@ -11518,13 +10421,13 @@ Partial Class Main
         Me.TextBox57.Size = New System.Drawing.Size(110, 20)
         Me.TextBox57.TabIndex = 25
         '
-        'Label1027
+        'Label1032
         '
-        Me.Label1027.Location = New System.Drawing.Point(472, 128)
-        Me.Label1027.Name = "Label1027"
-        Me.Label1027.Size = New System.Drawing.Size(110, 20)
-        Me.Label1027.TabIndex = 26
-        Me.Label1027.Text = "TAXI (min)"
+        Me.Label1032.Location = New System.Drawing.Point(472, 128)
+        Me.Label1032.Name = "Label1032"
+        Me.Label1032.Size = New System.Drawing.Size(110, 20)
+        Me.Label1032.TabIndex = 26
+        Me.Label1032.Text = "TAXI (min)"
         '
         'TextBox59
         '
@@ -11533,13 +10436,13 @@ Partial Class Main
         Me.TextBox59.Size = New System.Drawing.Size(110, 20)
         Me.TextBox59.TabIndex = 27
         '
-        'Label1028
+        'Label1033
         '
-        Me.Label1028.Location = New System.Drawing.Point(8, 154)
-        Me.Label1028.Name = "Label1028"
-        Me.Label1028.Size = New System.Drawing.Size(110, 20)
-        Me.Label1028.TabIndex = 28
-        Me.Label1028.Text = "FLIGHT LEVEL"
+        Me.Label1033.Location = New System.Drawing.Point(8, 154)
+        Me.Label1033.Name = "Label1033"
+        Me.Label1033.Size = New System.Drawing.Size(110, 20)
+        Me.Label1033.TabIndex = 28
+        Me.Label1033.Text = "FLIGHT LEVEL"
         '
         'TextBox61
         '
@@ -11548,13 +10451,13 @@ Partial Class Main
         Me.TextBox61.Size = New System.Drawing.Size(110, 20)
         Me.TextBox61.TabIndex = 29
         '
-        'Label1029
+        'Label1034
         '
-        Me.Label1029.Location = New System.Drawing.Point(240, 154)
-        Me.Label1029.Name = "Label1029"
-        Me.Label1029.Size = New System.Drawing.Size(110, 20)
-        Me.Label1029.TabIndex = 30
-        Me.Label1029.Text = "TRIP DIST (NM)"
+        Me.Label1034.Location = New System.Drawing.Point(240, 154)
+        Me.Label1034.Name = "Label1034"
+        Me.Label1034.Size = New System.Drawing.Size(110, 20)
+        Me.Label1034.TabIndex = 30
+        Me.Label1034.Text = "TRIP DIST (NM)"
         '
         'TextBox62
         '
@@ -11604,31 +10507,31 @@ Partial Class Main
         Me.GroupBox30.Controls.Add(Me.ComboBox3)
         Me.GroupBox30.Controls.Add(Me.Label1003)
         Me.GroupBox30.Controls.Add(Me.txtBASEFuel)
-        Me.GroupBox30.Controls.Add(Me.Label1104)
+        Me.GroupBox30.Controls.Add(Me.Label1110)
         Me.GroupBox30.Controls.Add(Me.TextBox32)
-        Me.GroupBox30.Controls.Add(Me.Label1007)
+        Me.GroupBox30.Controls.Add(Me.Label1012)
         Me.GroupBox30.Controls.Add(Me.TextBox34)
-        Me.GroupBox30.Controls.Add(Me.Label1008)
-        Me.GroupBox30.Controls.Add(Me.TextBox37)
-        Me.GroupBox30.Controls.Add(Me.Label1010)
-        Me.GroupBox30.Controls.Add(Me.TextBox41)
         Me.GroupBox30.Controls.Add(Me.Label1013)
+        Me.GroupBox30.Controls.Add(Me.TextBox37)
+        Me.GroupBox30.Controls.Add(Me.Label1015)
+        Me.GroupBox30.Controls.Add(Me.TextBox41)
+        Me.GroupBox30.Controls.Add(Me.Label1018)
         Me.GroupBox30.Controls.Add(Me.TextBox48)
-        Me.GroupBox30.Controls.Add(Me.Label1020)
-        Me.GroupBox30.Controls.Add(Me.TextBox53)
-        Me.GroupBox30.Controls.Add(Me.Label1023)
-        Me.GroupBox30.Controls.Add(Me.TextBox54)
-        Me.GroupBox30.Controls.Add(Me.Label1024)
-        Me.GroupBox30.Controls.Add(Me.TextBox56)
         Me.GroupBox30.Controls.Add(Me.Label1025)
-        Me.GroupBox30.Controls.Add(Me.TextBox57)
-        Me.GroupBox30.Controls.Add(Me.Label1026)
-        Me.GroupBox30.Controls.Add(Me.TextBox59)
-        Me.GroupBox30.Controls.Add(Me.Label1027)
-        Me.GroupBox30.Controls.Add(Me.TextBox61)
+        Me.GroupBox30.Controls.Add(Me.TextBox53)
         Me.GroupBox30.Controls.Add(Me.Label1028)
-        Me.GroupBox30.Controls.Add(Me.TextBox62)
+        Me.GroupBox30.Controls.Add(Me.TextBox54)
         Me.GroupBox30.Controls.Add(Me.Label1029)
+        Me.GroupBox30.Controls.Add(Me.TextBox56)
+        Me.GroupBox30.Controls.Add(Me.Label1030)
+        Me.GroupBox30.Controls.Add(Me.TextBox57)
+        Me.GroupBox30.Controls.Add(Me.Label1031)
+        Me.GroupBox30.Controls.Add(Me.TextBox59)
+        Me.GroupBox30.Controls.Add(Me.Label1032)
+        Me.GroupBox30.Controls.Add(Me.TextBox61)
+        Me.GroupBox30.Controls.Add(Me.Label1033)
+        Me.GroupBox30.Controls.Add(Me.TextBox62)
+        Me.GroupBox30.Controls.Add(Me.Label1034)
         Me.GroupBox30.Controls.Add(Me.Label88)
         Me.GroupBox30.Controls.Add(Me.Button91)
         Me.GroupBox30.Controls.Add(Me.Label186)
@@ -11637,23 +10540,23 @@ Partial Class Main
         Me.GroupBox30.Location = New System.Drawing.Point(6, 216)
         Me.GroupBox30.Name = "GroupBox30"
         Me.GroupBox30.Size = New System.Drawing.Size(800, 217)
-        Me.GroupBox30.TabIndex = 47
+        Me.GroupBox30.TabIndex = 50
         Me.GroupBox30.Text = "TURBOPROP PLANNER"
         '
         'Label178
         '
-        Me.Label178.Location = New System.Drawing.Point(814, 136)
+        Me.Label178.Location = New System.Drawing.Point(1084, 136)
         Me.Label178.Name = "Label178"
         Me.Label178.Size = New System.Drawing.Size(150, 20)
-        Me.Label178.TabIndex = 48
+        Me.Label178.TabIndex = 51
         Me.Label178.Text = "---"
         '
         'Label177
         '
-        Me.Label177.Location = New System.Drawing.Point(972, 136)
+        Me.Label177.Location = New System.Drawing.Point(1084, 162)
         Me.Label177.Name = "Label177"
         Me.Label177.Size = New System.Drawing.Size(150, 20)
-        Me.Label177.TabIndex = 49
+        Me.Label177.TabIndex = 52
         Me.Label177.Text = "---"
         '
         'TabPage10
@@ -11695,13 +10598,16 @@ Partial Class Main
         Me.TabPage10.Controls.Add(Me.TextBox76)
         Me.TabPage10.Controls.Add(Me.Label280)
         Me.TabPage10.Controls.Add(Me.TextBox77)
-        Me.TabPage10.Controls.Add(Me.Label1030)
+        Me.TabPage10.Controls.Add(Me.Label1035)
         Me.TabPage10.Controls.Add(Me.Button147)
         Me.TabPage10.Controls.Add(Me.Label262)
+        Me.TabPage10.Controls.Add(Me.Label191)
         Me.TabPage10.Controls.Add(Me.lblTaxiW)
         Me.TabPage10.Controls.Add(Me.TAXIW)
+        Me.TabPage10.Controls.Add(Me.Label187)
         Me.TabPage10.Controls.Add(Me.lblTOW)
         Me.TabPage10.Controls.Add(Me.TOW)
+        Me.TabPage10.Controls.Add(Me.Label194)
         Me.TabPage10.Controls.Add(Me.lblLW)
         Me.TabPage10.Controls.Add(Me.LW)
         Me.TabPage10.Controls.Add(Me.GroupBox8)
@@ -11711,952 +10617,1497 @@ Partial Class Main
         Me.TabPage10.AutoScroll = True
         Me.TabPage10.Location = New System.Drawing.Point(4, 22)
         Me.TabPage10.Name = "TabPage10"
-        Me.TabPage10.Size = New System.Drawing.Size(1324, 445)
+        Me.TabPage10.Size = New System.Drawing.Size(1324, 584)
         Me.TabPage10.TabIndex = 2
         Me.TabPage10.Text = "FUEL PLAN"
         '
-        'Label304
-        '
-        Me.Label304.Location = New System.Drawing.Point(6, 9)
-        Me.Label304.Name = "Label304"
-        Me.Label304.Size = New System.Drawing.Size(110, 20)
-        Me.Label304.TabIndex = 0
-        Me.Label304.Text = "PLstations"
-        '
-        'txtPLstations
-        '
-        Me.txtPLstations.Location = New System.Drawing.Point(120, 6)
-        Me.txtPLstations.Name = "txtPLstations"
-        Me.txtPLstations.Size = New System.Drawing.Size(150, 20)
-        Me.txtPLstations.TabIndex = 1
-        Me.txtPLstations.Text = "---"
-        '
-        'Label302
-        '
-        Me.Label302.Location = New System.Drawing.Point(278, 9)
-        Me.Label302.Name = "Label302"
-        Me.Label302.Size = New System.Drawing.Size(110, 20)
-        Me.Label302.TabIndex = 2
-        Me.Label302.Text = "loadunits"
-        '
-        'loadunits
-        '
-        Me.loadunits.Location = New System.Drawing.Point(392, 6)
-        Me.loadunits.Name = "loadunits"
-        Me.loadunits.Size = New System.Drawing.Size(150, 20)
-        Me.loadunits.TabIndex = 3
-        Me.loadunits.Text = "---"
-        '
-        'Label306
-        '
-        Me.Label306.Location = New System.Drawing.Point(550, 9)
-        Me.Label306.Name = "Label306"
-        Me.Label306.Size = New System.Drawing.Size(110, 20)
-        Me.Label306.TabIndex = 4
-        Me.Label306.Text = "STN1"
-        '
         'lblSTN1
         '
-        Me.lblSTN1.Location = New System.Drawing.Point(664, 6)
+        Me.lblSTN1.Location = New System.Drawing.Point(6, 6)
         Me.lblSTN1.Name = "lblSTN1"
-        Me.lblSTN1.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN1.TabIndex = 5
+        Me.lblSTN1.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN1.TabIndex = 0
         Me.lblSTN1.Text = "---"
-        '
-        'Label303
-        '
-        Me.Label303.Location = New System.Drawing.Point(822, 9)
-        Me.Label303.Name = "Label303"
-        Me.Label303.Size = New System.Drawing.Size(110, 20)
-        Me.Label303.TabIndex = 6
-        Me.Label303.Text = "STNwt 1"
         '
         'lblSTNwt1
         '
-        Me.lblSTNwt1.Location = New System.Drawing.Point(936, 6)
+        Me.lblSTNwt1.Location = New System.Drawing.Point(238, 6)
         Me.lblSTNwt1.Name = "lblSTNwt1"
-        Me.lblSTNwt1.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt1.TabIndex = 7
+        Me.lblSTNwt1.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt1.TabIndex = 1
         Me.lblSTNwt1.Text = "---"
         '
-        'lblSTN20
+        'Label304
         '
-        Me.lblSTN20.Location = New System.Drawing.Point(6, 35)
-        Me.lblSTN20.Name = "lblSTN20"
-        Me.lblSTN20.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTN20.TabIndex = 8
-        Me.lblSTN20.Text = "STN 1 SET WT"
+        Me.Label304.Location = New System.Drawing.Point(470, 9)
+        Me.Label304.Name = "Label304"
+        Me.Label304.Size = New System.Drawing.Size(110, 20)
+        Me.Label304.TabIndex = 2
+        Me.Label304.Text = "STN 1 SET WT"
         '
         'lblSTNwtSET1
         '
-        Me.lblSTNwtSET1.Location = New System.Drawing.Point(120, 32)
+        Me.lblSTNwtSET1.Location = New System.Drawing.Point(584, 6)
         Me.lblSTNwtSET1.Name = "lblSTNwtSET1"
         Me.lblSTNwtSET1.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET1.TabIndex = 9
+        Me.lblSTNwtSET1.TabIndex = 3
         '
-        'lblSTN19
+        'Label302
         '
-        Me.lblSTN19.Location = New System.Drawing.Point(238, 35)
-        Me.lblSTN19.Name = "lblSTN19"
-        Me.lblSTN19.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTN19.TabIndex = 10
-        Me.lblSTN19.Text = "STN 1 ARM"
+        Me.Label302.Location = New System.Drawing.Point(702, 9)
+        Me.Label302.Name = "Label302"
+        Me.Label302.Size = New System.Drawing.Size(110, 20)
+        Me.Label302.TabIndex = 4
+        Me.Label302.Text = "STN 1 ARM"
         '
         'arm1
         '
-        Me.arm1.Location = New System.Drawing.Point(352, 32)
+        Me.arm1.Location = New System.Drawing.Point(816, 6)
         Me.arm1.Name = "arm1"
         Me.arm1.Size = New System.Drawing.Size(110, 20)
-        Me.arm1.TabIndex = 11
+        Me.arm1.TabIndex = 5
         '
-        'Label1094
+        'Label306
         '
-        Me.Label1094.Location = New System.Drawing.Point(470, 35)
-        Me.Label1094.Name = "Label1094"
-        Me.Label1094.Size = New System.Drawing.Size(110, 20)
-        Me.Label1094.TabIndex = 12
-        Me.Label1094.Text = "STN 1 MOMENT"
+        Me.Label306.Location = New System.Drawing.Point(934, 9)
+        Me.Label306.Name = "Label306"
+        Me.Label306.Size = New System.Drawing.Size(110, 20)
+        Me.Label306.TabIndex = 6
+        Me.Label306.Text = "STN 1 MOMENT"
         '
         'mom1
         '
-        Me.mom1.Location = New System.Drawing.Point(584, 32)
+        Me.mom1.Location = New System.Drawing.Point(1048, 6)
         Me.mom1.Name = "mom1"
         Me.mom1.Size = New System.Drawing.Size(110, 20)
-        Me.mom1.TabIndex = 13
-        '
-        'Button169
-        '
-        Me.Button169.Location = New System.Drawing.Point(1094, 6)
-        Me.Button169.Name = "Button169"
-        Me.Button169.Size = New System.Drawing.Size(150, 26)
-        Me.Button169.TabIndex = 14
-        Me.Button169.Text = "SET PAYLOAD"
-        '
-        'Button170
-        '
-        Me.Button170.Location = New System.Drawing.Point(702, 32)
-        Me.Button170.Name = "Button170"
-        Me.Button170.Size = New System.Drawing.Size(150, 26)
-        Me.Button170.TabIndex = 15
-        Me.Button170.Text = "CALC CG"
-        '
-        'emptyWT
-        '
-        Me.emptyWT.Location = New System.Drawing.Point(860, 32)
-        Me.emptyWT.Name = "emptyWT"
-        Me.emptyWT.Size = New System.Drawing.Size(150, 20)
-        Me.emptyWT.TabIndex = 16
-        Me.emptyWT.Text = "---"
-        '
-        'Label1056
-        '
-        Me.Label1056.Location = New System.Drawing.Point(1018, 41)
-        Me.Label1056.Name = "Label1056"
-        Me.Label1056.Size = New System.Drawing.Size(110, 20)
-        Me.Label1056.TabIndex = 17
-        Me.Label1056.Text = "EMPTY ARM"
-        '
-        'armEmpty
-        '
-        Me.armEmpty.Location = New System.Drawing.Point(1132, 38)
-        Me.armEmpty.Name = "armEmpty"
-        Me.armEmpty.Size = New System.Drawing.Size(110, 20)
-        Me.armEmpty.TabIndex = 18
-        '
-        'Label1099
-        '
-        Me.Label1099.Location = New System.Drawing.Point(6, 61)
-        Me.Label1099.Name = "Label1099"
-        Me.Label1099.Size = New System.Drawing.Size(110, 20)
-        Me.Label1099.TabIndex = 19
-        Me.Label1099.Text = "EMPTY MOMENT"
-        '
-        'momEmpty
-        '
-        Me.momEmpty.Location = New System.Drawing.Point(120, 58)
-        Me.momEmpty.Name = "momEmpty"
-        Me.momEmpty.Size = New System.Drawing.Size(110, 20)
-        Me.momEmpty.TabIndex = 20
-        '
-        'FuelWT
-        '
-        Me.FuelWT.Location = New System.Drawing.Point(238, 58)
-        Me.FuelWT.Name = "FuelWT"
-        Me.FuelWT.Size = New System.Drawing.Size(150, 20)
-        Me.FuelWT.TabIndex = 21
-        Me.FuelWT.Text = "---"
-        '
-        'Label1057
-        '
-        Me.Label1057.Location = New System.Drawing.Point(396, 61)
-        Me.Label1057.Name = "Label1057"
-        Me.Label1057.Size = New System.Drawing.Size(110, 20)
-        Me.Label1057.TabIndex = 22
-        Me.Label1057.Text = "FUEL ARM"
-        '
-        'armFuel
-        '
-        Me.armFuel.Location = New System.Drawing.Point(510, 58)
-        Me.armFuel.Name = "armFuel"
-        Me.armFuel.Size = New System.Drawing.Size(110, 20)
-        Me.armFuel.TabIndex = 23
-        '
-        'Label1100
-        '
-        Me.Label1100.Location = New System.Drawing.Point(628, 67)
-        Me.Label1100.Name = "Label1100"
-        Me.Label1100.Size = New System.Drawing.Size(110, 20)
-        Me.Label1100.TabIndex = 24
-        Me.Label1100.Text = "FUEL MOMENT"
-        '
-        'momFuel
-        '
-        Me.momFuel.Location = New System.Drawing.Point(742, 64)
-        Me.momFuel.Name = "momFuel"
-        Me.momFuel.Size = New System.Drawing.Size(110, 20)
-        Me.momFuel.TabIndex = 25
-        '
-        'Label308
-        '
-        Me.Label308.Location = New System.Drawing.Point(860, 58)
-        Me.Label308.Name = "Label308"
-        Me.Label308.Size = New System.Drawing.Size(150, 20)
-        Me.Label308.TabIndex = 26
-        Me.Label308.Text = "---"
-        '
-        'Label1085
-        '
-        Me.Label1085.Location = New System.Drawing.Point(1018, 67)
-        Me.Label1085.Name = "Label1085"
-        Me.Label1085.Size = New System.Drawing.Size(110, 20)
-        Me.Label1085.TabIndex = 27
-        Me.Label1085.Text = "STN 18 SET WT"
-        '
-        'lblSTNwtSET18
-        '
-        Me.lblSTNwtSET18.Location = New System.Drawing.Point(1132, 64)
-        Me.lblSTNwtSET18.Name = "lblSTNwtSET18"
-        Me.lblSTNwtSET18.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET18.TabIndex = 28
-        '
-        'Label1084
-        '
-        Me.Label1084.Location = New System.Drawing.Point(6, 87)
-        Me.Label1084.Name = "Label1084"
-        Me.Label1084.Size = New System.Drawing.Size(110, 20)
-        Me.Label1084.TabIndex = 29
-        Me.Label1084.Text = "STN 17 SET WT"
-        '
-        'lblSTNwtSET17
-        '
-        Me.lblSTNwtSET17.Location = New System.Drawing.Point(120, 84)
-        Me.lblSTNwtSET17.Name = "lblSTNwtSET17"
-        Me.lblSTNwtSET17.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET17.TabIndex = 30
-        '
-        'Label1083
-        '
-        Me.Label1083.Location = New System.Drawing.Point(238, 87)
-        Me.Label1083.Name = "Label1083"
-        Me.Label1083.Size = New System.Drawing.Size(110, 20)
-        Me.Label1083.TabIndex = 31
-        Me.Label1083.Text = "STN 16 SET WT"
-        '
-        'lblSTNwtSET16
-        '
-        Me.lblSTNwtSET16.Location = New System.Drawing.Point(352, 84)
-        Me.lblSTNwtSET16.Name = "lblSTNwtSET16"
-        Me.lblSTNwtSET16.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET16.TabIndex = 32
-        '
-        'Label1082
-        '
-        Me.Label1082.Location = New System.Drawing.Point(470, 93)
-        Me.Label1082.Name = "Label1082"
-        Me.Label1082.Size = New System.Drawing.Size(110, 20)
-        Me.Label1082.TabIndex = 33
-        Me.Label1082.Text = "STN 15 SET WT"
-        '
-        'lblSTNwtSET15
-        '
-        Me.lblSTNwtSET15.Location = New System.Drawing.Point(584, 90)
-        Me.lblSTNwtSET15.Name = "lblSTNwtSET15"
-        Me.lblSTNwtSET15.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET15.TabIndex = 34
-        '
-        'Label1081
-        '
-        Me.Label1081.Location = New System.Drawing.Point(702, 93)
-        Me.Label1081.Name = "Label1081"
-        Me.Label1081.Size = New System.Drawing.Size(110, 20)
-        Me.Label1081.TabIndex = 35
-        Me.Label1081.Text = "STN 14 SET WT"
-        '
-        'lblSTNwtSET14
-        '
-        Me.lblSTNwtSET14.Location = New System.Drawing.Point(816, 90)
-        Me.lblSTNwtSET14.Name = "lblSTNwtSET14"
-        Me.lblSTNwtSET14.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET14.TabIndex = 36
-        '
-        'Label1080
-        '
-        Me.Label1080.Location = New System.Drawing.Point(934, 93)
-        Me.Label1080.Name = "Label1080"
-        Me.Label1080.Size = New System.Drawing.Size(110, 20)
-        Me.Label1080.TabIndex = 37
-        Me.Label1080.Text = "STN 13 SET WT"
-        '
-        'lblSTNwtSET13
-        '
-        Me.lblSTNwtSET13.Location = New System.Drawing.Point(1048, 90)
-        Me.lblSTNwtSET13.Name = "lblSTNwtSET13"
-        Me.lblSTNwtSET13.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET13.TabIndex = 38
-        '
-        'Label1079
-        '
-        Me.Label1079.Location = New System.Drawing.Point(6, 113)
-        Me.Label1079.Name = "Label1079"
-        Me.Label1079.Size = New System.Drawing.Size(110, 20)
-        Me.Label1079.TabIndex = 39
-        Me.Label1079.Text = "STN 12 SET WT"
-        '
-        'lblSTNwtSET12
-        '
-        Me.lblSTNwtSET12.Location = New System.Drawing.Point(120, 110)
-        Me.lblSTNwtSET12.Name = "lblSTNwtSET12"
-        Me.lblSTNwtSET12.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET12.TabIndex = 40
-        '
-        'Label1078
-        '
-        Me.Label1078.Location = New System.Drawing.Point(238, 113)
-        Me.Label1078.Name = "Label1078"
-        Me.Label1078.Size = New System.Drawing.Size(110, 20)
-        Me.Label1078.TabIndex = 41
-        Me.Label1078.Text = "STN 11 SET WT"
-        '
-        'lblSTNwtSET11
-        '
-        Me.lblSTNwtSET11.Location = New System.Drawing.Point(352, 110)
-        Me.lblSTNwtSET11.Name = "lblSTNwtSET11"
-        Me.lblSTNwtSET11.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET11.TabIndex = 42
-        '
-        'Label1077
-        '
-        Me.Label1077.Location = New System.Drawing.Point(470, 119)
-        Me.Label1077.Name = "Label1077"
-        Me.Label1077.Size = New System.Drawing.Size(110, 20)
-        Me.Label1077.TabIndex = 43
-        Me.Label1077.Text = "STN 10 SET WT"
-        '
-        'lblSTNwtSET10
-        '
-        Me.lblSTNwtSET10.Location = New System.Drawing.Point(584, 116)
-        Me.lblSTNwtSET10.Name = "lblSTNwtSET10"
-        Me.lblSTNwtSET10.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET10.TabIndex = 44
-        '
-        'Label1093
-        '
-        Me.Label1093.Location = New System.Drawing.Point(702, 119)
-        Me.Label1093.Name = "Label1093"
-        Me.Label1093.Size = New System.Drawing.Size(110, 20)
-        Me.Label1093.TabIndex = 45
-        Me.Label1093.Text = "STN 9 SET WT"
-        '
-        'lblSTNwtSET9
-        '
-        Me.lblSTNwtSET9.Location = New System.Drawing.Point(816, 116)
-        Me.lblSTNwtSET9.Name = "lblSTNwtSET9"
-        Me.lblSTNwtSET9.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET9.TabIndex = 46
-        '
-        'Label1092
-        '
-        Me.Label1092.Location = New System.Drawing.Point(934, 119)
-        Me.Label1092.Name = "Label1092"
-        Me.Label1092.Size = New System.Drawing.Size(110, 20)
-        Me.Label1092.TabIndex = 47
-        Me.Label1092.Text = "STN 8 SET WT"
-        '
-        'lblSTNwtSET8
-        '
-        Me.lblSTNwtSET8.Location = New System.Drawing.Point(1048, 116)
-        Me.lblSTNwtSET8.Name = "lblSTNwtSET8"
-        Me.lblSTNwtSET8.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET8.TabIndex = 48
-        '
-        'Label1091
-        '
-        Me.Label1091.Location = New System.Drawing.Point(6, 139)
-        Me.Label1091.Name = "Label1091"
-        Me.Label1091.Size = New System.Drawing.Size(110, 20)
-        Me.Label1091.TabIndex = 49
-        Me.Label1091.Text = "STN 7 SET WT"
-        '
-        'lblSTNwtSET7
-        '
-        Me.lblSTNwtSET7.Location = New System.Drawing.Point(120, 136)
-        Me.lblSTNwtSET7.Name = "lblSTNwtSET7"
-        Me.lblSTNwtSET7.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET7.TabIndex = 50
-        '
-        'Label1090
-        '
-        Me.Label1090.Location = New System.Drawing.Point(238, 139)
-        Me.Label1090.Name = "Label1090"
-        Me.Label1090.Size = New System.Drawing.Size(110, 20)
-        Me.Label1090.TabIndex = 51
-        Me.Label1090.Text = "STN 6 SET WT"
-        '
-        'lblSTNwtSET6
-        '
-        Me.lblSTNwtSET6.Location = New System.Drawing.Point(352, 136)
-        Me.lblSTNwtSET6.Name = "lblSTNwtSET6"
-        Me.lblSTNwtSET6.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET6.TabIndex = 52
-        '
-        'Label1089
-        '
-        Me.Label1089.Location = New System.Drawing.Point(470, 145)
-        Me.Label1089.Name = "Label1089"
-        Me.Label1089.Size = New System.Drawing.Size(110, 20)
-        Me.Label1089.TabIndex = 53
-        Me.Label1089.Text = "STN 5 SET WT"
-        '
-        'lblSTNwtSET5
-        '
-        Me.lblSTNwtSET5.Location = New System.Drawing.Point(584, 142)
-        Me.lblSTNwtSET5.Name = "lblSTNwtSET5"
-        Me.lblSTNwtSET5.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET5.TabIndex = 54
-        '
-        'Label1088
-        '
-        Me.Label1088.Location = New System.Drawing.Point(702, 145)
-        Me.Label1088.Name = "Label1088"
-        Me.Label1088.Size = New System.Drawing.Size(110, 20)
-        Me.Label1088.TabIndex = 55
-        Me.Label1088.Text = "STN 4 SET WT"
-        '
-        'lblSTNwtSET4
-        '
-        Me.lblSTNwtSET4.Location = New System.Drawing.Point(816, 142)
-        Me.lblSTNwtSET4.Name = "lblSTNwtSET4"
-        Me.lblSTNwtSET4.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET4.TabIndex = 56
-        '
-        'Label1087
-        '
-        Me.Label1087.Location = New System.Drawing.Point(934, 145)
-        Me.Label1087.Name = "Label1087"
-        Me.Label1087.Size = New System.Drawing.Size(110, 20)
-        Me.Label1087.TabIndex = 57
-        Me.Label1087.Text = "STN 3 SET WT"
-        '
-        'lblSTNwtSET3
-        '
-        Me.lblSTNwtSET3.Location = New System.Drawing.Point(1048, 142)
-        Me.lblSTNwtSET3.Name = "lblSTNwtSET3"
-        Me.lblSTNwtSET3.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET3.TabIndex = 58
-        '
-        'Label1086
-        '
-        Me.Label1086.Location = New System.Drawing.Point(6, 165)
-        Me.Label1086.Name = "Label1086"
-        Me.Label1086.Size = New System.Drawing.Size(110, 20)
-        Me.Label1086.TabIndex = 59
-        Me.Label1086.Text = "STN 2 SET WT"
+        Me.mom1.TabIndex = 7
+        '
+        'lblSTN2
+        '
+        Me.lblSTN2.Location = New System.Drawing.Point(6, 32)
+        Me.lblSTN2.Name = "lblSTN2"
+        Me.lblSTN2.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN2.TabIndex = 8
+        Me.lblSTN2.Text = "---"
+        '
+        'lblSTNwt2
+        '
+        Me.lblSTNwt2.Location = New System.Drawing.Point(238, 32)
+        Me.lblSTNwt2.Name = "lblSTNwt2"
+        Me.lblSTNwt2.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt2.TabIndex = 9
+        Me.lblSTNwt2.Text = "---"
+        '
+        'Label303
+        '
+        Me.Label303.Location = New System.Drawing.Point(470, 35)
+        Me.Label303.Name = "Label303"
+        Me.Label303.Size = New System.Drawing.Size(110, 20)
+        Me.Label303.TabIndex = 10
+        Me.Label303.Text = "STN 2 SET WT"
         '
         'lblSTNwtSET2
         '
-        Me.lblSTNwtSET2.Location = New System.Drawing.Point(120, 162)
+        Me.lblSTNwtSET2.Location = New System.Drawing.Point(584, 32)
         Me.lblSTNwtSET2.Name = "lblSTNwtSET2"
         Me.lblSTNwtSET2.Size = New System.Drawing.Size(110, 20)
-        Me.lblSTNwtSET2.TabIndex = 60
+        Me.lblSTNwtSET2.TabIndex = 11
         '
-        'Label1047
+        'lblSTN20
         '
-        Me.Label1047.Location = New System.Drawing.Point(238, 165)
-        Me.Label1047.Name = "Label1047"
-        Me.Label1047.Size = New System.Drawing.Size(110, 20)
-        Me.Label1047.TabIndex = 61
-        Me.Label1047.Text = "STN 18 ARM"
+        Me.lblSTN20.Location = New System.Drawing.Point(702, 35)
+        Me.lblSTN20.Name = "lblSTN20"
+        Me.lblSTN20.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTN20.TabIndex = 12
+        Me.lblSTN20.Text = "STN 2 ARM"
         '
-        'arm18
+        'arm2
         '
-        Me.arm18.Location = New System.Drawing.Point(352, 162)
-        Me.arm18.Name = "arm18"
-        Me.arm18.Size = New System.Drawing.Size(110, 20)
-        Me.arm18.TabIndex = 62
+        Me.arm2.Location = New System.Drawing.Point(816, 32)
+        Me.arm2.Name = "arm2"
+        Me.arm2.Size = New System.Drawing.Size(110, 20)
+        Me.arm2.TabIndex = 13
         '
-        'Label1046
+        'lblSTN19
         '
-        Me.Label1046.Location = New System.Drawing.Point(470, 171)
-        Me.Label1046.Name = "Label1046"
-        Me.Label1046.Size = New System.Drawing.Size(110, 20)
-        Me.Label1046.TabIndex = 63
-        Me.Label1046.Text = "STN 17 ARM"
+        Me.lblSTN19.Location = New System.Drawing.Point(934, 35)
+        Me.lblSTN19.Name = "lblSTN19"
+        Me.lblSTN19.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTN19.TabIndex = 14
+        Me.lblSTN19.Text = "STN 2 MOMENT"
         '
-        'arm17
+        'mom2
         '
-        Me.arm17.Location = New System.Drawing.Point(584, 168)
-        Me.arm17.Name = "arm17"
-        Me.arm17.Size = New System.Drawing.Size(110, 20)
-        Me.arm17.TabIndex = 64
+        Me.mom2.Location = New System.Drawing.Point(1048, 32)
+        Me.mom2.Name = "mom2"
+        Me.mom2.Size = New System.Drawing.Size(110, 20)
+        Me.mom2.TabIndex = 15
         '
-        'Label1045
+        'lblSTN3
         '
-        Me.Label1045.Location = New System.Drawing.Point(702, 171)
-        Me.Label1045.Name = "Label1045"
-        Me.Label1045.Size = New System.Drawing.Size(110, 20)
-        Me.Label1045.TabIndex = 65
-        Me.Label1045.Text = "STN 16 ARM"
+        Me.lblSTN3.Location = New System.Drawing.Point(6, 58)
+        Me.lblSTN3.Name = "lblSTN3"
+        Me.lblSTN3.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN3.TabIndex = 16
+        Me.lblSTN3.Text = "---"
         '
-        'arm16
+        'lblSTNwt3
         '
-        Me.arm16.Location = New System.Drawing.Point(816, 168)
-        Me.arm16.Name = "arm16"
-        Me.arm16.Size = New System.Drawing.Size(110, 20)
-        Me.arm16.TabIndex = 66
+        Me.lblSTNwt3.Location = New System.Drawing.Point(238, 58)
+        Me.lblSTNwt3.Name = "lblSTNwt3"
+        Me.lblSTNwt3.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt3.TabIndex = 17
+        Me.lblSTNwt3.Text = "---"
         '
-        'Label1044
+        'Label1081
         '
-        Me.Label1044.Location = New System.Drawing.Point(934, 171)
-        Me.Label1044.Name = "Label1044"
-        Me.Label1044.Size = New System.Drawing.Size(110, 20)
-        Me.Label1044.TabIndex = 67
-        Me.Label1044.Text = "STN 15 ARM"
+        Me.Label1081.Location = New System.Drawing.Point(470, 61)
+        Me.Label1081.Name = "Label1081"
+        Me.Label1081.Size = New System.Drawing.Size(110, 20)
+        Me.Label1081.TabIndex = 18
+        Me.Label1081.Text = "STN 3 SET WT"
         '
-        'arm15
+        'lblSTNwtSET3
         '
-        Me.arm15.Location = New System.Drawing.Point(1048, 168)
-        Me.arm15.Name = "arm15"
-        Me.arm15.Size = New System.Drawing.Size(110, 20)
-        Me.arm15.TabIndex = 68
-        '
-        'Label1043
-        '
-        Me.Label1043.Location = New System.Drawing.Point(6, 191)
-        Me.Label1043.Name = "Label1043"
-        Me.Label1043.Size = New System.Drawing.Size(110, 20)
-        Me.Label1043.TabIndex = 69
-        Me.Label1043.Text = "STN 14 ARM"
-        '
-        'arm14
-        '
-        Me.arm14.Location = New System.Drawing.Point(120, 188)
-        Me.arm14.Name = "arm14"
-        Me.arm14.Size = New System.Drawing.Size(110, 20)
-        Me.arm14.TabIndex = 70
-        '
-        'Label1042
-        '
-        Me.Label1042.Location = New System.Drawing.Point(238, 191)
-        Me.Label1042.Name = "Label1042"
-        Me.Label1042.Size = New System.Drawing.Size(110, 20)
-        Me.Label1042.TabIndex = 71
-        Me.Label1042.Text = "STN 13 ARM"
-        '
-        'arm13
-        '
-        Me.arm13.Location = New System.Drawing.Point(352, 188)
-        Me.arm13.Name = "arm13"
-        Me.arm13.Size = New System.Drawing.Size(110, 20)
-        Me.arm13.TabIndex = 72
-        '
-        'Label1041
-        '
-        Me.Label1041.Location = New System.Drawing.Point(470, 197)
-        Me.Label1041.Name = "Label1041"
-        Me.Label1041.Size = New System.Drawing.Size(110, 20)
-        Me.Label1041.TabIndex = 73
-        Me.Label1041.Text = "STN 12 ARM"
-        '
-        'arm12
-        '
-        Me.arm12.Location = New System.Drawing.Point(584, 194)
-        Me.arm12.Name = "arm12"
-        Me.arm12.Size = New System.Drawing.Size(110, 20)
-        Me.arm12.TabIndex = 74
-        '
-        'Label1040
-        '
-        Me.Label1040.Location = New System.Drawing.Point(702, 197)
-        Me.Label1040.Name = "Label1040"
-        Me.Label1040.Size = New System.Drawing.Size(110, 20)
-        Me.Label1040.TabIndex = 75
-        Me.Label1040.Text = "STN 11 ARM"
-        '
-        'arm11
-        '
-        Me.arm11.Location = New System.Drawing.Point(816, 194)
-        Me.arm11.Name = "arm11"
-        Me.arm11.Size = New System.Drawing.Size(110, 20)
-        Me.arm11.TabIndex = 76
-        '
-        'Label1039
-        '
-        Me.Label1039.Location = New System.Drawing.Point(934, 197)
-        Me.Label1039.Name = "Label1039"
-        Me.Label1039.Size = New System.Drawing.Size(110, 20)
-        Me.Label1039.TabIndex = 77
-        Me.Label1039.Text = "STN 10 ARM"
-        '
-        'arm10
-        '
-        Me.arm10.Location = New System.Drawing.Point(1048, 194)
-        Me.arm10.Name = "arm10"
-        Me.arm10.Size = New System.Drawing.Size(110, 20)
-        Me.arm10.TabIndex = 78
-        '
-        'Label1055
-        '
-        Me.Label1055.Location = New System.Drawing.Point(6, 217)
-        Me.Label1055.Name = "Label1055"
-        Me.Label1055.Size = New System.Drawing.Size(110, 20)
-        Me.Label1055.TabIndex = 79
-        Me.Label1055.Text = "STN 9 ARM"
-        '
-        'arm9
-        '
-        Me.arm9.Location = New System.Drawing.Point(120, 214)
-        Me.arm9.Name = "arm9"
-        Me.arm9.Size = New System.Drawing.Size(110, 20)
-        Me.arm9.TabIndex = 80
-        '
-        'Label1054
-        '
-        Me.Label1054.Location = New System.Drawing.Point(238, 217)
-        Me.Label1054.Name = "Label1054"
-        Me.Label1054.Size = New System.Drawing.Size(110, 20)
-        Me.Label1054.TabIndex = 81
-        Me.Label1054.Text = "STN 8 ARM"
-        '
-        'arm8
-        '
-        Me.arm8.Location = New System.Drawing.Point(352, 214)
-        Me.arm8.Name = "arm8"
-        Me.arm8.Size = New System.Drawing.Size(110, 20)
-        Me.arm8.TabIndex = 82
-        '
-        'Label1053
-        '
-        Me.Label1053.Location = New System.Drawing.Point(470, 223)
-        Me.Label1053.Name = "Label1053"
-        Me.Label1053.Size = New System.Drawing.Size(110, 20)
-        Me.Label1053.TabIndex = 83
-        Me.Label1053.Text = "STN 7 ARM"
-        '
-        'arm7
-        '
-        Me.arm7.Location = New System.Drawing.Point(584, 220)
-        Me.arm7.Name = "arm7"
-        Me.arm7.Size = New System.Drawing.Size(110, 20)
-        Me.arm7.TabIndex = 84
-        '
-        'Label1052
-        '
-        Me.Label1052.Location = New System.Drawing.Point(702, 223)
-        Me.Label1052.Name = "Label1052"
-        Me.Label1052.Size = New System.Drawing.Size(110, 20)
-        Me.Label1052.TabIndex = 85
-        Me.Label1052.Text = "STN 6 ARM"
-        '
-        'arm6
-        '
-        Me.arm6.Location = New System.Drawing.Point(816, 220)
-        Me.arm6.Name = "arm6"
-        Me.arm6.Size = New System.Drawing.Size(110, 20)
-        Me.arm6.TabIndex = 86
-        '
-        'Label1051
-        '
-        Me.Label1051.Location = New System.Drawing.Point(934, 223)
-        Me.Label1051.Name = "Label1051"
-        Me.Label1051.Size = New System.Drawing.Size(110, 20)
-        Me.Label1051.TabIndex = 87
-        Me.Label1051.Text = "STN 5 ARM"
-        '
-        'arm5
-        '
-        Me.arm5.Location = New System.Drawing.Point(1048, 220)
-        Me.arm5.Name = "arm5"
-        Me.arm5.Size = New System.Drawing.Size(110, 20)
-        Me.arm5.TabIndex = 88
-        '
-        'Label1050
-        '
-        Me.Label1050.Location = New System.Drawing.Point(6, 243)
-        Me.Label1050.Name = "Label1050"
-        Me.Label1050.Size = New System.Drawing.Size(110, 20)
-        Me.Label1050.TabIndex = 89
-        Me.Label1050.Text = "STN 4 ARM"
-        '
-        'arm4
-        '
-        Me.arm4.Location = New System.Drawing.Point(120, 240)
-        Me.arm4.Name = "arm4"
-        Me.arm4.Size = New System.Drawing.Size(110, 20)
-        Me.arm4.TabIndex = 90
+        Me.lblSTNwtSET3.Location = New System.Drawing.Point(584, 58)
+        Me.lblSTNwtSET3.Name = "lblSTNwtSET3"
+        Me.lblSTNwtSET3.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET3.TabIndex = 19
         '
         'Label1049
         '
-        Me.Label1049.Location = New System.Drawing.Point(238, 243)
+        Me.Label1049.Location = New System.Drawing.Point(702, 61)
         Me.Label1049.Name = "Label1049"
         Me.Label1049.Size = New System.Drawing.Size(110, 20)
-        Me.Label1049.TabIndex = 91
+        Me.Label1049.TabIndex = 20
         Me.Label1049.Text = "STN 3 ARM"
         '
         'arm3
         '
-        Me.arm3.Location = New System.Drawing.Point(352, 240)
+        Me.arm3.Location = New System.Drawing.Point(816, 58)
         Me.arm3.Name = "arm3"
         Me.arm3.Size = New System.Drawing.Size(110, 20)
-        Me.arm3.TabIndex = 92
-        '
-        'Label1048
-        '
-        Me.Label1048.Location = New System.Drawing.Point(470, 249)
-        Me.Label1048.Name = "Label1048"
-        Me.Label1048.Size = New System.Drawing.Size(110, 20)
-        Me.Label1048.TabIndex = 93
-        Me.Label1048.Text = "STN 2 ARM"
-        '
-        'arm2
-        '
-        Me.arm2.Location = New System.Drawing.Point(584, 246)
-        Me.arm2.Name = "arm2"
-        Me.arm2.Size = New System.Drawing.Size(110, 20)
-        Me.arm2.TabIndex = 94
+        Me.arm3.TabIndex = 21
         '
         'Label1098
         '
-        Me.Label1098.Location = New System.Drawing.Point(702, 249)
+        Me.Label1098.Location = New System.Drawing.Point(934, 61)
         Me.Label1098.Name = "Label1098"
         Me.Label1098.Size = New System.Drawing.Size(110, 20)
-        Me.Label1098.TabIndex = 95
-        Me.Label1098.Text = "STN 18 MOMENT"
+        Me.Label1098.TabIndex = 22
+        Me.Label1098.Text = "STN 3 MOMENT"
         '
-        'mom18
+        'mom3
         '
-        Me.mom18.Location = New System.Drawing.Point(816, 246)
-        Me.mom18.Name = "mom18"
-        Me.mom18.Size = New System.Drawing.Size(110, 20)
-        Me.mom18.TabIndex = 96
+        Me.mom3.Location = New System.Drawing.Point(1048, 58)
+        Me.mom3.Name = "mom3"
+        Me.mom3.Size = New System.Drawing.Size(110, 20)
+        Me.mom3.TabIndex = 23
         '
-        'Label1097
+        'lblSTN4
         '
-        Me.Label1097.Location = New System.Drawing.Point(934, 249)
-        Me.Label1097.Name = "Label1097"
-        Me.Label1097.Size = New System.Drawing.Size(110, 20)
-        Me.Label1097.TabIndex = 97
-        Me.Label1097.Text = "STN 17 MOMENT"
+        Me.lblSTN4.Location = New System.Drawing.Point(6, 84)
+        Me.lblSTN4.Name = "lblSTN4"
+        Me.lblSTN4.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN4.TabIndex = 24
+        Me.lblSTN4.Text = "---"
         '
-        'mom17
+        'lblSTNwt4
         '
-        Me.mom17.Location = New System.Drawing.Point(1048, 246)
-        Me.mom17.Name = "mom17"
-        Me.mom17.Size = New System.Drawing.Size(110, 20)
-        Me.mom17.TabIndex = 98
+        Me.lblSTNwt4.Location = New System.Drawing.Point(238, 84)
+        Me.lblSTNwt4.Name = "lblSTNwt4"
+        Me.lblSTNwt4.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt4.TabIndex = 25
+        Me.lblSTNwt4.Text = "---"
         '
-        'Label1096
+        'Label1082
         '
-        Me.Label1096.Location = New System.Drawing.Point(6, 269)
-        Me.Label1096.Name = "Label1096"
-        Me.Label1096.Size = New System.Drawing.Size(110, 20)
-        Me.Label1096.TabIndex = 99
-        Me.Label1096.Text = "STN 16 MOMENT"
+        Me.Label1082.Location = New System.Drawing.Point(470, 87)
+        Me.Label1082.Name = "Label1082"
+        Me.Label1082.Size = New System.Drawing.Size(110, 20)
+        Me.Label1082.TabIndex = 26
+        Me.Label1082.Text = "STN 4 SET WT"
         '
-        'mom16
+        'lblSTNwtSET4
         '
-        Me.mom16.Location = New System.Drawing.Point(120, 266)
-        Me.mom16.Name = "mom16"
-        Me.mom16.Size = New System.Drawing.Size(110, 20)
-        Me.mom16.TabIndex = 100
+        Me.lblSTNwtSET4.Location = New System.Drawing.Point(584, 84)
+        Me.lblSTNwtSET4.Name = "lblSTNwtSET4"
+        Me.lblSTNwtSET4.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET4.TabIndex = 27
         '
-        'Label1095
+        'Label1050
         '
-        Me.Label1095.Location = New System.Drawing.Point(238, 269)
-        Me.Label1095.Name = "Label1095"
-        Me.Label1095.Size = New System.Drawing.Size(110, 20)
-        Me.Label1095.TabIndex = 101
-        Me.Label1095.Text = "STN 15 MOMENT"
+        Me.Label1050.Location = New System.Drawing.Point(702, 87)
+        Me.Label1050.Name = "Label1050"
+        Me.Label1050.Size = New System.Drawing.Size(110, 20)
+        Me.Label1050.TabIndex = 28
+        Me.Label1050.Text = "STN 4 ARM"
+        '
+        'arm4
+        '
+        Me.arm4.Location = New System.Drawing.Point(816, 84)
+        Me.arm4.Name = "arm4"
+        Me.arm4.Size = New System.Drawing.Size(110, 20)
+        Me.arm4.TabIndex = 29
+        '
+        'Label1099
+        '
+        Me.Label1099.Location = New System.Drawing.Point(934, 87)
+        Me.Label1099.Name = "Label1099"
+        Me.Label1099.Size = New System.Drawing.Size(110, 20)
+        Me.Label1099.TabIndex = 30
+        Me.Label1099.Text = "STN 4 MOMENT"
+        '
+        'mom4
+        '
+        Me.mom4.Location = New System.Drawing.Point(1048, 84)
+        Me.mom4.Name = "mom4"
+        Me.mom4.Size = New System.Drawing.Size(110, 20)
+        Me.mom4.TabIndex = 31
+        '
+        'lblSTN5
+        '
+        Me.lblSTN5.Location = New System.Drawing.Point(6, 110)
+        Me.lblSTN5.Name = "lblSTN5"
+        Me.lblSTN5.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN5.TabIndex = 32
+        Me.lblSTN5.Text = "---"
+        '
+        'lblSTNwt5
+        '
+        Me.lblSTNwt5.Location = New System.Drawing.Point(238, 110)
+        Me.lblSTNwt5.Name = "lblSTNwt5"
+        Me.lblSTNwt5.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt5.TabIndex = 33
+        Me.lblSTNwt5.Text = "---"
+        '
+        'Label1083
+        '
+        Me.Label1083.Location = New System.Drawing.Point(470, 113)
+        Me.Label1083.Name = "Label1083"
+        Me.Label1083.Size = New System.Drawing.Size(110, 20)
+        Me.Label1083.TabIndex = 34
+        Me.Label1083.Text = "STN 5 SET WT"
+        '
+        'lblSTNwtSET5
+        '
+        Me.lblSTNwtSET5.Location = New System.Drawing.Point(584, 110)
+        Me.lblSTNwtSET5.Name = "lblSTNwtSET5"
+        Me.lblSTNwtSET5.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET5.TabIndex = 35
+        '
+        'Label1051
+        '
+        Me.Label1051.Location = New System.Drawing.Point(702, 113)
+        Me.Label1051.Name = "Label1051"
+        Me.Label1051.Size = New System.Drawing.Size(110, 20)
+        Me.Label1051.TabIndex = 36
+        Me.Label1051.Text = "STN 5 ARM"
+        '
+        'arm5
+        '
+        Me.arm5.Location = New System.Drawing.Point(816, 110)
+        Me.arm5.Name = "arm5"
+        Me.arm5.Size = New System.Drawing.Size(110, 20)
+        Me.arm5.TabIndex = 37
+        '
+        'Label1100
+        '
+        Me.Label1100.Location = New System.Drawing.Point(934, 113)
+        Me.Label1100.Name = "Label1100"
+        Me.Label1100.Size = New System.Drawing.Size(110, 20)
+        Me.Label1100.TabIndex = 38
+        Me.Label1100.Text = "STN 5 MOMENT"
+        '
+        'mom5
+        '
+        Me.mom5.Location = New System.Drawing.Point(1048, 110)
+        Me.mom5.Name = "mom5"
+        Me.mom5.Size = New System.Drawing.Size(110, 20)
+        Me.mom5.TabIndex = 39
+        '
+        'lblSTN6
+        '
+        Me.lblSTN6.Location = New System.Drawing.Point(6, 136)
+        Me.lblSTN6.Name = "lblSTN6"
+        Me.lblSTN6.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN6.TabIndex = 40
+        Me.lblSTN6.Text = "---"
+        '
+        'lblSTNwt6
+        '
+        Me.lblSTNwt6.Location = New System.Drawing.Point(238, 136)
+        Me.lblSTNwt6.Name = "lblSTNwt6"
+        Me.lblSTNwt6.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt6.TabIndex = 41
+        Me.lblSTNwt6.Text = "---"
+        '
+        'Label1084
+        '
+        Me.Label1084.Location = New System.Drawing.Point(470, 139)
+        Me.Label1084.Name = "Label1084"
+        Me.Label1084.Size = New System.Drawing.Size(110, 20)
+        Me.Label1084.TabIndex = 42
+        Me.Label1084.Text = "STN 6 SET WT"
+        '
+        'lblSTNwtSET6
+        '
+        Me.lblSTNwtSET6.Location = New System.Drawing.Point(584, 136)
+        Me.lblSTNwtSET6.Name = "lblSTNwtSET6"
+        Me.lblSTNwtSET6.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET6.TabIndex = 43
+        '
+        'Label1052
+        '
+        Me.Label1052.Location = New System.Drawing.Point(702, 139)
+        Me.Label1052.Name = "Label1052"
+        Me.Label1052.Size = New System.Drawing.Size(110, 20)
+        Me.Label1052.TabIndex = 44
+        Me.Label1052.Text = "STN 6 ARM"
+        '
+        'arm6
+        '
+        Me.arm6.Location = New System.Drawing.Point(816, 136)
+        Me.arm6.Name = "arm6"
+        Me.arm6.Size = New System.Drawing.Size(110, 20)
+        Me.arm6.TabIndex = 45
+        '
+        'Label1101
+        '
+        Me.Label1101.Location = New System.Drawing.Point(934, 139)
+        Me.Label1101.Name = "Label1101"
+        Me.Label1101.Size = New System.Drawing.Size(110, 20)
+        Me.Label1101.TabIndex = 46
+        Me.Label1101.Text = "STN 6 MOMENT"
+        '
+        'mom6
+        '
+        Me.mom6.Location = New System.Drawing.Point(1048, 136)
+        Me.mom6.Name = "mom6"
+        Me.mom6.Size = New System.Drawing.Size(110, 20)
+        Me.mom6.TabIndex = 47
+        '
+        'lblSTN7
+        '
+        Me.lblSTN7.Location = New System.Drawing.Point(6, 162)
+        Me.lblSTN7.Name = "lblSTN7"
+        Me.lblSTN7.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN7.TabIndex = 48
+        Me.lblSTN7.Text = "---"
+        '
+        'lblSTNwt7
+        '
+        Me.lblSTNwt7.Location = New System.Drawing.Point(238, 162)
+        Me.lblSTNwt7.Name = "lblSTNwt7"
+        Me.lblSTNwt7.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt7.TabIndex = 49
+        Me.lblSTNwt7.Text = "---"
+        '
+        'Label1085
+        '
+        Me.Label1085.Location = New System.Drawing.Point(470, 165)
+        Me.Label1085.Name = "Label1085"
+        Me.Label1085.Size = New System.Drawing.Size(110, 20)
+        Me.Label1085.TabIndex = 50
+        Me.Label1085.Text = "STN 7 SET WT"
+        '
+        'lblSTNwtSET7
+        '
+        Me.lblSTNwtSET7.Location = New System.Drawing.Point(584, 162)
+        Me.lblSTNwtSET7.Name = "lblSTNwtSET7"
+        Me.lblSTNwtSET7.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET7.TabIndex = 51
+        '
+        'Label1053
+        '
+        Me.Label1053.Location = New System.Drawing.Point(702, 165)
+        Me.Label1053.Name = "Label1053"
+        Me.Label1053.Size = New System.Drawing.Size(110, 20)
+        Me.Label1053.TabIndex = 52
+        Me.Label1053.Text = "STN 7 ARM"
+        '
+        'arm7
+        '
+        Me.arm7.Location = New System.Drawing.Point(816, 162)
+        Me.arm7.Name = "arm7"
+        Me.arm7.Size = New System.Drawing.Size(110, 20)
+        Me.arm7.TabIndex = 53
+        '
+        'Label1102
+        '
+        Me.Label1102.Location = New System.Drawing.Point(934, 165)
+        Me.Label1102.Name = "Label1102"
+        Me.Label1102.Size = New System.Drawing.Size(110, 20)
+        Me.Label1102.TabIndex = 54
+        Me.Label1102.Text = "STN 7 MOMENT"
+        '
+        'mom7
+        '
+        Me.mom7.Location = New System.Drawing.Point(1048, 162)
+        Me.mom7.Name = "mom7"
+        Me.mom7.Size = New System.Drawing.Size(110, 20)
+        Me.mom7.TabIndex = 55
+        '
+        'lblSTN8
+        '
+        Me.lblSTN8.Location = New System.Drawing.Point(6, 188)
+        Me.lblSTN8.Name = "lblSTN8"
+        Me.lblSTN8.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN8.TabIndex = 56
+        Me.lblSTN8.Text = "---"
+        '
+        'lblSTNwt8
+        '
+        Me.lblSTNwt8.Location = New System.Drawing.Point(238, 188)
+        Me.lblSTNwt8.Name = "lblSTNwt8"
+        Me.lblSTNwt8.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt8.TabIndex = 57
+        Me.lblSTNwt8.Text = "---"
+        '
+        'Label1086
+        '
+        Me.Label1086.Location = New System.Drawing.Point(470, 191)
+        Me.Label1086.Name = "Label1086"
+        Me.Label1086.Size = New System.Drawing.Size(110, 20)
+        Me.Label1086.TabIndex = 58
+        Me.Label1086.Text = "STN 8 SET WT"
+        '
+        'lblSTNwtSET8
+        '
+        Me.lblSTNwtSET8.Location = New System.Drawing.Point(584, 188)
+        Me.lblSTNwtSET8.Name = "lblSTNwtSET8"
+        Me.lblSTNwtSET8.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET8.TabIndex = 59
+        '
+        'Label1054
+        '
+        Me.Label1054.Location = New System.Drawing.Point(702, 191)
+        Me.Label1054.Name = "Label1054"
+        Me.Label1054.Size = New System.Drawing.Size(110, 20)
+        Me.Label1054.TabIndex = 60
+        Me.Label1054.Text = "STN 8 ARM"
+        '
+        'arm8
+        '
+        Me.arm8.Location = New System.Drawing.Point(816, 188)
+        Me.arm8.Name = "arm8"
+        Me.arm8.Size = New System.Drawing.Size(110, 20)
+        Me.arm8.TabIndex = 61
+        '
+        'Label1103
+        '
+        Me.Label1103.Location = New System.Drawing.Point(934, 191)
+        Me.Label1103.Name = "Label1103"
+        Me.Label1103.Size = New System.Drawing.Size(110, 20)
+        Me.Label1103.TabIndex = 62
+        Me.Label1103.Text = "STN 8 MOMENT"
+        '
+        'mom8
+        '
+        Me.mom8.Location = New System.Drawing.Point(1048, 188)
+        Me.mom8.Name = "mom8"
+        Me.mom8.Size = New System.Drawing.Size(110, 20)
+        Me.mom8.TabIndex = 63
+        '
+        'lblSTN9
+        '
+        Me.lblSTN9.Location = New System.Drawing.Point(6, 214)
+        Me.lblSTN9.Name = "lblSTN9"
+        Me.lblSTN9.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN9.TabIndex = 64
+        Me.lblSTN9.Text = "---"
+        '
+        'lblSTNwt9
+        '
+        Me.lblSTNwt9.Location = New System.Drawing.Point(238, 214)
+        Me.lblSTNwt9.Name = "lblSTNwt9"
+        Me.lblSTNwt9.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt9.TabIndex = 65
+        Me.lblSTNwt9.Text = "---"
+        '
+        'Label1087
+        '
+        Me.Label1087.Location = New System.Drawing.Point(470, 217)
+        Me.Label1087.Name = "Label1087"
+        Me.Label1087.Size = New System.Drawing.Size(110, 20)
+        Me.Label1087.TabIndex = 66
+        Me.Label1087.Text = "STN 9 SET WT"
+        '
+        'lblSTNwtSET9
+        '
+        Me.lblSTNwtSET9.Location = New System.Drawing.Point(584, 214)
+        Me.lblSTNwtSET9.Name = "lblSTNwtSET9"
+        Me.lblSTNwtSET9.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET9.TabIndex = 67
+        '
+        'Label1055
+        '
+        Me.Label1055.Location = New System.Drawing.Point(702, 217)
+        Me.Label1055.Name = "Label1055"
+        Me.Label1055.Size = New System.Drawing.Size(110, 20)
+        Me.Label1055.TabIndex = 68
+        Me.Label1055.Text = "STN 9 ARM"
+        '
+        'arm9
+        '
+        Me.arm9.Location = New System.Drawing.Point(816, 214)
+        Me.arm9.Name = "arm9"
+        Me.arm9.Size = New System.Drawing.Size(110, 20)
+        Me.arm9.TabIndex = 69
+        '
+        'Label1104
+        '
+        Me.Label1104.Location = New System.Drawing.Point(934, 217)
+        Me.Label1104.Name = "Label1104"
+        Me.Label1104.Size = New System.Drawing.Size(110, 20)
+        Me.Label1104.TabIndex = 70
+        Me.Label1104.Text = "STN 9 MOMENT"
+        '
+        'mom9
+        '
+        Me.mom9.Location = New System.Drawing.Point(1048, 214)
+        Me.mom9.Name = "mom9"
+        Me.mom9.Size = New System.Drawing.Size(110, 20)
+        Me.mom9.TabIndex = 71
+        '
+        'lblSTN10
+        '
+        Me.lblSTN10.Location = New System.Drawing.Point(6, 240)
+        Me.lblSTN10.Name = "lblSTN10"
+        Me.lblSTN10.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN10.TabIndex = 72
+        Me.lblSTN10.Text = "---"
+        '
+        'lblSTNwt10
+        '
+        Me.lblSTNwt10.Location = New System.Drawing.Point(238, 240)
+        Me.lblSTNwt10.Name = "lblSTNwt10"
+        Me.lblSTNwt10.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt10.TabIndex = 73
+        Me.lblSTNwt10.Text = "---"
+        '
+        'Label1072
+        '
+        Me.Label1072.Location = New System.Drawing.Point(470, 243)
+        Me.Label1072.Name = "Label1072"
+        Me.Label1072.Size = New System.Drawing.Size(110, 20)
+        Me.Label1072.TabIndex = 74
+        Me.Label1072.Text = "STN 10 SET WT"
+        '
+        'lblSTNwtSET10
+        '
+        Me.lblSTNwtSET10.Location = New System.Drawing.Point(584, 240)
+        Me.lblSTNwtSET10.Name = "lblSTNwtSET10"
+        Me.lblSTNwtSET10.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET10.TabIndex = 75
+        '
+        'Label1040
+        '
+        Me.Label1040.Location = New System.Drawing.Point(702, 243)
+        Me.Label1040.Name = "Label1040"
+        Me.Label1040.Size = New System.Drawing.Size(110, 20)
+        Me.Label1040.TabIndex = 76
+        Me.Label1040.Text = "STN 10 ARM"
+        '
+        'arm10
+        '
+        Me.arm10.Location = New System.Drawing.Point(816, 240)
+        Me.arm10.Name = "arm10"
+        Me.arm10.Size = New System.Drawing.Size(110, 20)
+        Me.arm10.TabIndex = 77
+        '
+        'Label1089
+        '
+        Me.Label1089.Location = New System.Drawing.Point(934, 243)
+        Me.Label1089.Name = "Label1089"
+        Me.Label1089.Size = New System.Drawing.Size(110, 20)
+        Me.Label1089.TabIndex = 78
+        Me.Label1089.Text = "STN 10 MOMENT"
+        '
+        'mom10
+        '
+        Me.mom10.Location = New System.Drawing.Point(1048, 240)
+        Me.mom10.Name = "mom10"
+        Me.mom10.Size = New System.Drawing.Size(110, 20)
+        Me.mom10.TabIndex = 79
+        '
+        'lblSTN11
+        '
+        Me.lblSTN11.Location = New System.Drawing.Point(6, 266)
+        Me.lblSTN11.Name = "lblSTN11"
+        Me.lblSTN11.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN11.TabIndex = 80
+        Me.lblSTN11.Text = "---"
+        '
+        'lblSTNwt11
+        '
+        Me.lblSTNwt11.Location = New System.Drawing.Point(238, 266)
+        Me.lblSTNwt11.Name = "lblSTNwt11"
+        Me.lblSTNwt11.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt11.TabIndex = 81
+        Me.lblSTNwt11.Text = "---"
+        '
+        'Label1073
+        '
+        Me.Label1073.Location = New System.Drawing.Point(470, 269)
+        Me.Label1073.Name = "Label1073"
+        Me.Label1073.Size = New System.Drawing.Size(110, 20)
+        Me.Label1073.TabIndex = 82
+        Me.Label1073.Text = "STN 11 SET WT"
+        '
+        'lblSTNwtSET11
+        '
+        Me.lblSTNwtSET11.Location = New System.Drawing.Point(584, 266)
+        Me.lblSTNwtSET11.Name = "lblSTNwtSET11"
+        Me.lblSTNwtSET11.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET11.TabIndex = 83
+        '
+        'Label1041
+        '
+        Me.Label1041.Location = New System.Drawing.Point(702, 269)
+        Me.Label1041.Name = "Label1041"
+        Me.Label1041.Size = New System.Drawing.Size(110, 20)
+        Me.Label1041.TabIndex = 84
+        Me.Label1041.Text = "STN 11 ARM"
+        '
+        'arm11
+        '
+        Me.arm11.Location = New System.Drawing.Point(816, 266)
+        Me.arm11.Name = "arm11"
+        Me.arm11.Size = New System.Drawing.Size(110, 20)
+        Me.arm11.TabIndex = 85
+        '
+        'Label1090
+        '
+        Me.Label1090.Location = New System.Drawing.Point(934, 269)
+        Me.Label1090.Name = "Label1090"
+        Me.Label1090.Size = New System.Drawing.Size(110, 20)
+        Me.Label1090.TabIndex = 86
+        Me.Label1090.Text = "STN 11 MOMENT"
+        '
+        'mom11
+        '
+        Me.mom11.Location = New System.Drawing.Point(1048, 266)
+        Me.mom11.Name = "mom11"
+        Me.mom11.Size = New System.Drawing.Size(110, 20)
+        Me.mom11.TabIndex = 87
+        '
+        'lblSTN12
+        '
+        Me.lblSTN12.Location = New System.Drawing.Point(6, 292)
+        Me.lblSTN12.Name = "lblSTN12"
+        Me.lblSTN12.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN12.TabIndex = 88
+        Me.lblSTN12.Text = "---"
+        '
+        'lblSTNwt12
+        '
+        Me.lblSTNwt12.Location = New System.Drawing.Point(238, 292)
+        Me.lblSTNwt12.Name = "lblSTNwt12"
+        Me.lblSTNwt12.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt12.TabIndex = 89
+        Me.lblSTNwt12.Text = "---"
+        '
+        'Label1074
+        '
+        Me.Label1074.Location = New System.Drawing.Point(470, 295)
+        Me.Label1074.Name = "Label1074"
+        Me.Label1074.Size = New System.Drawing.Size(110, 20)
+        Me.Label1074.TabIndex = 90
+        Me.Label1074.Text = "STN 12 SET WT"
+        '
+        'lblSTNwtSET12
+        '
+        Me.lblSTNwtSET12.Location = New System.Drawing.Point(584, 292)
+        Me.lblSTNwtSET12.Name = "lblSTNwtSET12"
+        Me.lblSTNwtSET12.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET12.TabIndex = 91
+        '
+        'Label1042
+        '
+        Me.Label1042.Location = New System.Drawing.Point(702, 295)
+        Me.Label1042.Name = "Label1042"
+        Me.Label1042.Size = New System.Drawing.Size(110, 20)
+        Me.Label1042.TabIndex = 92
+        Me.Label1042.Text = "STN 12 ARM"
+        '
+        'arm12
+        '
+        Me.arm12.Location = New System.Drawing.Point(816, 292)
+        Me.arm12.Name = "arm12"
+        Me.arm12.Size = New System.Drawing.Size(110, 20)
+        Me.arm12.TabIndex = 93
+        '
+        'Label1091
+        '
+        Me.Label1091.Location = New System.Drawing.Point(934, 295)
+        Me.Label1091.Name = "Label1091"
+        Me.Label1091.Size = New System.Drawing.Size(110, 20)
+        Me.Label1091.TabIndex = 94
+        Me.Label1091.Text = "STN 12 MOMENT"
+        '
+        'mom12
+        '
+        Me.mom12.Location = New System.Drawing.Point(1048, 292)
+        Me.mom12.Name = "mom12"
+        Me.mom12.Size = New System.Drawing.Size(110, 20)
+        Me.mom12.TabIndex = 95
+        '
+        'lblSTN13
+        '
+        Me.lblSTN13.Location = New System.Drawing.Point(6, 318)
+        Me.lblSTN13.Name = "lblSTN13"
+        Me.lblSTN13.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN13.TabIndex = 96
+        Me.lblSTN13.Text = "---"
+        '
+        'lblSTNwt13
+        '
+        Me.lblSTNwt13.Location = New System.Drawing.Point(238, 318)
+        Me.lblSTNwt13.Name = "lblSTNwt13"
+        Me.lblSTNwt13.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt13.TabIndex = 97
+        Me.lblSTNwt13.Text = "---"
+        '
+        'Label1075
+        '
+        Me.Label1075.Location = New System.Drawing.Point(470, 321)
+        Me.Label1075.Name = "Label1075"
+        Me.Label1075.Size = New System.Drawing.Size(110, 20)
+        Me.Label1075.TabIndex = 98
+        Me.Label1075.Text = "STN 13 SET WT"
+        '
+        'lblSTNwtSET13
+        '
+        Me.lblSTNwtSET13.Location = New System.Drawing.Point(584, 318)
+        Me.lblSTNwtSET13.Name = "lblSTNwtSET13"
+        Me.lblSTNwtSET13.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET13.TabIndex = 99
+        '
+        'Label1043
+        '
+        Me.Label1043.Location = New System.Drawing.Point(702, 321)
+        Me.Label1043.Name = "Label1043"
+        Me.Label1043.Size = New System.Drawing.Size(110, 20)
+        Me.Label1043.TabIndex = 100
+        Me.Label1043.Text = "STN 13 ARM"
+        '
+        'arm13
+        '
+        Me.arm13.Location = New System.Drawing.Point(816, 318)
+        Me.arm13.Name = "arm13"
+        Me.arm13.Size = New System.Drawing.Size(110, 20)
+        Me.arm13.TabIndex = 101
+        '
+        'Label1092
+        '
+        Me.Label1092.Location = New System.Drawing.Point(934, 321)
+        Me.Label1092.Name = "Label1092"
+        Me.Label1092.Size = New System.Drawing.Size(110, 20)
+        Me.Label1092.TabIndex = 102
+        Me.Label1092.Text = "STN 13 MOMENT"
+        '
+        'mom13
+        '
+        Me.mom13.Location = New System.Drawing.Point(1048, 318)
+        Me.mom13.Name = "mom13"
+        Me.mom13.Size = New System.Drawing.Size(110, 20)
+        Me.mom13.TabIndex = 103
+        '
+        'lblSTN14
+        '
+        Me.lblSTN14.Location = New System.Drawing.Point(6, 344)
+        Me.lblSTN14.Name = "lblSTN14"
+        Me.lblSTN14.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN14.TabIndex = 104
+        Me.lblSTN14.Text = "---"
+        '
+        'lblSTNwt14
+        '
+        Me.lblSTNwt14.Location = New System.Drawing.Point(238, 344)
+        Me.lblSTNwt14.Name = "lblSTNwt14"
+        Me.lblSTNwt14.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt14.TabIndex = 105
+        Me.lblSTNwt14.Text = "---"
+        '
+        'Label1076
+        '
+        Me.Label1076.Location = New System.Drawing.Point(470, 347)
+        Me.Label1076.Name = "Label1076"
+        Me.Label1076.Size = New System.Drawing.Size(110, 20)
+        Me.Label1076.TabIndex = 106
+        Me.Label1076.Text = "STN 14 SET WT"
+        '
+        'lblSTNwtSET14
+        '
+        Me.lblSTNwtSET14.Location = New System.Drawing.Point(584, 344)
+        Me.lblSTNwtSET14.Name = "lblSTNwtSET14"
+        Me.lblSTNwtSET14.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET14.TabIndex = 107
+        '
+        'Label1044
+        '
+        Me.Label1044.Location = New System.Drawing.Point(702, 347)
+        Me.Label1044.Name = "Label1044"
+        Me.Label1044.Size = New System.Drawing.Size(110, 20)
+        Me.Label1044.TabIndex = 108
+        Me.Label1044.Text = "STN 14 ARM"
+        '
+        'arm14
+        '
+        Me.arm14.Location = New System.Drawing.Point(816, 344)
+        Me.arm14.Name = "arm14"
+        Me.arm14.Size = New System.Drawing.Size(110, 20)
+        Me.arm14.TabIndex = 109
+        '
+        'Label1093
+        '
+        Me.Label1093.Location = New System.Drawing.Point(934, 347)
+        Me.Label1093.Name = "Label1093"
+        Me.Label1093.Size = New System.Drawing.Size(110, 20)
+        Me.Label1093.TabIndex = 110
+        Me.Label1093.Text = "STN 14 MOMENT"
+        '
+        'mom14
+        '
+        Me.mom14.Location = New System.Drawing.Point(1048, 344)
+        Me.mom14.Name = "mom14"
+        Me.mom14.Size = New System.Drawing.Size(110, 20)
+        Me.mom14.TabIndex = 111
+        '
+        'lblSTN15
+        '
+        Me.lblSTN15.Location = New System.Drawing.Point(6, 370)
+        Me.lblSTN15.Name = "lblSTN15"
+        Me.lblSTN15.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN15.TabIndex = 112
+        Me.lblSTN15.Text = "---"
+        '
+        'lblSTNwt15
+        '
+        Me.lblSTNwt15.Location = New System.Drawing.Point(238, 370)
+        Me.lblSTNwt15.Name = "lblSTNwt15"
+        Me.lblSTNwt15.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt15.TabIndex = 113
+        Me.lblSTNwt15.Text = "---"
+        '
+        'Label1077
+        '
+        Me.Label1077.Location = New System.Drawing.Point(470, 373)
+        Me.Label1077.Name = "Label1077"
+        Me.Label1077.Size = New System.Drawing.Size(110, 20)
+        Me.Label1077.TabIndex = 114
+        Me.Label1077.Text = "STN 15 SET WT"
+        '
+        'lblSTNwtSET15
+        '
+        Me.lblSTNwtSET15.Location = New System.Drawing.Point(584, 370)
+        Me.lblSTNwtSET15.Name = "lblSTNwtSET15"
+        Me.lblSTNwtSET15.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET15.TabIndex = 115
+        '
+        'Label1045
+        '
+        Me.Label1045.Location = New System.Drawing.Point(702, 373)
+        Me.Label1045.Name = "Label1045"
+        Me.Label1045.Size = New System.Drawing.Size(110, 20)
+        Me.Label1045.TabIndex = 116
+        Me.Label1045.Text = "STN 15 ARM"
+        '
+        'arm15
+        '
+        Me.arm15.Location = New System.Drawing.Point(816, 370)
+        Me.arm15.Name = "arm15"
+        Me.arm15.Size = New System.Drawing.Size(110, 20)
+        Me.arm15.TabIndex = 117
+        '
+        'Label1094
+        '
+        Me.Label1094.Location = New System.Drawing.Point(934, 373)
+        Me.Label1094.Name = "Label1094"
+        Me.Label1094.Size = New System.Drawing.Size(110, 20)
+        Me.Label1094.TabIndex = 118
+        Me.Label1094.Text = "STN 15 MOMENT"
         '
         'mom15
         '
-        Me.mom15.Location = New System.Drawing.Point(352, 266)
+        Me.mom15.Location = New System.Drawing.Point(1048, 370)
         Me.mom15.Name = "mom15"
         Me.mom15.Size = New System.Drawing.Size(110, 20)
-        Me.mom15.TabIndex = 102
+        Me.mom15.TabIndex = 119
         '
-        'Label309
+        'lblSTN16
         '
-        Me.Label309.Location = New System.Drawing.Point(470, 272)
-        Me.Label309.Name = "Label309"
-        Me.Label309.Size = New System.Drawing.Size(150, 20)
-        Me.Label309.TabIndex = 103
-        Me.Label309.Text = "---"
+        Me.lblSTN16.Location = New System.Drawing.Point(6, 396)
+        Me.lblSTN16.Name = "lblSTN16"
+        Me.lblSTN16.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN16.TabIndex = 120
+        Me.lblSTN16.Text = "---"
         '
-        'Label307
+        'lblSTNwt16
         '
-        Me.Label307.Location = New System.Drawing.Point(628, 272)
-        Me.Label307.Name = "Label307"
-        Me.Label307.Size = New System.Drawing.Size(150, 20)
-        Me.Label307.TabIndex = 104
-        Me.Label307.Text = "---"
+        Me.lblSTNwt16.Location = New System.Drawing.Point(238, 396)
+        Me.lblSTNwt16.Name = "lblSTNwt16"
+        Me.lblSTNwt16.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt16.TabIndex = 121
+        Me.lblSTNwt16.Text = "---"
         '
-        'Label310
+        'Label1078
         '
-        Me.Label310.Location = New System.Drawing.Point(786, 272)
-        Me.Label310.Name = "Label310"
-        Me.Label310.Size = New System.Drawing.Size(150, 20)
-        Me.Label310.TabIndex = 105
-        Me.Label310.Text = "---"
+        Me.Label1078.Location = New System.Drawing.Point(470, 399)
+        Me.Label1078.Name = "Label1078"
+        Me.Label1078.Size = New System.Drawing.Size(110, 20)
+        Me.Label1078.TabIndex = 122
+        Me.Label1078.Text = "STN 16 SET WT"
         '
-        'lblSTNwt18
+        'lblSTNwtSET16
         '
-        Me.lblSTNwt18.Location = New System.Drawing.Point(944, 272)
-        Me.lblSTNwt18.Name = "lblSTNwt18"
-        Me.lblSTNwt18.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt18.TabIndex = 106
-        Me.lblSTNwt18.Text = "---"
+        Me.lblSTNwtSET16.Location = New System.Drawing.Point(584, 396)
+        Me.lblSTNwtSET16.Name = "lblSTNwtSET16"
+        Me.lblSTNwtSET16.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET16.TabIndex = 123
         '
-        'lblSTN18
+        'Label1046
         '
-        Me.lblSTN18.Location = New System.Drawing.Point(1102, 272)
-        Me.lblSTN18.Name = "lblSTN18"
-        Me.lblSTN18.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTN18.TabIndex = 107
-        Me.lblSTN18.Text = "---"
+        Me.Label1046.Location = New System.Drawing.Point(702, 399)
+        Me.Label1046.Name = "Label1046"
+        Me.Label1046.Size = New System.Drawing.Size(110, 20)
+        Me.Label1046.TabIndex = 124
+        Me.Label1046.Text = "STN 16 ARM"
+        '
+        'arm16
+        '
+        Me.arm16.Location = New System.Drawing.Point(816, 396)
+        Me.arm16.Name = "arm16"
+        Me.arm16.Size = New System.Drawing.Size(110, 20)
+        Me.arm16.TabIndex = 125
+        '
+        'Label1095
+        '
+        Me.Label1095.Location = New System.Drawing.Point(934, 399)
+        Me.Label1095.Name = "Label1095"
+        Me.Label1095.Size = New System.Drawing.Size(110, 20)
+        Me.Label1095.TabIndex = 126
+        Me.Label1095.Text = "STN 16 MOMENT"
+        '
+        'mom16
+        '
+        Me.mom16.Location = New System.Drawing.Point(1048, 396)
+        Me.mom16.Name = "mom16"
+        Me.mom16.Size = New System.Drawing.Size(110, 20)
+        Me.mom16.TabIndex = 127
+        '
+        'lblSTN17
+        '
+        Me.lblSTN17.Location = New System.Drawing.Point(6, 422)
+        Me.lblSTN17.Name = "lblSTN17"
+        Me.lblSTN17.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN17.TabIndex = 128
+        Me.lblSTN17.Text = "---"
         '
         'lblSTNwt17
         '
-        Me.lblSTNwt17.Location = New System.Drawing.Point(6, 292)
+        Me.lblSTNwt17.Location = New System.Drawing.Point(238, 422)
         Me.lblSTNwt17.Name = "lblSTNwt17"
-        Me.lblSTNwt17.Size = New System.Drawing.Size(150, 20)
-        Me.lblSTNwt17.TabIndex = 108
+        Me.lblSTNwt17.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt17.TabIndex = 129
         Me.lblSTNwt17.Text = "---"
+        '
+        'Label1079
+        '
+        Me.Label1079.Location = New System.Drawing.Point(470, 425)
+        Me.Label1079.Name = "Label1079"
+        Me.Label1079.Size = New System.Drawing.Size(110, 20)
+        Me.Label1079.TabIndex = 130
+        Me.Label1079.Text = "STN 17 SET WT"
+        '
+        'lblSTNwtSET17
+        '
+        Me.lblSTNwtSET17.Location = New System.Drawing.Point(584, 422)
+        Me.lblSTNwtSET17.Name = "lblSTNwtSET17"
+        Me.lblSTNwtSET17.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET17.TabIndex = 131
+        '
+        'Label1047
+        '
+        Me.Label1047.Location = New System.Drawing.Point(702, 425)
+        Me.Label1047.Name = "Label1047"
+        Me.Label1047.Size = New System.Drawing.Size(110, 20)
+        Me.Label1047.TabIndex = 132
+        Me.Label1047.Text = "STN 17 ARM"
+        '
+        'arm17
+        '
+        Me.arm17.Location = New System.Drawing.Point(816, 422)
+        Me.arm17.Name = "arm17"
+        Me.arm17.Size = New System.Drawing.Size(110, 20)
+        Me.arm17.TabIndex = 133
+        '
+        'Label1096
+        '
+        Me.Label1096.Location = New System.Drawing.Point(934, 425)
+        Me.Label1096.Name = "Label1096"
+        Me.Label1096.Size = New System.Drawing.Size(110, 20)
+        Me.Label1096.TabIndex = 134
+        Me.Label1096.Text = "STN 17 MOMENT"
+        '
+        'mom17
+        '
+        Me.mom17.Location = New System.Drawing.Point(1048, 422)
+        Me.mom17.Name = "mom17"
+        Me.mom17.Size = New System.Drawing.Size(110, 20)
+        Me.mom17.TabIndex = 135
+        '
+        'lblSTN18
+        '
+        Me.lblSTN18.Location = New System.Drawing.Point(6, 448)
+        Me.lblSTN18.Name = "lblSTN18"
+        Me.lblSTN18.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTN18.TabIndex = 136
+        Me.lblSTN18.Text = "---"
+        '
+        'lblSTNwt18
+        '
+        Me.lblSTNwt18.Location = New System.Drawing.Point(238, 448)
+        Me.lblSTNwt18.Name = "lblSTNwt18"
+        Me.lblSTNwt18.Size = New System.Drawing.Size(224, 20)
+        Me.lblSTNwt18.TabIndex = 137
+        Me.lblSTNwt18.Text = "---"
+        '
+        'Label1080
+        '
+        Me.Label1080.Location = New System.Drawing.Point(470, 451)
+        Me.Label1080.Name = "Label1080"
+        Me.Label1080.Size = New System.Drawing.Size(110, 20)
+        Me.Label1080.TabIndex = 138
+        Me.Label1080.Text = "STN 18 SET WT"
+        '
+        'lblSTNwtSET18
+        '
+        Me.lblSTNwtSET18.Location = New System.Drawing.Point(584, 448)
+        Me.lblSTNwtSET18.Name = "lblSTNwtSET18"
+        Me.lblSTNwtSET18.Size = New System.Drawing.Size(110, 20)
+        Me.lblSTNwtSET18.TabIndex = 139
+        '
+        'Label1048
+        '
+        Me.Label1048.Location = New System.Drawing.Point(702, 451)
+        Me.Label1048.Name = "Label1048"
+        Me.Label1048.Size = New System.Drawing.Size(110, 20)
+        Me.Label1048.TabIndex = 140
+        Me.Label1048.Text = "STN 18 ARM"
+        '
+        'arm18
+        '
+        Me.arm18.Location = New System.Drawing.Point(816, 448)
+        Me.arm18.Name = "arm18"
+        Me.arm18.Size = New System.Drawing.Size(110, 20)
+        Me.arm18.TabIndex = 141
+        '
+        'Label1097
+        '
+        Me.Label1097.Location = New System.Drawing.Point(934, 451)
+        Me.Label1097.Name = "Label1097"
+        Me.Label1097.Size = New System.Drawing.Size(110, 20)
+        Me.Label1097.TabIndex = 142
+        Me.Label1097.Text = "STN 18 MOMENT"
+        '
+        'mom18
+        '
+        Me.mom18.Location = New System.Drawing.Point(1048, 448)
+        Me.mom18.Name = "mom18"
+        Me.mom18.Size = New System.Drawing.Size(110, 20)
+        Me.mom18.TabIndex = 143
+        '
+        'Label305
+        '
+        Me.Label305.Location = New System.Drawing.Point(6, 474)
+        Me.Label305.Name = "Label305"
+        Me.Label305.Size = New System.Drawing.Size(224, 20)
+        Me.Label305.TabIndex = 144
+        Me.Label305.Text = "MOMENT"
+        '
+        'Label1144
+        '
+        Me.Label1144.Location = New System.Drawing.Point(238, 477)
+        Me.Label1144.Name = "Label1144"
+        Me.Label1144.Size = New System.Drawing.Size(110, 20)
+        Me.Label1144.TabIndex = 145
+        Me.Label1144.Text = "PASSENGERS"
+        '
+        'txtPLstations
+        '
+        Me.txtPLstations.Location = New System.Drawing.Point(352, 474)
+        Me.txtPLstations.Name = "txtPLstations"
+        Me.txtPLstations.Size = New System.Drawing.Size(150, 20)
+        Me.txtPLstations.TabIndex = 146
+        Me.txtPLstations.Text = "---"
+        '
+        'Label1088
+        '
+        Me.Label1088.Location = New System.Drawing.Point(510, 477)
+        Me.Label1088.Name = "Label1088"
+        Me.Label1088.Size = New System.Drawing.Size(110, 20)
+        Me.Label1088.TabIndex = 147
+        Me.Label1088.Text = "UNITS"
+        '
+        'loadunits
+        '
+        Me.loadunits.Location = New System.Drawing.Point(624, 474)
+        Me.loadunits.Name = "loadunits"
+        Me.loadunits.Size = New System.Drawing.Size(150, 20)
+        Me.loadunits.TabIndex = 148
+        Me.loadunits.Text = "---"
+        '
+        'Button169
+        '
+        Me.Button169.Location = New System.Drawing.Point(782, 474)
+        Me.Button169.Name = "Button169"
+        Me.Button169.Size = New System.Drawing.Size(150, 26)
+        Me.Button169.TabIndex = 149
+        Me.Button169.Text = "SET PAYLOAD"
+        '
+        'Button170
+        '
+        Me.Button170.Location = New System.Drawing.Point(940, 474)
+        Me.Button170.Name = "Button170"
+        Me.Button170.Size = New System.Drawing.Size(150, 26)
+        Me.Button170.TabIndex = 150
+        Me.Button170.Text = "CALC CG"
+        '
+        'Label1071
+        '
+        Me.Label1071.Location = New System.Drawing.Point(6, 503)
+        Me.Label1071.Name = "Label1071"
+        Me.Label1071.Size = New System.Drawing.Size(110, 20)
+        Me.Label1071.TabIndex = 151
+        Me.Label1071.Text = "EMPTY WT"
+        '
+        'emptyWT
+        '
+        Me.emptyWT.Location = New System.Drawing.Point(120, 500)
+        Me.emptyWT.Name = "emptyWT"
+        Me.emptyWT.Size = New System.Drawing.Size(150, 20)
+        Me.emptyWT.TabIndex = 152
+        Me.emptyWT.Text = "---"
+        '
+        'Label1056
+        '
+        Me.Label1056.Location = New System.Drawing.Point(278, 503)
+        Me.Label1056.Name = "Label1056"
+        Me.Label1056.Size = New System.Drawing.Size(110, 20)
+        Me.Label1056.TabIndex = 153
+        Me.Label1056.Text = "EMPTY ARM"
+        '
+        'armEmpty
+        '
+        Me.armEmpty.Location = New System.Drawing.Point(392, 500)
+        Me.armEmpty.Name = "armEmpty"
+        Me.armEmpty.Size = New System.Drawing.Size(110, 20)
+        Me.armEmpty.TabIndex = 154
+        '
+        'Label1105
+        '
+        Me.Label1105.Location = New System.Drawing.Point(510, 503)
+        Me.Label1105.Name = "Label1105"
+        Me.Label1105.Size = New System.Drawing.Size(110, 20)
+        Me.Label1105.TabIndex = 155
+        Me.Label1105.Text = "EMPTY MOMENT"
+        '
+        'momEmpty
+        '
+        Me.momEmpty.Location = New System.Drawing.Point(624, 500)
+        Me.momEmpty.Name = "momEmpty"
+        Me.momEmpty.Size = New System.Drawing.Size(110, 20)
+        Me.momEmpty.TabIndex = 156
+        '
+        'Label1005
+        '
+        Me.Label1005.Location = New System.Drawing.Point(742, 509)
+        Me.Label1005.Name = "Label1005"
+        Me.Label1005.Size = New System.Drawing.Size(110, 20)
+        Me.Label1005.TabIndex = 157
+        Me.Label1005.Text = "FUEL WT"
+        '
+        'FuelWT
+        '
+        Me.FuelWT.Location = New System.Drawing.Point(856, 506)
+        Me.FuelWT.Name = "FuelWT"
+        Me.FuelWT.Size = New System.Drawing.Size(150, 20)
+        Me.FuelWT.TabIndex = 158
+        Me.FuelWT.Text = "---"
+        '
+        'Label1057
+        '
+        Me.Label1057.Location = New System.Drawing.Point(1014, 509)
+        Me.Label1057.Name = "Label1057"
+        Me.Label1057.Size = New System.Drawing.Size(110, 20)
+        Me.Label1057.TabIndex = 159
+        Me.Label1057.Text = "FUEL ARM"
+        '
+        'armFuel
+        '
+        Me.armFuel.Location = New System.Drawing.Point(1128, 506)
+        Me.armFuel.Name = "armFuel"
+        Me.armFuel.Size = New System.Drawing.Size(110, 20)
+        Me.armFuel.TabIndex = 160
+        '
+        'Label1106
+        '
+        Me.Label1106.Location = New System.Drawing.Point(6, 529)
+        Me.Label1106.Name = "Label1106"
+        Me.Label1106.Size = New System.Drawing.Size(110, 20)
+        Me.Label1106.TabIndex = 161
+        Me.Label1106.Text = "FUEL MOMENT"
+        '
+        'momFuel
+        '
+        Me.momFuel.Location = New System.Drawing.Point(120, 526)
+        Me.momFuel.Name = "momFuel"
+        Me.momFuel.Size = New System.Drawing.Size(110, 20)
+        Me.momFuel.TabIndex = 162
+        '
+        'Label1009
+        '
+        Me.Label1009.Location = New System.Drawing.Point(238, 529)
+        Me.Label1009.Name = "Label1009"
+        Me.Label1009.Size = New System.Drawing.Size(110, 20)
+        Me.Label1009.TabIndex = 163
+        Me.Label1009.Text = "TOTAL WEIGHT"
+        '
+        'Label310
+        '
+        Me.Label310.Location = New System.Drawing.Point(352, 526)
+        Me.Label310.Name = "Label310"
+        Me.Label310.Size = New System.Drawing.Size(150, 20)
+        Me.Label310.TabIndex = 164
+        Me.Label310.Text = "---"
+        '
+        'Label1008
+        '
+        Me.Label1008.Location = New System.Drawing.Point(510, 535)
+        Me.Label1008.Name = "Label1008"
+        Me.Label1008.Size = New System.Drawing.Size(110, 20)
+        Me.Label1008.TabIndex = 165
+        Me.Label1008.Text = "TOTAL MOMENT"
+        '
+        'Label309
+        '
+        Me.Label309.Location = New System.Drawing.Point(624, 532)
+        Me.Label309.Name = "Label309"
+        Me.Label309.Size = New System.Drawing.Size(150, 20)
+        Me.Label309.TabIndex = 166
+        Me.Label309.Text = "---"
+        '
+        'Label1006
+        '
+        Me.Label1006.Location = New System.Drawing.Point(782, 535)
+        Me.Label1006.Name = "Label1006"
+        Me.Label1006.Size = New System.Drawing.Size(110, 20)
+        Me.Label1006.TabIndex = 167
+        Me.Label1006.Text = "CG WEIGHT"
+        '
+        'Label307
+        '
+        Me.Label307.Location = New System.Drawing.Point(896, 532)
+        Me.Label307.Name = "Label307"
+        Me.Label307.Size = New System.Drawing.Size(150, 20)
+        Me.Label307.TabIndex = 168
+        Me.Label307.Text = "---"
+        '
+        'Label1007
+        '
+        Me.Label1007.Location = New System.Drawing.Point(6, 555)
+        Me.Label1007.Name = "Label1007"
+        Me.Label1007.Size = New System.Drawing.Size(110, 20)
+        Me.Label1007.TabIndex = 169
+        Me.Label1007.Text = "CG ARM"
+        '
+        'Label308
+        '
+        Me.Label308.Location = New System.Drawing.Point(120, 552)
+        Me.Label308.Name = "Label308"
+        Me.Label308.Size = New System.Drawing.Size(150, 20)
+        Me.Label308.TabIndex = 170
+        Me.Label308.Text = "---"
         '
         'TabPage15
         '
-        Me.TabPage15.Controls.Add(Me.txtPLstations)
-        Me.TabPage15.Controls.Add(Me.Label304)
-        Me.TabPage15.Controls.Add(Me.loadunits)
-        Me.TabPage15.Controls.Add(Me.Label302)
         Me.TabPage15.Controls.Add(Me.lblSTN1)
-        Me.TabPage15.Controls.Add(Me.Label306)
         Me.TabPage15.Controls.Add(Me.lblSTNwt1)
-        Me.TabPage15.Controls.Add(Me.Label303)
         Me.TabPage15.Controls.Add(Me.lblSTNwtSET1)
-        Me.TabPage15.Controls.Add(Me.lblSTN20)
+        Me.TabPage15.Controls.Add(Me.Label304)
         Me.TabPage15.Controls.Add(Me.arm1)
-        Me.TabPage15.Controls.Add(Me.lblSTN19)
+        Me.TabPage15.Controls.Add(Me.Label302)
         Me.TabPage15.Controls.Add(Me.mom1)
+        Me.TabPage15.Controls.Add(Me.Label306)
+        Me.TabPage15.Controls.Add(Me.lblSTN2)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt2)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET2)
+        Me.TabPage15.Controls.Add(Me.Label303)
+        Me.TabPage15.Controls.Add(Me.arm2)
+        Me.TabPage15.Controls.Add(Me.lblSTN20)
+        Me.TabPage15.Controls.Add(Me.mom2)
+        Me.TabPage15.Controls.Add(Me.lblSTN19)
+        Me.TabPage15.Controls.Add(Me.lblSTN3)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt3)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET3)
+        Me.TabPage15.Controls.Add(Me.Label1081)
+        Me.TabPage15.Controls.Add(Me.arm3)
+        Me.TabPage15.Controls.Add(Me.Label1049)
+        Me.TabPage15.Controls.Add(Me.mom3)
+        Me.TabPage15.Controls.Add(Me.Label1098)
+        Me.TabPage15.Controls.Add(Me.lblSTN4)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt4)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET4)
+        Me.TabPage15.Controls.Add(Me.Label1082)
+        Me.TabPage15.Controls.Add(Me.arm4)
+        Me.TabPage15.Controls.Add(Me.Label1050)
+        Me.TabPage15.Controls.Add(Me.mom4)
+        Me.TabPage15.Controls.Add(Me.Label1099)
+        Me.TabPage15.Controls.Add(Me.lblSTN5)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt5)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET5)
+        Me.TabPage15.Controls.Add(Me.Label1083)
+        Me.TabPage15.Controls.Add(Me.arm5)
+        Me.TabPage15.Controls.Add(Me.Label1051)
+        Me.TabPage15.Controls.Add(Me.mom5)
+        Me.TabPage15.Controls.Add(Me.Label1100)
+        Me.TabPage15.Controls.Add(Me.lblSTN6)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt6)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET6)
+        Me.TabPage15.Controls.Add(Me.Label1084)
+        Me.TabPage15.Controls.Add(Me.arm6)
+        Me.TabPage15.Controls.Add(Me.Label1052)
+        Me.TabPage15.Controls.Add(Me.mom6)
+        Me.TabPage15.Controls.Add(Me.Label1101)
+        Me.TabPage15.Controls.Add(Me.lblSTN7)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt7)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET7)
+        Me.TabPage15.Controls.Add(Me.Label1085)
+        Me.TabPage15.Controls.Add(Me.arm7)
+        Me.TabPage15.Controls.Add(Me.Label1053)
+        Me.TabPage15.Controls.Add(Me.mom7)
+        Me.TabPage15.Controls.Add(Me.Label1102)
+        Me.TabPage15.Controls.Add(Me.lblSTN8)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt8)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET8)
+        Me.TabPage15.Controls.Add(Me.Label1086)
+        Me.TabPage15.Controls.Add(Me.arm8)
+        Me.TabPage15.Controls.Add(Me.Label1054)
+        Me.TabPage15.Controls.Add(Me.mom8)
+        Me.TabPage15.Controls.Add(Me.Label1103)
+        Me.TabPage15.Controls.Add(Me.lblSTN9)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt9)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET9)
+        Me.TabPage15.Controls.Add(Me.Label1087)
+        Me.TabPage15.Controls.Add(Me.arm9)
+        Me.TabPage15.Controls.Add(Me.Label1055)
+        Me.TabPage15.Controls.Add(Me.mom9)
+        Me.TabPage15.Controls.Add(Me.Label1104)
+        Me.TabPage15.Controls.Add(Me.lblSTN10)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt10)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET10)
+        Me.TabPage15.Controls.Add(Me.Label1072)
+        Me.TabPage15.Controls.Add(Me.arm10)
+        Me.TabPage15.Controls.Add(Me.Label1040)
+        Me.TabPage15.Controls.Add(Me.mom10)
+        Me.TabPage15.Controls.Add(Me.Label1089)
+        Me.TabPage15.Controls.Add(Me.lblSTN11)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt11)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET11)
+        Me.TabPage15.Controls.Add(Me.Label1073)
+        Me.TabPage15.Controls.Add(Me.arm11)
+        Me.TabPage15.Controls.Add(Me.Label1041)
+        Me.TabPage15.Controls.Add(Me.mom11)
+        Me.TabPage15.Controls.Add(Me.Label1090)
+        Me.TabPage15.Controls.Add(Me.lblSTN12)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt12)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET12)
+        Me.TabPage15.Controls.Add(Me.Label1074)
+        Me.TabPage15.Controls.Add(Me.arm12)
+        Me.TabPage15.Controls.Add(Me.Label1042)
+        Me.TabPage15.Controls.Add(Me.mom12)
+        Me.TabPage15.Controls.Add(Me.Label1091)
+        Me.TabPage15.Controls.Add(Me.lblSTN13)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt13)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET13)
+        Me.TabPage15.Controls.Add(Me.Label1075)
+        Me.TabPage15.Controls.Add(Me.arm13)
+        Me.TabPage15.Controls.Add(Me.Label1043)
+        Me.TabPage15.Controls.Add(Me.mom13)
+        Me.TabPage15.Controls.Add(Me.Label1092)
+        Me.TabPage15.Controls.Add(Me.lblSTN14)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt14)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET14)
+        Me.TabPage15.Controls.Add(Me.Label1076)
+        Me.TabPage15.Controls.Add(Me.arm14)
+        Me.TabPage15.Controls.Add(Me.Label1044)
+        Me.TabPage15.Controls.Add(Me.mom14)
+        Me.TabPage15.Controls.Add(Me.Label1093)
+        Me.TabPage15.Controls.Add(Me.lblSTN15)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt15)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET15)
+        Me.TabPage15.Controls.Add(Me.Label1077)
+        Me.TabPage15.Controls.Add(Me.arm15)
+        Me.TabPage15.Controls.Add(Me.Label1045)
+        Me.TabPage15.Controls.Add(Me.mom15)
         Me.TabPage15.Controls.Add(Me.Label1094)
+        Me.TabPage15.Controls.Add(Me.lblSTN16)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt16)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET16)
+        Me.TabPage15.Controls.Add(Me.Label1078)
+        Me.TabPage15.Controls.Add(Me.arm16)
+        Me.TabPage15.Controls.Add(Me.Label1046)
+        Me.TabPage15.Controls.Add(Me.mom16)
+        Me.TabPage15.Controls.Add(Me.Label1095)
+        Me.TabPage15.Controls.Add(Me.lblSTN17)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt17)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET17)
+        Me.TabPage15.Controls.Add(Me.Label1079)
+        Me.TabPage15.Controls.Add(Me.arm17)
+        Me.TabPage15.Controls.Add(Me.Label1047)
+        Me.TabPage15.Controls.Add(Me.mom17)
+        Me.TabPage15.Controls.Add(Me.Label1096)
+        Me.TabPage15.Controls.Add(Me.lblSTN18)
+        Me.TabPage15.Controls.Add(Me.lblSTNwt18)
+        Me.TabPage15.Controls.Add(Me.lblSTNwtSET18)
+        Me.TabPage15.Controls.Add(Me.Label1080)
+        Me.TabPage15.Controls.Add(Me.arm18)
+        Me.TabPage15.Controls.Add(Me.Label1048)
+        Me.TabPage15.Controls.Add(Me.mom18)
+        Me.TabPage15.Controls.Add(Me.Label1097)
+        Me.TabPage15.Controls.Add(Me.Label305)
+        Me.TabPage15.Controls.Add(Me.txtPLstations)
+        Me.TabPage15.Controls.Add(Me.Label1144)
+        Me.TabPage15.Controls.Add(Me.loadunits)
+        Me.TabPage15.Controls.Add(Me.Label1088)
         Me.TabPage15.Controls.Add(Me.Button169)
         Me.TabPage15.Controls.Add(Me.Button170)
         Me.TabPage15.Controls.Add(Me.emptyWT)
+        Me.TabPage15.Controls.Add(Me.Label1071)
         Me.TabPage15.Controls.Add(Me.armEmpty)
         Me.TabPage15.Controls.Add(Me.Label1056)
         Me.TabPage15.Controls.Add(Me.momEmpty)
-        Me.TabPage15.Controls.Add(Me.Label1099)
+        Me.TabPage15.Controls.Add(Me.Label1105)
         Me.TabPage15.Controls.Add(Me.FuelWT)
+        Me.TabPage15.Controls.Add(Me.Label1005)
         Me.TabPage15.Controls.Add(Me.armFuel)
         Me.TabPage15.Controls.Add(Me.Label1057)
         Me.TabPage15.Controls.Add(Me.momFuel)
-        Me.TabPage15.Controls.Add(Me.Label1100)
-        Me.TabPage15.Controls.Add(Me.Label308)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET18)
-        Me.TabPage15.Controls.Add(Me.Label1085)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET17)
-        Me.TabPage15.Controls.Add(Me.Label1084)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET16)
-        Me.TabPage15.Controls.Add(Me.Label1083)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET15)
-        Me.TabPage15.Controls.Add(Me.Label1082)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET14)
-        Me.TabPage15.Controls.Add(Me.Label1081)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET13)
-        Me.TabPage15.Controls.Add(Me.Label1080)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET12)
-        Me.TabPage15.Controls.Add(Me.Label1079)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET11)
-        Me.TabPage15.Controls.Add(Me.Label1078)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET10)
-        Me.TabPage15.Controls.Add(Me.Label1077)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET9)
-        Me.TabPage15.Controls.Add(Me.Label1093)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET8)
-        Me.TabPage15.Controls.Add(Me.Label1092)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET7)
-        Me.TabPage15.Controls.Add(Me.Label1091)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET6)
-        Me.TabPage15.Controls.Add(Me.Label1090)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET5)
-        Me.TabPage15.Controls.Add(Me.Label1089)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET4)
-        Me.TabPage15.Controls.Add(Me.Label1088)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET3)
-        Me.TabPage15.Controls.Add(Me.Label1087)
-        Me.TabPage15.Controls.Add(Me.lblSTNwtSET2)
-        Me.TabPage15.Controls.Add(Me.Label1086)
-        Me.TabPage15.Controls.Add(Me.arm18)
-        Me.TabPage15.Controls.Add(Me.Label1047)
-        Me.TabPage15.Controls.Add(Me.arm17)
-        Me.TabPage15.Controls.Add(Me.Label1046)
-        Me.TabPage15.Controls.Add(Me.arm16)
-        Me.TabPage15.Controls.Add(Me.Label1045)
-        Me.TabPage15.Controls.Add(Me.arm15)
-        Me.TabPage15.Controls.Add(Me.Label1044)
-        Me.TabPage15.Controls.Add(Me.arm14)
-        Me.TabPage15.Controls.Add(Me.Label1043)
-        Me.TabPage15.Controls.Add(Me.arm13)
-        Me.TabPage15.Controls.Add(Me.Label1042)
-        Me.TabPage15.Controls.Add(Me.arm12)
-        Me.TabPage15.Controls.Add(Me.Label1041)
-        Me.TabPage15.Controls.Add(Me.arm11)
-        Me.TabPage15.Controls.Add(Me.Label1040)
-        Me.TabPage15.Controls.Add(Me.arm10)
-        Me.TabPage15.Controls.Add(Me.Label1039)
-        Me.TabPage15.Controls.Add(Me.arm9)
-        Me.TabPage15.Controls.Add(Me.Label1055)
-        Me.TabPage15.Controls.Add(Me.arm8)
-        Me.TabPage15.Controls.Add(Me.Label1054)
-        Me.TabPage15.Controls.Add(Me.arm7)
-        Me.TabPage15.Controls.Add(Me.Label1053)
-        Me.TabPage15.Controls.Add(Me.arm6)
-        Me.TabPage15.Controls.Add(Me.Label1052)
-        Me.TabPage15.Controls.Add(Me.arm5)
-        Me.TabPage15.Controls.Add(Me.Label1051)
-        Me.TabPage15.Controls.Add(Me.arm4)
-        Me.TabPage15.Controls.Add(Me.Label1050)
-        Me.TabPage15.Controls.Add(Me.arm3)
-        Me.TabPage15.Controls.Add(Me.Label1049)
-        Me.TabPage15.Controls.Add(Me.arm2)
-        Me.TabPage15.Controls.Add(Me.Label1048)
-        Me.TabPage15.Controls.Add(Me.mom18)
-        Me.TabPage15.Controls.Add(Me.Label1098)
-        Me.TabPage15.Controls.Add(Me.mom17)
-        Me.TabPage15.Controls.Add(Me.Label1097)
-        Me.TabPage15.Controls.Add(Me.mom16)
-        Me.TabPage15.Controls.Add(Me.Label1096)
-        Me.TabPage15.Controls.Add(Me.mom15)
-        Me.TabPage15.Controls.Add(Me.Label1095)
-        Me.TabPage15.Controls.Add(Me.Label309)
-        Me.TabPage15.Controls.Add(Me.Label307)
+        Me.TabPage15.Controls.Add(Me.Label1106)
         Me.TabPage15.Controls.Add(Me.Label310)
-        Me.TabPage15.Controls.Add(Me.lblSTNwt18)
-        Me.TabPage15.Controls.Add(Me.lblSTN18)
-        Me.TabPage15.Controls.Add(Me.lblSTNwt17)
+        Me.TabPage15.Controls.Add(Me.Label1009)
+        Me.TabPage15.Controls.Add(Me.Label309)
+        Me.TabPage15.Controls.Add(Me.Label1008)
+        Me.TabPage15.Controls.Add(Me.Label307)
+        Me.TabPage15.Controls.Add(Me.Label1006)
+        Me.TabPage15.Controls.Add(Me.Label308)
+        Me.TabPage15.Controls.Add(Me.Label1007)
         Me.TabPage15.AutoScroll = True
         Me.TabPage15.Location = New System.Drawing.Point(4, 22)
         Me.TabPage15.Name = "TabPage15"
-        Me.TabPage15.Size = New System.Drawing.Size(1324, 445)
+        Me.TabPage15.Size = New System.Drawing.Size(1324, 584)
         Me.TabPage15.TabIndex = 3
         Me.TabPage15.Text = "PAYLOAD / W&B"
         '
@@ -12670,7 +12121,7 @@ Partial Class Main
         Me.TabControl2.ItemSize = New System.Drawing.Size(0, 22)
         Me.TabControl2.Location = New System.Drawing.Point(6, 32)
         Me.TabControl2.Name = "TabControl2"
-        Me.TabControl2.Size = New System.Drawing.Size(1332, 471)
+        Me.TabControl2.Size = New System.Drawing.Size(1332, 610)
         Me.TabControl2.TabIndex = 5
         '
         'FUELLOAD
@@ -13684,13 +13135,13 @@ Partial Class Main
         Me.CheckBox26.TabIndex = 7
         Me.CheckBox26.Text = "RUDDER STUCK AT"
         '
-        'Label1102
+        'Label1108
         '
-        Me.Label1102.Location = New System.Drawing.Point(8, 127)
-        Me.Label1102.Name = "Label1102"
-        Me.Label1102.Size = New System.Drawing.Size(110, 20)
-        Me.Label1102.TabIndex = 8
-        Me.Label1102.Text = "ELEVATOR"
+        Me.Label1108.Location = New System.Drawing.Point(8, 127)
+        Me.Label1108.Name = "Label1108"
+        Me.Label1108.Size = New System.Drawing.Size(110, 20)
+        Me.Label1108.TabIndex = 8
+        Me.Label1108.Text = "ELEVATOR"
         '
         'tbELEV
         '
@@ -13701,13 +13152,13 @@ Partial Class Main
         Me.tbELEV.Size = New System.Drawing.Size(150, 45)
         Me.tbELEV.TabIndex = 9
         '
-        'Label1101
+        'Label1107
         '
-        Me.Label1101.Location = New System.Drawing.Point(280, 127)
-        Me.Label1101.Name = "Label1101"
-        Me.Label1101.Size = New System.Drawing.Size(110, 20)
-        Me.Label1101.TabIndex = 10
-        Me.Label1101.Text = "AILERONS"
+        Me.Label1107.Location = New System.Drawing.Point(280, 127)
+        Me.Label1107.Name = "Label1107"
+        Me.Label1107.Size = New System.Drawing.Size(110, 20)
+        Me.Label1107.TabIndex = 10
+        Me.Label1107.Text = "AILERONS"
         '
         'tbALIERONS
         '
@@ -13718,13 +13169,13 @@ Partial Class Main
         Me.tbALIERONS.Size = New System.Drawing.Size(150, 45)
         Me.tbALIERONS.TabIndex = 11
         '
-        'Label1103
+        'Label1109
         '
-        Me.Label1103.Location = New System.Drawing.Point(8, 178)
-        Me.Label1103.Name = "Label1103"
-        Me.Label1103.Size = New System.Drawing.Size(110, 20)
-        Me.Label1103.TabIndex = 12
-        Me.Label1103.Text = "RUDDER"
+        Me.Label1109.Location = New System.Drawing.Point(8, 178)
+        Me.Label1109.Name = "Label1109"
+        Me.Label1109.Size = New System.Drawing.Size(110, 20)
+        Me.Label1109.TabIndex = 12
+        Me.Label1109.Text = "RUDDER"
         '
         'tbRUDDER
         '
@@ -13754,11 +13205,11 @@ Partial Class Main
         Me.gbxCTRL.Controls.Add(Me.CheckBox22)
         Me.gbxCTRL.Controls.Add(Me.CheckBox26)
         Me.gbxCTRL.Controls.Add(Me.tbELEV)
-        Me.gbxCTRL.Controls.Add(Me.Label1102)
+        Me.gbxCTRL.Controls.Add(Me.Label1108)
         Me.gbxCTRL.Controls.Add(Me.tbALIERONS)
-        Me.gbxCTRL.Controls.Add(Me.Label1101)
+        Me.gbxCTRL.Controls.Add(Me.Label1107)
         Me.gbxCTRL.Controls.Add(Me.tbRUDDER)
-        Me.gbxCTRL.Controls.Add(Me.Label1103)
+        Me.gbxCTRL.Controls.Add(Me.Label1109)
         Me.gbxCTRL.Controls.Add(Me.Button45)
         Me.gbxCTRL.Location = New System.Drawing.Point(706, 203)
         Me.gbxCTRL.Name = "gbxCTRL"
@@ -13960,14 +13411,6 @@ Partial Class Main
         Me.Button49.TabIndex = 11
         Me.Button49.Text = "RESET"
         '
-        'Button53
-        '
-        Me.Button53.Location = New System.Drawing.Point(8, 182)
-        Me.Button53.Name = "Button53"
-        Me.Button53.Size = New System.Drawing.Size(150, 26)
-        Me.Button53.TabIndex = 12
-        Me.Button53.Text = "AUTO START 737"
-        '
         'gbxELEC
         '
         Me.gbxELEC.Controls.Add(Me.CheckBox4)
@@ -13982,10 +13425,9 @@ Partial Class Main
         Me.gbxELEC.Controls.Add(Me.CheckBox13)
         Me.gbxELEC.Controls.Add(Me.CheckBox14)
         Me.gbxELEC.Controls.Add(Me.Button49)
-        Me.gbxELEC.Controls.Add(Me.Button53)
         Me.gbxELEC.Location = New System.Drawing.Point(418, 437)
         Me.gbxELEC.Name = "gbxELEC"
-        Me.gbxELEC.Size = New System.Drawing.Size(404, 216)
+        Me.gbxELEC.Size = New System.Drawing.Size(404, 184)
         Me.gbxELEC.TabIndex = 10
         Me.gbxELEC.Text = "ELECTRICAL"
         '
@@ -14125,21 +13567,6 @@ Partial Class Main
         Me.Button63.TabIndex = 16
         Me.Button63.Text = "RESET"
         '
-        'Label1137
-        '
-        Me.Label1137.Location = New System.Drawing.Point(364, 153)
-        Me.Label1137.Name = "Label1137"
-        Me.Label1137.Size = New System.Drawing.Size(110, 20)
-        Me.Label1137.TabIndex = 17
-        Me.Label1137.Text = "L OUTER QTY"
-        '
-        'txtOUTLK
-        '
-        Me.txtOUTLK.Location = New System.Drawing.Point(478, 150)
-        Me.txtOUTLK.Name = "txtOUTLK"
-        Me.txtOUTLK.Size = New System.Drawing.Size(110, 20)
-        Me.txtOUTLK.TabIndex = 18
-        '
         'gbxPANELFAIL
         '
         Me.gbxPANELFAIL.Controls.Add(Me.CheckBox50)
@@ -14159,9 +13586,7 @@ Partial Class Main
         Me.gbxPANELFAIL.Controls.Add(Me.CheckBox66)
         Me.gbxPANELFAIL.Controls.Add(Me.CheckBox67)
         Me.gbxPANELFAIL.Controls.Add(Me.Button63)
-        Me.gbxPANELFAIL.Controls.Add(Me.txtOUTLK)
-        Me.gbxPANELFAIL.Controls.Add(Me.Label1137)
-        Me.gbxPANELFAIL.Location = New System.Drawing.Point(6, 659)
+        Me.gbxPANELFAIL.Location = New System.Drawing.Point(6, 627)
         Me.gbxPANELFAIL.Name = "gbxPANELFAIL"
         Me.gbxPANELFAIL.Size = New System.Drawing.Size(602, 184)
         Me.gbxPANELFAIL.TabIndex = 11
@@ -14401,7 +13826,7 @@ Partial Class Main
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox40)
         Me.gbxAIRCOND.Controls.Add(Me.CheckBox44)
         Me.gbxAIRCOND.Controls.Add(Me.Button52)
-        Me.gbxAIRCOND.Location = New System.Drawing.Point(616, 659)
+        Me.gbxAIRCOND.Location = New System.Drawing.Point(616, 627)
         Me.gbxAIRCOND.Name = "gbxAIRCOND"
         Me.gbxAIRCOND.Size = New System.Drawing.Size(206, 158)
         Me.gbxAIRCOND.TabIndex = 14
@@ -14846,13 +14271,13 @@ Partial Class Main
         Me.Button80.TabIndex = 3
         Me.Button80.Text = "CONTROL 65790"
         '
-        'Label1145
+        'Label1146
         '
-        Me.Label1145.Location = New System.Drawing.Point(8, 151)
-        Me.Label1145.Name = "Label1145"
-        Me.Label1145.Size = New System.Drawing.Size(110, 20)
-        Me.Label1145.TabIndex = 4
-        Me.Label1145.Text = "SIM RATE"
+        Me.Label1146.Location = New System.Drawing.Point(8, 151)
+        Me.Label1146.Name = "Label1146"
+        Me.Label1146.Size = New System.Drawing.Size(110, 20)
+        Me.Label1146.TabIndex = 4
+        Me.Label1146.Text = "SIM RATE"
         '
         'txtSIMRATE
         '
@@ -14868,7 +14293,7 @@ Partial Class Main
         Me.GroupBox22.Controls.Add(Me.Button79)
         Me.GroupBox22.Controls.Add(Me.Button80)
         Me.GroupBox22.Controls.Add(Me.txtSIMRATE)
-        Me.GroupBox22.Controls.Add(Me.Label1145)
+        Me.GroupBox22.Controls.Add(Me.Label1146)
         Me.GroupBox22.Location = New System.Drawing.Point(884, 6)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(240, 176)
@@ -14973,13 +14398,13 @@ Partial Class Main
         Me.GroupBox23.TabIndex = 6
         Me.GroupBox23.Text = "KEYS 3"
         '
-        'Label1135
+        'Label1136
         '
-        Me.Label1135.Location = New System.Drawing.Point(8, 23)
-        Me.Label1135.Name = "Label1135"
-        Me.Label1135.Size = New System.Drawing.Size(110, 20)
-        Me.Label1135.TabIndex = 0
-        Me.Label1135.Text = "IR ALIGN TIME"
+        Me.Label1136.Location = New System.Drawing.Point(8, 23)
+        Me.Label1136.Name = "Label1136"
+        Me.Label1136.Size = New System.Drawing.Size(110, 20)
+        Me.Label1136.TabIndex = 0
+        Me.Label1136.Text = "IR ALIGN TIME"
         '
         'txtIR
         '
@@ -14998,7 +14423,7 @@ Partial Class Main
         'gbxIR
         '
         Me.gbxIR.Controls.Add(Me.txtIR)
-        Me.gbxIR.Controls.Add(Me.Label1135)
+        Me.gbxIR.Controls.Add(Me.Label1136)
         Me.gbxIR.Controls.Add(Me.PictureBox27)
         Me.gbxIR.Location = New System.Drawing.Point(338, 162)
         Me.gbxIR.Name = "gbxIR"
@@ -15260,7 +14685,7 @@ Partial Class Main
         Me.Label335.Name = "Label335"
         Me.Label335.Size = New System.Drawing.Size(110, 20)
         Me.Label335.TabIndex = 31
-        Me.Label335.Text = "Label 432"
+        Me.Label335.Text = "CRS1 OBS"
         '
         'Label432
         '
@@ -15276,7 +14701,7 @@ Partial Class Main
         Me.Label336.Name = "Label336"
         Me.Label336.Size = New System.Drawing.Size(110, 20)
         Me.Label336.TabIndex = 33
-        Me.Label336.Text = "Label 339"
+        Me.Label336.Text = "HDG BUG"
         '
         'Label339
         '
@@ -15292,7 +14717,7 @@ Partial Class Main
         Me.Label337.Name = "Label337"
         Me.Label337.Size = New System.Drawing.Size(110, 20)
         Me.Label337.TabIndex = 35
-        Me.Label337.Text = "Label 433"
+        Me.Label337.Text = "ALT BUG"
         '
         'Label433
         '
@@ -15308,7 +14733,7 @@ Partial Class Main
         Me.Label338.Name = "Label338"
         Me.Label338.Size = New System.Drawing.Size(110, 20)
         Me.Label338.TabIndex = 37
-        Me.Label338.Text = "Label 434"
+        Me.Label338.Text = "V/S BUG"
         '
         'Label434
         '
@@ -15452,7 +14877,7 @@ Partial Class Main
         Me.Label252.Name = "Label252"
         Me.Label252.Size = New System.Drawing.Size(110, 20)
         Me.Label252.TabIndex = 7
-        Me.Label252.Text = "Label 246"
+        Me.Label252.Text = "NAV1 ACTIVE"
         '
         'Label246
         '
@@ -15645,13 +15070,13 @@ Partial Class Main
         Me.lblADF1.TabIndex = 0
         Me.lblADF1.Text = "---"
         '
-        'Label1021
+        'Label1026
         '
-        Me.Label1021.Location = New System.Drawing.Point(8, 49)
-        Me.Label1021.Name = "Label1021"
-        Me.Label1021.Size = New System.Drawing.Size(110, 20)
-        Me.Label1021.TabIndex = 1
-        Me.Label1021.Text = "ADF (kHz)"
+        Me.Label1026.Location = New System.Drawing.Point(8, 49)
+        Me.Label1026.Name = "Label1026"
+        Me.Label1026.Size = New System.Drawing.Size(110, 20)
+        Me.Label1026.TabIndex = 1
+        Me.Label1026.Text = "ADF (kHz)"
         '
         'TextBox49
         '
@@ -15672,7 +15097,7 @@ Partial Class Main
         '
         Me.GroupBox36.Controls.Add(Me.lblADF1)
         Me.GroupBox36.Controls.Add(Me.TextBox49)
-        Me.GroupBox36.Controls.Add(Me.Label1021)
+        Me.GroupBox36.Controls.Add(Me.Label1026)
         Me.GroupBox36.Controls.Add(Me.Button131)
         Me.GroupBox36.Location = New System.Drawing.Point(870, 6)
         Me.GroupBox36.Name = "GroupBox36"
@@ -15688,13 +15113,13 @@ Partial Class Main
         Me.lblXPNDR.TabIndex = 0
         Me.lblXPNDR.Text = "---"
         '
-        'Label1022
+        'Label1027
         '
-        Me.Label1022.Location = New System.Drawing.Point(8, 49)
-        Me.Label1022.Name = "Label1022"
-        Me.Label1022.Size = New System.Drawing.Size(110, 20)
-        Me.Label1022.TabIndex = 1
-        Me.Label1022.Text = "SQUAWK"
+        Me.Label1027.Location = New System.Drawing.Point(8, 49)
+        Me.Label1027.Name = "Label1027"
+        Me.Label1027.Size = New System.Drawing.Size(110, 20)
+        Me.Label1027.TabIndex = 1
+        Me.Label1027.Text = "SQUAWK"
         '
         'TextBox51
         '
@@ -15731,7 +15156,7 @@ Partial Class Main
         '
         Me.GroupBox37.Controls.Add(Me.lblXPNDR)
         Me.GroupBox37.Controls.Add(Me.TextBox51)
-        Me.GroupBox37.Controls.Add(Me.Label1022)
+        Me.GroupBox37.Controls.Add(Me.Label1027)
         Me.GroupBox37.Controls.Add(Me.ComboBox8)
         Me.GroupBox37.Controls.Add(Me.Label1004)
         Me.GroupBox37.Controls.Add(Me.Button134)
@@ -16104,7 +15529,7 @@ Partial Class Main
         Me.Label232.Name = "Label232"
         Me.Label232.Size = New System.Drawing.Size(110, 20)
         Me.Label232.TabIndex = 24
-        Me.Label232.Text = "Label 240"
+        Me.Label232.Text = "LAT"
         '
         'Label240
         '
@@ -16120,7 +15545,7 @@ Partial Class Main
         Me.Label243.Name = "Label243"
         Me.Label243.Size = New System.Drawing.Size(110, 20)
         Me.Label243.TabIndex = 26
-        Me.Label243.Text = "Label 242"
+        Me.Label243.Text = "LON"
         '
         'Label242
         '
@@ -16136,7 +15561,7 @@ Partial Class Main
         Me.Label241.Name = "Label241"
         Me.Label241.Size = New System.Drawing.Size(110, 20)
         Me.Label241.TabIndex = 28
-        Me.Label241.Text = "Label 244"
+        Me.Label241.Text = "N/S"
         '
         'Label244
         '
@@ -16152,7 +15577,7 @@ Partial Class Main
         Me.Label238.Name = "Label238"
         Me.Label238.Size = New System.Drawing.Size(110, 20)
         Me.Label238.TabIndex = 30
-        Me.Label238.Text = "Label 245"
+        Me.Label238.Text = "E/W"
         '
         'Label245
         '
@@ -16168,7 +15593,7 @@ Partial Class Main
         Me.Label235.Name = "Label235"
         Me.Label235.Size = New System.Drawing.Size(110, 20)
         Me.Label235.TabIndex = 32
-        Me.Label235.Text = "Label 431"
+        Me.Label235.Text = "BEARING"
         '
         'Label431
         '
@@ -16210,37 +15635,37 @@ Partial Class Main
         Me.Button133.TabIndex = 37
         Me.Button133.Text = "USE AS POSITION"
         '
-        'Label239
-        '
-        Me.Label239.Location = New System.Drawing.Point(278, 114)
-        Me.Label239.Name = "Label239"
-        Me.Label239.Size = New System.Drawing.Size(110, 20)
-        Me.Label239.TabIndex = 38
-        Me.Label239.Text = "Label 230"
-        '
         'Label230
         '
-        Me.Label230.Location = New System.Drawing.Point(392, 111)
+        Me.Label230.Location = New System.Drawing.Point(278, 111)
         Me.Label230.Name = "Label230"
         Me.Label230.Size = New System.Drawing.Size(150, 20)
-        Me.Label230.TabIndex = 39
-        Me.Label230.Text = "---"
+        Me.Label230.TabIndex = 38
+        Me.Label230.Text = "Frequency (kHz)"
         '
-        'Label222
+        'Label239
         '
-        Me.Label222.Location = New System.Drawing.Point(550, 114)
-        Me.Label222.Name = "Label222"
-        Me.Label222.Size = New System.Drawing.Size(110, 20)
-        Me.Label222.TabIndex = 40
-        Me.Label222.Text = "Label 294"
+        Me.Label239.Location = New System.Drawing.Point(436, 114)
+        Me.Label239.Name = "Label239"
+        Me.Label239.Size = New System.Drawing.Size(110, 20)
+        Me.Label239.TabIndex = 39
+        Me.Label239.Text = "NAV DB"
         '
         'Label294
         '
-        Me.Label294.Location = New System.Drawing.Point(664, 111)
+        Me.Label294.Location = New System.Drawing.Point(550, 111)
         Me.Label294.Name = "Label294"
         Me.Label294.Size = New System.Drawing.Size(150, 20)
-        Me.Label294.TabIndex = 41
+        Me.Label294.TabIndex = 40
         Me.Label294.Text = "---"
+        '
+        'Label222
+        '
+        Me.Label222.Location = New System.Drawing.Point(708, 119)
+        Me.Label222.Name = "Label222"
+        Me.Label222.Size = New System.Drawing.Size(110, 20)
+        Me.Label222.TabIndex = 41
+        Me.Label222.Text = "NAV DATA"
         '
         'Label298
         '
@@ -16291,10 +15716,10 @@ Partial Class Main
         Me.TabPage11.Controls.Add(Me.RadioButton13)
         Me.TabPage11.Controls.Add(Me.Button133)
         Me.TabPage11.Controls.Add(Me.Label230)
-        Me.TabPage11.Controls.Add(Me.Label239)
         Me.TabPage11.Controls.Add(Me.Label294)
-        Me.TabPage11.Controls.Add(Me.Label222)
+        Me.TabPage11.Controls.Add(Me.Label239)
         Me.TabPage11.Controls.Add(Me.Label298)
+        Me.TabPage11.Controls.Add(Me.Label222)
         Me.TabPage11.AutoScroll = True
         Me.TabPage11.Location = New System.Drawing.Point(4, 22)
         Me.TabPage11.Name = "TabPage11"
@@ -16550,7 +15975,7 @@ Partial Class Main
         Me.Label289.Name = "Label289"
         Me.Label289.Size = New System.Drawing.Size(110, 20)
         Me.Label289.TabIndex = 5
-        Me.Label289.Text = "Label 297"
+        Me.Label289.Text = "RANGE"
         '
         'Label297
         '
@@ -16764,7 +16189,7 @@ Partial Class Main
         Me.Label377.Name = "Label377"
         Me.Label377.Size = New System.Drawing.Size(110, 20)
         Me.Label377.TabIndex = 8
-        Me.Label377.Text = "Label 376"
+        Me.Label377.Text = "TARGET DIST"
         '
         'Label376
         '
@@ -16774,13 +16199,13 @@ Partial Class Main
         Me.Label376.TabIndex = 9
         Me.Label376.Text = "0 nm"
         '
-        'Label1038
+        'Label1039
         '
-        Me.Label1038.Location = New System.Drawing.Point(802, 61)
-        Me.Label1038.Name = "Label1038"
-        Me.Label1038.Size = New System.Drawing.Size(132, 20)
-        Me.Label1038.TabIndex = 10
-        Me.Label1038.Text = "CLOSURE (x0.5 min)"
+        Me.Label1039.Location = New System.Drawing.Point(802, 61)
+        Me.Label1039.Name = "Label1039"
+        Me.Label1039.Size = New System.Drawing.Size(132, 20)
+        Me.Label1039.TabIndex = 10
+        Me.Label1039.Text = "CLOSURE (x0.5 min)"
         '
         'TrackBar7
         '
@@ -16930,7 +16355,7 @@ Partial Class Main
         Me.TabPage24.Controls.Add(Me.Label376)
         Me.TabPage24.Controls.Add(Me.Label377)
         Me.TabPage24.Controls.Add(Me.TrackBar7)
-        Me.TabPage24.Controls.Add(Me.Label1038)
+        Me.TabPage24.Controls.Add(Me.Label1039)
         Me.TabPage24.Controls.Add(Me.Label378)
         Me.TabPage24.Controls.Add(Me.Panel9)
         Me.TabPage24.Controls.Add(Me.CheckBox133)
@@ -16992,7 +16417,7 @@ Partial Class Main
         Me.Label395.Name = "Label395"
         Me.Label395.Size = New System.Drawing.Size(110, 20)
         Me.Label395.TabIndex = 9
-        Me.Label395.Text = "Label 295"
+        Me.Label395.Text = "RADAR"
         '
         'Label295
         '
@@ -17268,14 +16693,569 @@ Partial Class Main
         Me.TabPage16.TabIndex = 2
         Me.TabPage16.Text = "LINKS"
         '
+        'Label21
+        '
+        Me.Label21.Location = New System.Drawing.Point(6, 9)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(110, 20)
+        Me.Label21.TabIndex = 0
+        Me.Label21.Text = "(not used)"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Location = New System.Drawing.Point(120, 6)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox1.TabIndex = 1
+        '
+        'Label22
+        '
+        Me.Label22.Location = New System.Drawing.Point(238, 9)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(110, 20)
+        Me.Label22.TabIndex = 2
+        Me.Label22.Text = "(not used)"
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Location = New System.Drawing.Point(352, 6)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox2.TabIndex = 3
+        '
+        'Label23
+        '
+        Me.Label23.Location = New System.Drawing.Point(470, 9)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(110, 20)
+        Me.Label23.TabIndex = 4
+        Me.Label23.Text = "(not used)"
+        '
+        'TextBox3
+        '
+        Me.TextBox3.Location = New System.Drawing.Point(584, 6)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox3.TabIndex = 5
+        '
+        'Label24
+        '
+        Me.Label24.Location = New System.Drawing.Point(702, 9)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(110, 20)
+        Me.Label24.TabIndex = 6
+        Me.Label24.Text = "(not used)"
+        '
+        'TextBox4
+        '
+        Me.TextBox4.Location = New System.Drawing.Point(816, 6)
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox4.TabIndex = 7
+        '
+        'Label25
+        '
+        Me.Label25.Location = New System.Drawing.Point(934, 9)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(110, 20)
+        Me.Label25.TabIndex = 8
+        Me.Label25.Text = "(not used)"
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Location = New System.Drawing.Point(1048, 6)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox5.TabIndex = 9
+        '
+        'Label26
+        '
+        Me.Label26.Location = New System.Drawing.Point(6, 35)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(110, 20)
+        Me.Label26.TabIndex = 10
+        Me.Label26.Text = "(not used)"
+        '
+        'TextBox6
+        '
+        Me.TextBox6.Location = New System.Drawing.Point(120, 32)
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox6.TabIndex = 11
+        '
+        'Label27
+        '
+        Me.Label27.Location = New System.Drawing.Point(238, 35)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(110, 20)
+        Me.Label27.TabIndex = 12
+        Me.Label27.Text = "(not used)"
+        '
+        'TextBox7
+        '
+        Me.TextBox7.Location = New System.Drawing.Point(352, 32)
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox7.TabIndex = 13
+        '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(470, 35)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(110, 20)
+        Me.Label28.TabIndex = 14
+        Me.Label28.Text = "(not used)"
+        '
+        'TextBox8
+        '
+        Me.TextBox8.Location = New System.Drawing.Point(584, 32)
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox8.TabIndex = 15
+        '
+        'Label29
+        '
+        Me.Label29.Location = New System.Drawing.Point(702, 35)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(110, 20)
+        Me.Label29.TabIndex = 16
+        Me.Label29.Text = "(not used)"
+        '
+        'TextBox9
+        '
+        Me.TextBox9.Location = New System.Drawing.Point(816, 32)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox9.TabIndex = 17
+        '
+        'Label30
+        '
+        Me.Label30.Location = New System.Drawing.Point(934, 35)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(110, 20)
+        Me.Label30.TabIndex = 18
+        Me.Label30.Text = "(not used)"
+        '
+        'TextBox10
+        '
+        Me.TextBox10.Location = New System.Drawing.Point(1048, 32)
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox10.TabIndex = 19
+        '
+        'Label31
+        '
+        Me.Label31.Location = New System.Drawing.Point(6, 61)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(110, 20)
+        Me.Label31.TabIndex = 20
+        Me.Label31.Text = "(not used)"
+        '
+        'TextBox11
+        '
+        Me.TextBox11.Location = New System.Drawing.Point(120, 58)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox11.TabIndex = 21
+        '
+        'Label32
+        '
+        Me.Label32.Location = New System.Drawing.Point(238, 61)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(110, 20)
+        Me.Label32.TabIndex = 22
+        Me.Label32.Text = "(not used)"
+        '
+        'TextBox12
+        '
+        Me.TextBox12.Location = New System.Drawing.Point(352, 58)
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox12.TabIndex = 23
+        '
+        'Label33
+        '
+        Me.Label33.Location = New System.Drawing.Point(470, 61)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(110, 20)
+        Me.Label33.TabIndex = 24
+        Me.Label33.Text = "(not used)"
+        '
+        'TextBox13
+        '
+        Me.TextBox13.Location = New System.Drawing.Point(584, 58)
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox13.TabIndex = 25
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(702, 61)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(110, 20)
+        Me.Label34.TabIndex = 26
+        Me.Label34.Text = "(not used)"
+        '
+        'TextBox14
+        '
+        Me.TextBox14.Location = New System.Drawing.Point(816, 58)
+        Me.TextBox14.Name = "TextBox14"
+        Me.TextBox14.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox14.TabIndex = 27
+        '
+        'Label35
+        '
+        Me.Label35.Location = New System.Drawing.Point(934, 61)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(110, 20)
+        Me.Label35.TabIndex = 28
+        Me.Label35.Text = "(not used)"
+        '
+        'TextBox15
+        '
+        Me.TextBox15.Location = New System.Drawing.Point(1048, 58)
+        Me.TextBox15.Name = "TextBox15"
+        Me.TextBox15.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox15.TabIndex = 29
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(6, 87)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(110, 20)
+        Me.Label36.TabIndex = 30
+        Me.Label36.Text = "(not used)"
+        '
+        'TextBox16
+        '
+        Me.TextBox16.Location = New System.Drawing.Point(120, 84)
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox16.TabIndex = 31
+        '
+        'Label37
+        '
+        Me.Label37.Location = New System.Drawing.Point(238, 87)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(110, 20)
+        Me.Label37.TabIndex = 32
+        Me.Label37.Text = "(not used)"
+        '
+        'TextBox17
+        '
+        Me.TextBox17.Location = New System.Drawing.Point(352, 84)
+        Me.TextBox17.Name = "TextBox17"
+        Me.TextBox17.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox17.TabIndex = 33
+        '
+        'Label38
+        '
+        Me.Label38.Location = New System.Drawing.Point(470, 87)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(110, 20)
+        Me.Label38.TabIndex = 34
+        Me.Label38.Text = "(not used)"
+        '
+        'TextBox18
+        '
+        Me.TextBox18.Location = New System.Drawing.Point(584, 84)
+        Me.TextBox18.Name = "TextBox18"
+        Me.TextBox18.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox18.TabIndex = 35
+        '
+        'Label39
+        '
+        Me.Label39.Location = New System.Drawing.Point(702, 87)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(110, 20)
+        Me.Label39.TabIndex = 36
+        Me.Label39.Text = "(not used)"
+        '
+        'TextBox19
+        '
+        Me.TextBox19.Location = New System.Drawing.Point(816, 84)
+        Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox19.TabIndex = 37
+        '
+        'Label40
+        '
+        Me.Label40.Location = New System.Drawing.Point(934, 87)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(110, 20)
+        Me.Label40.TabIndex = 38
+        Me.Label40.Text = "(not used)"
+        '
+        'TextBox20
+        '
+        Me.TextBox20.Location = New System.Drawing.Point(1048, 84)
+        Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox20.TabIndex = 39
+        '
+        'Label41
+        '
+        Me.Label41.Location = New System.Drawing.Point(6, 113)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(110, 20)
+        Me.Label41.TabIndex = 40
+        Me.Label41.Text = "(not used)"
+        '
+        'TextBox21
+        '
+        Me.TextBox21.Location = New System.Drawing.Point(120, 110)
+        Me.TextBox21.Name = "TextBox21"
+        Me.TextBox21.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox21.TabIndex = 41
+        '
+        'Label42
+        '
+        Me.Label42.Location = New System.Drawing.Point(238, 113)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(110, 20)
+        Me.Label42.TabIndex = 42
+        Me.Label42.Text = "(not used)"
+        '
+        'TextBox22
+        '
+        Me.TextBox22.Location = New System.Drawing.Point(352, 110)
+        Me.TextBox22.Name = "TextBox22"
+        Me.TextBox22.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox22.TabIndex = 43
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(470, 113)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(110, 20)
+        Me.Label43.TabIndex = 44
+        Me.Label43.Text = "(not used)"
+        '
+        'TextBox23
+        '
+        Me.TextBox23.Location = New System.Drawing.Point(584, 110)
+        Me.TextBox23.Name = "TextBox23"
+        Me.TextBox23.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox23.TabIndex = 45
+        '
+        'Label44
+        '
+        Me.Label44.Location = New System.Drawing.Point(702, 113)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(110, 20)
+        Me.Label44.TabIndex = 46
+        Me.Label44.Text = "(not used)"
+        '
+        'TextBox24
+        '
+        Me.TextBox24.Location = New System.Drawing.Point(816, 110)
+        Me.TextBox24.Name = "TextBox24"
+        Me.TextBox24.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox24.TabIndex = 47
+        '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(934, 113)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(110, 20)
+        Me.Label45.TabIndex = 48
+        Me.Label45.Text = "(not used)"
+        '
+        'TextBox25
+        '
+        Me.TextBox25.Location = New System.Drawing.Point(1048, 110)
+        Me.TextBox25.Name = "TextBox25"
+        Me.TextBox25.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox25.TabIndex = 49
+        '
+        'Label46
+        '
+        Me.Label46.Location = New System.Drawing.Point(6, 139)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(110, 20)
+        Me.Label46.TabIndex = 50
+        Me.Label46.Text = "(not used)"
+        '
+        'TextBox26
+        '
+        Me.TextBox26.Location = New System.Drawing.Point(120, 136)
+        Me.TextBox26.Name = "TextBox26"
+        Me.TextBox26.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox26.TabIndex = 51
+        '
+        'Label47
+        '
+        Me.Label47.Location = New System.Drawing.Point(238, 139)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Size = New System.Drawing.Size(110, 20)
+        Me.Label47.TabIndex = 52
+        Me.Label47.Text = "(not used)"
+        '
+        'TextBox27
+        '
+        Me.TextBox27.Location = New System.Drawing.Point(352, 136)
+        Me.TextBox27.Name = "TextBox27"
+        Me.TextBox27.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox27.TabIndex = 53
+        '
+        'Label48
+        '
+        Me.Label48.Location = New System.Drawing.Point(470, 139)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(110, 20)
+        Me.Label48.TabIndex = 54
+        Me.Label48.Text = "(not used)"
+        '
+        'TextBox28
+        '
+        Me.TextBox28.Location = New System.Drawing.Point(584, 136)
+        Me.TextBox28.Name = "TextBox28"
+        Me.TextBox28.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox28.TabIndex = 55
+        '
+        'Label49
+        '
+        Me.Label49.Location = New System.Drawing.Point(702, 139)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(110, 20)
+        Me.Label49.TabIndex = 56
+        Me.Label49.Text = "(not used)"
+        '
+        'TextBox29
+        '
+        Me.TextBox29.Location = New System.Drawing.Point(816, 136)
+        Me.TextBox29.Name = "TextBox29"
+        Me.TextBox29.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox29.TabIndex = 57
+        '
+        'Label50
+        '
+        Me.Label50.Location = New System.Drawing.Point(934, 139)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(110, 20)
+        Me.Label50.TabIndex = 58
+        Me.Label50.Text = "(not used)"
+        '
+        'TextBox30
+        '
+        Me.TextBox30.Location = New System.Drawing.Point(1048, 136)
+        Me.TextBox30.Name = "TextBox30"
+        Me.TextBox30.Size = New System.Drawing.Size(110, 20)
+        Me.TextBox30.TabIndex = 59
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.Location = New System.Drawing.Point(6, 162)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(190, 20)
+        Me.CheckBox2.TabIndex = 60
+        Me.CheckBox2.Text = "(not used)"
+        '
+        'CheckBox3
+        '
+        Me.CheckBox3.Location = New System.Drawing.Point(204, 162)
+        Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(190, 20)
+        Me.CheckBox3.TabIndex = 61
+        Me.CheckBox3.Text = "(not used)"
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(402, 162)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(150, 26)
+        Me.Button3.TabIndex = 62
+        Me.Button3.Text = "(not used)"
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(560, 162)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(150, 26)
+        Me.Button4.TabIndex = 63
+        Me.Button4.Text = "(not used)"
+        '
+        'Button5
+        '
+        Me.Button5.Location = New System.Drawing.Point(718, 162)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(150, 26)
+        Me.Button5.TabIndex = 64
+        Me.Button5.Text = "(not used)"
+        '
         'TabPage33
         '
+        Me.TabPage33.Controls.Add(Me.TextBox1)
+        Me.TabPage33.Controls.Add(Me.Label21)
+        Me.TabPage33.Controls.Add(Me.TextBox2)
+        Me.TabPage33.Controls.Add(Me.Label22)
+        Me.TabPage33.Controls.Add(Me.TextBox3)
+        Me.TabPage33.Controls.Add(Me.Label23)
+        Me.TabPage33.Controls.Add(Me.TextBox4)
+        Me.TabPage33.Controls.Add(Me.Label24)
+        Me.TabPage33.Controls.Add(Me.TextBox5)
+        Me.TabPage33.Controls.Add(Me.Label25)
+        Me.TabPage33.Controls.Add(Me.TextBox6)
+        Me.TabPage33.Controls.Add(Me.Label26)
+        Me.TabPage33.Controls.Add(Me.TextBox7)
+        Me.TabPage33.Controls.Add(Me.Label27)
+        Me.TabPage33.Controls.Add(Me.TextBox8)
+        Me.TabPage33.Controls.Add(Me.Label28)
+        Me.TabPage33.Controls.Add(Me.TextBox9)
+        Me.TabPage33.Controls.Add(Me.Label29)
+        Me.TabPage33.Controls.Add(Me.TextBox10)
+        Me.TabPage33.Controls.Add(Me.Label30)
+        Me.TabPage33.Controls.Add(Me.TextBox11)
+        Me.TabPage33.Controls.Add(Me.Label31)
+        Me.TabPage33.Controls.Add(Me.TextBox12)
+        Me.TabPage33.Controls.Add(Me.Label32)
+        Me.TabPage33.Controls.Add(Me.TextBox13)
+        Me.TabPage33.Controls.Add(Me.Label33)
+        Me.TabPage33.Controls.Add(Me.TextBox14)
+        Me.TabPage33.Controls.Add(Me.Label34)
+        Me.TabPage33.Controls.Add(Me.TextBox15)
+        Me.TabPage33.Controls.Add(Me.Label35)
+        Me.TabPage33.Controls.Add(Me.TextBox16)
+        Me.TabPage33.Controls.Add(Me.Label36)
+        Me.TabPage33.Controls.Add(Me.TextBox17)
+        Me.TabPage33.Controls.Add(Me.Label37)
+        Me.TabPage33.Controls.Add(Me.TextBox18)
+        Me.TabPage33.Controls.Add(Me.Label38)
+        Me.TabPage33.Controls.Add(Me.TextBox19)
+        Me.TabPage33.Controls.Add(Me.Label39)
+        Me.TabPage33.Controls.Add(Me.TextBox20)
+        Me.TabPage33.Controls.Add(Me.Label40)
+        Me.TabPage33.Controls.Add(Me.TextBox21)
+        Me.TabPage33.Controls.Add(Me.Label41)
+        Me.TabPage33.Controls.Add(Me.TextBox22)
+        Me.TabPage33.Controls.Add(Me.Label42)
+        Me.TabPage33.Controls.Add(Me.TextBox23)
+        Me.TabPage33.Controls.Add(Me.Label43)
+        Me.TabPage33.Controls.Add(Me.TextBox24)
+        Me.TabPage33.Controls.Add(Me.Label44)
+        Me.TabPage33.Controls.Add(Me.TextBox25)
+        Me.TabPage33.Controls.Add(Me.Label45)
+        Me.TabPage33.Controls.Add(Me.TextBox26)
+        Me.TabPage33.Controls.Add(Me.Label46)
+        Me.TabPage33.Controls.Add(Me.TextBox27)
+        Me.TabPage33.Controls.Add(Me.Label47)
+        Me.TabPage33.Controls.Add(Me.TextBox28)
+        Me.TabPage33.Controls.Add(Me.Label48)
+        Me.TabPage33.Controls.Add(Me.TextBox29)
+        Me.TabPage33.Controls.Add(Me.Label49)
+        Me.TabPage33.Controls.Add(Me.TextBox30)
+        Me.TabPage33.Controls.Add(Me.Label50)
+        Me.TabPage33.Controls.Add(Me.CheckBox2)
+        Me.TabPage33.Controls.Add(Me.CheckBox3)
+        Me.TabPage33.Controls.Add(Me.Button3)
+        Me.TabPage33.Controls.Add(Me.Button4)
+        Me.TabPage33.Controls.Add(Me.Button5)
         Me.TabPage33.AutoScroll = True
         Me.TabPage33.Location = New System.Drawing.Point(4, 22)
         Me.TabPage33.Name = "TabPage33"
         Me.TabPage33.Size = New System.Drawing.Size(1324, 332)
         Me.TabPage33.TabIndex = 3
-        Me.TabPage33.Text = "NOTES"
+        Me.TabPage33.Text = "SPARE"
         '
         'TabControl16
         '

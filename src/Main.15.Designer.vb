@@ -414,7 +414,5 @@ Partial Class Main
     Friend WithEvents Label1146 As System.Windows.Forms.Label
     Friend WithEvents Label1147 As System.Windows.Forms.Label
     Friend WithEvents Label1148 As System.Windows.Forms.Label
-    Friend WithEvents Label1149 As System.Windows.Forms.Label
-    Friend WithEvents Label1150 As System.Windows.Forms.Label
     'End of added declarations.
 End Class

@@ -8,7 +8,6 @@ Public Class AtcVoiceTests
                Reveal(ctl)
                ctl.PerformClick()
            End Sub)
-    End Sub)
     End Sub
 
     Private Shared Function Atc() As Form
