@@ -1,7 +1,6 @@
 ' Test harness: starts INSTRUCTOR STATION through its own entry point on a UI thread, as a user
 ' starts it, enters demo mode with the licence window's Cancel, runs test actions on the UI thread
 ' and answers message boxes as a user would, keeping their texts.
-Imports System.Reflection
 Imports System.Threading
 
 Public Module App

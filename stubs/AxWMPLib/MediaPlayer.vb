@@ -1,8 +1,6 @@
 ' Stands in for the Windows Media Player control (AxWMPLib.AxWindowsMediaPlayer and WMPLib.IWMPControls):
 ' it keeps the player's state (file, playing/paused/stopped, position), shows it and reports it on
 ' standard output, and plays no sound.
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace WMPLib
     Public Interface IWMPControls

@@ -1,7 +1,5 @@
 ' Stands in for the Google Earth plug-in controls (FC.GEPluginCtrls): no globe is drawn; the browser
 ' control lists the enabled layers, the view and the names of the loaded KML features instead.
-Imports System.Drawing
-Imports System.Windows.Forms
 Imports System.Xml
 
 Namespace FC.GEPluginCtrls
