@@ -38,6 +38,8 @@ Public Module App
         If Ui(Function() MainForm.Enabled) Then Return
         Ui(Sub() Member(Login, "Cancel").PerformClick())
         WaitFor(Function() Ui(Function() MainForm.Enabled))
+        ' The simulator link's first tick logs its lines in lbxNETWORK: let it end before a test looks.
+        WaitFor(Function() Ui(Function() Not C("Timer1").Enabled OrElse CShort(C("firsttime")) = 0))
     End Sub
 
     ''' <summary>Whether a message box has said the text since the n-th message.</summary>

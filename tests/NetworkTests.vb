@@ -53,13 +53,13 @@ Public Class NetworkTests
 
     ' TURN PCs OFF and RESTART WIDECLIENT write their code for WideClient only when confirmed.
     <Theory>
-    <InlineData("Button7", DialogResult.Yes, &HABCD, " Turning OFF all network computers...")>
-    <InlineData("Button9", DialogResult.Yes, &HDCBA, " Restarting WideClient Applications...")>
-    <InlineData("Button7", DialogResult.No, 0, Nothing)>
-    Public Sub PcsOffAndRestartAskFirst(button As String, answer As DialogResult, code As Integer, logged As String)
+    <InlineData("Button7", DialogResult.Yes, &HABCD, " Turning OFF all network computers...", 1)>
+    <InlineData("Button9", DialogResult.Yes, &HDCBA, " Restarting WideClient Applications...", 1)>
+    <InlineData("Button7", DialogResult.No, 0, " Turning OFF all network computers...", 0)>
+    Public Sub PcsOffAndRestartAskFirst(button As String, answer As DialogResult, code As Integer, logged As String, added As Integer)
         Start()
         SetSim(Of Integer)(&H3320, 0)
-        Dim before = Network().Count
+        Dim before = Network().Where(Function(s) s.EndsWith(logged)).Count()
         App.Answer = answer
         Try
             AtcVoiceTests.Press(C(button))
@@ -68,8 +68,7 @@ Public Class NetworkTests
         End Try
         Threading.Thread.Sleep(600)
         Assert.Equal(code, Sim(Of Integer)(&H3320))
-        Assert.Equal(If(logged Is Nothing, before, before + 1), Network().Count)
-        If logged IsNot Nothing Then Assert.EndsWith(logged, Network().Last())
+        Assert.Equal(before + added, Network().Where(Function(s) s.EndsWith(logged)).Count())
         Assert.Equal(100, Ui(Function() C("ProgressBar1").Value))
     End Sub
 
