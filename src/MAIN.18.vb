@@ -624,14 +624,14 @@ Partial Public Class Main
 
                 ' Landing weight is the zero-fuel weight plus txtFUEL5a–8a and txtFUEL9, the items
                 ' counted as still on board at landing. These boxes are read as text and must all
-                ' hold numbers.
-                lblLW.Text = ((0 + CDbl(lblZFW.Text) + CDbl(txtFUEL5a.Text) + CDbl(txtFUEL6a.Text) + CDbl(txtFUEL7a.Text) + CDbl(txtFUEL8a.Text) + CDbl(txtFUEL9.Text))).ToString("n0")
+                ' hold numbers, but an empty txtFUEL9 counts as 0.
+                lblLW.Text = ((0 + CDbl(lblZFW.Text) + CDbl(txtFUEL5a.Text) + CDbl(txtFUEL6a.Text) + CDbl(txtFUEL7a.Text) + CDbl(txtFUEL8a.Text) + If(txtFUEL9.Text = "", 0, CDbl(txtFUEL9.Text)))).ToString("n0")
             End If
 
 
             If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
 
-                lblLW.Text = ((0 + CDbl(lblZFW.Text) + CDbl(txtFUEL5a.Text) / 0.4536 + CDbl(txtFUEL6a.Text) / 0.4536 + CDbl(txtFUEL7a.Text) / 0.4536 + CDbl(txtFUEL8a.Text) / 0.4536 + CDbl(txtFUEL9.Text) / 0.4536)).ToString("n0")
+                lblLW.Text = ((0 + CDbl(lblZFW.Text) + CDbl(txtFUEL5a.Text) / 0.4536 + CDbl(txtFUEL6a.Text) / 0.4536 + CDbl(txtFUEL7a.Text) / 0.4536 + CDbl(txtFUEL8a.Text) / 0.4536 + If(txtFUEL9.Text = "", 0, CDbl(txtFUEL9.Text)) / 0.4536)).ToString("n0")
             End If
 
 

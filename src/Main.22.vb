@@ -163,7 +163,7 @@ Partial Public Class Main
         Process.Start("http://www.schiratti.com/dowson.html")
     End Sub
 
-    Private Sub ProjectMagentaWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ProjectMagentaWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectMagentaWebsiteToolStripMenuItem.Click
         Process.Start("http://www.projectmagenta.com/")
     End Sub
 

@@ -259,14 +259,14 @@ Partial Public Class Main
                 If RadioButton14.Checked = True Then
                     ' The leading 0 makes the first + numeric. Without it, the text of lblZFW and
                     ' TextBox54 would be concatenated rather than added. Landing weight is
-                    ' zero-fuel weight plus extra, holding and alternate fuel, and all three boxes
-                    ' must hold numbers.
-                    lblLW.Text = (0 + lblZFW.Text + TextBox54.Text + TextBox41.Text + TextBox48.Text).ToString("n0")
+                    ' zero-fuel weight plus extra, holding and alternate fuel; an empty extra-fuel
+                    ' box counts as 0, the other two must hold numbers.
+                    lblLW.Text = (0 + lblZFW.Text + If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) + TextBox41.Text + TextBox48.Text).ToString("n0")
                 End If
                 If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
                     ' Each fuel part is divided by 0.4536 separately before it is added to
                     ' zero-fuel weight.
-                    lblLW.Text = (0 + lblZFW.Text + (TextBox54.Text / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + (If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
                 End If
 
                 ' Subtracting one string from another converts both to numbers. The fuel check
@@ -744,10 +744,10 @@ Partial Public Class Main
                     lblTOW.Text = ((totalfuel / 0.4536) - (TextBox37.Text / 0.4536) + lblZFW.Text).ToString("n0")
                 End If
                 If RadioButton14.Checked = True Then
-                    lblLW.Text = (0 + lblZFW.Text + TextBox54.Text + TextBox41.Text + TextBox48.Text).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) + TextBox41.Text + TextBox48.Text).ToString("n0")
                 End If
                 If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
-                    lblLW.Text = (0 + lblZFW.Text + (TextBox54.Text / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + (If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
                 End If
 
                 ' The same ±200 window between lblTaxiW and Label178 as in the other blocks.
@@ -1179,10 +1179,10 @@ Partial Public Class Main
                     lblTOW.Text = ((totalfuel / 0.4536) - (TextBox37.Text / 0.4536) + lblZFW.Text).ToString("n0")
                 End If
                 If RadioButton14.Checked = True Then
-                    lblLW.Text = (0 + lblZFW.Text + TextBox54.Text + TextBox41.Text + TextBox48.Text).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) + TextBox41.Text + TextBox48.Text).ToString("n0")
                 End If
                 If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
-                    lblLW.Text = (0 + lblZFW.Text + (TextBox54.Text / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + (If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
                 End If
 
                 ' The same ±200 window between lblTaxiW and Label178 as in the other blocks.
@@ -1620,10 +1620,10 @@ Partial Public Class Main
                     lblTOW.Text = ((totalfuel / 0.4536) - (TextBox37.Text / 0.4536) + lblZFW.Text).ToString("n0")
                 End If
                 If RadioButton14.Checked = True Then
-                    lblLW.Text = (0 + lblZFW.Text + TextBox54.Text + TextBox41.Text + TextBox48.Text).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) + TextBox41.Text + TextBox48.Text).ToString("n0")
                 End If
                 If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
-                    lblLW.Text = (0 + lblZFW.Text + (TextBox54.Text / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
+                    lblLW.Text = (0 + lblZFW.Text + (If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) / 0.4536) + (TextBox41.Text / 0.4536) + (TextBox48.Text / 0.4536)).ToString("n0")
                 End If
 
                 ' The same ±200 window between lblTaxiW and Label178 as in the other blocks.

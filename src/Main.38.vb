@@ -136,15 +136,15 @@ Partial Public Class Main
         FlightDR.Show()
     End Sub
 
-    Private Sub FlightDataRecorderWebsiteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FlightDataRecorderWebsiteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlightDataRecorderWebsiteToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.instructorstation.example/fdr")
     End Sub
 
-    Private Sub FlightDataRecorderWebsiteToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FlightDataRecorderWebsiteToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlightDataRecorderWebsiteToolStripMenuItem1.Click
         System.Diagnostics.Process.Start("http://www.instructorstation.example/fdr")
     End Sub
 
-    Private Sub ViewFDRInITunesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ViewFDRInITunesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewFDRInITunesToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://appstore.com/flightdatarecordermobile")
     End Sub
 

@@ -523,14 +523,14 @@ Partial Public Class Main
     Dim batts As New FSUIPC.Offset(Of BitArray)(&H5628, 2)
     ' ------------- added in core 8.0-------
     Dim galley As New FSUIPC.Offset(Of BitArray)(&H561E, 7)
-    Dim gen1 As New FSUIPC.Offset(Of Short)(&H5620)
-    Dim gen2 As New FSUIPC.Offset(Of Short)(&H5621)
+    Dim gen1 As New FSUIPC.Offset(Of Byte)(&H5620)
+    Dim gen2 As New FSUIPC.Offset(Of Byte)(&H5621)
     Dim bustie As New FSUIPC.Offset(Of Short)(&H5629)
     Dim apugen As New FSUIPC.Offset(Of Short)(&H5624)
 
     Dim packflow As New FSUIPC.Offset(Of Short)(&H5684)
-    Dim pack1 As New FSUIPC.Offset(Of Short)(&H5673)
-    Dim pack2 As New FSUIPC.Offset(Of Short)(&H5674)
+    Dim pack1 As New FSUIPC.Offset(Of Byte)(&H5673)
+    Dim pack2 As New FSUIPC.Offset(Of Byte)(&H5674)
     Dim hotair As New FSUIPC.Offset(Of Short)(&H5683)
     ' BUG16    BLEED AIR FIX
     Dim bleed As New FSUIPC.Offset(Of BitArray)(&H5678, 5)
@@ -569,10 +569,10 @@ Partial Public Class Main
     '-----vertical autopilot----------
     '-------------------------autopilot393-------after___________________
     ' 06 Feb offsets were changed c4e->  300   b4c->c4c volt offsets were not working mca
-    Dim fcuspeed As New FSUIPC.Offset(Of Integer)(&H5406)
-    Dim fcuhdg As New FSUIPC.Offset(Of Integer)(&H5408)
-    Dim fcualt As New FSUIPC.Offset(Of Integer)(&H540A)
-    Dim fcuvs As New FSUIPC.Offset(Of Integer)(&H540C)
+    Dim fcuspeed As New FSUIPC.Offset(Of Short)(&H5406)
+    Dim fcuhdg As New FSUIPC.Offset(Of Short)(&H5408)
+    Dim fcualt As New FSUIPC.Offset(Of Short)(&H540A)
+    Dim fcuvs As New FSUIPC.Offset(Of Short)(&H540C)
     ''' <summary>
     ''' 32 bytes give 256 bits, one per flag, from &amp;H5414 to &amp;H5433.
     ''' </summary>

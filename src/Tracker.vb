@@ -4,6 +4,24 @@ Partial Public Class Tracker
 
     Private visib, visibb As Integer
 
+    Private Sub plClock_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles plClock.Paint
+        ' mySec (heading) and myWind (wind direction) are degrees ÷ 6, so 6 * each turns its needle
+        ' clockwise from the top: the heading needle points out, the wind arrow points in.
+        Dim g As Graphics = e.Graphics
+        Dim myPen As New Pen(Brushes.Yellow, 5)
+        myPen.EndCap = Drawing2D.LineCap.ArrowAnchor
+        myxAngel = ((90) - 6 * mySec) * PI / 180
+        myxLength = Cos(myxAngel) * plClock.ClientSize.Width * 0.4
+        myyLength = Sin(myxAngel) * plClock.ClientSize.Height * 0.4
+        g.DrawLine(myPen, CInt(plClock.ClientSize.Width / 2), CInt(plClock.ClientSize.Height / 2), CInt(plClock.ClientSize.Width / 2 + myxLength), CInt(plClock.ClientSize.Height / 2 - myyLength))
+
+        myPen.Color = Color.Cyan
+        myxMinAngel = ((90) - 6 * myWind) * PI / 180
+        myxMinLength = Cos(myxMinAngel) * plClock.ClientSize.Width * 0.3
+        myyMinLength = Sin(myxMinAngel) * plClock.ClientSize.Height * 0.3
+        g.DrawLine(myPen, CInt(plClock.ClientSize.Width / 2 + myxMinLength), CInt(plClock.ClientSize.Height / 2 - myyMinLength), CInt(plClock.ClientSize.Width / 2), CInt(plClock.ClientSize.Height / 2))
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         mySec = (Convert.ToDouble(Main.lblwxrhdg.Text) * 15) / 90

@@ -97,6 +97,21 @@ Public Class AircraftTests
     End Sub
 
     <Theory>
+    <InlineData("RadioButton2", "Button14")>
+    <InlineData("RadioButton1", "Button81")>
+    Public Sub FcuSpeedLeavesAnUntypedHeading(type As String, button As String)
+        Live()
+        SetSim(Of Short)(&H5406, 0S) : SetSim(Of Short)(&H5408, 123S)
+        Ui(Sub()
+               C(type).Checked = True
+               C("txtIASIN").Text = "140" : C("txtHDGin").Text = "" : C("txtALTIN").Text = ""
+           End Sub)
+        Press(button)
+        WaitFor(Function() Sim(Of Short)(&H5406) = 140)
+        Assert.Equal(123S, Sim(Of Short)(&H5408))
+    End Sub
+
+    <Theory>
     <InlineData("HOLD R", 90, 0, 90)>
     <InlineData("No", 90, 0, 270)>
     <InlineData("No", 270, 0, 90)>

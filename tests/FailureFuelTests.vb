@@ -45,6 +45,25 @@ Public Class FailureFuelTests
         Ui(Sub() C("chkFAIL").Checked = False)
     End Sub
 
+    <Fact>
+    Public Sub GeneratorAndPackFailuresFailOnlyTheirOwnUnit()
+        Live()
+        For Each a In {&H5620, &H5621, &H5673, &H5674} : SetSim(Of Byte)(a, 1) : Next
+        Ui(Sub()
+               C("RadioButton1").Checked = True
+               C("RadioButton8").Checked = True
+               C("CheckBox44").Checked = True
+               C("CheckBox53").Checked = True
+               C("chkFAIL").Checked = True
+           End Sub)
+        WaitFor(Function() Sim(Of Byte)(&H5620) = 0 AndAlso Sim(Of Byte)(&H5673) = 0)
+        Assert.Equal(New Byte() {1, 1}, {Sim(Of Byte)(&H5621), Sim(Of Byte)(&H5674)})
+        Ui(Sub()
+               C("chkFAIL").Checked = False : C("CheckBox44").Checked = False : C("CheckBox53").Checked = False
+               C("RadioButton7").Checked = True
+           End Sub)
+    End Sub
+
     <Theory>
     <InlineData("RadioButton11", &H2BC, 50 * 128, 150 * 128, "100")>
     <InlineData("RadioButton10", &H574, 3048, 9144, "20000")>
@@ -164,7 +183,7 @@ Public Class FailureFuelTests
                    C("txtFUEL" & i).Text = ""
                Next
                C("cbxFUEL").Text = ""
-               For i = 4 To 9
+               For i = 4 To 8
                    C("txtFUEL" & i).Text = "0"
                Next
                C("txtFUEL1").Text = "100"
@@ -195,9 +214,10 @@ Public Class FailureFuelTests
                    C("TextBox62").Text = "500"
                    C("TextBox61").Text = "350"
                    C("ComboBox3").Text = "H"
-                   For Each t In {"TextBox53", "TextBox57", "TextBox56", "TextBox59", "TextBox54"}
+                   For Each t In {"TextBox53", "TextBox57", "TextBox56", "TextBox59"}
                        C(t).Text = "10"
                    Next
+                   C("TextBox54").Text = ""
                    Press("Button91")
                End Sub)
             base.Add(Ui(Function() C("txtBASEFuel").Text))

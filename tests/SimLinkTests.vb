@@ -51,6 +51,16 @@ Public Class SimLinkTests
         WaitFor(Function() Ui(Function() Member(tracker, "Label15").Text = "180"))
         SetSim(Of Integer)(&H2BC, 95 * 128)
         WaitFor(Function() Ui(Function() Member(tracker, "Label15").Text = "95"))
+        SetSim(Of Short)(&H2A0, 0S) : SetSim(Of Integer)(&H580, &H40000000) : SetSim(Of Double)(&H3490, 180.0)
+        WaitFor(Function() Ui(Function() Member(tracker, "lblacftmhdg").Text = "090" AndAlso Member(tracker, "lblwindir").Text = "180"))
+        Dim dial = Ui(Function()
+                          Dim p As Panel = Member(tracker, "plClock")
+                          Dim b As New Drawing.Bitmap(p.ClientSize.Width, p.ClientSize.Height)
+                          GetType(Control).GetMethod("OnPaint", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p, {New PaintEventArgs(Drawing.Graphics.FromImage(b), p.ClientRectangle)})
+                          Return b
+                      End Function)
+        Assert.Equal(Drawing.Color.Yellow.ToArgb(), dial.GetPixel(dial.Width \ 2 + 60, dial.Height \ 2).ToArgb())
+        Assert.Equal(Drawing.Color.Cyan.ToArgb(), dial.GetPixel(dial.Width \ 2, dial.Height \ 2 + 60).ToArgb())
     End Sub
 
     <Theory>

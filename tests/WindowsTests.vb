@@ -16,6 +16,16 @@ Public Class WindowsTests
         WaitFor(Function() Ui(Function() OpenForm("AboutBox1") Is Nothing))
     End Sub
 
+    <Fact>
+    Public Sub J39_HelpMenuLinksAreAttachedToTheirItems()
+        Start()
+        Dim click = GetType(ToolStripItem).GetField("ClickEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        For Each item In {"ProjectMagentaWebsiteToolStripMenuItem", "FlightDataRecorderWebsiteToolStripMenuItem", "FlightDataRecorderWebsiteToolStripMenuItem1", "ViewFDRInITunesToolStripMenuItem"}
+            Dim events = CType(Member(C(item), "Events"), ComponentModel.EventHandlerList)
+            Assert.NotNull(events(click))
+        Next
+    End Sub
+
     <Theory>
     <InlineData("Button35", "RefSpeeds", "REFERENCE SPEEDS")>
     <InlineData("Button141", "Tolerances", "TOLERANCES")>
