@@ -65,7 +65,7 @@ Partial Public Class FlightDR
         lblAUDIO.Text = "No AUDIO available"
         lblAUDIO.BackColor = Color.DarkSalmon
         lblAUDIO.ForeColor = Color.Black
-        lblSTATUS.Text = "No data available"
+        lblSTATUS.Text = "No data available."
         lblSTATUS.BackColor = Color.DarkSalmon
         lblSTATUS.ForeColor = Color.Black
         ' Setting Value in code does not raise Scroll, so the time labels are reset by hand below.

@@ -274,6 +274,7 @@ Partial Public Class FlightDR
                     Main.txtDATE.Text = tm.remove(tm.length - 16, 16) & uucl & outt
                 Else
                     'If the data is not analysed, and the user clicks on Read data, a loop is completed for all data
+                    p = loadedP
                     For i = 0 To p - 1 Step 1
                         For j = 0 To dlvars Step 1
                             datalog(i, j) = fdrdatalog(i, j)
@@ -428,7 +429,6 @@ Partial Public Class FlightDR
                     Main.hours = hours
                     Main.minutes = minutes
                     Main.seconds = seconds
-                    p = loadedP
                     Main.txtDATE.Text = txtDATE.Text
                 End If
 
@@ -526,7 +526,7 @@ Partial Public Class FlightDR
                 lblAUDIO.Text = "No AUDIO available"
                 lblAUDIO.BackColor = Color.DarkSalmon
                 lblAUDIO.ForeColor = Color.Black
-                lblSTATUS.Text = "No data available"
+                lblSTATUS.Text = "No data available."
                 lblSTATUS.BackColor = Color.DarkSalmon
                 lblSTATUS.ForeColor = Color.Black
                 playbackSlide.Value = 0

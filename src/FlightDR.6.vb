@@ -31,7 +31,7 @@ Partial Public Class FlightDR
     Private Sub Button146_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button146.Click
 
         ' The status is left alone when no data exists, so playback stays blocked.
-        If lblSTATUS.Text <> "No data available" Then lblSTATUS.Text = "Data available." : lblSTATUS.BackColor = Color.LightGreen : lblSTATUS.ForeColor = Color.Blue
+        If lblSTATUS.Text <> "No data available." Then lblSTATUS.Text = "Data available." : lblSTATUS.BackColor = Color.LightGreen : lblSTATUS.ForeColor = Color.Blue
         x = 0
         pausebtn.Visible = False
         playbtn.Visible = True
@@ -94,7 +94,7 @@ Partial Public Class FlightDR
         playbtn.Visible = False
         pausebtn.Visible = True
         ' These texts must match exactly the ones set on reset and pause. Any other status, such
-        ' as "No data available", leaves the timer and video stopped, even though the buttons have
+        ' as "No data available.", leaves the timer and video stopped, even though the buttons have
         ' already been swapped.
         If lblSTATUS.Text = "Data available." Or lblSTATUS.Text = "Playback PAUSED" Then
             lblSTATUS.Text = "Playback..." : lblSTATUS.BackColor = Color.White : lblSTATUS.ForeColor = Color.Red

@@ -332,7 +332,7 @@ Partial Public Class Main
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
 
-        If lblDATA.Text = "Data not available." Then
+        If lblDATA.Text = "No data available." Then
             MessageBox.Show("There is no stored data to save.", "No data", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Else
             SaveFileDialog1.Filter = "dat files (*.dat)|*.dat" & ("|All files (*.*)|*.*")

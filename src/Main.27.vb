@@ -38,9 +38,9 @@ Partial Public Class Main
             'dialog for file output is done, code for print and save goes here
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-                ' The label text picks the export. "GLOBAL REPORT" writes every recorded row;
-                ' anything else writes the range from pstart to pend.
-                If Label429.Text = "GLOBAL REPORT" Then
+                ' The label text picks the export. "FLIGHT PHASES SELECTED FOR REPORTING" writes
+                ' the range from pstart to pend; anything else writes every recorded row.
+                If Label429.Text <> "FLIGHT PHASES SELECTED FOR REPORTING" Then
 
                     Dim l As String = SaveFileDialog1.FileName
                     ' File.CreateText replaces any existing file and writes UTF-8 without a
@@ -317,6 +317,7 @@ Partial Public Class Main
                                 Loop
                                 navaids(k, 7) = xo(j)
                                 j += 1
+                                navaids(k, 8) = ""
                                 ' Every remaining non-empty piece is appended to navaids(k, 8)
                                 ' with a leading space, and that text becomes the placemark name.
                                 ' Example: the pieces "A", "", "B" give " A B".
@@ -1505,6 +1506,7 @@ Partial Public Class Main
                                 Loop
                                 navaids(k, 7) = xo(j)
                                 j += 1
+                                navaids(k, 8) = ""
                                 Do Until j >= xo.Length
                                     If xo(j) <> "" Then navaids(k, 8) &= " " & xo(j)
                                     j += 1

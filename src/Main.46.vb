@@ -303,6 +303,7 @@ Partial Public Class Main
 
         CheckedListBox1.Items.Clear()
         Dim Phaseprev As String = ""
+        avgint = 1 : avgALT = 0 : phasetime = 0 : phaseCtime = 0 : phaseDtime = 0
 
 
 
@@ -415,6 +416,7 @@ Partial Public Class Main
                 Next
 
             Else
+                pstart = 0 : pend = p
                 For counter = 0 To CheckedListBox1.Items.Count - 1
                     CheckedListBox1.SetItemChecked(counter, True)
                     Label429.Text = "FLIGHT PHASES SELECTED FOR REPORTING"

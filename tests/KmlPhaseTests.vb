@@ -3,7 +3,13 @@ Public Class KmlPhaseTests
     Private Shared Function Folders(file As String) As List(Of String)
         Dim doc As New Xml.XmlDocument()
         doc.Load(file)
-        Return doc.GetElementsByTagName("name").Cast(Of Xml.XmlNode).Select(Function(n) n.InnerText).ToList()
+        Return doc.GetElementsByTagName("name").Cast(Of Xml.XmlNode).Select(Function(n) n.InnerText.Trim()).ToList()
+    End Function
+
+    Private Shared Function Points(file As String) As Integer
+        Dim doc As New Xml.XmlDocument()
+        doc.Load(file)
+        Return doc.GetElementsByTagName("LineString")(0)("coordinates").InnerText.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries).Length
     End Function
 
     Private Shared Sub Thresholds()
@@ -12,7 +18,7 @@ Public Class KmlPhaseTests
            End Sub)
     End Sub
 
-    ''' <summary>Rows "GS/AGL/ALT;..." into the recorder's table, then the phase search, from a fresh phase state.</summary>
+    ''' <summary>Rows "GS/AGL/ALT;..." into the recorder's table, then the phase search.</summary>
     Private Shared Function Phases(data As String) As List(Of String)
         Thresholds()
         Ui(Sub()
@@ -24,9 +30,6 @@ Public Class KmlPhaseTests
                Next
                SetMember(Program("Module1"), "p", r.Length)
                SetMember(MainForm, "loginterval", 400)
-               For Each f In {"avgALT", "avgint", "phasetime", "phaseCtime", "phaseDtime"}
-                   SetMember(MainForm, f, CType(0, Object))
-               Next
            End Sub)
         Press("Button181")
         Return Items("CheckedListBox1")
@@ -35,11 +38,9 @@ Public Class KmlPhaseTests
     <Fact>
     Public Sub J29_ExportWritesKmlWithItsSectionsAndHonoursOptions()
         Record(3)
-        Thresholds()
-        Press("Button181") : Press("Button182") : Press("Button182")
-        Assert.Equal("GLOBAL REPORT", Ui(Function() C("Label429").Text))
         Dim d = TempDir()
         SaveAs("Button117", d & "/all.kml")
+        Assert.Equal(Rows(), Points(d & "/all.kml"))
         Dim names = Folders(d & "/all.kml")
         For Each s In {"Plot Data", "Flight Events", "Gear Down.", "Navigational Aids", "Fixed Points/Intersections", "Airport Runways", "Airways"}
             Assert.Contains(s, names)
@@ -50,6 +51,7 @@ Public Class KmlPhaseTests
         SaveAs("Button117", d & "/nofix.kml")
         Ui(Sub() Member(opts, "CheckBox2").Checked = True)
         Assert.DoesNotContain("Fixed Points/Intersections", Folders(d & "/nofix.kml"))
+        Assert.Contains("PRA PRAT VOR-DME", Folders(d & "/nofix.kml"))
     End Sub
 
     <Fact>
@@ -75,13 +77,21 @@ Public Class KmlPhaseTests
 
     <Fact>
     Public Sub J30_FindPhasesAndPickASegment()
-        Start()
-        Assert.Equal({"0.0 s: IDLE", "0.4 s: TAXI", "0.8 s: Take-Off"}, Phases("0/0/0;10/0/0;80/100/100;80/100/100"))
+        Record(6)
+        Dim data = "0/0/0;10/0/0;80/100/100;200/5000/5000;200/5100/5100;200/5200/5200"
+        Phases(data)
+        Assert.Equal({"0.0 s: IDLE", "0.4 s: TAXI", "0.8 s: Take-Off", "1.6 s: CLIMB"}, Phases(data))
         Ui(Sub()
                C("CheckedListBox1").SetItemChecked(1, True)
                C("CheckedListBox1").SelectedIndex = 1
            End Sub)
         Assert.Equal({"1", "2", "FLIGHT PHASES SELECTED FOR REPORTING"}, Ui(Function() {C("Label341").Text, C("Label342").Text, C("Label429").Text}))
+        Press("Button182")
+        Dim f = TempDir() & "/all.kml"
+        SaveAs("Button117", f)
+        Assert.Equal(6, Points(f))
+        Press("Button182")
+        Assert.Equal("GLOBAL REPORT", Ui(Function() C("Label429").Text))
     End Sub
 
     <Theory>

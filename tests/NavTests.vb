@@ -1,13 +1,16 @@
 ' J22-J25: navaids, radios, holding pattern, TCAS target and AI radar.
 Public Class NavTests
-    Private Shared Sub Lookup(type As String, id As String)
-        Ui(Sub()
-               C("chkNAV").Checked = False
-               C("chkNAV").Checked = True
-               C("ComboBox6").SelectedItem = type
-               C("ID").SelectedItem = id
-           End Sub)
-    End Sub
+    ''' <summary>Looks a navaid up by type and ID; returns the airports offered once the type is chosen.</summary>
+    Private Shared Function Lookup(type As String, id As String) As String
+        Return Ui(Function()
+                      C("chkNAV").Checked = False
+                      C("chkNAV").Checked = True
+                      C("ComboBox6").SelectedItem = type
+                      Dim airports = String.Join("|", Items("ComboBox7"))
+                      C("ID").SelectedItem = id
+                      Return airports
+                  End Function)
+    End Function
 
     Private Shared Sub Scroll(name As String, value As Integer)
         Ui(Sub()
@@ -35,14 +38,14 @@ Public Class NavTests
 
     ' Every navaid type and a fix, east and west of Greenwich: the aircraft 10 nm south-west of it.
     <Theory>
-    <InlineData("NDB", "EPM", 51.3192, -0.3711)>
-    <InlineData("NDB", "GRN", 41.9317, 2.77)>
-    <InlineData("LOC", "IBL", 41.291569, 2.063996)>
-    <InlineData("Glideslope", "IRR", 51.478658, -0.436154)>
-    <InlineData("INTERSECTION or FIX", "SENIA", 41.35, 1.85)>
-    Public Sub DistanceAndBearingToTheLookedUpNavaid(type As String, id As String, lat As Double, lon As Double)
+    <InlineData("NDB", "EPM", 51.3192, -0.3711, "")>
+    <InlineData("NDB", "GRN", 41.9317, 2.77, "")>
+    <InlineData("LOC", "IBL", 41.291569, 2.063996, "LEBL|LEMD|LEPA|EGLL")>
+    <InlineData("Glideslope", "IRR", 51.478658, -0.436154, "LEBL|LEMD|LEPA|EGLL")>
+    <InlineData("INTERSECTION or FIX", "SENIA", 41.35, 1.85, "")>
+    Public Sub DistanceAndBearingToTheLookedUpNavaid(type As String, id As String, lat As Double, lon As Double, airports As String)
         Live()
-        Lookup(type, id)
+        Assert.Equal(airports, Lookup(type, id))
         Dim here = LatLon(lat, lon).OffsetByNauticalMiles(225, 10)
         PlaceAircraft(here)
         WaitFor(Function() TextOf("lblDIST") = "10.0")

@@ -64,13 +64,19 @@ Public Class PlotFdrTests
         Ui(Sub() Member(fdr, "playbtn").PerformClick())
         Assert.Equal("Playback...", Ui(Function() Member(fdr, "lblSTATUS").Text))
         WaitFor(Function() Ui(Function() Member(fdr, "playbackSlide").Value >= 1))
-        Ui(Sub() Member(fdr, "pausebtn").PerformClick())
-        Ui(Sub() Member(fdr, "Button3").PerformClick())
+        Ui(Sub()
+               Member(fdr, "pausebtn").PerformClick()
+               Member(fdr, "playbackSlide").Value = 2
+               GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Member(fdr, "playbackSlide"), {EventArgs.Empty})
+               Member(fdr, "Button3").PerformClick()
+           End Sub)
         Assert.False(Ui(Function() fdr.Visible))
         Assert.Equal({"Data available.", "Test flight"}, Ui(Function() {C("lblDATA").Text, C("txtDATANAME").Text}))
-        Assert.Equal(41.291, CDbl(Dl(1, 15)), 3)
+        Assert.Equal(41.304, CDbl(Dl(14, 15)), 3)
         Assert.Contains("0.8 s: Flaps 5", Items("lbWARNINGS"))
         Press("FLIGHTDATARECORDERToolStripMenuItem")
         Assert.True(Ui(Function() fdr.Visible))
+        Ui(Sub() Member(fdr, "Button3").PerformClick())
+        Assert.True(Said("There is no CSV data file currently loaded."))
     End Sub
 End Class

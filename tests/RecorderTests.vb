@@ -167,3 +167,13 @@ Public Class RecorderTests
         Assert.False(Ui(Function() C("Timer6").Enabled))
     End Sub
 End Class
+
+' Runs in a process of its own, where nothing has been recorded or loaded.
+Public Class RecorderEmptyTests
+    <Fact>
+    Public Sub J27_SaveWithNothingRecordedIsRefused()
+        Start()
+        MainForm.BeginInvoke(New Action(Sub() Press("Button28")))
+        WaitFor(Function() Said("There is no stored data to save."))
+    End Sub
+End Class
