@@ -100,7 +100,7 @@ Partial Class IVAO
         '
         Me.Button2.Location = New System.Drawing.Point(770, 279)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(114, 26)
+        Me.Button2.Size = New System.Drawing.Size(114, 38)
         Me.Button2.TabIndex = 49
         Me.Button2.Text = "SEND"
         Me.Button2.UseVisualStyleBackColor = True
@@ -109,7 +109,7 @@ Partial Class IVAO
         '
         Me.Button3.Location = New System.Drawing.Point(54, 320)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(114, 26)
+        Me.Button3.Size = New System.Drawing.Size(114, 38)
         Me.Button3.TabIndex = 50
         Me.Button3.Text = "METAR"
         Me.Button3.UseVisualStyleBackColor = True
@@ -118,7 +118,7 @@ Partial Class IVAO
         '
         Me.Button4.Location = New System.Drawing.Point(191, 320)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(114, 26)
+        Me.Button4.Size = New System.Drawing.Size(114, 38)
         Me.Button4.TabIndex = 51
         Me.Button4.Text = "TAF"
         Me.Button4.UseVisualStyleBackColor = True
@@ -127,7 +127,7 @@ Partial Class IVAO
         '
         Me.Button5.Location = New System.Drawing.Point(331, 320)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(114, 26)
+        Me.Button5.Size = New System.Drawing.Size(114, 38)
         Me.Button5.TabIndex = 52
         Me.Button5.Text = "ShortTAF"
         Me.Button5.UseVisualStyleBackColor = True
@@ -136,7 +136,7 @@ Partial Class IVAO
         '
         Me.Button6.Location = New System.Drawing.Point(470, 320)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(114, 26)
+        Me.Button6.Size = New System.Drawing.Size(114, 38)
         Me.Button6.TabIndex = 53
         Me.Button6.Text = "ATIS"
         Me.Button6.UseVisualStyleBackColor = True

@@ -1527,6 +1527,7 @@ Partial Class Main
         Me.Label237 = New System.Windows.Forms.Label()
         Me.chkNAV = New System.Windows.Forms.CheckBox()
         Me.GroupBox33 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox54 = New System.Windows.Forms.GroupBox()
         Me.lblNAV1 = New System.Windows.Forms.Label()
         Me.GroupBox34 = New System.Windows.Forms.GroupBox()
         Me.CheckBox18 = New System.Windows.Forms.CheckBox()
@@ -2007,6 +2008,7 @@ Partial Class Main
         Me.NAVCOM.SuspendLayout()
         Me.TabPage11.SuspendLayout()
         Me.GroupBox33.SuspendLayout()
+        Me.GroupBox54.SuspendLayout()
         Me.GroupBox34.SuspendLayout()
         Me.start737.SuspendLayout()
         Me.Panel1.SuspendLayout()
@@ -2770,6 +2772,7 @@ Partial Class Main
         Me.gbxPMSYSTEMSa320.Size = New System.Drawing.Size(206, 152)
         Me.gbxPMSYSTEMSa320.TabIndex = 15
         Me.gbxPMSYSTEMSa320.Text = "A320 START-UP"
+        Me.gbxPMSYSTEMSa320.Visible = False
         '
         'lblpmSystems737
         '
@@ -3248,7 +3251,7 @@ Partial Class Main
         Me.lblWINDDIR.Name = "lblWINDDIR"
         Me.lblWINDDIR.Size = New System.Drawing.Size(150, 20)
         Me.lblWINDDIR.TabIndex = 0
-        Me.lblWINDDIR.Text = "---"
+        Me.lblWINDDIR.Text = "0"
         '
         'lblWINDSPD
         '
@@ -3256,7 +3259,7 @@ Partial Class Main
         Me.lblWINDSPD.Name = "lblWINDSPD"
         Me.lblWINDSPD.Size = New System.Drawing.Size(150, 20)
         Me.lblWINDSPD.TabIndex = 1
-        Me.lblWINDSPD.Text = "---"
+        Me.lblWINDSPD.Text = "0"
         '
         'lblwxrhdg
         '
@@ -3264,7 +3267,7 @@ Partial Class Main
         Me.lblwxrhdg.Name = "lblwxrhdg"
         Me.lblwxrhdg.Size = New System.Drawing.Size(150, 20)
         Me.lblwxrhdg.TabIndex = 2
-        Me.lblwxrhdg.Text = "---"
+        Me.lblwxrhdg.Text = "0"
         '
         'lblTAT
         '
@@ -5004,7 +5007,7 @@ Partial Class Main
         Me.lblPOS.Name = "lblPOS"
         Me.lblPOS.Size = New System.Drawing.Size(150, 20)
         Me.lblPOS.TabIndex = 1
-        Me.lblPOS.Text = "---"
+        Me.lblPOS.Text = "Select aircraft position..."
         '
         'Label364
         '
@@ -5459,6 +5462,7 @@ Partial Class Main
         Me.cbxDECIMAL.Name = "cbxDECIMAL"
         Me.cbxDECIMAL.Size = New System.Drawing.Size(140, 21)
         Me.cbxDECIMAL.TabIndex = 17
+        Me.cbxDECIMAL.Text = "No"
         '
         'Label12
         '
@@ -6003,7 +6007,7 @@ Partial Class Main
         Me.Label424.Name = "Label424"
         Me.Label424.Size = New System.Drawing.Size(110, 20)
         Me.Label424.TabIndex = 14
-        Me.Label424.Text = "LEG (min)"
+        Me.Label424.Text = "FIX NAME"
         '
         'TextBox124
         '
@@ -6322,6 +6326,7 @@ Partial Class Main
         '
         'RadioButton5
         '
+        Me.RadioButton5.Checked = True
         Me.RadioButton5.Location = New System.Drawing.Point(476, 6)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(190, 20)
@@ -12980,7 +12985,7 @@ Partial Class Main
         Me.GroupBox27.Name = "GroupBox27"
         Me.GroupBox27.Size = New System.Drawing.Size(206, 106)
         Me.GroupBox27.TabIndex = 6
-        Me.GroupBox27.Text = "B737 PACKS"
+        Me.GroupBox27.Text = "A320 PACKS"
         '
         'CheckBox105
         '
@@ -13069,7 +13074,7 @@ Partial Class Main
         Me.GroupBox28.Name = "GroupBox28"
         Me.GroupBox28.Size = New System.Drawing.Size(404, 164)
         Me.GroupBox28.TabIndex = 7
-        Me.GroupBox28.Text = "A320 ELEC / HYD"
+        Me.GroupBox28.Text = "B737 ELEC / HYD"
         '
         'CheckBox19
         '
@@ -13679,7 +13684,7 @@ Partial Class Main
         Me.gbxHYD.Name = "gbxHYD"
         Me.gbxHYD.Size = New System.Drawing.Size(404, 158)
         Me.gbxHYD.TabIndex = 12
-        Me.gbxHYD.Text = "B737 HYDRAULICS"
+        Me.gbxHYD.Text = "A320 HYDRAULICS"
         '
         'CheckBox32
         '
@@ -13777,7 +13782,7 @@ Partial Class Main
         Me.gbxFUEL.Name = "gbxFUEL"
         Me.gbxFUEL.Size = New System.Drawing.Size(404, 158)
         Me.gbxFUEL.TabIndex = 13
-        Me.gbxFUEL.Text = "B737 FUEL"
+        Me.gbxFUEL.Text = "A320 FUEL"
         '
         'CheckBox38
         '
@@ -13830,7 +13835,7 @@ Partial Class Main
         Me.gbxAIRCOND.Name = "gbxAIRCOND"
         Me.gbxAIRCOND.Size = New System.Drawing.Size(206, 158)
         Me.gbxAIRCOND.TabIndex = 14
-        Me.gbxAIRCOND.Text = "B737 GENERATORS / BATTERIES"
+        Me.gbxAIRCOND.Text = "A320 GENERATORS / BATTERIES"
         '
         'CheckBox94
         '
@@ -13955,7 +13960,7 @@ Partial Class Main
         Me.gbxPMELEC.Name = "gbxPMELEC"
         Me.gbxPMELEC.Size = New System.Drawing.Size(404, 216)
         Me.gbxPMELEC.TabIndex = 15
-        Me.gbxPMELEC.Text = "A320 PACKS / FUEL"
+        Me.gbxPMELEC.Text = "B737 PACKS / FUEL"
         '
         'Label1001
         '
@@ -14877,7 +14882,7 @@ Partial Class Main
         Me.Label252.Name = "Label252"
         Me.Label252.Size = New System.Drawing.Size(110, 20)
         Me.Label252.TabIndex = 7
-        Me.Label252.Text = "NAV1 ACTIVE"
+        Me.Label252.Text = "NAV1 STBY"
         '
         'Label246
         '
@@ -14887,22 +14892,22 @@ Partial Class Main
         Me.Label246.TabIndex = 8
         Me.Label246.Text = "---"
         '
-        'GroupBox33
+        'GroupBox54
         '
-        Me.GroupBox33.Controls.Add(Me.lblNAV1)
-        Me.GroupBox33.Controls.Add(Me.Label248)
-        Me.GroupBox33.Controls.Add(Me.TextBox35)
-        Me.GroupBox33.Controls.Add(Me.Label247)
-        Me.GroupBox33.Controls.Add(Me.Button129)
-        Me.GroupBox33.Controls.Add(Me.Button136)
-        Me.GroupBox33.Controls.Add(Me.Button135)
-        Me.GroupBox33.Controls.Add(Me.Label246)
-        Me.GroupBox33.Controls.Add(Me.Label252)
-        Me.GroupBox33.Location = New System.Drawing.Point(6, 6)
-        Me.GroupBox33.Name = "GroupBox33"
-        Me.GroupBox33.Size = New System.Drawing.Size(280, 196)
-        Me.GroupBox33.TabIndex = 0
-        Me.GroupBox33.Text = "NAV1"
+        Me.GroupBox54.Controls.Add(Me.lblNAV1)
+        Me.GroupBox54.Controls.Add(Me.Label248)
+        Me.GroupBox54.Controls.Add(Me.TextBox35)
+        Me.GroupBox54.Controls.Add(Me.Label247)
+        Me.GroupBox54.Controls.Add(Me.Button129)
+        Me.GroupBox54.Controls.Add(Me.Button136)
+        Me.GroupBox54.Controls.Add(Me.Button135)
+        Me.GroupBox54.Controls.Add(Me.Label246)
+        Me.GroupBox54.Controls.Add(Me.Label252)
+        Me.GroupBox54.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox54.Name = "GroupBox54"
+        Me.GroupBox54.Size = New System.Drawing.Size(280, 196)
+        Me.GroupBox54.TabIndex = 0
+        Me.GroupBox54.Text = "NAV1"
         '
         'Label250
         '
@@ -15275,7 +15280,7 @@ Partial Class Main
         Me.Button175.Name = "Button175"
         Me.Button175.Size = New System.Drawing.Size(150, 26)
         Me.Button175.TabIndex = 4
-        Me.Button175.Text = "SET COM2"
+        Me.Button175.Text = "SET COM2 STBY"
         '
         'Button174
         '
@@ -15283,7 +15288,7 @@ Partial Class Main
         Me.Button174.Name = "Button174"
         Me.Button174.Size = New System.Drawing.Size(150, 26)
         Me.Button174.TabIndex = 5
-        Me.Button174.Text = "SET COM2 STBY"
+        Me.Button174.Text = "SET COM2"
         '
         'Button176
         '
@@ -15319,7 +15324,7 @@ Partial Class Main
         '
         'TabPage20
         '
-        Me.TabPage20.Controls.Add(Me.GroupBox33)
+        Me.TabPage20.Controls.Add(Me.GroupBox54)
         Me.TabPage20.Controls.Add(Me.GroupBox34)
         Me.TabPage20.Controls.Add(Me.GroupBox35)
         Me.TabPage20.Controls.Add(Me.GroupBox36)
@@ -15343,7 +15348,7 @@ Partial Class Main
         '
         'Label393
         '
-        Me.Label393.Location = New System.Drawing.Point(204, 9)
+        Me.Label393.Location = New System.Drawing.Point(204, 23)
         Me.Label393.Name = "Label393"
         Me.Label393.Size = New System.Drawing.Size(110, 20)
         Me.Label393.TabIndex = 1
@@ -15352,14 +15357,14 @@ Partial Class Main
         'ComboBox6
         '
         Me.ComboBox6.Items.AddRange(New Object() {"select...", "NDB", "VOR", "LOC", "Glideslope", "INTERSECTION or FIX"})
-        Me.ComboBox6.Location = New System.Drawing.Point(318, 6)
+        Me.ComboBox6.Location = New System.Drawing.Point(318, 20)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox6.TabIndex = 2
         '
         'Label228
         '
-        Me.Label228.Location = New System.Drawing.Point(466, 9)
+        Me.Label228.Location = New System.Drawing.Point(466, 23)
         Me.Label228.Name = "Label228"
         Me.Label228.Size = New System.Drawing.Size(110, 20)
         Me.Label228.TabIndex = 3
@@ -15367,14 +15372,14 @@ Partial Class Main
         '
         'ID
         '
-        Me.ID.Location = New System.Drawing.Point(580, 6)
+        Me.ID.Location = New System.Drawing.Point(580, 20)
         Me.ID.Name = "ID"
         Me.ID.Size = New System.Drawing.Size(140, 21)
         Me.ID.TabIndex = 4
         '
         'Label227
         '
-        Me.Label227.Location = New System.Drawing.Point(728, 9)
+        Me.Label227.Location = New System.Drawing.Point(728, 23)
         Me.Label227.Name = "Label227"
         Me.Label227.Size = New System.Drawing.Size(111, 20)
         Me.Label227.TabIndex = 5
@@ -15382,14 +15387,14 @@ Partial Class Main
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(843, 6)
+        Me.ComboBox7.Location = New System.Drawing.Point(843, 20)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox7.TabIndex = 6
         '
         'Button127
         '
-        Me.Button127.Location = New System.Drawing.Point(991, 6)
+        Me.Button127.Location = New System.Drawing.Point(991, 20)
         Me.Button127.Name = "Button127"
         Me.Button127.Size = New System.Drawing.Size(150, 26)
         Me.Button127.TabIndex = 7
@@ -15397,7 +15402,7 @@ Partial Class Main
         '
         'Label233
         '
-        Me.Label233.Location = New System.Drawing.Point(6, 36)
+        Me.Label233.Location = New System.Drawing.Point(6, 50)
         Me.Label233.Name = "Label233"
         Me.Label233.Size = New System.Drawing.Size(110, 20)
         Me.Label233.TabIndex = 8
@@ -15405,7 +15410,7 @@ Partial Class Main
         '
         'lblName
         '
-        Me.lblName.Location = New System.Drawing.Point(120, 33)
+        Me.lblName.Location = New System.Drawing.Point(120, 47)
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(150, 20)
         Me.lblName.TabIndex = 9
@@ -15413,7 +15418,7 @@ Partial Class Main
         '
         'Label234
         '
-        Me.Label234.Location = New System.Drawing.Point(278, 36)
+        Me.Label234.Location = New System.Drawing.Point(278, 50)
         Me.Label234.Name = "Label234"
         Me.Label234.Size = New System.Drawing.Size(110, 20)
         Me.Label234.TabIndex = 10
@@ -15421,7 +15426,7 @@ Partial Class Main
         '
         'lblFREQ
         '
-        Me.lblFREQ.Location = New System.Drawing.Point(392, 33)
+        Me.lblFREQ.Location = New System.Drawing.Point(392, 47)
         Me.lblFREQ.Name = "lblFREQ"
         Me.lblFREQ.Size = New System.Drawing.Size(150, 20)
         Me.lblFREQ.TabIndex = 11
@@ -15429,7 +15434,7 @@ Partial Class Main
         '
         'Label236
         '
-        Me.Label236.Location = New System.Drawing.Point(550, 36)
+        Me.Label236.Location = New System.Drawing.Point(550, 50)
         Me.Label236.Name = "Label236"
         Me.Label236.Size = New System.Drawing.Size(110, 20)
         Me.Label236.TabIndex = 12
@@ -15437,7 +15442,7 @@ Partial Class Main
         '
         'lblDIST
         '
-        Me.lblDIST.Location = New System.Drawing.Point(664, 33)
+        Me.lblDIST.Location = New System.Drawing.Point(664, 47)
         Me.lblDIST.Name = "lblDIST"
         Me.lblDIST.Size = New System.Drawing.Size(150, 20)
         Me.lblDIST.TabIndex = 13
@@ -15445,7 +15450,7 @@ Partial Class Main
         '
         'Label237
         '
-        Me.Label237.Location = New System.Drawing.Point(822, 41)
+        Me.Label237.Location = New System.Drawing.Point(822, 55)
         Me.Label237.Name = "Label237"
         Me.Label237.Size = New System.Drawing.Size(110, 20)
         Me.Label237.TabIndex = 14
@@ -15453,7 +15458,7 @@ Partial Class Main
         '
         'lblRANGE
         '
-        Me.lblRANGE.Location = New System.Drawing.Point(936, 38)
+        Me.lblRANGE.Location = New System.Drawing.Point(936, 52)
         Me.lblRANGE.Name = "lblRANGE"
         Me.lblRANGE.Size = New System.Drawing.Size(150, 20)
         Me.lblRANGE.TabIndex = 15
@@ -15461,7 +15466,7 @@ Partial Class Main
         '
         'Label225
         '
-        Me.Label225.Location = New System.Drawing.Point(6, 62)
+        Me.Label225.Location = New System.Drawing.Point(6, 76)
         Me.Label225.Name = "Label225"
         Me.Label225.Size = New System.Drawing.Size(110, 20)
         Me.Label225.TabIndex = 16
@@ -15469,7 +15474,7 @@ Partial Class Main
         '
         'lblELEV
         '
-        Me.lblELEV.Location = New System.Drawing.Point(120, 59)
+        Me.lblELEV.Location = New System.Drawing.Point(120, 73)
         Me.lblELEV.Name = "lblELEV"
         Me.lblELEV.Size = New System.Drawing.Size(150, 20)
         Me.lblELEV.TabIndex = 17
@@ -15477,7 +15482,7 @@ Partial Class Main
         '
         'Label229
         '
-        Me.Label229.Location = New System.Drawing.Point(278, 62)
+        Me.Label229.Location = New System.Drawing.Point(278, 76)
         Me.Label229.Name = "Label229"
         Me.Label229.Size = New System.Drawing.Size(110, 20)
         Me.Label229.TabIndex = 18
@@ -15485,7 +15490,7 @@ Partial Class Main
         '
         'lblBEAR
         '
-        Me.lblBEAR.Location = New System.Drawing.Point(392, 59)
+        Me.lblBEAR.Location = New System.Drawing.Point(392, 73)
         Me.lblBEAR.Name = "lblBEAR"
         Me.lblBEAR.Size = New System.Drawing.Size(150, 20)
         Me.lblBEAR.TabIndex = 19
@@ -15493,7 +15498,7 @@ Partial Class Main
         '
         'Label226
         '
-        Me.Label226.Location = New System.Drawing.Point(550, 62)
+        Me.Label226.Location = New System.Drawing.Point(550, 76)
         Me.Label226.Name = "Label226"
         Me.Label226.Size = New System.Drawing.Size(110, 20)
         Me.Label226.TabIndex = 20
@@ -15501,7 +15506,7 @@ Partial Class Main
         '
         'lblRWY
         '
-        Me.lblRWY.Location = New System.Drawing.Point(664, 59)
+        Me.lblRWY.Location = New System.Drawing.Point(664, 73)
         Me.lblRWY.Name = "lblRWY"
         Me.lblRWY.Size = New System.Drawing.Size(150, 20)
         Me.lblRWY.TabIndex = 21
@@ -15509,7 +15514,7 @@ Partial Class Main
         '
         'Label231
         '
-        Me.Label231.Location = New System.Drawing.Point(822, 67)
+        Me.Label231.Location = New System.Drawing.Point(822, 81)
         Me.Label231.Name = "Label231"
         Me.Label231.Size = New System.Drawing.Size(110, 20)
         Me.Label231.TabIndex = 22
@@ -15517,7 +15522,7 @@ Partial Class Main
         '
         'lblSLOPE
         '
-        Me.lblSLOPE.Location = New System.Drawing.Point(936, 64)
+        Me.lblSLOPE.Location = New System.Drawing.Point(936, 78)
         Me.lblSLOPE.Name = "lblSLOPE"
         Me.lblSLOPE.Size = New System.Drawing.Size(150, 20)
         Me.lblSLOPE.TabIndex = 23
@@ -15525,7 +15530,7 @@ Partial Class Main
         '
         'Label232
         '
-        Me.Label232.Location = New System.Drawing.Point(6, 88)
+        Me.Label232.Location = New System.Drawing.Point(6, 102)
         Me.Label232.Name = "Label232"
         Me.Label232.Size = New System.Drawing.Size(110, 20)
         Me.Label232.TabIndex = 24
@@ -15533,7 +15538,7 @@ Partial Class Main
         '
         'Label240
         '
-        Me.Label240.Location = New System.Drawing.Point(120, 85)
+        Me.Label240.Location = New System.Drawing.Point(120, 99)
         Me.Label240.Name = "Label240"
         Me.Label240.Size = New System.Drawing.Size(150, 20)
         Me.Label240.TabIndex = 25
@@ -15541,7 +15546,7 @@ Partial Class Main
         '
         'Label243
         '
-        Me.Label243.Location = New System.Drawing.Point(278, 88)
+        Me.Label243.Location = New System.Drawing.Point(278, 102)
         Me.Label243.Name = "Label243"
         Me.Label243.Size = New System.Drawing.Size(110, 20)
         Me.Label243.TabIndex = 26
@@ -15549,7 +15554,7 @@ Partial Class Main
         '
         'Label242
         '
-        Me.Label242.Location = New System.Drawing.Point(392, 85)
+        Me.Label242.Location = New System.Drawing.Point(392, 99)
         Me.Label242.Name = "Label242"
         Me.Label242.Size = New System.Drawing.Size(150, 20)
         Me.Label242.TabIndex = 27
@@ -15557,7 +15562,7 @@ Partial Class Main
         '
         'Label241
         '
-        Me.Label241.Location = New System.Drawing.Point(550, 88)
+        Me.Label241.Location = New System.Drawing.Point(550, 102)
         Me.Label241.Name = "Label241"
         Me.Label241.Size = New System.Drawing.Size(110, 20)
         Me.Label241.TabIndex = 28
@@ -15565,7 +15570,7 @@ Partial Class Main
         '
         'Label244
         '
-        Me.Label244.Location = New System.Drawing.Point(664, 85)
+        Me.Label244.Location = New System.Drawing.Point(664, 99)
         Me.Label244.Name = "Label244"
         Me.Label244.Size = New System.Drawing.Size(150, 20)
         Me.Label244.TabIndex = 29
@@ -15573,7 +15578,7 @@ Partial Class Main
         '
         'Label238
         '
-        Me.Label238.Location = New System.Drawing.Point(822, 93)
+        Me.Label238.Location = New System.Drawing.Point(822, 107)
         Me.Label238.Name = "Label238"
         Me.Label238.Size = New System.Drawing.Size(110, 20)
         Me.Label238.TabIndex = 30
@@ -15581,7 +15586,7 @@ Partial Class Main
         '
         'Label245
         '
-        Me.Label245.Location = New System.Drawing.Point(936, 90)
+        Me.Label245.Location = New System.Drawing.Point(936, 104)
         Me.Label245.Name = "Label245"
         Me.Label245.Size = New System.Drawing.Size(150, 20)
         Me.Label245.TabIndex = 31
@@ -15589,7 +15594,7 @@ Partial Class Main
         '
         'Label235
         '
-        Me.Label235.Location = New System.Drawing.Point(6, 114)
+        Me.Label235.Location = New System.Drawing.Point(6, 128)
         Me.Label235.Name = "Label235"
         Me.Label235.Size = New System.Drawing.Size(110, 20)
         Me.Label235.TabIndex = 32
@@ -15597,7 +15602,7 @@ Partial Class Main
         '
         'Label431
         '
-        Me.Label431.Location = New System.Drawing.Point(120, 111)
+        Me.Label431.Location = New System.Drawing.Point(120, 125)
         Me.Label431.Name = "Label431"
         Me.Label431.Size = New System.Drawing.Size(150, 20)
         Me.Label431.TabIndex = 33
@@ -15605,7 +15610,7 @@ Partial Class Main
         '
         'Button128
         '
-        Me.Button128.Location = New System.Drawing.Point(1149, 6)
+        Me.Button128.Location = New System.Drawing.Point(1149, 20)
         Me.Button128.Name = "Button128"
         Me.Button128.Size = New System.Drawing.Size(150, 26)
         Me.Button128.TabIndex = 34
@@ -15613,7 +15618,7 @@ Partial Class Main
         '
         'RadioButton12
         '
-        Me.RadioButton12.Location = New System.Drawing.Point(1094, 38)
+        Me.RadioButton12.Location = New System.Drawing.Point(1094, 52)
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton12.TabIndex = 35
@@ -15621,7 +15626,7 @@ Partial Class Main
         '
         'RadioButton13
         '
-        Me.RadioButton13.Location = New System.Drawing.Point(1094, 64)
+        Me.RadioButton13.Location = New System.Drawing.Point(1094, 78)
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(190, 20)
         Me.RadioButton13.TabIndex = 36
@@ -15629,7 +15634,7 @@ Partial Class Main
         '
         'Button133
         '
-        Me.Button133.Location = New System.Drawing.Point(1094, 90)
+        Me.Button133.Location = New System.Drawing.Point(1094, 104)
         Me.Button133.Name = "Button133"
         Me.Button133.Size = New System.Drawing.Size(150, 26)
         Me.Button133.TabIndex = 37
@@ -15637,7 +15642,7 @@ Partial Class Main
         '
         'Label230
         '
-        Me.Label230.Location = New System.Drawing.Point(278, 111)
+        Me.Label230.Location = New System.Drawing.Point(278, 125)
         Me.Label230.Name = "Label230"
         Me.Label230.Size = New System.Drawing.Size(150, 20)
         Me.Label230.TabIndex = 38
@@ -15645,7 +15650,7 @@ Partial Class Main
         '
         'Label239
         '
-        Me.Label239.Location = New System.Drawing.Point(436, 114)
+        Me.Label239.Location = New System.Drawing.Point(204, 9)
         Me.Label239.Name = "Label239"
         Me.Label239.Size = New System.Drawing.Size(110, 20)
         Me.Label239.TabIndex = 39
@@ -15653,7 +15658,7 @@ Partial Class Main
         '
         'Label294
         '
-        Me.Label294.Location = New System.Drawing.Point(550, 111)
+        Me.Label294.Location = New System.Drawing.Point(318, 6)
         Me.Label294.Name = "Label294"
         Me.Label294.Size = New System.Drawing.Size(150, 20)
         Me.Label294.TabIndex = 40
@@ -15661,7 +15666,7 @@ Partial Class Main
         '
         'Label222
         '
-        Me.Label222.Location = New System.Drawing.Point(708, 119)
+        Me.Label222.Location = New System.Drawing.Point(476, 9)
         Me.Label222.Name = "Label222"
         Me.Label222.Size = New System.Drawing.Size(110, 20)
         Me.Label222.TabIndex = 41
@@ -15669,57 +15674,66 @@ Partial Class Main
         '
         'Label298
         '
-        Me.Label298.Location = New System.Drawing.Point(822, 116)
+        Me.Label298.Location = New System.Drawing.Point(590, 6)
         Me.Label298.Name = "Label298"
-        Me.Label298.Size = New System.Drawing.Size(150, 20)
+        Me.Label298.Size = New System.Drawing.Size(330, 20)
         Me.Label298.TabIndex = 42
         Me.Label298.Text = "---"
+        '
+        'GroupBox33
+        '
+        Me.GroupBox33.Controls.Add(Me.ComboBox6)
+        Me.GroupBox33.Controls.Add(Me.Label393)
+        Me.GroupBox33.Controls.Add(Me.ID)
+        Me.GroupBox33.Controls.Add(Me.Label228)
+        Me.GroupBox33.Controls.Add(Me.ComboBox7)
+        Me.GroupBox33.Controls.Add(Me.Label227)
+        Me.GroupBox33.Controls.Add(Me.Button127)
+        Me.GroupBox33.Controls.Add(Me.lblName)
+        Me.GroupBox33.Controls.Add(Me.Label233)
+        Me.GroupBox33.Controls.Add(Me.lblFREQ)
+        Me.GroupBox33.Controls.Add(Me.Label234)
+        Me.GroupBox33.Controls.Add(Me.lblDIST)
+        Me.GroupBox33.Controls.Add(Me.Label236)
+        Me.GroupBox33.Controls.Add(Me.lblRANGE)
+        Me.GroupBox33.Controls.Add(Me.Label237)
+        Me.GroupBox33.Controls.Add(Me.lblELEV)
+        Me.GroupBox33.Controls.Add(Me.Label225)
+        Me.GroupBox33.Controls.Add(Me.lblBEAR)
+        Me.GroupBox33.Controls.Add(Me.Label229)
+        Me.GroupBox33.Controls.Add(Me.lblRWY)
+        Me.GroupBox33.Controls.Add(Me.Label226)
+        Me.GroupBox33.Controls.Add(Me.lblSLOPE)
+        Me.GroupBox33.Controls.Add(Me.Label231)
+        Me.GroupBox33.Controls.Add(Me.Label240)
+        Me.GroupBox33.Controls.Add(Me.Label232)
+        Me.GroupBox33.Controls.Add(Me.Label242)
+        Me.GroupBox33.Controls.Add(Me.Label243)
+        Me.GroupBox33.Controls.Add(Me.Label244)
+        Me.GroupBox33.Controls.Add(Me.Label241)
+        Me.GroupBox33.Controls.Add(Me.Label245)
+        Me.GroupBox33.Controls.Add(Me.Label238)
+        Me.GroupBox33.Controls.Add(Me.Label431)
+        Me.GroupBox33.Controls.Add(Me.Label235)
+        Me.GroupBox33.Controls.Add(Me.Button128)
+        Me.GroupBox33.Controls.Add(Me.RadioButton12)
+        Me.GroupBox33.Controls.Add(Me.RadioButton13)
+        Me.GroupBox33.Controls.Add(Me.Button133)
+        Me.GroupBox33.Controls.Add(Me.Label230)
+        Me.GroupBox33.Location = New System.Drawing.Point(6, 32)
+        Me.GroupBox33.Name = "GroupBox33"
+        Me.GroupBox33.Size = New System.Drawing.Size(1312, 156)
+        Me.GroupBox33.TabIndex = 5
+        Me.GroupBox33.Text = "NAVAID LOOK-UP"
         '
         'TabPage11
         '
         Me.TabPage11.Controls.Add(Me.chkNAV)
-        Me.TabPage11.Controls.Add(Me.ComboBox6)
-        Me.TabPage11.Controls.Add(Me.Label393)
-        Me.TabPage11.Controls.Add(Me.ID)
-        Me.TabPage11.Controls.Add(Me.Label228)
-        Me.TabPage11.Controls.Add(Me.ComboBox7)
-        Me.TabPage11.Controls.Add(Me.Label227)
-        Me.TabPage11.Controls.Add(Me.Button127)
-        Me.TabPage11.Controls.Add(Me.lblName)
-        Me.TabPage11.Controls.Add(Me.Label233)
-        Me.TabPage11.Controls.Add(Me.lblFREQ)
-        Me.TabPage11.Controls.Add(Me.Label234)
-        Me.TabPage11.Controls.Add(Me.lblDIST)
-        Me.TabPage11.Controls.Add(Me.Label236)
-        Me.TabPage11.Controls.Add(Me.lblRANGE)
-        Me.TabPage11.Controls.Add(Me.Label237)
-        Me.TabPage11.Controls.Add(Me.lblELEV)
-        Me.TabPage11.Controls.Add(Me.Label225)
-        Me.TabPage11.Controls.Add(Me.lblBEAR)
-        Me.TabPage11.Controls.Add(Me.Label229)
-        Me.TabPage11.Controls.Add(Me.lblRWY)
-        Me.TabPage11.Controls.Add(Me.Label226)
-        Me.TabPage11.Controls.Add(Me.lblSLOPE)
-        Me.TabPage11.Controls.Add(Me.Label231)
-        Me.TabPage11.Controls.Add(Me.Label240)
-        Me.TabPage11.Controls.Add(Me.Label232)
-        Me.TabPage11.Controls.Add(Me.Label242)
-        Me.TabPage11.Controls.Add(Me.Label243)
-        Me.TabPage11.Controls.Add(Me.Label244)
-        Me.TabPage11.Controls.Add(Me.Label241)
-        Me.TabPage11.Controls.Add(Me.Label245)
-        Me.TabPage11.Controls.Add(Me.Label238)
-        Me.TabPage11.Controls.Add(Me.Label431)
-        Me.TabPage11.Controls.Add(Me.Label235)
-        Me.TabPage11.Controls.Add(Me.Button128)
-        Me.TabPage11.Controls.Add(Me.RadioButton12)
-        Me.TabPage11.Controls.Add(Me.RadioButton13)
-        Me.TabPage11.Controls.Add(Me.Button133)
-        Me.TabPage11.Controls.Add(Me.Label230)
         Me.TabPage11.Controls.Add(Me.Label294)
         Me.TabPage11.Controls.Add(Me.Label239)
         Me.TabPage11.Controls.Add(Me.Label298)
         Me.TabPage11.Controls.Add(Me.Label222)
+        Me.TabPage11.Controls.Add(Me.GroupBox33)
         Me.TabPage11.AutoScroll = True
         Me.TabPage11.Location = New System.Drawing.Point(4, 22)
         Me.TabPage11.Name = "TabPage11"
@@ -17541,6 +17555,8 @@ Partial Class Main
         Me.GroupBox34.PerformLayout()
         Me.GroupBox33.ResumeLayout(False)
         Me.GroupBox33.PerformLayout()
+        Me.GroupBox54.ResumeLayout(False)
+        Me.GroupBox54.PerformLayout()
         Me.TabPage11.ResumeLayout(False)
         Me.TabPage11.PerformLayout()
         Me.NAVCOM.ResumeLayout(False)

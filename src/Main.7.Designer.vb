@@ -63,6 +63,7 @@ Partial Class Main
     Friend WithEvents Label237 As System.Windows.Forms.Label
     Friend WithEvents chkNAV As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox33 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox54 As System.Windows.Forms.GroupBox
     Friend WithEvents lblNAV1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox34 As System.Windows.Forms.GroupBox
 End Class

@@ -1687,7 +1687,7 @@ Partial Public Class Main
                 vacuum.Value = IIf(CheckBox64.Checked = True, 1, 0)
                 vsi.Value = IIf(CheckBox63.Checked = True, 1, 0)
 
-                'BOEING
+                'A320
                 If RadioButton1.Checked = True Then
                     ' Under the Boeing and Airbus sets, the leaks always convert using kilogram
                     ' capacity, whatever unit is selected.
@@ -1846,7 +1846,7 @@ Partial Public Class Main
 
                 End If
 
-                'AIRBUS
+                'B737
                 If RadioButton2.Checked = True Then
                     If CheckBox116.Checked = True Then
                         hydpumps.Value(0) = False

@@ -8,10 +8,12 @@ Public Class AircraftTests
     Public Sub J11_AircraftTypeSwitchesPanels(radio As String, panel As String, type As String)
         Live()
         SetSim(Of String)(&H3160, "Test " & type, 24)
-        Ui(Sub() C(radio).Checked = True)
         Ui(Sub() Reveal(C(panel)))
-        Dim shown = Ui(Function() {"gbxPMSYSTEMSa320", "start737", "startAST", "gbxGENERALSU"}.Where(Function(n) C(n).Visible).ToArray())
-        Assert.Equal({panel}, shown)
+        Dim shown = Function() Ui(Function() {"gbxPMSYSTEMSa320", "start737", "startAST", "gbxGENERALSU"}.Where(Function(n) C(n).Visible).ToArray())
+        ' One start-up panel only, also for the type selected at start.
+        Assert.Single(shown())
+        Ui(Sub() C(radio).Checked = True)
+        Assert.Equal({panel}, shown())
         Assert.Equal("Test " & type, Ui(Function() C("txtAircraftType").Text))
     End Sub
 
@@ -42,7 +44,7 @@ Public Class AircraftTests
         Ui(Sub()
                Press("Button21")
                C("txtMSFS").Text = "FS2004" : C("txtIASIN").Text = "0" : C("txtALTIN").Text = "500" : C("txtHDGin").Text = "90"
-               C("txtelevtrimIN").Text = "0" : C("chkGND").Checked = True : C("cbxDECIMAL").Text = "No" : C("cbxDIST").Text = "No"
+               C("txtelevtrimIN").Text = "0" : C("chkGND").Checked = True : C("cbxDIST").Text = "No"
            End Sub)
         Press("Button2")
         WaitFor(Function() Sim(Of Integer)(&H3110) = 65624)

@@ -155,6 +155,8 @@ Public Class AtcVoiceTests
         SetSim(Of String)(&H6670, "EGLL_TWR", 16)
         Ui(Sub() C("ToolStripMenuItem5").PerformClick())
         Dim f = WaitFor(Function() Ui(Function() OpenForm("IVAO")))
+        ' Mono draws a button's caption only where a whole line fits in it less 4 px a side.
+        Assert.True(Ui(Function() {"Button2", "Button3", "Button4", "Button5", "Button6"}.All(Function(b) Member(f, b).Height - 8 >= Member(f, b).Font.Height)))
         WaitFor(Function() Ui(Function() Member(f, "Label6").Text = "EGLL_TWR" AndAlso Member(f, "Label1").Text = "IVAP RUNNING" AndAlso Member(f, "CheckBox1").Text = "STAND-BY" AndAlso
                                   Member(f, "Label2").Text = "IVAP CONNECTED" AndAlso Member(f, "Label4").Visible AndAlso Not Member(f, "Label5").Visible))
         Ui(Sub() Member(f, "CheckBox1").Checked = True)

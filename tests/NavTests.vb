@@ -21,10 +21,13 @@ Public Class NavTests
         Live()
         Lookup("VOR", "PRA")
         Assert.StartsWith("AIRAC INFORMATION - ", TextOf("Label298"))
+        Assert.True(Ui(Function() C("Label298").PreferredWidth <= C("Label298").Width))
         Assert.Equal("114.3|41.283200|N|2.093200|E", String.Join("|", {TextOf("lblFREQ"), TextOf("Label240"), TextOf("Label244"), TextOf("Label242"), TextOf("Label245")}))
         PlaceAircraft(LatLon(41.2832, 2.0932).OffsetByNauticalMiles(180, 10))
         WaitFor(Function() TextOf("lblDIST") = "10.0")
         Assert.Contains(TextOf("Label431"), {"0", "360"})
+        PlaceAircraft(LatLon(-41.2832, -2.0932))
+        WaitFor(Function() TextOf("Label78") = "S" And TextOf("Label79") = "W")
         PressOn("Button133")
         Assert.Equal("41|N|2|E|POSITION", String.Join("|", {TextOf("txtLATin"), TextOf("ComboBox4"), TextOf("txtLONGin"), TextOf("ComboBox5"), Ui(Function() C("TabControl1").SelectedTab.Name)}))
         Assert.Equal(0.2832 * 60, CDbl(TextOf("txtLAT1in")), 2)
@@ -52,6 +55,11 @@ Public Class NavTests
     <Fact>
     Public Sub J23_RadiosTuneSwapAndSquawk()
         Live()
+        Ui(Sub()
+               C("chkNAV").Checked = True
+               C("chkNAV").Checked = False
+           End Sub)
+        Assert.Equal("SET COM2 STBY|SET COM2|NAV1 STBY", TextOf("Button175") & "|" & TextOf("Button174") & "|" & TextOf("Label252"))
         SetTexts("TextBox35", "113.70", "TextBox39", "110.50", "TextBox50", "121.80", "TextBox89", "118.05", "TextBox49", "345.5")
         For Each b In {"Button129", "Button136", "Button130", "Button137", "Button139", "Button132", "Button175", "Button174", "Button131"}
             PressOn(b)

@@ -72,7 +72,6 @@ Public Class PositionTests
     <Fact>
     Public Sub J07_Button21CopiesCurrentPositionAndButton2SetsTheEnteredOne()
         Live()
-        SetTexts("cbxDECIMAL", "No")
         PlaceAircraft(LatLon(41.5, -2.25))
         WaitFor(Function() TextOf("txtLAT") = "41" And TextOf("Label79") = "W")
         PressOn("Button21")
@@ -98,7 +97,6 @@ Public Class PositionTests
     <InlineData("R Downwind", 8, 135, 315)>
     Public Sub CbxDistModesPlaceAndTurnTheAircraft(mode As String, nm As Double, bearing As Double, heading As Double)
         Live()
-        SetTexts("cbxDECIMAL", "No")
         Ui(Sub() C("chkGND").Checked = False)
         SetTexts("txtLATin", "40", "txtLAT1in", "0", "ComboBox4", "N", "txtLONGin", "3", "txtLONG1in", "0", "ComboBox5", "W", "txtHDGin", "090", "txtALTIN", "3000", "cbxDIST", mode)
         SetSim(Of Long)(&H560, 0) : SetSim(Of Long)(&H568, 0)
@@ -113,7 +111,6 @@ Public Class PositionTests
     <Fact>
     Public Sub Button2WithBadDistanceWarnsAndLeavesThePosition()
         Live()
-        SetTexts("cbxDECIMAL", "No")
         SetTexts("txtLATin", "40", "txtLAT1in", "0", "txtLONGin", "3", "txtLONG1in", "0", "txtHDGin", "090", "txtALTIN", "3000", "cbxDIST", "far")
         SetSim(Of Long)(&H560, 0)
         PressOn("Button2")
@@ -149,13 +146,17 @@ Public Class PositionTests
     <Fact>
     Public Sub J08_Button93OpensRwygateForTheSameChoice()
         Live()
-        PressOn("Button93")
-        Dim g = WaitFor(Function() Ui(Function() OpenForm("rwygate")))
-        Assert.Contains("LEPA", ListOf(Member(g, "ICAO")))
-        Ui(Sub() Member(g, "ICAO").Text = "LEPA")
-        Ui(Sub() Member(g, "RWY").Text = "24R")
-        ClickPicture("PictureBox3", g)
-        PressOn("OK_Button", g)
+        For Each picture In {"", "PictureBox3"}
+            PressOn("Button93")
+            Dim g = WaitFor(Function() Ui(Function() OpenForm("rwygate")))
+            Assert.Contains("LEPA", ListOf(Member(g, "ICAO")))
+            Ui(Sub() Member(g, "ICAO").Text = "LEPA")
+            Ui(Sub() Member(g, "RWY").Text = "24R")
+            If picture <> "" Then ClickPicture(picture, g)
+            PressOn("OK_Button", g)
+            ' With no preset picked, the aircraft starts on the runway.
+            If picture = "" Then Assert.Equal("26", TextOf("txtALTIN"))
+        Next
         Assert.Equal("LEPA|24R|15|3020|15nm OUT", String.Join("|", {TextOf("lblKXXX"), TextOf("lblRUNWAY"), TextOf("cbxDIST"), TextOf("txtALTIN"), TextOf("lblPOS")}))
         Assert.Null(Ui(Function() OpenForm("rwygate")))
     End Sub
@@ -167,10 +168,9 @@ Public Class PositionTests
         IO.File.Delete(f)
         Ui(Sub()
                C("RadioButton27").Checked = True
-               C("RadioButton5").Checked = True
                C("CheckBox1").Checked = False
            End Sub)
-        SetTexts("cbxDECIMAL", "No", "TextBox116", "J09 ILS", "TextBox115", "Engine fire on final", "TextBox114", "14:30", "txtLATin", "51", "ComboBox4", "N", "txtLAT1in", "28.5",
+        SetTexts("TextBox116", "J09 ILS", "TextBox115", "Engine fire on final", "TextBox114", "14:30", "txtLATin", "51", "ComboBox4", "N", "txtLAT1in", "28.5",
             "txtLONGin", "0", "ComboBox5", "W", "txtLONG1in", "27", "cbxDIST", "10", "txtHDGin", "270", "txtALTIN", "3000", "txtIASIN", "180", "txtW2DIR", "250")
         ClickWithFile(f, "Button205", "SaveFileDialog1")
         Assert.True(IO.File.Exists(f))
