@@ -149,7 +149,7 @@ Public Module App
            End Sub)
     End Sub
 
-    ''' <summary>The program started and linked to a running simulator, whose clock holds a real date.</summary>
+    ''' <summary>The program started and linked to a running simulator, whose clock shows today.</summary>
     Public Sub Live()
         Start()
         If Not Ui(Function() C("Timer1").Enabled AndAlso C("Button119").Enabled) Then
@@ -158,7 +158,6 @@ Public Module App
             End If
             Press("btnStart")
         End If
-        SetSim(Of Short)(&H23E, 100S) : SetSim(Of Short)(&H240, 2020S)
-        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains("2020")))
+        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains(CStr(Date.Now.Year))))
     End Sub
 End Module

@@ -38,10 +38,6 @@ Public Class AtcVoiceTests
     Public Sub J33_ClearanceIsBuiltThenSentToSimSpokenAndLogged()
         Start()
         Dim f = Atc()
-        For Each a In {&H240, &H24A}
-            SetSim(Of Short)(a, 2020)
-        Next
-        SetSim(Of Short)(&H23E, 100)
         WaitFor(Function() Ui(Function() {"txtVS", "txtBANK", "txtPITCH", "txtIAS", "txtgforce"}.All(Function(t) C(t).Text <> "")))
         Press(C("Button26"))
         Ui(Sub()

@@ -22,6 +22,17 @@ Namespace FSUIPC
         Friend ReadOnly Memory(&HFFFF) As Byte
         Friend ReadOnly Airborne As New Dictionary(Of Integer, AIPlaneInfo)
         Friend ReadOnly Gate As New Object
+        ' The clock (0x238-0x241) runs with the PC's until the program sets it, then keeps what was written.
+        Friend ClockRuns As Boolean = True
+
+        Friend Sub Tick()
+            If Not ClockRuns Then Return
+            Dim now = Date.Now, utc = now.ToUniversalTime()
+            Memory(&H238) = now.Hour : Memory(&H239) = now.Minute : Memory(&H23A) = now.Second
+            Memory(&H23B) = utc.Hour : Memory(&H23C) = utc.Minute : Memory(&H23D) = utc.Day
+            BitConverter.GetBytes(CShort(now.DayOfYear)).CopyTo(Memory, &H23E)
+            BitConverter.GetBytes(CShort(now.Year)).CopyTo(Memory, &H240)
+        End Sub
 
         Friend Function UserPosition() As FsLatLonPoint
             Return New FsLatLonPoint(New FsLatitude(BitConverter.ToInt64(Memory, &H560)), New FsLongitude(BitConverter.ToInt64(Memory, &H568)))
@@ -73,6 +84,7 @@ Namespace FSUIPC
                 Dim list As List(Of IOffset) = Nothing
                 If Not Groups.TryGetValue(group, list) Then Return
                 Dim live = list.Where(Function(o) o.Connected).ToList()
+                Tick()
                 For Each o In live : o.Write(Memory) : Next
                 For Each o In live : o.Read(Memory) : Next
             End SyncLock
