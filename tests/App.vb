@@ -13,11 +13,16 @@ Public Module App
     Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
 
     Public Login As Form
+    ''' <summary>The installation's time servers: the stand-in started with the tests.</summary>
+    Public TimeServers As String = "127.0.0.1:13013"
 
     ''' <summary>Starts the program once per process, as a user does, up to the licence window.</summary>
     Public Sub Launch()
         If MainForm IsNot Nothing Then Return
         Exe = Assembly.Load("INSTRUCTORSTATION")
+        ' Inside the runner the program's application settings come from the runner's config: the program's
+        ' own config goes there, with the time servers set as run.sh sets them.
+        IO.File.WriteAllText(Assembly.GetEntryAssembly().Location & ".config", Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(Exe.Location & ".config"), "(?<=""DaytimeHosts""[^<]*<value>)[^<]*", TimeServers))
         Dim thread As New Thread(Sub() Exe.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)
         thread.IsBackground = True

@@ -4,10 +4,6 @@ Imports System.IO
 Public Class LicenceTests
     Const WrongKey = "521234569578976" ' well formed, valid until 2031, not this machine's key
 
-    Friend Shared Sub UseLocalTimeServer(Optional hosts As String = "127.0.0.1:13013")
-        SetMember(Member(Exe.GetType("INSTRUCTOR_STATION.My.MySettings"), "Default"), "DaytimeHosts", hosts)
-    End Sub
-
     ''' <summary>Launches and waits until the licence window's key.cfg check at start has ended.</summary>
     Friend Shared Sub KeyCfgChecked()
         Launch()
@@ -24,7 +20,6 @@ Public Class LicenceTests
     <Fact>
     Public Sub J02_TypedWrongKeyIsRefusedAndDemoStarts()
         KeyCfgChecked()
-        UseLocalTimeServer()
         TypeKey(WrongKey)
         WaitFor(Function() Said("The key is incorrect"))
         WaitFor(Function() Ui(Function() MainForm.Enabled))
@@ -44,12 +39,10 @@ Public Class LicenceRuleTests
     End Sub
 
     <Theory>
-    <InlineData("not-a-key", "127.0.0.1:13013", "Invalid KEY")>
-    <InlineData("381234567578971", "127.0.0.1:13013", "has expired")>
-    <InlineData("521234569578976", "127.0.0.1:1", "could not be verified")>
-    Public Sub RefusedKeysKeepMainLocked(key As String, hosts As String, refusal As String)
+    <InlineData("not-a-key", "Invalid KEY")>
+    <InlineData("381234567578971", "has expired")>
+    Public Sub RefusedKeysKeepMainLocked(key As String, refusal As String)
         LicenceTests.KeyCfgChecked()
-        LicenceTests.UseLocalTimeServer(hosts)
         Dim n = Messages.Count
         LicenceTests.TypeKey(key)
         WaitFor(Function() Said(refusal, n))
@@ -60,13 +53,19 @@ Public Class LicenceRuleTests
     End Sub
 End Class
 
+Public Class TimeServerDownTests
+    <Fact>
+    Public Sub UnverifiedKeyKeepsMainLocked()
+        TimeServers = "127.0.0.1:1"
+        Call New LicenceRuleTests().RefusedKeysKeepMainLocked("521234569578976", "could not be verified")
+    End Sub
+End Class
+
 Public Class KeyFileTests
     <Fact>
     Public Sub WrongKeyInKeyCfgIsRefusedAndDemoStarts()
         File.WriteAllLines("key.cfg", {"code", "521234569578976"})
         Try
-            Exe = Assembly.Load("INSTRUCTORSTATION")
-            LicenceTests.UseLocalTimeServer()
             Launch()
             WaitFor(Function() Said("The key is incorrect"))
             WaitFor(Function() Ui(Function() MainForm.Enabled))

@@ -151,7 +151,6 @@ Public Class WeatherTimeTests
     <Fact>
     Public Sub J21_InternetUtcSync()
         Live()
-        Program("My.MySettings").GetProperty("Default").GetValue(Nothing).DaytimeHosts = "127.0.0.1:13013"
         SetSim(Of Short)(&H240, 2000S)
         Press("Button186")
         WaitFor(Function() Sim(Of Short)(&H240) = Date.UtcNow.Year)

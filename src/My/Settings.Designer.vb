@@ -822,14 +822,11 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("time.nist.gov,time-a.nist.gov,time-b.nist.gov")> _
-        Public Property DaytimeHosts() As String
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("time.nist.gov,time-a.nist.gov,time-b.nist.gov")> _
+        Public ReadOnly Property DaytimeHosts() As String
             Get
                 Return CType(Me("DaytimeHosts"), String)
             End Get
-            Set
-                Me("DaytimeHosts") = value
-            End Set
         End Property
     End Class
 End Namespace
