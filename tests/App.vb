@@ -13,11 +13,16 @@ Public Module App
     Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
 
     Public Login As Form
+    ''' <summary>The installation's time servers: the stand-in started with the tests.</summary>
+    Public TimeServers As String = "127.0.0.1:13013"
 
     ''' <summary>Starts the program once per process, as a user does, up to the licence window.</summary>
     Public Sub Launch()
         If MainForm IsNot Nothing Then Return
         Exe = Assembly.Load("INSTRUCTORSTATION")
+        ' Inside the runner the program's application settings come from the runner's config: the program's
+        ' own config goes there, with the time servers set as run.sh sets them.
+        IO.File.WriteAllText(Assembly.GetEntryAssembly().Location & ".config", Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(Exe.Location & ".config"), "(?<=""DaytimeHosts""[^<]*<value>)[^<]*", TimeServers))
         Dim thread As New Thread(Sub() Exe.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)
         thread.IsBackground = True
@@ -151,7 +156,7 @@ Public Module App
            End Sub)
     End Sub
 
-    ''' <summary>The program started and linked to a running simulator, whose clock holds a real date.</summary>
+    ''' <summary>The program started and linked to a running simulator, whose clock shows today.</summary>
     Public Sub Live()
         Start()
         If Not Ui(Function() C("Timer1").Enabled AndAlso C("Button119").Enabled) Then
@@ -160,7 +165,6 @@ Public Module App
             End If
             Press("btnStart")
         End If
-        SetSim(Of Short)(&H23E, 100S) : SetSim(Of Short)(&H240, 2020S)
-        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains("2020")))
+        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains(CStr(Date.Now.Year))))
     End Sub
 End Module
