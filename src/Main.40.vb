@@ -72,6 +72,7 @@ Partial Public Class Main
             Mstream = res.GetResponseStream()
             Mreader = New StreamReader(Mstream)
             Mcontents = Mreader.ReadToEnd()
+            res.Close()
 
             Mdocument = New XmlDocument()
             Mdocument.LoadXml(Mcontents)

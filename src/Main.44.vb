@@ -434,9 +434,9 @@ Partial Public Class Main
 
         ' Takes the whole-day part of JDE0. A negative value rounds one day further down.
         M = IIf(JDE0 > 0, Math.Floor(JDE0), Math.Ceiling(JDE0 - 1))
-        JDE = julian_day(Now.Month, Now.Day, Now.Year)
+        JDE = julian_day(Now.Month - 1, Now.Day, Now.Year)
         NewMoon = 2415020 + 28 * Y + M
-        dayofyear = Math.Round((JDE - NewMoon + 30) / 100 * 30)
+        dayofyear = Math.Round(JDE - NewMoon)
 
         ' The raw simulator latitude and longitude are turned into decimal degrees through
         ' FsLatLonPoint.

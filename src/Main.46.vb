@@ -63,9 +63,9 @@ Partial Public Class Main
             F = Math.Ceiling(F - 1)
         End If
 
-        MphaseN = julian_day(fszulumonth.Value, fszuluday.Value, fszuluyear.Value)
+        MphaseN = julian_day(fszulumonth.Value - 1, fszuluday.Value, fszuluyear.Value)
         MSmon = 2415020 + 28 * K + F
-        MSA = Math.Round((MphaseN - MSmon + 30) / 100 * 30)
+        MSA = Math.Round(MphaseN - MSmon)
 
         Lon = New FsLongitude(longitude.Value)
         Lat = New FsLatitude(latitude.Value)

@@ -63,8 +63,10 @@ Partial Public Class Main
         kml(4) = 1
         kml(5) = 1
         ' This is the default aircraft type. It stays selected when the saved acfttype matches
-        ' none of the exact names below.
+        ' none of the exact names below. Its handler writes "General", so the saved type is kept.
+        Dim savedtype As String = My.Settings.acfttype
         RadioButton7.Checked = True
+        My.Settings.acfttype = savedtype
         ComboBox14.SelectedIndex = 4
         For i5 = 1 To 20
             ' Each station is a 0x30-byte block starting at 0x1400, for stations 1 to 20; index 0

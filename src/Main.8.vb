@@ -372,16 +372,16 @@ Partial Public Class Main
                 ' separator the culture uses. "12,345" becomes 12345.
                 as1 = as1.Replace(",", "")
                 as1 = as1.Replace(".", "")
-                txt = Convert.ToInt16(as1)
+                txt = Convert.ToInt32(as1)
                 as2 = txtAGL.Text
                 as2 = as2.Replace(",", "")
                 as2 = as2.Replace(".", "")
-                txt1 = Convert.ToInt16(as2)
+                txt1 = Convert.ToInt32(as2)
 
                 as3 = txtALT.Text
                 as3 = as3.Replace(",", "")
                 as3 = as3.Replace(".", "")
-                txt2 = Convert.ToInt16(as3)
+                txt2 = Convert.ToInt32(as3)
                 ' avgALT is a running half-and-half average of altitude. It restarts from the
                 ' current altitude every 21 ticks.
                 If avgint <= 20 Then

@@ -118,6 +118,9 @@ Public Class AtcVoiceTests
         Say("network")
         Assert.Equal(1, Ui(Function() C("TabControl1").SelectedIndex))
         Assert.Equal("network", Ui(Function() C("voiceBOX").Text))
+        Ui(Sub() Reveal(C("txtIASIN")))
+        For Each w In {"airspeed", "two", "five", "zero"} : Say(w) : Next
+        Assert.Equal("250", Ui(Function() C("txtIASIN").Text))
         SetSim(Of Short)(&H264, 0)
         SetSim(Of Short)(&H262, 0)
         Say("pause")

@@ -56,4 +56,12 @@ Public Class SettingsTests
         Assert.Equal("False|True|True|True", Options())
         Assert.True(Settings().trimtozero)
     End Sub
+
+    <Fact>
+    Public Sub SavedAircraftTypeIsCheckedAgainAtLoad()
+        Start()
+        Ui(Sub() C("RadioButton2").Checked = True)
+        Ui(Sub() MainForm.GetType().GetMethod("Main_Load", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainForm, {MainForm, EventArgs.Empty}))
+        Assert.True(Ui(Function() C("RadioButton2").Checked))
+    End Sub
 End Class

@@ -33,12 +33,12 @@ Public Class SimLinkTests
     Public Sub J05_MonitorFollowsTheSimulator()
         Live()
         Ui(Sub() C("RadioButton14").Checked = True)
-        SetSim(Of Integer)(&H2BC, 250 * 128) : SetSim(Of Integer)(&H574, 3048) : SetSim(Of Integer)(&H20, 0)
+        SetSim(Of Integer)(&H2BC, 250 * 128) : SetSim(Of Integer)(&H574, 12192) : SetSim(Of Integer)(&H20, 0)
         SetSim(Of Integer)(&H580, 1073741824) : SetSim(Of Short)(&H2A0, 0S) : SetSim(Of Double)(&H2000, 85.5)
         SetSim(Of Integer)(&HB7C, 4194304) : SetSim(Of Short)(&H34E, &H2180S) : SetSim(Of Byte)(&HD0C, 4)
         SetSim(Of Double)(&H1400, 180.0) : SetSim(Of String)(&H1420, "PILOT", 16)
         WaitFor(Function() Ui(Function() C("txtIAS").Text = "250" AndAlso C("lblSTN1").Text.StartsWith("PILOT") AndAlso C("lblSTNwt1").Text = "82"))
-        Assert.Equal({"10,000", "090", "85.5", "50.0", "121.80"}, Ui(Function() {C("txtALT").Text, C("txtHDG").Text, C("txtENG1N1").Text, C("txtINL").Text, C("lblCOM1").Text}))
+        Assert.Equal({"40,000", "090", "85.5", "50.0", "121.80"}, Ui(Function() {C("txtALT").Text, C("txtHDG").Text, C("txtENG1N1").Text, C("txtINL").Text, C("lblCOM1").Text}))
         Assert.True(Ui(Function() C("chkLanding").Checked AndAlso C("ProgressBar5").Value = 50))
     End Sub
 

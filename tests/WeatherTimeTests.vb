@@ -80,8 +80,11 @@ Public Class WeatherTimeTests
     Public Sub J20_MetarDownloadSelectionAndBriefing()
         Live()
         Ui(Sub() C("TextBox88").Text = "LEBL LEPA")
-        Press("Button173")
-        WaitFor(Function() Ui(Function() C("lbMETARSl").Items.Count = 2))
+        For i = 1 To 3
+            Ui(Sub() C("lbMETARSl").Items.Clear())
+            Press("Button173")
+            WaitFor(Function() Ui(Function() C("lbMETARSl").Items.Count = 2))
+        Next
         Ui(Sub() C("lbMETARSl").Items(1).Selected = True)
         WaitFor(Function() T("lblMETAR").StartsWith("LEPA"))
         Dim out As New IO.StringWriter, was = Console.Out
@@ -145,7 +148,19 @@ Public Class WeatherTimeTests
         Assert.Matches("^(Rise|Set) \d\d:\d\d", T("TextBox106"))
         WaitFor(Function() Sim(Of Short)(&H240) = Date.UtcNow.Year)
         Dim day = WaitFor(Function() New Date(Sim(Of Short)(&H240), 1, 1).AddDays(Sim(Of Short)(&H23E) - 1))
-        Assert.InRange((day - Date.UtcNow.Date).TotalDays, -30, 30)
+        ' Half a lunation, give or take the method's day, after the new moon of 2000-01-06 18:14.
+        Assert.InRange((day.AddHours(12) - New Date(2000, 1, 6, 18, 14, 0)).TotalDays Mod 29.530589, 13.0, 16.6)
+    End Sub
+
+    <Fact>
+    Public Sub FullMoonFromTheSimulatorDate()
+        Live()
+        SetSim(Of Short)(&H240, 2024S) : SetSim(Of Byte)(&H242, 4) : SetSim(Of Byte)(&H23D, 9) : SetSim(Of Short)(&H23E, 100S)
+        Threading.Thread.Sleep(600)
+        Ui(Sub() C("ComboBox11").SelectedItem = "FULL MOON")
+        Press("Button184")
+        WaitFor(Function() Sim(Of Short)(&H23E) <> 100)
+        Assert.InRange(Sim(Of Short)(&H23E), 113S, 115S)
     End Sub
 
     <Fact>
