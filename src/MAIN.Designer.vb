@@ -15720,6 +15720,7 @@ Partial Class Main
         Me.GroupBox33.Controls.Add(Me.RadioButton13)
         Me.GroupBox33.Controls.Add(Me.Button133)
         Me.GroupBox33.Controls.Add(Me.Label230)
+        Me.GroupBox33.Enabled = False
         Me.GroupBox33.Location = New System.Drawing.Point(6, 32)
         Me.GroupBox33.Name = "GroupBox33"
         Me.GroupBox33.Size = New System.Drawing.Size(1312, 156)

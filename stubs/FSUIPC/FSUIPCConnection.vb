@@ -22,7 +22,7 @@ Namespace FSUIPC
         Friend ReadOnly Memory(&HFFFF) As Byte
         Friend ReadOnly Airborne As New Dictionary(Of Integer, AIPlaneInfo)
         Friend ReadOnly Gate As New Object
-        ' The clock (0x238-0x241) runs with the PC's until the program sets it, then keeps what was written.
+        ' The clock (0x238-0x242) runs with the PC's until the program sets it, then keeps what was written.
         Friend ClockRuns As Boolean = True
 
         Friend Sub Tick()
@@ -32,6 +32,7 @@ Namespace FSUIPC
             Memory(&H23B) = utc.Hour : Memory(&H23C) = utc.Minute : Memory(&H23D) = utc.Day
             BitConverter.GetBytes(CShort(now.DayOfYear)).CopyTo(Memory, &H23E)
             BitConverter.GetBytes(CShort(now.Year)).CopyTo(Memory, &H240)
+            Memory(&H242) = utc.Month
         End Sub
 
         Friend Function UserPosition() As FsLatLonPoint

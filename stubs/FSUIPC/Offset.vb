@@ -73,7 +73,7 @@ Namespace FSUIPC
             If _pending OrElse (Code = TypeCode.Object AndAlso Not b.SequenceEqual(_synced)) Then
                 Array.Copy(b, 0, memory, _address, _length)
                 _synced = b
-                If _address <= &H241 AndAlso _address + _length > &H238 Then ClockRuns = False
+                If _address <= &H242 AndAlso _address + _length > &H238 Then ClockRuns = False
             End If
             _pending = False
         End Sub
