@@ -156,7 +156,7 @@ Public Module App
            End Sub)
     End Sub
 
-    ''' <summary>The program started and linked to a running simulator, whose clock shows today.</summary>
+    ''' <summary>The program started and linked to a running simulator, whose date it shows.</summary>
     Public Sub Live()
         Start()
         If Not Ui(Function() C("Timer1").Enabled AndAlso C("Button119").Enabled) Then
@@ -165,6 +165,6 @@ Public Module App
             End If
             Press("btnStart")
         End If
-        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains(CStr(Date.Now.Year))))
+        WaitFor(Function() Ui(Function() C("txtFSDateTime").Text.Contains(CStr(Sim(Of Short)(&H240)))))
     End Sub
 End Module
