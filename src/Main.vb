@@ -531,7 +531,7 @@ Partial Public Class Main
     Dim packflow As New FSUIPC.Offset(Of Short)(&H5684)
     Dim pack1 As New FSUIPC.Offset(Of Byte)(&H5673)
     Dim pack2 As New FSUIPC.Offset(Of Byte)(&H5674)
-    Dim hotair As New FSUIPC.Offset(Of Short)(&H5683)
+    Dim hotair As New FSUIPC.Offset(Of Byte)(&H5683)
     ' BUG16    BLEED AIR FIX
     Dim bleed As New FSUIPC.Offset(Of BitArray)(&H5678, 5)
     Dim xbleed As New FSUIPC.Offset(Of Short)(&H5688)
@@ -561,7 +561,7 @@ Partial Public Class Main
 
     '--------------New !   746    ----------------------
     Dim nosmoke As New FSUIPC.Offset(Of Short)(&H5641)
-    Dim seatbelts As New FSUIPC.Offset(Of Short)(&H5640)
+    Dim seatbelts As New FSUIPC.Offset(Of Byte)(&H5640)
     Dim recirc737 As New FSUIPC.Offset(Of BitArray)(&H5689, 4)
     Dim manengstart1 As New FSUIPC.Offset(Of Short)(&H5610)
     Dim manengstart2 As New FSUIPC.Offset(Of Short)(&H5611)

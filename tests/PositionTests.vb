@@ -218,7 +218,7 @@ Public Class PositionTests
     <Fact>
     Public Sub J10_A320StartUpPanelChecksEachStepUntilEnginesRun()
         Live()
-        SetSim(Of Double)(&H2000, 0) : SetSim(Of Double)(&H2100, 0) : SetSim(Of Byte)(&H5600, 0)
+        SetSim(Of Double)(&H2000, 0) : SetSim(Of Double)(&H2100, 0) : SetSim(Of Byte)(&H5600, 0) : SetSim(Of Short)(&H5683, 0S)
         Ui(Sub()
                C("RadioButton1").Checked = True
                C("TabControl1").SelectedTab = C("GENERAL")
@@ -230,9 +230,25 @@ Public Class PositionTests
         WaitFor(Function() Sim(Of Byte)(&H5628) = 3 And Sim(Of Byte)(&H56C1) = 1)
         SetSim(Of Byte)(&H5600, 6)
         WaitFor(Function() Sim(Of Byte)(&H560F) = 1 And Sim(Of Byte)(&H5618) = 2 And Sim(Of Byte)(&H561A) = 3)
+        ' SU's HOT AIR (0x5683) must not clear PACK FLOW beside it.
+        Assert.Equal({1, 1}, {CInt(Sim(Of Byte)(&H5683)), CInt(Sim(Of Byte)(&H5684))})
         Assert.Equal(1, CInt(Member(MainForm, "autostart")))
         SetSim(Of Double)(&H2000, 20) : SetSim(Of Double)(&H2100, 20)
         WaitFor(Function() CInt(Member(MainForm, "autostart")) = 0)
         Assert.True(Ui(Function() C("lblSystems").Visible And C("Button20").Visible And Not C("btnCANCEL").Visible))
+    End Sub
+
+    <Fact>
+    Public Sub J10_B737StartUpSetsBothSeatSigns()
+        Live()
+        SetSim(Of Short)(&H5640, 0S) : SetSim(Of Byte)(&H5600, &H80)
+        Ui(Sub()
+               C("RadioButton2").Checked = True
+               C("TabControl1").SelectedTab = C("GENERAL")
+           End Sub)
+        WaitFor(Function() Ui(Function() C("ChkSU737").Visible))
+        Ui(Sub() C("ChkSU737").Checked = True)
+        ' SEATBELTS (0x5640) must not clear NO SMOKING beside it.
+        WaitFor(Function() Sim(Of Byte)(&H5640) = 1 And Sim(Of Byte)(&H5641) = 1)
     End Sub
 End Class
