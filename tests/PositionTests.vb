@@ -231,7 +231,7 @@ Public Class PositionTests
         SetSim(Of Byte)(&H5600, 6)
         WaitFor(Function() Sim(Of Byte)(&H560F) = 1 And Sim(Of Byte)(&H5618) = 2 And Sim(Of Byte)(&H561A) = 3)
         ' SU's HOT AIR (0x5683) must not clear PACK FLOW beside it.
-        Assert.Equal({1, 1}, {CInt(Sim(Of Byte)(&H5683)), CInt(Sim(Of Byte)(&H5684))})
+        Assert.Equal(New Byte() {1, 1}, {Sim(Of Byte)(&H5683), Sim(Of Byte)(&H5684)})
         Assert.Equal(1, CInt(Member(MainForm, "autostart")))
         SetSim(Of Double)(&H2000, 20) : SetSim(Of Double)(&H2100, 20)
         WaitFor(Function() CInt(Member(MainForm, "autostart")) = 0)
