@@ -114,6 +114,7 @@ Partial Public Class ATC
                 txtVoiceText2.Text = txtVoiceText2.Text + " " + number(array(0)) + " " + number(array(1))
                 txtVoiceText2.Text = txtVoiceText2.Text + " " + "thousand"
                 If array(2) & array(3) & array(4) <> "000" Then
+                    txtVoiceText2.Text = txtVoiceText2.Text + " "
                     For i As Integer = 2 To array.Length - 1
                         txtVoiceText2.Text = txtVoiceText2.Text + array(i)
                     Next
@@ -153,6 +154,7 @@ Partial Public Class ATC
                 txtVoiceText2.Text = txtVoiceText2.Text + " " + number(array(0)) + " " + number(array(1))
                 txtVoiceText2.Text = txtVoiceText2.Text + " " + "thousand"
                 If array(2) & array(3) & array(4) <> "000" Then
+                    txtVoiceText2.Text = txtVoiceText2.Text + " "
                     For i As Integer = 2 To array.Length - 1
                         txtVoiceText2.Text = txtVoiceText2.Text + array(i)
                     Next

@@ -91,7 +91,7 @@ Public Class AtcVoiceTests
     <InlineData("5000", "maintain 5000")>
     <InlineData("5500", "maintain 5000 500")>
     <InlineData("12000", "maintain one two thousand")>
-    <InlineData("12500", "maintain one two thousand500")>
+    <InlineData("12500", "maintain one two thousand 500")>
     Public Sub ClearanceAltitudeIsSpokenByDigitCount(alt As String, said As String)
         Start()
         Dim f = Atc()
