@@ -283,7 +283,7 @@ Partial Public Class ATC
         ' Altitude speech depends on the digit count. Up to three digits are spoken as typed. Four
         ' digits give the first digit plus "000", then the last three unless they are all zero:
         ' "4500" gives " 4000 500" and "3000" gives " 3000 ". Five or more digits read the first
-        ' two through number and add " thousand". The display text always keeps the value as
+        ' two through number and add " thousand ". The display text always keeps the value as
         ' typed.
         c = TextBox3.Text.ToCharArray()
         If c.Length <= 3 Then
@@ -300,7 +300,7 @@ Partial Public Class ATC
             End If
         Else
             txtVoiceText2.Text = txtVoiceText2.Text + " " & number(c(0)) & " " & number(c(1))
-            txtVoiceText2.Text = txtVoiceText2.Text + " thousand"
+            txtVoiceText2.Text = txtVoiceText2.Text + " thousand "
             If c(2) + c(3) + c(4) <> "000" Then
                 For index As Integer = 2 To c.Length - 1
                     txtVoiceText2.Text = txtVoiceText2.Text + c(index)
@@ -386,7 +386,7 @@ Partial Public Class ATC
             End If
         Else
             txtVoiceText2.Text = txtVoiceText2.Text + " " & number(c(0)) & " " & number(c(1))
-            txtVoiceText2.Text = txtVoiceText2.Text + " thousand"
+            txtVoiceText2.Text = txtVoiceText2.Text + " thousand "
             If c(2) + c(3) + c(4) <> "000" Then
                 For index As Integer = 2 To c.Length - 1
                     txtVoiceText2.Text = txtVoiceText2.Text + c(index)

@@ -66,7 +66,7 @@ Public Class AtcVoiceTests
     <InlineData("Button9", "TextBox4", "121.9", "N12, contact ground on  121.9", "november one two, contact ground on one two one point niner")>
     <InlineData("Button13", "TextBox9", "28L", "N12, Cleared for take-off runway 28L", "cleared for takeoff, runway two eight left")>
     <InlineData("Button17", "TextBox14", "132.5", "N12, contact center on 132.5", "contact center on one three two point five")>
-    <InlineData("Button19", "TextBox17", "12500", "N12, traffic 2 o'clock, altitude 12500", "altitude, one two thousand500")>
+    <InlineData("Button19", "TextBox17", "12500", "N12, traffic 2 o'clock, altitude 12500", "altitude, one two thousand 500")>
     <InlineData("Button22", "TextBox19", "28R", "N12, cleared I L S approach runway 28R", "cleared I L S approach, runway, two eight right")>
     <InlineData("Button18", "TextBox15", "FIXAA FIXBB FIXCC FIXDD FIXEE FIXFF FIXGG FIXHH FIXII FIXJJ FIXKK FIXLL FIXMM FIXNN FIXOO FIXPP FIXQQ FIXRR", "N12, proceed direct FIXAA FIXBB FIXCC FIXDD FIXEE FIXFF FIXGG FIXHH FIXII FIXJJ FIXKK FIXLL FIXMM FIXNN FIXOO FIXPP FIXQQ FIXRR", "proceed direct, FIXAA")>
     Public Sub PhrasesOfEveryTabAreComposedAndSent(button As String, box As String, value As String, shown As String, said As String)
