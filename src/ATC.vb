@@ -99,8 +99,8 @@ Partial Public Class ATC
     Private p_objSynth As New SpeechSynthesizer
 
     ''' <summary>
-    ''' Needs at least one installed voice for the current culture; with none, reading the first
-    ''' voice throws.
+    ''' Lists the installed voices for the current culture; with none, the combo box stays
+    ''' empty.
     ''' </summary>
     Private Sub ATC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -108,8 +108,8 @@ Partial Public Class ATC
         ' Get available voices
         Dim objVoices As System.Collections.ObjectModel.ReadOnlyCollection(Of InstalledVoice) = p_objSynth.GetInstalledVoices(System.Globalization.CultureInfo.CurrentCulture)
 
-        ' Voice info of the first voice
-        Dim objVoiceInfo As VoiceInfo = objVoices(0).VoiceInfo
+        ' Voice info of the voice being enumerated
+        Dim objVoiceInfo As VoiceInfo = Nothing
 
         ' Voice being enumerated
         Dim objVoice As InstalledVoice
