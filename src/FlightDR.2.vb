@@ -58,15 +58,15 @@ Partial Public Class FlightDR
                 genKmlString += " <longitude>"
                 ' ToString follows the current culture and may give a decimal comma, but KML needs
                 ' a dot, so every number written to the file is passed through this replace.
-                genKmlString += fdrdatalog(0, 16).ToString.Replace(",", ".")
+                genKmlString += fdrdatalog(pstart, 16).ToString.Replace(",", ".")
                 genKmlString += " </longitude>"
                 genKmlString += " <latitude>"
-                genKmlString += fdrdatalog(0, 15).ToString.Replace(",", ".")
+                genKmlString += fdrdatalog(pstart, 15).ToString.Replace(",", ".")
                 genKmlString += " </latitude>"
                 ' Column 5 is multiplied by 0.3048 to turn feet into metres for KML: 1000 ft
                 ' becomes 304.8 m.
-                genKmlString += " <altitude>" & (fdrdatalog(0, 5) * 0.3048).ToString.Replace(",", ".") & "</altitude>"
-                genKmlString += " <heading>" & fdrdatalog(0, 9) & "</heading>"
+                genKmlString += " <altitude>" & (fdrdatalog(pstart, 5) * 0.3048).ToString.Replace(",", ".") & "</altitude>"
+                genKmlString += " <heading>" & fdrdatalog(pstart, 9).ToString.Replace(",", ".") & "</heading>"
                 genKmlString += " <tilt>70</tilt>"
                 genKmlString += " <range>600</range>"
                 genKmlString += " </LookAt>"
@@ -86,7 +86,7 @@ Partial Public Class FlightDR
 
 
                 If txtDATANAME.Text <> "" Then
-                    genKmlString += " <name>" & txtDATANAME.Text & "</name>"
+                    genKmlString += " <name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>"
                 Else
                     genKmlString += " <name>Instructor Station Data Plot</name>"
                 End If
@@ -106,12 +106,12 @@ Partial Public Class FlightDR
                 'add files title and description
                 genKmlString += " <Placemark>"
                 If txtDATANAME.Text <> "" Then
-                    genKmlString += " <name>" & txtDATANAME.Text & "</name>"
+                    genKmlString += " <name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>"
                 Else
                     genKmlString += " <name>Profile</name>"
                 End If
                 If txtDATE.Text <> "" Then
-                    genKmlString += " <description>Created: " & txtDATE.Text & " </description>"
+                    genKmlString += " <description>Created: " & System.Security.SecurityElement.Escape(txtDATE.Text) & " </description>"
                 Else
                     genKmlString += " <description>No date</description>"
                 End If
@@ -154,9 +154,9 @@ Partial Public Class FlightDR
                         ' and samples are 0.4 s apart, so dividing gives the row index: "12 ..."
                         ' gives 30. Assigning to an Integer rounds to the nearest row.
                         xevent = CDbl(lbWARNINGS.Items(i).ToString.Remove(xmark)) / 0.4
-                        ' Events timed outside the plotted window get no marker. Here pend itself
-                        ' is allowed, while the path loop stops at pend - 1.
-                        If xevent >= pstart And xevent <= pend Then
+                        ' Events timed outside the plotted window get no marker. As in the path
+                        ' loop, pend itself is excluded.
+                        If xevent >= pstart And xevent < pend Then
                             genKmlString += " <Placemark>"
                             ' The name starts four characters after the first space. A bare
                             ' ampersand would make the KML fail to parse, so it is spelt out.
