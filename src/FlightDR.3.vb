@@ -42,7 +42,7 @@ Partial Public Class FlightDR
                 TargetPathP = (OpenFileDialog1.FileName.Substring(0, OpenFileDialog1.FileName.Length - 3)) & "caf"
                 Mp3PathP = (OpenFileDialog1.FileName.Substring(0, OpenFileDialog1.FileName.Length - 3)) & "mp3"
 
-                Dim readdata As System.IO.TextReader = System.IO.File.OpenText(SourcePathP)
+                Using readdata As System.IO.TextReader = System.IO.File.OpenText(SourcePathP)
 
                 If Not SourcePathP Is Nothing Then 'retreive data from the .csv file
 
@@ -84,7 +84,7 @@ Partial Public Class FlightDR
 
                     ' The file must end with an "E" or "EE" line. At end of file ReadLine returns
                     ' Nothing, Split then fails, and the load ends in the Catch message.
-                    Do Until returndata = "E" Or returndata = "EE" Or p > dltime 'will read the rest of the lines until E or EE
+                    Do Until returndata = "E" Or returndata = "EE" Or Module1.p > dltime 'will read the rest of the lines until E or EE
 
                         testdata = returndata
                         Dim temp As String() = testdata.Split(New Char() {","c})
@@ -138,13 +138,12 @@ Partial Public Class FlightDR
                     Label6.Text = Fix(fdrdatalog(Module1.p - 1, 27)) & " NM" 'total distance (last n/m value)
 
 
-                    Dim temp3 As String() = TargetPathP.Split(New Char() {"_"c})
+                    Dim temp3 As String() = Path.GetFileName(TargetPathP).Split(New Char() {"_"c})
                     ' The start clock comes from the audio file name, split on "_": piece 1 minus
                     ' its last two characters gives hours, characters 3 to 6 of piece 1 give
                     ' minutes, and piece 2 minus ".caf" gives seconds. For example
-                    ' "flight_1435_07.caf" gives 14:35:07. The split runs over the whole path, so
-                    ' an underscore in any folder name shifts the pieces and the conversion fails
-                    ' into the Catch.
+                    ' "flight_1435_07.caf" gives 14:35:07. The split runs over the file name only,
+                    ' so underscores in folder names do not shift the pieces.
                     hours = CInt(temp3(1).Substring(0, temp3(1).Length - 2)) : minutes = CInt(Mid(temp3(1), 3, 4)) : seconds = CInt(temp3(2).Substring(0, temp3(2).Length - 4))
 
                     ' These labels are not zero-padded, so 14:05:07 shows as 14:5:7. Label3 below
@@ -174,16 +173,17 @@ Partial Public Class FlightDR
                     playbackSlide.Maximum = System.Math.Round(Fix((Module1.p * Main.loginterval / 1000)))
 
                 End If
+                End Using
 
 
                 If My.Computer.FileSystem.FileExists(TargetPathP) = True Then 'retreive audio from the .caf file
                     Dim realTargetPath = GetShortPathName(appPath, DirectoryPathLength.WindowsXP) & "\ffmpeg.exe"
                     ' Short (8.3) path names keep spaces out of the ffmpeg arguments; -y
-                    ' overwrites an existing .mp3. Process.Start returns without waiting for
-                    ' ffmpeg, so the player is pointed at the .mp3 while the conversion may still
-                    ' be writing it.
-                    Call System.Diagnostics.Process.Start(realTargetPath, " -i """ & GetShortPathName(Path.GetDirectoryName(TargetPathP), DirectoryPathLength.WindowsXP) & "\" & Path.GetFileName(TargetPathP) & """ -ac: 1 -b:a 80k -y -vol: 215 """ & GetShortPathName(Path.GetDirectoryName(TargetPathP), DirectoryPathLength.WindowsXP) & "\" & Path.GetFileName(Mp3PathP) & """")
+                    ' overwrites an existing .mp3. The load waits for ffmpeg to exit, so the
+                    ' player is pointed at the finished .mp3.
+                    Call System.Diagnostics.Process.Start(realTargetPath, " -i """ & GetShortPathName(Path.GetDirectoryName(TargetPathP), DirectoryPathLength.WindowsXP) & "\" & Path.GetFileName(TargetPathP) & """ -ac: 1 -b:a 80k -y -vol: 215 """ & GetShortPathName(Path.GetDirectoryName(TargetPathP), DirectoryPathLength.WindowsXP) & "\" & Path.GetFileName(Mp3PathP) & """").WaitForExit()
                     AxWindowsMediaPlayer1.Visible = True
+                    AxWindowsMediaPlayer1.Ctlenabled = True
                     AxWindowsMediaPlayer1.URL = Mp3PathP
                     ' Stops playback so the recording does not start on its own when the file is
                     ' loaded.
@@ -255,7 +255,7 @@ Partial Public Class FlightDR
                 kml += " </Placemark>"
 
                 If txtDATANAME.Text <> "" Then
-                    kml += " <name>" & txtDATANAME.Text & "</name>"
+                    kml += " <name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>"
                 Else
                     kml += " <name>Instructor Station Data Plot</name>"
                 End If
@@ -275,13 +275,13 @@ Partial Public Class FlightDR
                 kml += " <Placemark>"
 
                 If txtDATANAME.Text <> "" Then
-                    kml += " <name>" & txtDATANAME.Text & "</name>"
+                    kml += " <name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>"
                 Else
                     kml += " <name>Profile</name>"
                 End If
 
                 If txtDATE.Text <> "" Then
-                    kml += " <description>Created: " & txtDATE.Text & " </description>"
+                    kml += " <description>Created: " & System.Security.SecurityElement.Escape(txtDATE.Text) & " </description>"
                 Else
                     kml += " <description>No date</description>"
                 End If
@@ -453,7 +453,7 @@ Partial Public Class FlightDR
                 kml += " </Placemark>"
 
                 If txtDATANAME.Text <> "" Then
-                    kml += " <name>" & txtDATANAME.Text & "</name>"
+                    kml += " <name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>"
                 Else
                     kml += " <name>Instructor Station Data Plot</name>"
                 End If
@@ -473,13 +473,13 @@ Partial Public Class FlightDR
                 kml += " <Placemark>"
 
                 If txtDATANAME.Text <> "" Then
-                    kml += " <name>" & txtDATANAME.Text & "</name>"
+                    kml += " <name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>"
                 Else
                     kml += " <name>Profile</name>"
                 End If
 
                 If txtDATE.Text <> "" Then
-                    kml += " <description>Created: " & txtDATE.Text & " </description>"
+                    kml += " <description>Created: " & System.Security.SecurityElement.Escape(txtDATE.Text) & " </description>"
                 Else
                     kml += " <description>No date</description>"
                 End If
@@ -571,9 +571,6 @@ Partial Public Class FlightDR
                 Label16.Visible = False : Label16.Text = "0%"
                 ProgressBar1.Visible = False : ProgressBar1.Value = 0
             End If
-
-            pstart = -1
-            pend = -1
 
             ' Records the number of rows read so other code can use the loaded length.
             loadedP = Module1.p

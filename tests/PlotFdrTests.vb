@@ -44,7 +44,7 @@ Public Class PlotFdrTests
     <Fact>
     Public Sub J32_FlightDataRecorderLoadsPlaysAndImports()
         Start()
-        Dim csv = TempDir() & "/fdr_1435_07.csv"
+        Dim csv = IO.Directory.CreateDirectory(TempDir() & "/flight_logs").FullName & "/fdr_1435_07.csv"
         Dim lines As New List(Of String) From {"titles", "units", "Started: 14:35 ZULU 05/01/2020", "0", "Test flight", "headers"}
         For i = 0 To 14
             Dim f = Enumerable.Repeat("1", 38).ToList()
