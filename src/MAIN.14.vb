@@ -213,13 +213,13 @@ Partial Public Class Main
         End If
         ''''''''''''''''''''''''''' Stall
         If stall.Value = 1 Then
-            ' This runs after the speed check and also sets the txtIAS colour. Its result, red on
-            ' stall and white otherwise, is the colour that remains.
+            ' This runs after the speed check and also sets the txtIAS colour. It sets red on
+            ' stall, and white otherwise only when the speed is within its limit.
             txtIAS.ForeColor = Color.Red
             lbWARNINGS.Items.Add((p * loginterval / 1000).ToString("f1") & " s: Aircraft STALL @ " & txtIAS.Text & " kts.")
             lbWARNINGS.SelectedIndex = lbWARNINGS.Items.Count - 1
             auralwarning()
-        Else
+        ElseIf txtIAS.Text <= 356 Then
             txtIAS.ForeColor = Color.White
         End If
         ''''''''''''''''''''''''''' Gear

@@ -66,6 +66,22 @@ Public Module Recorder
 End Module
 
 Public Class RecorderTests
+    ' A speed above the limit stays red while recording when the aircraft is not stalled.
+    <Fact>
+    Public Sub OverspeedIsShownRedAndLogged()
+        Live()
+        SetSim(Of Integer)(&H2BC, 400 * 128)
+        WaitFor(Function() Ui(Function() C("txtIAS").Text = "400"))
+        Ui(Sub() C("CheckBox146").Checked = True)
+        Press("Button26")
+        Try
+            WaitFor(Function() Items("lbWARNINGS").Any(Function(l) l.EndsWith("exceeds 356 kts.")))
+            Assert.Equal(Drawing.Color.Red, Ui(Function() C("txtIAS").ForeColor))
+        Finally
+            Press("Button25")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub J26_RecordSamplesTheVariablesAndLogsEvents()
         Record(4)
