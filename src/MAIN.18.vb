@@ -168,7 +168,7 @@ Partial Public Class Main
 
         If txtFUEL5.Text <> "" Then
 
-            totalfuel = totalfuel + (CDbl(txtFUEL5.Text) * 130 / 60) 'CONVERTED FROM KGS/MIN
+            totalfuel = totalfuel + (CDbl(txtFUEL5.Text) * 130) 'CONVERTED FROM KGS/MIN
             txtFUEL5a.Text = (CDbl(txtFUEL5.Text) * 130).ToString("n0")
 
         End If
