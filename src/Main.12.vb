@@ -128,6 +128,7 @@ Partial Public Class Main
 
         ' End of filling the byte array
         UdpObject.Send(MagicPacketByte, MagicPacketByte.Length, broadcast, port)
+        UdpObject.Close()
     End Function
 #End Region
 
@@ -163,8 +164,7 @@ Partial Public Class Main
                 Dim TextLine2 As String
                 Dim TextLine3 As String
 
-                Dim objReader As IO.TextReader
-                objReader = IO.File.OpenText(FILE_NAME)
+                Using objReader As IO.TextReader = IO.File.OpenText(FILE_NAME)
                 If FILE_NAME Is Nothing Then
                 Else
 
@@ -319,6 +319,7 @@ Partial Public Class Main
                     End If
 
                 End If
+                End Using
 
                 ' This keeps the record count of the loaded file, which p alone does not keep once
                 ' playback reuses it.
@@ -442,6 +443,7 @@ Partial Public Class Main
                             ' Copy source path file to Target path. 
                             My.Computer.FileSystem.CopyFile(audiofile, audioname)
                         Catch ex As Exception
+                            Exit Sub
                         End Try
                     End If
 
