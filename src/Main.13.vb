@@ -85,7 +85,7 @@ loginterval = 400
             d = Date.UtcNow.Hour - Now.Hour
             If d > 12 Or d < -12 Then
                 If d > 0 Then
-                    d = 24 - d
+                    d = d - 24
                 Else : d = 24 + d
                 End If
             End If
@@ -160,7 +160,7 @@ loginterval = 400
             s = Date.UtcNow.Hour - Now.Hour
             If s > 12 Or s < -12 Then
                 If s > 0 Then
-                    s = 24 - s
+                    s = s - 24
                 Else : s = 24 + s
                 End If
             End If
