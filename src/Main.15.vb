@@ -14,10 +14,17 @@ Partial Public Class Main
     ''' <summary>
     ''' This builds the whole weather set from the form: one wind layer, one visibility layer, three
     ''' cloud layers, one temperature layer and pressure. Each text box is converted to a number on
-    ''' use. Text that is not a number throws InvalidCastException partway through, so earlier
-    ''' fields are already overwritten and setwxr is not raised.
+    ''' use. Every numeric text box is checked first; if any is not a number, nothing is written
+    ''' and setwxr is not raised.
     ''' </summary>
     Private Sub Button37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button37.Click
+        For Each tb As System.Windows.Forms.Control In New System.Windows.Forms.Control() {txtW2ALT, txtW2SPD, txtW2GUST, txtW2DIR, txtW2VAR, txtV2UP, txtV2LOW, txtC2UP, txtC2LOW, txtC2PBASE, txtC2_1UP, txtC2_1LOW, txtC2_1PBASE, txtC2_2UP, txtC2_2LOW, txtC2_2PBASE, txtT2TEMP, txtP2QNH}
+            If Not IsNumeric(tb.Text) Then
+                MsgBox("Please enter a number in every numeric field.")
+                tb.Focus()
+                Exit Sub
+            End If
+        Next
         Me.sandclock.Visible = True
         chICAO2.Value = Me.txtICAO.Text
         ' One wind layer is filled below, matching this count.
