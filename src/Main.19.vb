@@ -127,8 +127,8 @@ Partial Public Class Main
                 Else
                     If txtOUTLcap.Text <> "0" Then txtOUTLinput.Text = capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 - 1 Else txtOUTLinput.Text = ""
                     If txtOUTRcap.Text <> "0" Then txtOUTRinput.Text = caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536 - 1 Else txtOUTRinput.Text = ""
-                    ' The outer capacities come off the remainder here, with 3 added back first.
-                    remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                    ' The outer capacities come off the remainder here, with 1 added back first.
+                    remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                     If remainfuel <= capctrfuel.Value * fuelweight.Value / 256 * 0.4536 Then
                         ' Both arms of this If put the whole remainder into the center tank.
                         ' Anything above its capacity is not capped here.
@@ -161,7 +161,7 @@ Partial Public Class Main
                 Else
                     If txtOUTLcap.Text <> "0" Then txtOUTLinput.Text = capleftoutfuel.Value * fuelweight.Value / 256 - 1 Else txtOUTLinput.Text = ""
                     If txtOUTRcap.Text <> "0" Then txtOUTRinput.Text = caprightoutfuel.Value * fuelweight.Value / 256 - 1 Else txtOUTRinput.Text = ""
-                    remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                    remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                     If remainfuel <= capctrfuel.Value * fuelweight.Value / 256 * 0.4536 Then
                         txtCTRinput.Text = remainfuel / 0.4536 - 1
                         Button40_Click(sender, e)
@@ -173,8 +173,8 @@ Partial Public Class Main
             End If
         Else
             ' Inputs here are pounds divided by the number in TextBox55. Text that CDbl cannot
-            ' read throws, and the empty Catch keeps whatever inputs were already written. A zero
-            ' in TextBox55 gives Infinity rather than an exception.
+            ' read throws, and the Catch shows a message and keeps whatever inputs were already
+            ' written. A zero in TextBox55 gives Infinity rather than an exception.
             Try
                 If totalfuel <= capleftfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightfuel.Value * fuelweight.Value / 256 * 0.4536 Then
                     txtINLinput.Text = totalfuel / 0.4536 / CDbl(TextBox55.Text) / 2 - 1
@@ -197,7 +197,7 @@ Partial Public Class Main
                     Else
                         If txtOUTLcap.Text <> "0" Then txtOUTLinput.Text = capleftoutfuel.Value * fuelweight.Value / 256 / CDbl(TextBox55.Text) - 1 Else txtOUTLinput.Text = ""
                         If txtOUTRcap.Text <> "0" Then txtOUTRinput.Text = caprightoutfuel.Value * fuelweight.Value / 256 / CDbl(TextBox55.Text) - 1 Else txtOUTRinput.Text = ""
-                        remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                        remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                         If remainfuel <= capctrfuel.Value * fuelweight.Value / 256 * 0.4536 Then
                             txtCTRinput.Text = remainfuel / 0.4536 / CDbl(TextBox55.Text) - 1
                             Button40_Click(sender, e)
@@ -208,6 +208,10 @@ Partial Public Class Main
                     End If
                 End If
             Catch ex As Exception
+                MessageBox.Show("The value in the unit box is not a valid number.", _
+                                "Invalid Value", _
+                                MessageBoxButtons.OK, _
+                                MessageBoxIcon.Error)
             End Try
         End If
     End Sub
