@@ -225,8 +225,11 @@ Partial Public Class Main
 
                 ' DAY puts the clock one hour after the computed sunrise hour.
                 fszuluhour.Value = Int(UTCtimeset) + 1
+                If fszuluhour.Value >= 24 Then
+                    fszuluhour.Value = fszuluhour.Value - 24
+                End If
                 ' The fractional hour becomes minutes, so 6.75 gives hour 6 and minute 45.
-                fszuluminute.Value = (UTCtimeset - Int(UTCtimeset)) * 60
+                fszuluminute.Value = Int((UTCtimeset - Int(UTCtimeset)) * 60)
 
             Case "DUSK"
 
@@ -273,7 +276,7 @@ Partial Public Class Main
                 End If
 
                 fszuluhour.Value = Int(UTCtimeset)
-                fszuluminute.Value = (UTCtimeset - Int(UTCtimeset)) * 60
+                fszuluminute.Value = Int((UTCtimeset - Int(UTCtimeset)) * 60)
 
             Case "DAWN"
 
@@ -320,7 +323,7 @@ Partial Public Class Main
                 End If
 
                 fszuluhour.Value = Int(UTCtimeset)
-                fszuluminute.Value = (UTCtimeset - Int(UTCtimeset)) * 60
+                fszuluminute.Value = Int((UTCtimeset - Int(UTCtimeset)) * 60)
 
             Case "NIGHT"
 
@@ -371,7 +374,7 @@ Partial Public Class Main
                 If fszuluhour.Value = 24 Then
                     fszuluhour.Value = fszuluhour.Value - 24
                 End If
-                fszuluminute.Value = (UTCtimeset - Int(UTCtimeset)) * 60
+                fszuluminute.Value = Int((UTCtimeset - Int(UTCtimeset)) * 60)
 
         End Select
 
@@ -415,6 +418,9 @@ Partial Public Class Main
     End Sub
 
     Private Sub Button55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button55.Click
+        If (txtALTIN.Text <> "" And Not IsNumeric(txtALTIN.Text)) Or (txtIASIN.Text <> "" And Not IsNumeric(txtIASIN.Text)) Then
+            Exit Sub
+        End If
         apFD.Value = 1
         apATHR.Value = 1
         aponoff.Value = 1
@@ -430,17 +436,17 @@ Partial Public Class Main
         ' cases and 265 otherwise.
         If Not (cbxDIST.Text = "18 (ILS - R)" Or cbxDIST.Text = "18 (ILS - L)" Or cbxDIST.Text = "HOLD R" Or _
                 cbxDIST.Text = "HOLD L" Or cbxDIST.Text = "R Downwind" Or cbxDIST.Text = "L Downwind") Then
-            If headingforapp + ag + 180 > 360 Then
+            If headingforapp - ag + 180 > 360 Then
                 degOff = headingforapp - ag + 180 - 360
-            ElseIf headingforapp + ag + 180 < 0 Then
+            ElseIf headingforapp - ag + 180 < 0 Then
                 degOff = headingforapp - ag + 180 + 360
             Else
                 degOff = headingforapp - ag + 180
             End If
         Else
-            If headingforapp + ag > 360 Then
+            If headingforapp - ag > 360 Then
                 degOff = headingforapp - ag - 360
-            ElseIf headingforapp + ag < 0 Then
+            ElseIf headingforapp - ag < 0 Then
                 degOff = headingforapp - ag + 360
             Else
                 degOff = headingforapp - ag
