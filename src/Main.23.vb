@@ -367,6 +367,7 @@ Partial Public Class Main
 
 
         Dim Reader As StreamReader = System.IO.File.OpenText(situationfilename)
+        Try
 
 
         ' These ten reads skip the header the save handler writes: product line, dashes, creation
@@ -500,7 +501,12 @@ Partial Public Class Main
         ' decimal separator may throw or read wrongly.
         galtisit = CDbl(Reader.ReadLine())
 
-        Reader.Close()
+        Catch ex As Exception
+            MessageBox.Show("Invalid situation file or corrupt data. Please select a valid .SIT file.", "Invalid File", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        Finally
+            Reader.Close()
+        End Try
 
         MessageBox.Show("Situation loaded.", "LOAD", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         ' These flags are set only after the whole file has been read without an exception. A
