@@ -140,20 +140,20 @@ Partial Public Class Main
         ' Approaches not in this list use the reciprocal of headingforapp (plus 180). The listed
         ' ones use it directly.
         If Not (cbxDIST.Text = "18 (ILS - R)" Or cbxDIST.Text = "18 (ILS - L)" Or cbxDIST.Text = "HOLD R" Or cbxDIST.Text = "HOLD L" Or cbxDIST.Text = "R Downwind" Or cbxDIST.Text = "L Downwind") Then
-            ' With headingforapp 350 and magv 5, the test gives 535, which is over 360, so head =
+            ' With headingforapp 350 and magv 5, the test gives 525, which is over 360, so head =
             ' 350 - 5 + 180 - 360 = 165.
-            If (headingforapp + magv + 180) > 360 Then
+            If (headingforapp - magv + 180) > 360 Then
                 head = headingforapp - magv + 180 - 360
-            ElseIf (headingforapp + magv + 180) < 0 Then
+            ElseIf (headingforapp - magv + 180) < 0 Then
                 head = headingforapp - magv + 180 + 360
             Else
                 head = headingforapp - magv + 180
             End If
         Else
-            ' With headingforapp 90 and magv 10, the test gives 100, so head = 90 - 10 = 80.
-            If (headingforapp + magv) > 360 Then
+            ' With headingforapp 90 and magv 10, the test gives 80, so head = 90 - 10 = 80.
+            If (headingforapp - magv) > 360 Then
                 head = 0 + (headingforapp - magv - 360)
-            ElseIf (headingforapp + magv) < 0 Then
+            ElseIf (headingforapp - magv) < 0 Then
                 head = headingforapp - magv + 360
             Else
                 head = (headingforapp - magv)
@@ -161,9 +161,9 @@ Partial Public Class Main
         End If
 
 
-        If (txtIASIN.Text <> "") Then
-            ' The text is converted implicitly, so a non-numeric entry throws before the SPEED
-            ' button or any later step is sent.
+        If (txtIASIN.Text <> "") AndAlso IsNumeric(txtIASIN.Text) Then
+            ' The text is converted implicitly. A non-numeric entry skips the speed and the SPEED
+            ' button, and the later steps still run.
             fcuspeed.Value = txtIASIN.Text
             fcuinterface.Value = 19
             fcubuttons2.Value(22) = True
@@ -181,8 +181,8 @@ Partial Public Class Main
         End If
 
         ' The altitude goes out in hundreds, truncated. For example, 12350 gives 123. Non-numeric
-        ' text throws InvalidCastException, and nothing here catches it.
-        If (txtALTIN.Text <> "") Then fcualt.Value = Fix(txtALTIN.Text / 100)
+        ' text is skipped, and the later steps still run.
+        If (txtALTIN.Text <> "") AndAlso IsNumeric(txtALTIN.Text) Then fcualt.Value = Fix(txtALTIN.Text / 100)
         ' The ALTITUDE button is sent even when the altitude box is empty.
         fcubuttons2.Value(30) = True
         If fcubuttons2.Value(30) = 1 Then
