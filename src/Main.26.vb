@@ -14,7 +14,7 @@ Partial Public Class Main
     ''' values written are converted to the unit picked by RadioButton14 (kg), RadioButton15 (lb) or
     ''' neither (volume). Button40_Click runs last in each path so it reads the entries just
     ''' written. Example in kg: total 10000, inner caps 3000 each and outer caps 1000 each give
-    ''' inner 2999, outer 999 and centre 2006.
+    ''' inner 2999, outer 999 and centre 2004.
     ''' </summary>
     Private Sub Button92_Click(sender As Object, e As EventArgs) Handles Button92.Click
         'TANK MAX FILL BUTTON EVENT
@@ -63,7 +63,7 @@ Partial Public Class Main
                         txtINRinput.Text = ""
                     End If
                     ' The remainder is the load the inner tanks did not take, plus 4. The outer
-                    ' stage adds 3 in the same way. Both stay in kilograms.
+                    ' stage adds 1 in the same way. Both stay in kilograms.
                     remainfuel = totalfuel + 4 - (capleftfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightfuel.Value * fuelweight.Value / 256 * 0.4536)
                     ' If the remainder fits in the outer pair it is halved between them and the
                     ' centre gets 0.
@@ -92,7 +92,7 @@ Partial Public Class Main
                         Else
                             txtOUTRinput.Text = ""
                         End If
-                        remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                        remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                         ' Both branches write the same value, so the whole remainder goes to the
                         ' centre tank whether or not it is within capacity.
                         If remainfuel <= (capctrfuel.Value * fuelweight.Value) / 256 * 0.4536 Then
@@ -178,7 +178,7 @@ Partial Public Class Main
                             Else
                                 txtOUTRinput.Text = ""
                             End If
-                            remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                            remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                             If remainfuel <= (capctrfuel.Value * fuelweight.Value) / 256 * 0.4536 Then
                                 'MAIN CTR
                                 txtCTRinput.Text = remainfuel / 0.4536 - 1
@@ -197,7 +197,7 @@ Partial Public Class Main
                 Else
                     ' Volume mode. TextBox55 holds pounds per unit of volume, since pound amounts
                     ' are divided by it. Its text is converted at each use. If it is empty or not
-                    ' numeric, the conversion throws and the empty Catch ends the fill with no
+                    ' numeric, the conversion throws and the Catch ends the fill with an error
                     ' message, leaving any entries already written.
                     Try
                         ' The comparisons use kilograms here too, so TextBox55 affects only the
@@ -264,7 +264,7 @@ Partial Public Class Main
                                 Else
                                     txtOUTRinput.Text = ""
                                 End If
-                                remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                                remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                                 If remainfuel <= (capctrfuel.Value * fuelweight.Value) / 256 * 0.4536 Then
                                     'MAIN CTR
                                     txtCTRinput.Text = remainfuel / 0.4536 / TextBox55.Text - 1
@@ -281,6 +281,7 @@ Partial Public Class Main
                             End If
                         End If
                     Catch ex As Exception
+                        MessageBox.Show("Invalid fuel density value.", "Invalid DATA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                     End Try
                 End If
             End If
