@@ -100,7 +100,7 @@ Partial Public Class Main
                     sw.WriteLine("</Point>")
                     sw.WriteLine("</Placemark>")
                     If txtDATANAME.Text <> "" Then
-                        sw.WriteLine("<name>" & txtDATANAME.Text & "</name>")
+                        sw.WriteLine("<name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>")
                     Else
                         sw.WriteLine("<name>Instructor Station Data Plot</name>")
                     End If
@@ -119,7 +119,7 @@ Partial Public Class Main
                     sw.WriteLine("<Placemark>")
 
                     If txtDATANAME.Text <> "" Then
-                        sw.WriteLine("<name>" & txtDATANAME.Text & "</name>")
+                        sw.WriteLine("<name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>")
                     Else
                         sw.WriteLine("<name>Profile</name>")
                     End If
@@ -246,9 +246,10 @@ Partial Public Class Main
 
                         Try
                             Dim path As String = appPath & "\earth_nav.dat"
-                            ' If the file is missing, the message is shown and Exit Sub ends the
-                            ' whole export at this point; no later section is written.
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : Exit Sub
+                            ' If the file is missing, the message is shown, the output file is
+                            ' closed and Exit Sub ends the whole export at this point; no later
+                            ' section is written.
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             ' The first 17 lines of earth_nav.dat are header and are skipped, so
                             ' records start at the eighteenth line.
@@ -442,7 +443,7 @@ Partial Public Class Main
                                             sw.Write(navaids(k, 2) & ",")
                                             ' The third coordinate is the elevation converted from
                                             ' feet to metres.
-                                            sw.Write((navaids(k, 4) * 0.3048))
+                                            sw.Write((navaids(k, 4) * 0.3048).ToString.Replace(",", "."))
                                             sw.WriteLine("</coordinates>")
                                             sw.WriteLine("</Point>")
                                             sw.WriteLine("</Placemark>")
@@ -519,6 +520,7 @@ Partial Public Class Main
                             sw.WriteLine("</Folder>")
 
                         Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Navigational Aids export error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                         End Try
@@ -743,9 +745,8 @@ Partial Public Class Main
 
                             Dim d As Double
 
-                            ' Output stops one short of irunways, so the last line of R4.csv is
-                            ' never written.
-                            For k = 0 To irunways - 2
+                            ' Output covers every stored line of R4.csv, the last one included.
+                            For k = 0 To irunways - 1
 
 
                                 If kml(3) = 1 Then
@@ -1010,9 +1011,9 @@ Partial Public Class Main
                                             sw.WriteLine(msglon2)
                                             sw.WriteLine("</latitude>")
                                             sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                            ' Field 8 is multiplied by 100, so a value of 180 is
-                                            ' written as 18000.
-                                            sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                            ' Field 8 is a flight level, so a value of 180 is 18000
+                                            ' ft, written as 5486.4 m.
+                                            sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                             sw.WriteLine("<heading>0</heading>")
                                             sw.WriteLine("<tilt>0</tilt>")
                                             ' A view range of 100000 frames a whole segment, where
@@ -1079,7 +1080,7 @@ Partial Public Class Main
                                         sw.WriteLine(msglon2)
                                         sw.WriteLine("</latitude>")
                                         sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                        sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                        sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                         sw.WriteLine("<heading>0</heading>")
                                         sw.WriteLine("<tilt>0</tilt>")
                                         sw.WriteLine("<range>100000</range>")
@@ -1182,7 +1183,7 @@ Partial Public Class Main
                                             sw.WriteLine(msglon2)
                                             sw.WriteLine("</latitude>")
                                             sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                            sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                            sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                             sw.WriteLine("<heading>0</heading>")
                                             sw.WriteLine("<tilt>0</tilt>")
                                             sw.WriteLine("<range>100000</range>")
@@ -1242,7 +1243,7 @@ Partial Public Class Main
                                         sw.WriteLine(msglon2)
                                         sw.WriteLine("</latitude>")
                                         sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                        sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                        sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                         sw.WriteLine("<heading>0</heading>")
                                         sw.WriteLine("<tilt>0</tilt>")
                                         sw.WriteLine("<range>100000</range>")
@@ -1867,7 +1868,7 @@ Partial Public Class Main
 
                             Dim d As Double
 
-                            For k = 0 To irunways - 2
+                            For k = 0 To irunways - 1
 
 
                                 If kml(3) = 1 Then
@@ -2100,7 +2101,7 @@ Partial Public Class Main
                                             sw.WriteLine(msglon2)
                                             sw.WriteLine("</latitude>")
                                             sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                            sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                            sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                             sw.WriteLine("<heading>0</heading>")
                                             sw.WriteLine("<tilt>0</tilt>")
                                             sw.WriteLine("<range>100000</range>")
@@ -2160,7 +2161,7 @@ Partial Public Class Main
                                         sw.WriteLine(msglon2)
                                         sw.WriteLine("</latitude>")
                                         sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                        sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                        sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                         sw.WriteLine("<heading>0</heading>")
                                         sw.WriteLine("<tilt>0</tilt>")
                                         sw.WriteLine("<range>100000</range>")
@@ -2254,7 +2255,7 @@ Partial Public Class Main
                                             sw.WriteLine(msglon2)
                                             sw.WriteLine("</latitude>")
                                             sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                            sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                            sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                             sw.WriteLine("<heading>0</heading>")
                                             sw.WriteLine("<tilt>0</tilt>")
                                             sw.WriteLine("<range>100000</range>")
@@ -2314,7 +2315,7 @@ Partial Public Class Main
                                         sw.WriteLine(msglon2)
                                         sw.WriteLine("</latitude>")
                                         sw.WriteLine("<altitudeMode>absolute</altitudeMode>")
-                                        sw.WriteLine("<altitude>" & airways(k, 8) * 100 & "</altitude>")
+                                        sw.WriteLine("<altitude>" & (airways(k, 8) * 100 * 0.3048).ToString.Replace(",", ".") & "</altitude>")
                                         sw.WriteLine("<heading>0</heading>")
                                         sw.WriteLine("<tilt>0</tilt>")
                                         sw.WriteLine("<range>100000</range>")
