@@ -138,7 +138,7 @@ Partial Public Class Main
                             txtOUTRinput.Text = ""
                         End If
 
-                        remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
+                        remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 * 0.4536 + caprightoutfuel.Value * fuelweight.Value / 256 * 0.4536)
                         If remainfuel <= capctrfuel.Value * fuelweight.Value / 256 * 0.4536 Then
                             'fuel to be inserted within mid tank capacities
                             txtCTRinput.Text = remainfuel - 1 'then all fuel will fit on mid tank
@@ -231,7 +231,7 @@ Partial Public Class Main
                             txtOUTRinput.Text = ""
                         End If
 
-                        remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 + caprightoutfuel.Value * fuelweight.Value / 256)
+                        remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 + caprightoutfuel.Value * fuelweight.Value / 256)
                         If remainfuel <= capctrfuel.Value * fuelweight.Value / 256 Then
                             'fuel to be inserted within mid tank capacities
                             txtCTRinput.Text = remainfuel - 1 'then all fuel will fit on mid tank
@@ -332,7 +332,7 @@ Partial Public Class Main
                                 txtOUTRinput.Text = ""
                             End If
 
-                            remainfuel = remainfuel + 3 - (capleftoutfuel.Value * fuelweight.Value / 256 / TextBox55.Text + caprightoutfuel.Value * fuelweight.Value / 256 / TextBox55.Text)
+                            remainfuel = remainfuel + 1 - (capleftoutfuel.Value * fuelweight.Value / 256 / TextBox55.Text + caprightoutfuel.Value * fuelweight.Value / 256 / TextBox55.Text)
                             If remainfuel <= capctrfuel.Value * fuelweight.Value / 256 / TextBox55.Text Then
                                 'fuel to be inserted within mid tank capacities
                                 txtCTRinput.Text = remainfuel - 1 'then all fuel will fit on mid tank
@@ -430,17 +430,17 @@ Partial Public Class Main
         ' Only these six pattern names use headingforapp as given. Every other choice, including
         ' an empty box, gets the reciprocal course by adding 180.
         If cbxDIST.Text = "18 (ILS - R)" Or cbxDIST.Text = "18 (ILS - L)" Or cbxDIST.Text = "HOLD R" Or cbxDIST.Text = "HOLD L" Or cbxDIST.Text = "R Downwind" Or cbxDIST.Text = "L Downwind" Then
-            If headingforapp + magvarz > 360 Then
+            If headingforapp - magvarz > 360 Then
                 hdgfix = headingforapp - magvarz - 360
-            ElseIf headingforapp + magvarz < 0 Then
+            ElseIf headingforapp - magvarz < 0 Then
                 hdgfix = headingforapp - magvarz + 360
             Else
                 hdgfix = headingforapp - magvarz
             End If
         Else
-            If headingforapp + magvarz + 180 > 360 Then
+            If headingforapp - magvarz + 180 > 360 Then
                 hdgfix = headingforapp - magvarz + 180 - 360
-            ElseIf headingforapp + magvarz + 180 < 0 Then
+            ElseIf headingforapp - magvarz + 180 < 0 Then
                 hdgfix = headingforapp - magvarz + 180 + 360
             Else
                 hdgfix = headingforapp - magvarz + 180
@@ -451,8 +451,13 @@ Partial Public Class Main
         'Enter IAS
         If txtIASIN.Text <> "" Then
             ' The text converts implicitly to Int16, so a fraction is rounded. Non-numeric text or
-            ' a value above 32767 throws here, and nothing catches it.
-            astfcuspeed.Value = txtIASIN.Text
+            ' a value above 32767 is reported and the rest of the press is skipped.
+            Try
+                astfcuspeed.Value = txtIASIN.Text
+            Catch ex As Exception
+                MessageBox.Show("Speed must be a number up to 32767.")
+                Exit Sub
+            End Try
         End If
 
         'Enter HDG 

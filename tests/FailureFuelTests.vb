@@ -161,7 +161,7 @@ Public Class FailureFuelTests
     <Theory>
     <InlineData("5000", "2499", "0", "0")>
     <InlineData("7000", "2720.6", "779.4", "0")>
-    <InlineData("13000", "2720.6", "2720.6", "2119.6")>
+    <InlineData("13000", "2720.6", "2720.6", "2117.6")>
     Public Sub SplitFillsInnerThenOuterThenCentre(total As String, inner As String, outer As String, centre As String)
         Live()
         Tanks("RadioButton14")
