@@ -16,7 +16,7 @@ Partial Public Class Main
     Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
         Try
             Dim gmldoc As String = appPath & "\realtime.kml"
-            Dim strWrite As StreamWriter = File.CreateText(gmldoc)
+            Using strWrite As StreamWriter = File.CreateText(gmldoc)
             strWrite.WriteLine("<?xml version=""" & "1.0" & """ encoding=""" & "UTF-8" & """?>")
             strWrite.WriteLine("<kml xmlns=""" & "http://www.opengis.net/kml/2.2" & """>")
             strWrite.WriteLine("<Document>")
@@ -70,7 +70,7 @@ Partial Public Class Main
             strWrite.WriteLine("</Placemark>")
             'PLACEMARK PATH
             If Not txtDATANAME.Text = "" Then
-                strWrite.WriteLine("<name>" & txtDATANAME.Text & "</name>")
+                strWrite.WriteLine("<name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>")
             Else
                 strWrite.WriteLine("<name>Instructor Station Data Plot</name>")
             End If
@@ -86,12 +86,12 @@ Partial Public Class Main
             strWrite.WriteLine("</Style>")
             strWrite.WriteLine("<Placemark>")
             If Not txtDATANAME.Text = "" Then
-                strWrite.WriteLine("<name>" & txtDATANAME.Text & "</name>")
+                strWrite.WriteLine("<name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>")
             Else
                 strWrite.WriteLine("<name>Profile</name>")
             End If
             If Not txtDATE.Text = "" Then
-                strWrite.WriteLine("<description>Created: " & txtDATE.Text & " </description>")
+                strWrite.WriteLine("<description>Created: " & System.Security.SecurityElement.Escape(txtDATE.Text) & " </description>")
             Else
                 strWrite.WriteLine("<description>No date</description>")
             End If
@@ -205,6 +205,7 @@ Partial Public Class Main
             strWrite.WriteLine("</Document>")
             strWrite.WriteLine("</kml>")
             strWrite.Close()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
