@@ -474,6 +474,7 @@ Partial Public Class Main
             Dim j As Integer = 0
 
 
+            ComboBox7.Items.Clear()
             ' LOC takes both type codes 4 and 5 into one list.
             For i = 0 To cominavaids - 2
                 If comnavaids(i, 1) = 4 Or comnavaids(i, 1) = 5 Then
@@ -538,6 +539,7 @@ Partial Public Class Main
                 End If
             Next
 
+            ComboBox7.Items.Clear()
             ' Same run-based dedup as the LOC branch, here over type code 6.
             For i = 0 To cominavaids - 2
                 If comnavaids(i, 1) = 6 Then
