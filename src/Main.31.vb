@@ -253,9 +253,8 @@ Partial Public Class Main
             cominavaids = 0
             Dim ii As Integer = 0
             Try
-                ' This is a relative path, so it resolves against the current directory. The fixes
-                ' file below is taken from appPath.
-                Dim myfile As String = "earth_nav.dat"
+                ' The navaid file is taken from appPath, like the fixes file below.
+                Dim myfile As String = appPath + "\earth_nav.dat"
                 If Not IO.File.Exists(myfile) Then
                     MessageBox.Show(myfile & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing")
                     ' Leaving here also skips the fixes import.
@@ -335,6 +334,7 @@ Partial Public Class Main
                     Loop
                     comnavaids(ii, 10) = comtestarray(i)
                     i = i + 1
+                    comnavaids(ii, 11) = ""
                     Do While i < comtestarray.Length
                         ' Every remaining non-empty piece is appended after a space, so a name
                         ' keeps its inner words but starts with a space.
