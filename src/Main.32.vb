@@ -394,7 +394,7 @@ Partial Public Class Main
         End If
 
         ' The slider is scaled in seconds, not samples.
-        playbackSlide.Value = Fix((p * loginterval) / 1000)
+        playbackSlide.Value = Math.Min(Fix((p * loginterval) / 1000), playbackSlide.Maximum)
         addseconds = totseconds + seconds
         addminutes = totminutes + minutes
         addhours = tothours + hours
@@ -412,13 +412,15 @@ Partial Public Class Main
 
         Label379.Text = addhours.ToString("d2") & ":" & addminutes.ToString("d2") & ":" & addseconds.ToString("d2")
         ' Past the last sample, playback loops: p returns to 0 and the audio is rewound and
-        ' replayed. The display for this tick was already drawn before the check, and p is
+        ' replayed if enabled. The display for this tick was already drawn before the check, and p is
         ' incremented only after it.
         If p > (playbackSlide.Maximum * 1000) / (loginterval) Then
             p = 0
             AxWindowsMediaPlayer1.Ctlcontrols.stop()
             AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = 0
-            AxWindowsMediaPlayer1.Ctlcontrols.play()
+            If lblAUDIO.Text = "AUDIO available." And CheckBox129.Checked = True Then
+                AxWindowsMediaPlayer1.Ctlcontrols.play()
+            End If
         End If
         p = p + 1
     End Sub
@@ -471,6 +473,9 @@ Partial Public Class Main
         playbackSlide.Value = 0
         p = 0
         playbackTime.Text = "000 seconds"
+        If lblAUDIO.Text = "AUDIO available." Then
+            AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = 0
+        End If
     End Sub
 
     Private Sub Button143_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button143.Click
@@ -482,10 +487,40 @@ Partial Public Class Main
 
         If Fix((p * loginterval) / 1000) < 60 Then
             playbackTime.Text = Fix((p * loginterval) / 1000) & " seconds"
+            tothours = 0
+            totminutes = 0
+            totseconds = Fix((p * loginterval) / 1000)
         ElseIf Fix((p * loginterval) / 1000) < 3600 Then
             playbackTime.Text = Fix((p * loginterval) / 1000 / 60) & " min " & Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60) & " sec"
+            tothours = 0
+            totminutes = Fix((p * loginterval) / 1000 / 60)
+            totseconds = Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60)
         Else
             playbackTime.Text = Fix((p * loginterval) / 1000 / 3600) & " hr " & Fix((p * loginterval) / 1000 / 60) - (Fix((p * loginterval) / 1000 / 3600) * 60) & " min " & Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60) & " sec"
+            tothours = Fix((p * loginterval) / 1000 / 3600)
+            totminutes = Fix((p * loginterval) / 1000 / 60) - (Fix((p * loginterval) / 1000 / 3600) * 60)
+            totseconds = Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60)
+        End If
+
+        addseconds = totseconds + seconds
+        addminutes = totminutes + minutes
+        addhours = tothours + hours
+        If addseconds > 59 Then
+            addseconds = addseconds - 60
+            addminutes = addminutes + 1
+        End If
+        If addminutes > 59 Then
+            addminutes = addminutes - 60
+            addhours = addhours + 1
+        End If
+        If addhours > 23 Then
+            addhours = addhours - 24
+        End If
+
+        Label379.Text = addhours.ToString("d2") & ":" & addminutes.ToString("d2") & ":" & addseconds.ToString("d2")
+
+        If lblAUDIO.Text = "AUDIO available." Then
+            AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Fix((p * loginterval) / 1000)
         End If
 
     End Sub
