@@ -99,7 +99,7 @@ Partial Public Class Main
         TextBox55.Visible = True
         Try
             ' Pounds divided by TextBox55 give gallons. A blank or non-numeric TextBox55 throws on
-            ' the first line, and all capacity boxes keep their previous text. Zero gives
+            ' the first line, and all capacity boxes are cleared. Zero gives
             ' infinity, not an exception.
             txtOUTLcap.Text = ((capleftoutfuel.Value * fuelweight.Value) / 256 / CType(TextBox55.Text, Double)).ToString("n0")
             txtINLcap.Text = ((capleftfuel.Value * fuelweight.Value) / 256 / CType(TextBox55.Text, Double)).ToString("n0")
@@ -107,6 +107,11 @@ Partial Public Class Main
             txtINRcap.Text = ((caprightfuel.Value * fuelweight.Value) / 256 / CType(TextBox55.Text, Double)).ToString("n0")
             txtOUTRcap.Text = ((caprightoutfuel.Value * fuelweight.Value) / 256 / CType(TextBox55.Text, Double)).ToString("n0")
         Catch ex As Exception
+            txtOUTLcap.Text = ""
+            txtINLcap.Text = ""
+            txtCTRcap.Text = ""
+            txtINRcap.Text = ""
+            txtOUTRcap.Text = ""
         End Try
 
         ' Gallons apply to fuel only; weights stay in pounds and loadunits reads LBS.
@@ -234,7 +239,7 @@ Partial Public Class Main
                 If RadioButton14.Checked = True Then
                     ' TextBox76 holds the limit in pounds, so kg mode converts it before
                     ' comparing.
-                    If CType(lblTOW.Text, Double) > CType(TextBox76.Text, Double) * 0.4536 Then
+                    If Not IsNumeric(TextBox76.Text) OrElse CType(lblTOW.Text, Double) > CType(TextBox76.Text, Double) * 0.4536 Then
 
                         TOW.Visible = True
                         TOW.Text = "TOW TOO HIGH !!!"
@@ -267,7 +272,7 @@ Partial Public Class Main
                 End If
                 ' ##############################
                 If RadioButton14.Checked = True Then
-                    If CType(lblLW.Text, Double) > CType(TextBox77.Text, Double) * 0.4536 Then
+                    If Not IsNumeric(TextBox77.Text) OrElse CType(lblLW.Text, Double) > CType(TextBox77.Text, Double) * 0.4536 Then
 
                         LW.Visible = True
                         LW.Text = "LW TOO HIGH !!!"
@@ -382,7 +387,9 @@ Partial Public Class Main
         Dim AIDivX1 As Double = Cos(degreeToRadian(Heading - CDbl(txtHDG.Text) - 270)) * 12
         Dim AIDivY1 As Double = Sin(degreeToRadian(Heading - CDbl(txtHDG.Text) - 270)) * 12
         Dim PointNorth As PointF = New PointF(CSng(PointX.X + AIDivX1), CSng(PointX.Y + AIDivY1))
-        graphics.DrawLine(New Drawing.Pen(New LinearGradientBrush(PointX, PointNorth, Color.LightGreen, Color.DarkGreen)), PointX, PointNorth)
+        Using stubBrush As New LinearGradientBrush(PointX, PointNorth, Color.LightGreen, Color.DarkGreen), stubPen As New Drawing.Pen(stubBrush)
+            graphics.DrawLine(stubPen, PointX, PointNorth)
+        End Using
 
         ' draw callsign
         Dim labelPosition As PointF = New PointF(PointX.X + 20, PointX.Y - 20)
