@@ -258,7 +258,7 @@ Partial Public Class Main
                             End If
                         End If
                     Else
-                        ' Any conversion or arithmetic error in this branch is swallowed, so the
+                        ' Any conversion or arithmetic error in this branch is reported, but the
                         ' tank entries may be only partly updated.
                         Try
                             If totalfuel <= (capleftfuel.Value * fuelweight.Value / 256) / TextBox55.Text + (caprightfuel.Value * fuelweight.Value / 256) / TextBox55.Text Then
@@ -326,6 +326,7 @@ Partial Public Class Main
                                 End If
                             End If
                         Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                         End Try
                     End If
                 End If
@@ -376,7 +377,7 @@ Partial Public Class Main
             ' The fields are comma separated: longitude, latitude, raw alti, heading in whole
             ' degrees and ground speed in whole knots. Longitude comes before latitude, and the
             ' receiver reads them in that order.
-            bytCommand = System.Text.Encoding.ASCII.GetBytes("XGPSiStation," & coord.Longitude.DecimalDegrees.ToString & "," & coord.Latitude.DecimalDegrees.ToString & "," & alti.Value & "," & TMP.ToString("f0") & "," & gndspeedkts.ToString("f0"))
+            bytCommand = System.Text.Encoding.ASCII.GetBytes("XGPSiStation," & coord.Longitude.DecimalDegrees.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & coord.Latitude.DecimalDegrees.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & alti.Value & "," & TMP.ToString("f0") & "," & gndspeedkts.ToString("f0"))
             udpClient.Send(bytCommand, bytCommand.Length)
 
         Catch ex As Exception
