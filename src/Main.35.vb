@@ -106,8 +106,8 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Copies the eighteen weights into payst, then into the simulator's station records, and then
-    ''' into settings. A non-numeric weight makes CDbl throw. The empty Catch then silently ends the
-    ''' handler, so later stations and all the settings lines are skipped.
+    ''' into settings. A non-numeric weight makes CDbl throw. The Catch then reports the error and ends
+    ''' the handler, so later stations and all the settings lines are skipped.
     ''' </summary>
     Private Sub Button169_Click(sender As System.Object, e As System.EventArgs) Handles Button169.Click
         Try
@@ -196,9 +196,9 @@ Partial Public Class Main
                     System.Buffer.BlockCopy(ploadstns(payno).Value, 32, s1, 32, 16)
                     System.Buffer.BlockCopy(ploadstns(payno).Value, 8, s1, 8, 24)
                     ploadstns(payno).Value = s1
-                    ' Once a station numbered 16 or higher gets a weight, payno is pushed past the
-                    ' end and the loop stops. Any later stations are not written on this click.
-                    If payno >= 16 Then
+                    ' Once station 18, the last one shown, gets a weight, payno is pushed past the
+                    ' end and the loop stops.
+                    If payno >= 18 Then
                         payno = ploadcount.Value + 1
                     End If
                 End If
@@ -224,7 +224,7 @@ Partial Public Class Main
             My.Settings.weight17 = lblSTNwtSET17.Text
             My.Settings.weight18 = lblSTNwtSET18.Text
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class

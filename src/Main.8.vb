@@ -1190,9 +1190,9 @@ Partial Public Class Main
                     hexchars = stringv.ToCharArray
                     payst(payno - 1, 0) = wt
                     payst(payno - 1, 1) = Chr("&h" & hexchars(0) & hexchars(1)).ToString & Chr("&h" & hexchars(3) & hexchars(4)).ToString & Chr("&h" & hexchars(6) & hexchars(7)).ToString & Chr("&h" & hexchars(9) & hexchars(10)).ToString & Chr("&h" & hexchars(12) & hexchars(13)).ToString & Chr("&h" & hexchars(15) & hexchars(16)).ToString & Chr("&h" & hexchars(18) & hexchars(19)).ToString & Chr("&h" & hexchars(21) & hexchars(22)).ToString & Chr("&h" & hexchars(24) & hexchars(25)).ToString & Chr("&h" & hexchars(27) & hexchars(28)).ToString & Chr("&h" & hexchars(30) & hexchars(31)).ToString & Chr("&h" & hexchars(33) & hexchars(34)).ToString & Chr("&h" & hexchars(36) & hexchars(37)).ToString & Chr("&h" & hexchars(39) & hexchars(40)).ToString & Chr("&h" & hexchars(42) & hexchars(43)).ToString & Chr("&h" & hexchars(45) & hexchars(46)).ToString
-                    ' Setting payno past the loop end stops the loop after station 16, whatever
-                    ' ploadcount says.
-                    If payno >= 16 Then
+                    ' Setting payno past the loop end stops the loop after station 18, the last one
+                    ' shown, whatever ploadcount says.
+                    If payno >= 18 Then
                         payno = ploadcount.Value + 1
                     End If
 
