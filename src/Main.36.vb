@@ -42,15 +42,14 @@ Partial Public Class Main
         ' end, so it must be copied before that step runs.
         FuelWT.Text = Label177.Text
         Label307.Text = Label178.Text
-        Dim calculatedSigma As Integer
+        Dim calculatedSigma As Double
         Try
             calculatedSigma = 0
 
-            ' Each station weight is added to an Integer, so every partial sum is rounded to a
-            ' whole number, and Label310 shows no decimals. If any label fails to convert,
-            ' Label310 keeps its old text and calculatedSigma holds the sum up to that station,
-            ' which the empty-weight step below still uses.
-            calculatedSigma = CType(lblSTNwt1.Text, Integer)
+            ' Each station weight is added to a Double, and Label310 shows the total with no
+            ' decimals. If any label fails to convert, a message is shown, Label310 and emptyWT
+            ' are cleared and the calculation stops.
+            calculatedSigma = CDbl(lblSTNwt1.Text)
 
             calculatedSigma += CDbl(lblSTNwt2.Text)
 
@@ -89,7 +88,10 @@ Partial Public Class Main
             Label310.Text = calculatedSigma.ToString("n0")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Label310.Text = ""
+            emptyWT.Text = ""
+            Exit Sub
         End Try
 
         Try
@@ -102,8 +104,8 @@ Partial Public Class Main
 
         Try
             ' Moment = weight × arm / 1000. For example, 180 × 85 / 1000 = 15.3. A blank arm gives
-            ' a moment of 0 rather than an error. Non-numeric text throws and ends the whole
-            ' block, so the later stations keep their old moments.
+            ' a moment of 0 rather than an error. Non-numeric text throws, a message is shown,
+            ' the totals are cleared and the calculation stops.
             If arm1.Text <> "" Then
                 mom1.Text = (CDbl(lblSTNwt1.Text) * CDbl(arm1.Text) / 1000).ToString("n1")
             Else
@@ -208,13 +210,16 @@ Partial Public Class Main
                 momFuel.Text = 0
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Label309.Text = ""
+            Label308.Text = ""
+            Exit Sub
         End Try
         Try
             Dim momentoSigma As Single
             ' The moment boxes hold "n1" text that may include group separators. CDbl/CSng parse
-            ' them back with the same culture. Any blank or invalid box stops the sum, and
-            ' Label309 keeps its old value.
+            ' them back with the same culture. Any blank or invalid box stops the sum with a
+            ' message, and Label309 and Label308 are cleared.
             momentoSigma = CSng(mom1.Text)
 
             momentoSigma += CDbl(mom2.Text)
@@ -259,6 +264,10 @@ Partial Public Class Main
             Label309.Text = momentoSigma.ToString("n1")
 
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Label309.Text = ""
+            Label308.Text = ""
+            Exit Sub
         End Try
         Try
             ' Centre of gravity = total moment × 1000 / total weight. This undoes the /1000
