@@ -77,12 +77,17 @@ Partial Public Class Main
     Private Sub Timer10_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer10.Tick
         Try
             ' Port 11000 is bound anew each tick and Receive blocks the UI thread until a datagram
-            ' arrives; closing frees the port for the next tick.
+            ' arrives or the timer interval elapses; closing frees the port for the next tick.
             Dim udpClient As New UdpClient(11000)
             Dim remoteEP As New IPEndPoint(IPAddress.Any, 0)
-            Dim receivedData() As Byte = udpClient.Receive(remoteEP)
+            Dim receivedData() As Byte = Nothing
+            Try
+                udpClient.Client.ReceiveTimeout = Timer10.Interval
+                receivedData = udpClient.Receive(remoteEP)
+            Finally
+                udpClient.Close()
+            End Try
             Dim receivedString As String = Encoding.ASCII.GetString(receivedData)
-            udpClient.Close()
             TextBox86.Text = receivedString.ToString
             TextBox85.Text = remoteEP.Address.ToString & " " & remoteEP.Port.ToString
         Catch ex As Exception
@@ -208,6 +213,7 @@ Partial Public Class Main
             ' The URL is built only while empty, so a later change to TextBox88 does not change
             ' the station requested.
             If url = "" Then url = "http://weather.aero/dataserver_current/httpparam?datasource=metars&requestType=retrieve&format=xml&mostRecentForEachStation=constraint&hoursBeforeNow=1.25&stationString=" & TextBox88.Text
+            If BackgroundWorker1.IsBusy Then Exit Sub
             BackgroundWorker1.WorkerSupportsCancellation = True
             BackgroundWorker1.WorkerReportsProgress = True
             BackgroundWorker1.RunWorkerAsync()
@@ -239,6 +245,7 @@ Partial Public Class Main
                 com2freqstdby.Value = Short.Parse((newFreq), NumberStyles.AllowHexSpecifier)
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
     End Sub
@@ -256,6 +263,7 @@ Partial Public Class Main
                 com2freq.Value = Short.Parse((newFreq), NumberStyles.AllowHexSpecifier)
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 
