@@ -68,6 +68,7 @@ Partial Public Class Main
         
         Dim req As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)  
         Dim res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
+        Try
         If res.StatusCode = HttpStatusCode.OK Then
             Mstream = res.GetResponseStream()
             Mreader = New StreamReader(Mstream)
@@ -81,6 +82,10 @@ Partial Public Class Main
             ' An exception thrown in DoWork reaches RunWorkerCompleted as e.Error.
             Throw New Exception("Could not retrieve document from the URL, response code: " & res.StatusCode)
         End If
+        Finally
+            If Mreader IsNot Nothing Then Mreader.Close()
+            res.Close()
+        End Try
         
         Dim i As Integer
         ' This loop starts only after the document has fully loaded, so cancellation is checked
