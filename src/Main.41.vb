@@ -168,9 +168,9 @@ Partial Public Class Main
                                 ' number written without a space, like "11/2", or the less-than
                                 ' form "M1/4".
                                 If Visibility.Length = 4 Then
-                                    If Visibility = "11/4" Then Visibility = "one and a quarter"
-                                    If Visibility = "11/2" Then Visibility = "one and a half"
-                                    If Visibility = "13/4" Then Visibility = "one and three quarters"
+                                    If Visibility = "11/4" Then Visibility = "one and a quarter" : conv = 1.25
+                                    If Visibility = "11/2" Then Visibility = "one and a half" : conv = 1.5
+                                    If Visibility = "13/4" Then Visibility = "one and three quarters" : conv = 1.75
                                     If Visibility = "M1/4" Then
                                         Visibility = "less than: one quarter"
                                         conv = 0.25
@@ -510,9 +510,9 @@ Partial Public Class Main
                                     cbxC2_2COV.Text = "Overcast(8/8)"
                                 End If
 
-                                Cover = array(x).Substring(3, 3)
-                                FCond = array(x).Substring(4, 1)
-                                TempValue = array(x).Substring(5, 1)
+                                Cover = array(x).Substring(2, 3)
+                                FCond = array(x).Substring(3, 1)
+                                TempValue = array(x).Substring(4, 1)
 
                                 If Cover = "///" Then
                                 Else

@@ -57,6 +57,7 @@ Public Class WeatherTimeTests
     <Theory>
     <InlineData("LEBL 011230Z 24012G20KT 9999 FEW025 18/11 Q1016 NOSIG", "240|12|20|40 SM|Few(2/8)|2500|18|1016")>
     <InlineData("KJFK 011251Z 31008KT 3SM BR OVC008 M02/M04 A2992 RMK AO2", "310|08|0|3 SM|Overcast(8/8)|800|-02|1013.09")>
+    <InlineData("KJFK 011251Z 31008KT 11/2SM FG VV002 M02/M04 A2992", "310|08|0|1-1/2 SM|Overcast(8/8)|200|-02|1013.09")>
     Public Sub MetarFillsTheWeatherFields(metar As String, expected As String)
         Live()
         Ui(Sub() C("lblMETAR").Text = metar)
