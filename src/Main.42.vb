@@ -313,7 +313,9 @@ Partial Public Class Main
         backRect.Location = backLocation
         Dim backSize As New Size((TabControl1.Right - TabControl1.Left) - 1, tabRect.Height)
         backRect.Size = backSize
-        TabControl1.CreateGraphics().FillRectangle(br, backRect)
+        Using bg As Graphics = TabControl1.CreateGraphics()
+            bg.FillRectangle(br, backRect)
+        End Using
 
         br.Dispose()
         Dim tabRect2 As New RectangleF(e.Bounds.X, e.Bounds.Y + 2, e.Bounds.Width, e.Bounds.Height() - 2)
@@ -328,16 +330,16 @@ Partial Public Class Main
         ' This mask is sized from the GENERAL page plus a few pixels so the default border around
         ' the pages is covered in black.
         Dim masks As New RectangleF(TabControl1.Left - 18, (TabControl1.Top - tabRect.Height) + 3, GENERAL.Width + 5, GENERAL.Height + 4)
-        g.FillRectangle(New SolidBrush(Color.Black), masks)
+        g.FillRectangle(Brushes.Black, masks)
 
-        g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        g.FillRectangle(Brushes.Black, e.Bounds)
 
         ' The selected tab's text is gold and all others are white, both on black.
         If TabControl1.SelectedIndex = e.Index Then
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.Gold, textX, textY)
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
     End Sub
@@ -358,7 +360,9 @@ Partial Public Class Main
         backRect.Size = backSize
 
         ' Fill the entire backRect with black
-        TabControl12.CreateGraphics().FillRectangle(br, backRect)
+        Using bg As Graphics = TabControl12.CreateGraphics()
+            bg.FillRectangle(br, backRect)
+        End Using
 
         ' clean up
         br.Dispose()
@@ -372,14 +376,14 @@ Partial Public Class Main
         textX = e.Bounds.Left + 1
         textY = e.Bounds.Top + ((e.Bounds.Height - ts.Height) / 2)
 
-        g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        g.FillRectangle(Brushes.Black, e.Bounds)
 
         ' The selected tab's text is gold and all others are white.
         If TabControl12.SelectedIndex = e.Index Then
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.Gold, textX, textY)
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
     End Sub
@@ -404,7 +408,9 @@ Partial Public Class Main
         backRect.Size = backSize
 
         ' Fill the entire backRect with black
-        TabControl13.CreateGraphics().FillRectangle(br, backRect)
+        Using bg As Graphics = TabControl13.CreateGraphics()
+            bg.FillRectangle(br, backRect)
+        End Using
 
         ' clean up
         br.Dispose()
@@ -418,13 +424,13 @@ Partial Public Class Main
         textX = e.Bounds.Left + 1
         textY = e.Bounds.Top + ((e.Bounds.Height - ts.Height) / 2)
 
-        g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        g.FillRectangle(Brushes.Black, e.Bounds)
 
         If TabControl13.SelectedIndex = e.Index Then
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.Gold, textX, textY)
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
     End Sub
@@ -444,7 +450,9 @@ Partial Public Class Main
         backRect.Size = backSize
 
         ' Fill the entire backRect with black
-        TabControl14.CreateGraphics().FillRectangle(br, backRect)
+        Using bg As Graphics = TabControl14.CreateGraphics()
+            bg.FillRectangle(br, backRect)
+        End Using
 
         ' clean up
         br.Dispose()
@@ -458,13 +466,13 @@ Partial Public Class Main
         textX = e.Bounds.Left + 1
         textY = e.Bounds.Top + ((e.Bounds.Height - ts.Height) / 2)
 
-        g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        g.FillRectangle(Brushes.Black, e.Bounds)
 
         If TabControl14.SelectedIndex = e.Index Then
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.Gold, textX, textY)
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
     End Sub
@@ -484,7 +492,9 @@ Partial Public Class Main
         backRect.Size = backSize
 
         ' Fill the entire backRect with black
-        TabControl15.CreateGraphics().FillRectangle(br, backRect)
+        Using bg As Graphics = TabControl15.CreateGraphics()
+            bg.FillRectangle(br, backRect)
+        End Using
 
         ' clean up
         br.Dispose()
@@ -498,13 +508,13 @@ Partial Public Class Main
         textX = e.Bounds.Left + 1
         textY = e.Bounds.Top + ((e.Bounds.Height - ts.Height) / 2)
 
-        g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        g.FillRectangle(Brushes.Black, e.Bounds)
 
         If TabControl15.SelectedIndex = e.Index Then
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.Gold, textX, textY)
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
     End Sub
@@ -525,7 +535,9 @@ Partial Public Class Main
         backRect.Size = backSize
 
         ' Fill the entire backRect with black
-        TabControl2.CreateGraphics().FillRectangle(br, backRect)
+        Using bg As Graphics = TabControl2.CreateGraphics()
+            bg.FillRectangle(br, backRect)
+        End Using
 
         ' clean up
         br.Dispose()
@@ -539,13 +551,13 @@ Partial Public Class Main
         textX = e.Bounds.Left + 1
         textY = e.Bounds.Top + ((e.Bounds.Height - ts.Height) / 2)
 
-        g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        g.FillRectangle(Brushes.Black, e.Bounds)
 
         If TabControl2.SelectedIndex = e.Index Then
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.Gold, textX, textY)
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            g.FillRectangle(Brushes.Black, e.Bounds)
             g.DrawString(tabtext, tc.Font, Brushes.White, textX, textY)
         End If
     End Sub
