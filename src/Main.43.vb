@@ -30,7 +30,9 @@ Partial Public Class Main
         ' height, so the area under the tabs is painted black.
         oBackgroundRect.Location = New Point(oBackgroundRect.Left, oBackgroundRect.Top + oBackgroundRect.Height)
         oBackgroundRect.Size = New Size(oBackgroundRect.Width, TabControl7.Height)
-        TabControl7.CreateGraphics().FillRectangle(oBackgroundBrush, oBackgroundRect)
+        Using oTabGraphics As Graphics = TabControl7.CreateGraphics()
+            oTabGraphics.FillRectangle(oBackgroundBrush, oBackgroundRect)
+        End Using
         oBackgroundBrush.Dispose()
 
         Dim oSizeF As SizeF
@@ -48,12 +50,12 @@ Partial Public Class Main
         ' Integer, e.g. height 20 and text height 13 gives Top + 3.5, stored as Top + 4.
         nYPos = e.Bounds.Top + (e.Bounds.Height - oSizeF.Height) / 2
         ' --- Draw the background
-        oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        oGraphics.FillRectangle(Brushes.Black, e.Bounds)
         If TabControl7.SelectedIndex = e.Index Then
-            oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            oGraphics.FillRectangle(Brushes.Black, e.Bounds)
             oGraphics.DrawString(strTab, thisTabControl.Font, Brushes.Gold, nXPos, nYPos)
         Else
-            oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            oGraphics.FillRectangle(Brushes.Black, e.Bounds)
             oGraphics.DrawString(strTab, thisTabControl.Font, Brushes.White, nXPos, nYPos)
         End If
     End Sub
@@ -67,7 +69,9 @@ Partial Public Class Main
         Dim oBackgroundRect As Rectangle = TabControl3.GetTabRect(TabControl3.TabPages.Count - 1)
         oBackgroundRect.Location = New Point(oBackgroundRect.Left, oBackgroundRect.Top + oBackgroundRect.Height)
         oBackgroundRect.Size = New Size(oBackgroundRect.Width, TabControl3.Height)
-        TabControl3.CreateGraphics().FillRectangle(oBackgroundBrush, oBackgroundRect)
+        Using oTabGraphics As Graphics = TabControl3.CreateGraphics()
+            oTabGraphics.FillRectangle(oBackgroundBrush, oBackgroundRect)
+        End Using
         oBackgroundBrush.Dispose()
         Dim oSizeF As SizeF
         Dim oTabRect As RectangleF = New RectangleF(e.Bounds.X, e.Bounds.Y + 2, e.Bounds.Width, e.Bounds.Height - 2)
@@ -82,12 +86,12 @@ Partial Public Class Main
         nXPos = e.Bounds.Left + 1
         nYPos = e.Bounds.Top + (e.Bounds.Height - oSizeF.Height) / 2
         ' --- Draw the background
-        oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        oGraphics.FillRectangle(Brushes.Black, e.Bounds)
         If TabControl3.SelectedIndex = e.Index Then
-            oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            oGraphics.FillRectangle(Brushes.Black, e.Bounds)
             oGraphics.DrawString(strTab, thisTabControl.Font, Brushes.Gold, nXPos, nYPos)
         Else
-            oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            oGraphics.FillRectangle(Brushes.Black, e.Bounds)
             oGraphics.DrawString(strTab, thisTabControl.Font, Brushes.White, nXPos, nYPos)
         End If
     End Sub
@@ -100,7 +104,9 @@ Partial Public Class Main
         Dim oBackgroundRect As Rectangle = TabControl10.GetTabRect(TabControl10.TabPages.Count - 1)
         oBackgroundRect.Location = New Point(oBackgroundRect.Left, oBackgroundRect.Top + oBackgroundRect.Height)
         oBackgroundRect.Size = New Size(oBackgroundRect.Width, TabControl10.Height)
-        TabControl10.CreateGraphics().FillRectangle(oBackgroundBrush, oBackgroundRect)
+        Using oTabGraphics As Graphics = TabControl10.CreateGraphics()
+            oTabGraphics.FillRectangle(oBackgroundBrush, oBackgroundRect)
+        End Using
         oBackgroundBrush.Dispose()
         Dim oSizeF As SizeF
         Dim oTabRect As RectangleF = New RectangleF(e.Bounds.X, e.Bounds.Y + 2, e.Bounds.Width, e.Bounds.Height - 2)
@@ -115,12 +121,12 @@ Partial Public Class Main
         nXPos = e.Bounds.Left + 1
         nYPos = e.Bounds.Top + (e.Bounds.Height - oSizeF.Height) / 2
         ' --- Draw the background
-        oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+        oGraphics.FillRectangle(Brushes.Black, e.Bounds)
         If TabControl10.SelectedIndex = e.Index Then
-            oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            oGraphics.FillRectangle(Brushes.Black, e.Bounds)
             oGraphics.DrawString(strTab, thisTabControl.Font, Brushes.Gold, nXPos, nYPos)
         Else
-            oGraphics.FillRectangle(New SolidBrush(Color.Black), e.Bounds)
+            oGraphics.FillRectangle(Brushes.Black, e.Bounds)
             oGraphics.DrawString(strTab, thisTabControl.Font, Brushes.White, nXPos, nYPos)
         End If
     End Sub
