@@ -388,7 +388,7 @@ Partial Public Class Main
         TextBox79.Text = CStr(gs / setrate * 60)
         ' Continuing the example, Atan(3/4) gives about 36.87°, and the heading minus that angle
         ' is wrapped into 0–360 below.
-        targettrack = Atan(ws1 / (dist + wh))
+        targettrack = Atan2(ws1, dist + wh)
         targettrack = targettrack * 180 / PI
 
         If CDbl(txtHDG.Text) - targettrack < 0 Then
@@ -471,11 +471,11 @@ Partial Public Class Main
 
         End Select
 
-        ' The year comes from the simulator UTC time, but the day is counted from the local date
-        ' plus EVENT.
-        fszuluyear.Value = CShort(UTCtime.Year)
+        ' The year comes from the simulator UTC time, moved by any year boundary crossed, and the
+        ' day is counted from the local date plus EVENT.
+        fszuluyear.Value = CShort(UTCtime.Year + Now.AddDays([EVENT]).Year - Now.Year)
 
-        fszuludayofyear.Value = CShort(Now.DayOfYear + [EVENT])
+        fszuludayofyear.Value = CShort(Now.AddDays([EVENT]).DayOfYear)
 
     End Sub
 
