@@ -93,7 +93,9 @@ Partial Public Class Main
         ElseIf NM = "LAST QUARTER" Then
             Ndays = 23 - MSA
         End If
-        fszuludayofyear.Value += Ndays
+        Dim NewDate As Date = New Date(CInt(fszuluyear.Value), 1, 1).AddDays(CInt(fszuludayofyear.Value) - 1 + Ndays)
+        fszuludayofyear.Value = NewDate.DayOfYear
+        fszuluyear.Value = NewDate.Year
 
 
 
@@ -184,6 +186,7 @@ Partial Public Class Main
 
             BackgroundWorker2.WorkerSupportsCancellation = True
             BackgroundWorker2.WorkerReportsProgress = True
+            If BackgroundWorker2.IsBusy Then Exit Sub
             BackgroundWorker2.RunWorkerAsync()
             Button186.Text = "CANCEL"
             PictureBox65.Visible = True
