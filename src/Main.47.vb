@@ -75,6 +75,7 @@ Partial Public Class Main
                (cosDec * Cos((latitude.Value * 90.0 / 42957189152768000.0 * PI / 180)))
 
         'finish calculating H and convert to hours
+        If Not (cosH >= -1 And cosH <= 1) Then Exit Sub
         eich = 360 - (180 / PI) * Acos(cosH)
         ' Sunrise takes the hour angle as 360 minus Acos. With cosH = 0 that is 270 degrees, which
         ' is 18 hours. When cosH is outside [-1, 1], Acos returns NaN.
@@ -88,6 +89,8 @@ Partial Public Class Main
 
         'NOTE: Again, UT needs to be adjusted to be in the range [0,24)
         If UTCtimeset > 24 Then UTCtimeset = UTCtimeset - 24 Else If UTCtimeset < 0 Then UTCtimeset = UTCtimeset + 24
+        UTCtimeset = Math.Round(UTCtimeset * 60) / 60
+        If UTCtimeset >= 24 Then UTCtimeset = UTCtimeset - 24
 
         'insert in the flightsim
         fszuluhour.Value = Int(UTCtimeset) + 1
@@ -159,6 +162,7 @@ Partial Public Class Main
                (cosDec * Cos((latitude.Value * 90.0 / 42957189152768000.0 * PI / 180)))
 
         'finish calculating H and convert to hours
+        If Not (cosH >= -1 And cosH <= 1) Then Exit Sub
         eich = (180 / PI) * Acos(cosH)
         ' Sunset uses Acos directly. With cosH = 0 that is 90 degrees, which is 6 hours.
         eich = eich / 15
@@ -171,6 +175,8 @@ Partial Public Class Main
 
         'NOTE: Again, UT needs to be adjusted to be in the range [0,24)
         If UTCtimeset > 24 Then UTCtimeset = UTCtimeset - 24 Else If UTCtimeset < 0 Then UTCtimeset = UTCtimeset + 24
+        UTCtimeset = Math.Round(UTCtimeset * 60) / 60
+        If UTCtimeset >= 24 Then UTCtimeset = UTCtimeset - 24
 
         'insert in the flightsim
         fszuluhour.Value = Int(UTCtimeset)
@@ -236,6 +242,7 @@ Partial Public Class Main
                (cosDec * Cos((latitude.Value * 90.0 / 42957189152768000.0 * PI / 180)))
 
         'finish calculating H and convert to hours
+        If Not (cosH >= -1 And cosH <= 1) Then Exit Sub
         eich = 360 - (180 / PI) * Acos(cosH)
         ' Same sunrise flip: 360 minus the Acos angle, then converted to hours.
         eich = eich / 15
@@ -248,6 +255,8 @@ Partial Public Class Main
 
         'NOTE: Again, UT needs to be adjusted to be in the range [0,24)
         If UTCtimeset > 24 Then UTCtimeset = UTCtimeset - 24 Else If UTCtimeset < 0 Then UTCtimeset = UTCtimeset + 24
+        UTCtimeset = Math.Round(UTCtimeset * 60) / 60
+        If UTCtimeset >= 24 Then UTCtimeset = UTCtimeset - 24
 
         'insert in the flightsim
         fszuluhour.Value = Int(UTCtimeset)
@@ -310,6 +319,7 @@ Partial Public Class Main
                (cosDec * Cos((latitude.Value * 90.0 / 42957189152768000.0 * PI / 180)))
 
         'finish calculating H and convert to hours
+        If Not (cosH >= -1 And cosH <= 1) Then Exit Sub
         eich = (180 / PI) * Acos(cosH)
         eich = eich / 15
 
@@ -321,6 +331,8 @@ Partial Public Class Main
 
         'NOTE: Again, UT needs to be adjusted to be in the range [0,24)
         If UTCtimeset > 24 Then UTCtimeset = UTCtimeset - 24 Else If UTCtimeset < 0 Then UTCtimeset = UTCtimeset + 24
+        UTCtimeset = Math.Round(UTCtimeset * 60) / 60
+        If UTCtimeset >= 24 Then UTCtimeset = UTCtimeset - 24
 
         'insert in the flightsim
         fszuluhour.Value = Int(UTCtimeset) + 1
