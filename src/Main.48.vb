@@ -68,7 +68,7 @@ Partial Public Class Main
                 ' L2A=20. Heading 090 gives BRG 270, and 70+110=180 gives DIRECT. A bearing
                 ' exactly on a boundary can match two tests, and the later one wins. If none
                 ' match, TextBox128 keeps its old text.
-                If (ac + ad = 180) Then
+                If (Round(ac + ad) = 180) Then
                     TextBox128.Text = "DIRECT"
                 End If
 
@@ -77,7 +77,7 @@ Partial Public Class Main
                 ad = ab - BRG
                 If ad < 0 Then ad += 360
 
-                If (ac + ad = 70) Then
+                If (Round(ac + ad) = 70) Then
                     TextBox128.Text = "TEARDROP"
                 End If
 
@@ -86,7 +86,7 @@ Partial Public Class Main
                 ad = L1A - BRG
                 If ad < 0 Then ad += 360
 
-                If (ac + ad = 110) Then
+                If (Round(ac + ad) = 110) Then
                     TextBox128.Text = "PARALLEL"
                 End If
 
@@ -106,7 +106,7 @@ Partial Public Class Main
                 AF = BRG - L2A
                 If AF < 0 Then AF += 360
 
-                If (ae + AF = 180) Then
+                If (Round(ae + AF) = 180) Then
                     TextBox128.Text = "DIRECT"
                 End If
 
@@ -115,7 +115,7 @@ Partial Public Class Main
                 AF = BRG - ab
                 If AF < 0 Then AF += 360
 
-                If (ae + AF = 70) Then
+                If (Round(ae + AF) = 70) Then
                     TextBox128.Text = "TEARDROP"
                 End If
 
@@ -124,7 +124,7 @@ Partial Public Class Main
                 AF = BRG - L1A
                 If AF < 0 Then AF += 360
 
-                If (ae + AF = 110) Then
+                If (Round(ae + AF) = 110) Then
                     TextBox128.Text = "PARALLEL"
                 End If
 
@@ -231,8 +231,12 @@ Partial Public Class Main
             ' lower-left. The fourth corner is dropped here.
             ReDim Preserve clipPoints(2)
             gg.DrawImage(bmp1, clipPoints)
+            gg.Dispose()
+            bmp1.Dispose()
 
+            Dim oldImage As Image = PictureBox66.Image
             PictureBox66.Image = bmp2
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             PictureBox66.SizeMode = PictureBoxSizeMode.Zoom
 
 
@@ -246,7 +250,7 @@ Partial Public Class Main
 
 
         ' TextBox124 only gates drawing; the angle comes from TextBox126.
-        If chkNAV.Checked = True And TextBox124.Text <> "" Then
+        If chkNAV.Checked = True And TextBox124.Text <> "" And IsNumeric(TextBox126.Text) Then
             Dim g As Graphics = e.Graphics
             Dim myPen As New Pen(Brushes.Yellow, 5)
             myPen.StartCap = LineCap.ArrowAnchor
@@ -266,6 +270,7 @@ Partial Public Class Main
             ' Screen Y grows downward, so the sine term is subtracted. The arrow cap sits at the
             ' centre end of the line.
             g.DrawLine(myPen, Convert.ToInt16(PictureBox66.Width / 2), Convert.ToInt16(PictureBox66.Height / 2), Convert.ToInt16(PictureBox66.Width / 2) + CInt(myxLength), Convert.ToInt16(PictureBox66.Height / 2) - CInt(myyLength))
+            myPen.Dispose()
         End If
 
     End Sub
