@@ -17,9 +17,10 @@ Partial Public Class Main
         ' The other numeric boxes are not checked here. A bad value in any of them throws partway
         ' through and ends in the Catch, and the file is then not opened.
         If TextBox124.Text <> "" And TextBox121.Text <> "" Then
+            Dim Myfile As StreamWriter = Nothing
             Try
                 KMLpath = Module1.appPath + "\hold.kml"
-                Dim Myfile As StreamWriter = File.CreateText(KMLpath)
+                Myfile = File.CreateText(KMLpath)
 
                 Myfile.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
                 Myfile.WriteLine("<kml xmlns=""http://www.opengis.net/kml/2.2"">")
@@ -84,7 +85,7 @@ Partial Public Class Main
                 Else
                     Myfile.Write("-" + Label240.Text + ",")
                 End If
-                Myfile.Write(CDbl(TextBox123.Text) * 0.3048)
+                Myfile.Write((CDbl(TextBox123.Text) * 0.3048).ToString.Replace(",", "."))
                 Myfile.WriteLine("</coordinates>")
                 Myfile.WriteLine("</Point>")
                 Myfile.WriteLine("</Placemark>")
@@ -143,7 +144,7 @@ Partial Public Class Main
                     Myfile.WriteLine("<name>HOLD</name>")
                     Myfile.WriteLine("<visibility>1</visibility>")
                     Myfile.WriteLine("<description>Hold at " + ID.Text + " - " + TextBox124.Text + ", at " + TextBox123.Text + " ft, inbound course " + TextBox121.Text + ", " + ComboBox16.Text + " hand turns.</description>")
-                    Myfile.WriteLine("<styleUrl>#yellowLineGreenPoly</styleUrl>")
+                    Myfile.WriteLine("<styleUrl>#blackLineGreenPoly</styleUrl>")
 
                     Myfile.WriteLine("<LineString>")
                     Myfile.WriteLine("<extrude>0</extrude>")
@@ -161,7 +162,7 @@ Partial Public Class Main
                     Else
                         Myfile.Write("-" + Label240.Text + ",")
                     End If
-                    Myfile.Write(CDbl(TextBox123.Text) * 0.3048)
+                    Myfile.Write((CDbl(TextBox123.Text) * 0.3048).ToString.Replace(",", "."))
                     Myfile.WriteLine()
                     ' METERS
                     WAASradius = CSng(1091 * WAASIAS / 33.78)
@@ -273,13 +274,11 @@ Partial Public Class Main
                     Else
                         Myfile.Write("-" + Label240.Text + ",")
                     End If
-                    Myfile.Write(CDbl(TextBox123.Text) * 0.3048)
+                    Myfile.Write((CDbl(TextBox123.Text) * 0.3048).ToString.Replace(",", "."))
                     Myfile.WriteLine()
 
                     Myfile.WriteLine("</coordinates>")
                     Myfile.WriteLine("</LineString>")
-
-                    Myfile.WriteLine("<styleUrl>#blackLineGreenPoly</styleUrl>")
                     Myfile.WriteLine("</Placemark>")
                     Myfile.WriteLine("</Folder>")
                 Else
@@ -328,7 +327,7 @@ Partial Public Class Main
                     Myfile.WriteLine("<name>HOLD</name>")
                     Myfile.WriteLine("<visibility>1</visibility>")
                     Myfile.WriteLine("<description>Hold at " + ID.Text + " - " + TextBox124.Text + ", at " + TextBox123.Text + " ft, inbound course " + TextBox121.Text + ", " + ComboBox16.Text + " hand turns.</description>")
-                    Myfile.WriteLine("<styleUrl>#yellowLineGreenPoly</styleUrl>")
+                    Myfile.WriteLine("<styleUrl>#blackLineGreenPoly</styleUrl>")
 
                     Myfile.WriteLine("<LineString>")
                     Myfile.WriteLine("<extrude>0</extrude>")
@@ -346,7 +345,7 @@ Partial Public Class Main
                     Else
                         Myfile.Write("-" + Label240.Text + ",")
                     End If
-                    Myfile.Write(CDbl(TextBox123.Text) * 0.3048)
+                    Myfile.Write((CDbl(TextBox123.Text) * 0.3048).ToString.Replace(",", "."))
                     Myfile.WriteLine()
                     ' METERS
                     WAASradius = CSng(1091 * WAASIAS / 33.78)
@@ -441,13 +440,11 @@ Partial Public Class Main
                     Else
                         Myfile.Write("-" + Label240.Text + ",")
                     End If
-                    Myfile.Write(CDbl(TextBox123.Text) * 0.3048)
+                    Myfile.Write((CDbl(TextBox123.Text) * 0.3048).ToString.Replace(",", "."))
                     Myfile.WriteLine()
 
                     Myfile.WriteLine("</coordinates>")
                     Myfile.WriteLine("</LineString>")
-
-                    Myfile.WriteLine("<styleUrl>#blackLineGreenPoly</styleUrl>")
                     Myfile.WriteLine("</Placemark>")
                     Myfile.WriteLine("</Folder>")
                 End If
@@ -469,7 +466,7 @@ Partial Public Class Main
                     System.Diagnostics.Process.Start(System.IO.Path.GetFullPath(KMLpath))
                 End If
             Catch ex As Exception
-
+                If Myfile IsNot Nothing Then Myfile.Close()
             End Try
         End If
     End Sub
