@@ -249,7 +249,7 @@ Partial Public Class Main
         ' Voices are filtered by the current culture. On a comma-separator machine that culture is
         ' en-US, set above.
         rovCol = p_objSynth.GetInstalledVoices(CultureInfo.CurrentCulture)
-        rovObj = rovCol.Item(0).VoiceInfo
+        If rovCol.Count > 0 Then rovObj = rovCol.Item(0).VoiceInfo
         For Each oVoice In rovCol
             rovObj = oVoice.VoiceInfo
             Me.cmbInstalled.Items.Add(rovObj.Name.ToString)
@@ -286,10 +286,11 @@ Partial Public Class Main
             Do Until sLine3 Is Nothing
 
 
-                runways(irunways, 0) = sLine3
+                If Split(sLine3, ",").Length >= 10 Then
+                    runways(irunways, 0) = sLine3
+                    irunways = irunways + 1
+                End If
                 sLine3 = fileReader3.ReadLine()
-
-                irunways = irunways + 1
             Loop
             fileReader3.Close()
         Catch ex As Exception
