@@ -167,11 +167,12 @@ Partial Public Class Main
         chkEnableAIRadar.Checked = False
         FSUIPC.FSUIPCConnection.Close()
         My.Settings.ffip = txtIP.Text
-        ' CSng uses the current culture and throws on empty or non-numeric text. Save is then
-        ' never reached, so none of these settings are stored.
-        My.Settings.maxtax = CSng(TextBox75.Text)
-        My.Settings.mtow = CSng(TextBox76.Text)
-        My.Settings.mlw = CSng(TextBox77.Text)
+        ' Text is read with the current culture. Empty or non-numeric text leaves the earlier
+        ' value in place.
+        Dim weight As Single
+        If Single.TryParse(TextBox75.Text, weight) Then My.Settings.maxtax = weight
+        If Single.TryParse(TextBox76.Text, weight) Then My.Settings.mtow = weight
+        If Single.TryParse(TextBox77.Text, weight) Then My.Settings.mlw = weight
         ' If no unit is selected, fuelunits keeps its earlier value.
         If RadioButton14.Checked = True Then
             My.Settings.fuelunits = "KG"
