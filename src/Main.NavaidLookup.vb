@@ -442,12 +442,13 @@ Partial Public Class Main
                 Dim freq As Integer
                 ' The typed MHz is turned into BCD digits without the leading 1. For example,
                 ' 113.70 becomes 11370, minus 10000 is 1370, and read as hex that is &H1370.
-                ' Non-numeric text throws, and the empty Catch swallows it.
+                ' Non-numeric text throws, and the Catch shows an error.
                 freq = TextBox35.Text * 100
                 freq = Math.Truncate(freq - 10000)
                 nav1freqstdby.Value = Short.Parse(freq, System.Globalization.NumberStyles.AllowHexSpecifier)
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 
@@ -462,6 +463,7 @@ Partial Public Class Main
                 nav1freq.Value = Short.Parse(freq, System.Globalization.NumberStyles.AllowHexSpecifier)
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 

@@ -31,7 +31,7 @@ Partial Public Class Main
         ' Writes to nav2freqstdby. The entered value is scaled to hundredths, the leading 1 is
         ' dropped and the remaining four decimal digits are read as hex, giving BCD: 123.45 ->
         ' 12345 -> 2345 -> &H2345. Blank text is skipped; on any conversion or parse failure the
-        ' Catch swallows it and nothing is written.
+        ' Catch shows an error and nothing is written.
         Try
             Dim newfreq As Integer
             Dim newBCDfreq As Short
@@ -46,6 +46,7 @@ Partial Public Class Main
                 nav2freqstdby.Value = newBCDfreq
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -66,6 +67,7 @@ Partial Public Class Main
                 nav2freq.Value = newBCDfreq
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -86,6 +88,7 @@ Partial Public Class Main
                 com1freqstdby.Value = newBCDfreq
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -105,6 +108,7 @@ Partial Public Class Main
                 com1freq.Value = newBCDfreq
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -146,6 +150,7 @@ Partial Public Class Main
                 adf1frequp.Value = newBCDfrequp
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -165,6 +170,7 @@ Partial Public Class Main
                 xpndrfreq.Value = newBCDfreq
             End If
         Catch ex As Exception
+            MessageBox.Show("Invalid frequency", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
