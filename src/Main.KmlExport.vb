@@ -533,7 +533,7 @@ Partial Public Class Main
 
                         Try
                             Dim path As String = appPath & "\earth_fix.dat"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import Fixed Points/Intersections database or deactivate 'Fixed Points/Intersections' import. Read program manual for details.", "Navaid database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import Fixed Points/Intersections database or deactivate 'Fixed Points/Intersections' import. Read program manual for details.", "Navaid database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             ' Skips the same 17-line header as the navaid file.
                             sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine()
@@ -680,7 +680,7 @@ Partial Public Class Main
                             ' R4.csv has no header: every line, the first one included, is stored
                             ' and parsed.
                             Dim path As String = appPath & "\R4.csv"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please create database or deactivate 'Runways' export. Read program manual for details.", "Runways database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please create database or deactivate 'Runways' export. Read program manual for details.", "Runways database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             Dim s As String = sr.ReadLine()  'change the first line to read from the file
 
@@ -842,7 +842,7 @@ Partial Public Class Main
 
                         Try
                             Dim path As String = appPath & "\earth_awy.dat"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             ' earth_awy.dat has a 3-line header, unlike the 17 lines skipped for
                             ' navaids and fixes.
@@ -1455,7 +1455,7 @@ Partial Public Class Main
 
                         Try
                             Dim path As String = appPath & "\earth_nav.dat"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             ' Skips the 17 header lines of earth_nav.dat.
                             sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine()
@@ -1680,7 +1680,7 @@ Partial Public Class Main
 
                         Try
                             Dim path As String = appPath & "\earth_fix.dat"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import Fixed Points/Intersections database or deactivate 'Fixed Points/Intersections' import. Read program manual for details.", "Navaid database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import Fixed Points/Intersections database or deactivate 'Fixed Points/Intersections' import. Read program manual for details.", "Navaid database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine()
                             sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() : sr.ReadLine() 'first 17 lines
@@ -1817,7 +1817,7 @@ Partial Public Class Main
                             ' R4.csv is read from its first line; every line is parsed, but output
                             ' stops one line short.
                             Dim path As String = appPath & "\R4.csv"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please create database or deactivate 'Runways' export. Read program manual for details.", "Runways database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please create database or deactivate 'Runways' export. Read program manual for details.", "Runways database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             Dim s As String = sr.ReadLine()  'change the first line to read from the file
 
@@ -1960,7 +1960,7 @@ Partial Public Class Main
 
                         Try
                             Dim path As String = appPath & "\earth_awy.dat"
-                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : Exit Sub
+                            If Not File.Exists(path) Then MessageBox.Show(path & " does not exist. Please import navaid database or deactivate 'Navigational Aids' export. Read program manual for details.", "Navaid database missing") : sw.Close() : Exit Sub
                             Dim sr As StreamReader = File.OpenText(path)
                             ' Skips the 3 header lines of earth_awy.dat.
                             sr.ReadLine() : sr.ReadLine() : sr.ReadLine() 'first 3 lines
