@@ -126,7 +126,7 @@ Partial Public Class Main
 
                     ' Only the whole-recording export adds the operator disclaimer after the date.
                     If txtDATE.Text <> "" Then
-                        sw.WriteLine("<description>Created: " & txtDATE.Text & " ///This report is solely documenting the outcome of the recording. The operator is responsible for the assessment of these results and determination that the Flight Data Recorder system is functioning correctly. </description>")
+                        sw.WriteLine("<description>Created: " & System.Security.SecurityElement.Escape(txtDATE.Text) & " ///This report is solely documenting the outcome of the recording. The operator is responsible for the assessment of these results and determination that the Flight Data Recorder system is functioning correctly. </description>")
                     Else
                         sw.WriteLine("<description>No date</description>")
                     End If
@@ -1333,7 +1333,7 @@ Partial Public Class Main
                     sw.WriteLine("</Point>")
                     sw.WriteLine("</Placemark>")
                     If txtDATANAME.Text <> "" Then
-                        sw.WriteLine("<name>" & txtDATANAME.Text & "</name>")
+                        sw.WriteLine("<name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>")
                     Else
                         sw.WriteLine("<name>Instructor Station Data Plot</name>")
                     End If
@@ -1350,7 +1350,7 @@ Partial Public Class Main
                     sw.WriteLine("<Placemark>")
 
                     If txtDATANAME.Text <> "" Then
-                        sw.WriteLine("<name>" & txtDATANAME.Text & "</name>")
+                        sw.WriteLine("<name>" & System.Security.SecurityElement.Escape(txtDATANAME.Text) & "</name>")
                     Else
                         sw.WriteLine("<name>Profile</name>")
                     End If
@@ -1358,7 +1358,7 @@ Partial Public Class Main
                     If txtDATE.Text <> "" Then
                         ' The range export writes only the creation date here, without the
                         ' disclaimer text.
-                        sw.WriteLine("<description>Created: " & txtDATE.Text & " </description>")
+                        sw.WriteLine("<description>Created: " & System.Security.SecurityElement.Escape(txtDATE.Text) & " </description>")
                     Else
                         sw.WriteLine("<description>No date</description>")
                     End If
