@@ -213,14 +213,12 @@ Partial Public Class Main
         End If
         ''''''''''''''''''''''''''' Stall
         If stall.Value = 1 Then
-            ' This runs after the speed check and also sets the txtIAS colour. It sets red on
-            ' stall, and white otherwise only when the speed is within its limit.
+            ' This runs after the speed check and sets txtIAS red on stall; otherwise the
+            ' speed check's colour stands.
             txtIAS.ForeColor = Color.Red
             lbWARNINGS.Items.Add((p * loginterval / 1000).ToString("f1") & " s: Aircraft STALL @ " & txtIAS.Text & " kts.")
             lbWARNINGS.SelectedIndex = lbWARNINGS.Items.Count - 1
             auralwarning()
-        ElseIf txtIAS.Text <= 356 Then
-            txtIAS.ForeColor = Color.White
         End If
         ''''''''''''''''''''''''''' Gear
         If gear.Value = 0 And gearstatus = 1 Then
