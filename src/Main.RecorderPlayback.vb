@@ -435,6 +435,14 @@ Partial Public Class Main
         ' Slider seconds to sample index: 30 s at loginterval 200 -> p = 150.
         p = (playbackSlide.Value * 1000) / (loginterval)
 
+        ShowPlaybackPosition()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the playback position p as elapsed time and as clock time, and seeks the audio
+    ''' to the same second.
+    ''' </summary>
+    Private Sub ShowPlaybackPosition()
         If Fix((p * loginterval) / 1000) < 60 Then
             playbackTime.Text = Fix((p * loginterval) / 1000) & " seconds"
             tothours = 0
@@ -490,45 +498,7 @@ Partial Public Class Main
         ' One sample short of the wrap limit in Timer6_Tick, so playback resumes at the very end
         ' before looping.
         p = (playbackSlide.Maximum * 1000) / (loginterval) - 1
-
-        If Fix((p * loginterval) / 1000) < 60 Then
-            playbackTime.Text = Fix((p * loginterval) / 1000) & " seconds"
-            tothours = 0
-            totminutes = 0
-            totseconds = Fix((p * loginterval) / 1000)
-        ElseIf Fix((p * loginterval) / 1000) < 3600 Then
-            playbackTime.Text = Fix((p * loginterval) / 1000 / 60) & " min " & Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60) & " sec"
-            tothours = 0
-            totminutes = Fix((p * loginterval) / 1000 / 60)
-            totseconds = Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60)
-        Else
-            playbackTime.Text = Fix((p * loginterval) / 1000 / 3600) & " hr " & Fix((p * loginterval) / 1000 / 60) - (Fix((p * loginterval) / 1000 / 3600) * 60) & " min " & Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60) & " sec"
-            tothours = Fix((p * loginterval) / 1000 / 3600)
-            totminutes = Fix((p * loginterval) / 1000 / 60) - (Fix((p * loginterval) / 1000 / 3600) * 60)
-            totseconds = Fix((p * loginterval) / 1000) - (Fix((p * loginterval) / 1000 / 60) * 60)
-        End If
-
-        addseconds = totseconds + seconds
-        addminutes = totminutes + minutes
-        addhours = tothours + hours
-        If addseconds > 59 Then
-            addseconds = addseconds - 60
-            addminutes = addminutes + 1
-        End If
-        If addminutes > 59 Then
-            addminutes = addminutes - 60
-            addhours = addhours + 1
-        End If
-        If addhours > 23 Then
-            addhours = addhours - 24
-        End If
-
-        Label379.Text = addhours.ToString("d2") & ":" & addminutes.ToString("d2") & ":" & addseconds.ToString("d2")
-
-        If lblAUDIO.Text = "AUDIO available." Then
-            AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Fix((p * loginterval) / 1000)
-        End If
-
+        ShowPlaybackPosition()
     End Sub
 
     ''' <summary>
