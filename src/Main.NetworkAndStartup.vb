@@ -197,17 +197,17 @@ Partial Public Class Main
         ' For any entry not in this list, the approach heading is reversed by 180 degrees. For
         ' example, headingforapp 90 with magvarb 5 gives 90 - 5 + 180 = 265.
         If Not (cbxDIST.Text = "18 (ILS - R)" Or cbxDIST.Text = "18 (ILS - L)" Or cbxDIST.Text = "HOLD R" Or cbxDIST.Text = "HOLD L" Or cbxDIST.Text = "R Downwind" Or cbxDIST.Text = "L Downwind") Then
-            If (headingforapp + magvarb + 180) > 360 Then
+            If (headingforapp - magvarb + 180) > 360 Then
                 headmag = headingforapp - magvarb + 180 - 360
-            ElseIf (headingforapp + magvarb + 180) < 0 Then
+            ElseIf (headingforapp - magvarb + 180) < 0 Then
                 headmag = headingforapp - magvarb + 180 + 360
             Else
                 headmag = headingforapp - magvarb + 180
             End If
         Else
-            If (headingforapp + magvarb) > 360 Then
+            If (headingforapp - magvarb) > 360 Then
                 headmag = headingforapp - magvarb - 360
-            ElseIf (headingforapp + magvarb) < 0 Then
+            ElseIf (headingforapp - magvarb) < 0 Then
                 headmag = headingforapp - magvarb + 360
             Else
                 headmag = headingforapp - magvarb
@@ -219,8 +219,8 @@ Partial Public Class Main
         If fcubuttons.Value(21) = 1 Then
             fcubuttons.Value(21) = 0
         End If
-        If txtIASIN.Text <> "" Then
-            ' CInt throws on non-numeric text and rounds halves to even.
+        If (txtIASIN.Text <> "") AndAlso IsNumeric(txtIASIN.Text) Then
+            ' Non-numeric text skips the speed. CInt rounds halves to even.
             fcuspeed.Value = CInt(txtIASIN.Text)
         End If
         fcubuttons.Value(21) = True 'ALT is active for IAS/MACH change
@@ -242,7 +242,7 @@ Partial Public Class Main
             fcubuttons.Value(23) = 0
         End If
         fcuinterface.Value = 55
-        If txtALTIN.Text <> "" Then
+        If (txtALTIN.Text <> "") AndAlso IsNumeric(txtALTIN.Text) Then
             ' The altitude is sent in hundreds of feet and truncated, so 35000 gives 350 and 3550
             ' gives 35.
             fcualt.Value = Fix(CDbl(txtALTIN.Text) / 100)

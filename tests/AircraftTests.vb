@@ -118,16 +118,32 @@ Public Class AircraftTests
     <InlineData("No", 90, 0, 270)>
     <InlineData("No", 270, 0, 90)>
     <InlineData("18 (ILS - L)", 90, 1820, 80)>
-    Public Sub ApproachHeadingRule(dist As String, runwayHeading As Double, magvar As Integer, expected As Integer)
+    <InlineData("No", 175, 1820, 345, "RadioButton2", "Button14", &H5408)>
+    Public Sub ApproachHeadingRule(dist As String, runwayHeading As Double, magvar As Integer, expected As Integer, Optional type As String = "RadioButton3", Optional button As String = "Button122", Optional address As Integer = &H4682)
         Live()
-        SetMagvar(magvar) : SetSim(Of Short)(&H4682, 0S)
+        SetMagvar(magvar) : SetSim(Of Short)(address, 0S)
         Ui(Sub()
-               C("RadioButton3").Checked = True
+               C(type).Checked = True
                SetMember(MainForm, "headingforapp", runwayHeading)
                C("cbxDIST").Text = dist : C("txtHDGin").Text = "1"
            End Sub)
-        Press("Button122")
-        WaitFor(Function() Sim(Of Short)(&H4682) = expected)
+        Press(button)
+        WaitFor(Function() Sim(Of Short)(address) = expected)
+    End Sub
+
+    ' A non-numeric speed is skipped and the altitude after it is still set.
+    <Theory>
+    <InlineData("RadioButton2", "Button14")>
+    <InlineData("RadioButton1", "Button81")>
+    Public Sub FcuSkipsANonNumericSpeed(type As String, button As String)
+        Live()
+        SetSim(Of Integer)(&H540A, 0)
+        Ui(Sub()
+               C(type).Checked = True
+               C("txtIASIN").Text = "1a0" : C("txtHDGin").Text = "" : C("txtALTIN").Text = "4000"
+           End Sub)
+        Press(button)
+        WaitFor(Function() Sim(Of Integer)(&H540A) = 40)
     End Sub
 
     Private Sub SetMagvar(raw As Integer)
