@@ -382,14 +382,16 @@ Partial Public Class Main
         End If
 
 
-        ' Here txtFUEL2 is read without the empty-text check used above, so it must hold a number.
+        ' The same empty-text check as above; an empty altitude leaves txtSAT as it was.
         ' From 360 to 560 the temperature is held at -56; elsewhere it falls linearly, so 300
         ' gives -44.3, shown as "-44". At 359 the formula gives -55.96, so the held value
         ' continues the line without a jump.
-        If CDbl(txtFUEL2.Text) >= 360 And CDbl(txtFUEL2.Text) <= 560 Then
-            txtSAT.Text = -56
-        Else
-            txtSAT.Text = ((-1.967994 * CDbl(txtFUEL2.Text)) / 10 + 14.694168).ToString("f0")
+        If txtFUEL2.Text <> "" Then
+            If CDbl(txtFUEL2.Text) >= 360 And CDbl(txtFUEL2.Text) <= 560 Then
+                txtSAT.Text = -56
+            Else
+                txtSAT.Text = ((-1.967994 * CDbl(txtFUEL2.Text)) / 10 + 14.694168).ToString("f0")
+            End If
         End If
 
 

@@ -27,7 +27,7 @@ Partial Public Class Main
             If (MessageBox.Show("You are about to Load/Unload the Fuel of the Aircraft. Please confirm.", "Confirm LOAD/UNLOAD operation", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK) Then
                 'KG,lbs,Galonia
                 'OtherUnits for LeftWingOuter and Input in LeftWingOuter fuel cell
-                If (txtOUTLinput.Text <> "") And (txtOUTLcap.Text <> "0") Then
+                If IsNumeric(txtOUTLinput.Text) And (txtOUTLcap.Text <> "0") Then
                     ' When RadioButton14 is checked the amounts are in kilograms, and when
                     ' RadioButton15 is checked they are in pounds. Otherwise they are in gallons,
                     ' converted through TextBox55.
@@ -53,11 +53,9 @@ Partial Public Class Main
                             leftoutfuel.Value = CType((CDbl(txtOUTLinput.Text) / ((capleftoutfuel.Value * fuelweight.Value) / 256)) * 128 * (2 ^ 16), Integer)
                         End If
                     Else
-                        ' Only the gallon branches are inside Try. A non-numeric amount or divisor
-                        ' here leaves this tank unchanged without a message, and the next tanks
-                        ' are still processed. In the kg and lbs branches, the same input throws
-                        ' out of the handler. Tanks before it are already written and tanks after
-                        ' it are not.
+                        ' Only the gallon branches are inside Try. A non-numeric divisor here
+                        ' leaves this tank unchanged without a message, as a non-numeric amount
+                        ' does in every unit, and the next tanks are still processed.
                         Try
                             ' Gallon capacity is the pound capacity divided by the number in
                             ' TextBox55. With 6000 lbs and 6.7 in TextBox55, the limit is about
@@ -77,7 +75,7 @@ Partial Public Class Main
 
                 'KG,lbs,Galonia
                 'OtherUnits for LeftWingInner and Input in LeftWingInner fuel cell
-                If (txtINLinput.Text <> "") And (txtINLcap.Text <> "0") Then
+                If IsNumeric(txtINLinput.Text) And (txtINLcap.Text <> "0") Then
                     If (RadioButton14.Checked = True) Then
                         If (CDbl(txtINLinput.Text) > ((capleftfuel.Value * fuelweight.Value) / 256 * 0.4536)) Then
                             MessageBox.Show("The maximum capacity of the Left Wing Inner tank is " + txtINLcap.Text + " kg. Please do not overfill.", "Incorrect value", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -105,7 +103,7 @@ Partial Public Class Main
                 End If
                 'KG,lbs,Galonia
                 'OtherUnits for Center and Input in Center fuel cell
-                If (txtCTRinput.Text <> "") And (txtCTRcap.Text <> "0") Then
+                If IsNumeric(txtCTRinput.Text) And (txtCTRcap.Text <> "0") Then
                     If (RadioButton14.Checked = True) Then
                         If (CDbl(txtCTRinput.Text) > ((capctrfuel.Value * fuelweight.Value) / 256 * 0.4536)) Then
                             MessageBox.Show("The maximum capacity of the Center tank is " + txtCTRcap.Text + " kg. Please do not overfill.", "Incorrect value", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -134,7 +132,7 @@ Partial Public Class Main
                 'Right
                 'KG,lbs,Galonia
                 'OtherUnits for RightWingInner and Input in RightWingInner fuel cell
-                If (txtINRinput.Text <> "") And (txtINRcap.Text <> "0") Then
+                If IsNumeric(txtINRinput.Text) And (txtINRcap.Text <> "0") Then
                     If (RadioButton14.Checked = True) Then
                         If (CDbl(txtINRinput.Text) > ((caprightfuel.Value * fuelweight.Value) / 256 * 0.4536)) Then
                             MessageBox.Show("The maximum capacity of the Right Wing Inner tank is " + txtINRcap.Text + " kg. Please do not overfill.", "Incorrect value", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -163,7 +161,7 @@ Partial Public Class Main
 
                 'KG,lbs,Galonia
                 'OtherUnits for RightWingOuter and Input in RightWingOuter fuel cell
-                If (txtOUTRinput.Text <> "") And (txtOUTRcap.Text <> "0") Then
+                If IsNumeric(txtOUTRinput.Text) And (txtOUTRcap.Text <> "0") Then
                     If (RadioButton14.Checked = True) Then
                         If (CDbl(txtOUTRinput.Text) > ((caprightoutfuel.Value * fuelweight.Value) / 256 * 0.4536)) Then
                             MessageBox.Show("The maximum capacity of the Right Wing Outer tank is " + txtOUTRcap.Text + " kg. Please do not overfill.", "Incorrect value", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

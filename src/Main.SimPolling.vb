@@ -1689,8 +1689,8 @@ Partial Public Class Main
 
                 'A320
                 If RadioButton1.Checked = True Then
-                    ' Under the Boeing and Airbus sets, the leaks always convert using kilogram
-                    ' capacity, whatever unit is selected.
+                    ' Under the Boeing and Airbus sets, the leaks convert using the capacity in
+                    ' the selected unit, as the general leaks do.
                     If CheckBox41.Checked = True Then
                         greenhyd.Value = 0
                         If chkRECOV.Checked = True Then
@@ -1782,7 +1782,9 @@ Partial Public Class Main
                         If txtINLK.Text > 10 And pauseind.Value = 0 And fuelleaktime <> 0 Then
                             fuelleaktime = fuelleaktime - 0.02
                             txtINLinput.Text = txtINLK.Text * fuelleaktime / 300
-                            leftfuel.Value = (txtINLinput.Text / (capleftfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536
+                            If RadioButton14.Checked = True Then leftfuel.Value = (txtINLinput.Text / (capleftfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536 'K
+                            If RadioButton15.Checked = True Then leftfuel.Value = (txtINLinput.Text / (capleftfuel.Value * (fuelweight.Value) / 256)) * (2 ^ 7) * 65536 'GL
+                            If RadioButton16.Checked = True Then leftfuel.Value = (txtINLinput.Text / ((capleftfuel.Value * (fuelweight.Value) / 256) / TextBox55.Text)) * (2 ^ 7) * 65536 'FL
                         End If
 
                     End If
@@ -1790,7 +1792,9 @@ Partial Public Class Main
                         If txtINRK.Text > 10 And pauseind.Value = 0 And fuelleaktime <> 0 Then
                             fuelleaktime = fuelleaktime - 0.02
                             txtINRinput.Text = txtINRK.Text * fuelleaktime / 300
-                            rightfuel.Value = (txtINRinput.Text / (caprightfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536
+                            If RadioButton14.Checked = True Then rightfuel.Value = (txtINRinput.Text / (caprightfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536 'K
+                            If RadioButton15.Checked = True Then rightfuel.Value = (txtINRinput.Text / (caprightfuel.Value * (fuelweight.Value) / 256)) * (2 ^ 7) * 65536 'GL
+                            If RadioButton16.Checked = True Then rightfuel.Value = (txtINRinput.Text / ((caprightfuel.Value * (fuelweight.Value) / 256) / TextBox55.Text)) * (2 ^ 7) * 65536 'FL
                         End If
 
                     End If
@@ -1798,7 +1802,9 @@ Partial Public Class Main
                         If txtCTRK.Text > 10 And pauseind.Value = 0 And fuelleaktime <> 0 Then
                             fuelleaktime = fuelleaktime - 0.02
                             txtCTRinput.Text = txtCTRK.Text * fuelleaktime / 300
-                            ctrfuel.Value = (txtCTRinput.Text / (capctrfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536
+                            If RadioButton14.Checked = True Then ctrfuel.Value = (txtCTRinput.Text / (capctrfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536 'K
+                            If RadioButton15.Checked = True Then ctrfuel.Value = (txtCTRinput.Text / (capctrfuel.Value * (fuelweight.Value) / 256)) * (2 ^ 7) * 65536 'GL
+                            If RadioButton16.Checked = True Then ctrfuel.Value = (txtCTRinput.Text / ((capctrfuel.Value * (fuelweight.Value) / 256) / TextBox55.Text)) * (2 ^ 7) * 65536 'FL
                         End If
 
                     End If
@@ -1916,14 +1922,18 @@ Partial Public Class Main
                         If txtINLK.Text > 10 And pauseind.Value = 0 And fuelleaktime <> 0 Then
                             fuelleaktime = fuelleaktime - 0.02
                             txtINLinput.Text = (txtINLK.Text * fuelleaktime / 300)
-                            leftfuel.Value = (txtINLinput.Text / (capleftfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536
+                            If RadioButton14.Checked = True Then leftfuel.Value = (txtINLinput.Text / (capleftfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536 'K
+                            If RadioButton15.Checked = True Then leftfuel.Value = (txtINLinput.Text / (capleftfuel.Value * (fuelweight.Value) / 256)) * (2 ^ 7) * 65536 'GL
+                            If RadioButton16.Checked = True Then leftfuel.Value = (txtINLinput.Text / ((capleftfuel.Value * (fuelweight.Value) / 256) / TextBox55.Text)) * (2 ^ 7) * 65536 'FL
                         End If
                     End If
                     If CheckBox96.Checked = True Then
                         If txtINRK.Text > 10 And pauseind.Value = 0 And fuelleaktime <> 0 Then
                             fuelleaktime = fuelleaktime - 0.02
                             txtINRinput.Text = txtINRK.Text * fuelleaktime / 300
-                            rightfuel.Value = (txtINRinput.Text / (caprightfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536
+                            If RadioButton14.Checked = True Then rightfuel.Value = (txtINRinput.Text / (caprightfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536 'K
+                            If RadioButton15.Checked = True Then rightfuel.Value = (txtINRinput.Text / (caprightfuel.Value * (fuelweight.Value) / 256)) * (2 ^ 7) * 65536 'GL
+                            If RadioButton16.Checked = True Then rightfuel.Value = (txtINRinput.Text / ((caprightfuel.Value * (fuelweight.Value) / 256) / TextBox55.Text)) * (2 ^ 7) * 65536 'FL
                         End If
                     End If
 
@@ -1931,7 +1941,9 @@ Partial Public Class Main
                         If txtCTRK.Text > 10 And pauseind.Value = 0 And fuelleaktime <> 0 Then
                             fuelleaktime = fuelleaktime - 0.02
                             txtCTRinput.Text = txtCTRK.Text * fuelleaktime / 300
-                            ctrfuel.Value = (txtCTRinput.Text / (capctrfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536
+                            If RadioButton14.Checked = True Then ctrfuel.Value = (txtCTRinput.Text / (capctrfuel.Value * (fuelweight.Value) / 256 * 0.4536)) * (2 ^ 7) * 65536 'K
+                            If RadioButton15.Checked = True Then ctrfuel.Value = (txtCTRinput.Text / (capctrfuel.Value * (fuelweight.Value) / 256)) * (2 ^ 7) * 65536 'GL
+                            If RadioButton16.Checked = True Then ctrfuel.Value = (txtCTRinput.Text / ((capctrfuel.Value * (fuelweight.Value) / 256) / TextBox55.Text)) * (2 ^ 7) * 65536 'FL
                         End If
                     End If
                     If CheckBox95.Checked = True Then

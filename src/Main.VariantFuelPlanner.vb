@@ -203,6 +203,8 @@ Partial Public Class Main
                         TextBox48.Text = (0.0001436 * (TextBox57.Text ^ 2) + 4.3962647 * TextBox57.Text + 581.7518609).ToString("n0")
                     End If
                 End If
+            Else
+                TextBox48.Text = 0
             End If
             ' Holding fuel is TextBox56 divided by 60, times 5000 per hour, times 0.4536 (lb to
             ' kg). For example, 30 gives 0.5·5000·0.4536 = 1134.
@@ -211,6 +213,8 @@ Partial Public Class Main
                 ' from that text.
                 totalfuel = totalfuel + ((TextBox56.Text / 60) * 5000 * 0.4536)
                 TextBox41.Text = (((TextBox56.Text / 60) * 5000 * 0.4536)).ToString("n0")
+            Else
+                TextBox41.Text = 0
             End If
             ' Taxi fuel is TextBox59 × 90 × 0.4536 (lb to kg). For example, 10 gives 408.24, shown
             ' as "408".
@@ -219,6 +223,8 @@ Partial Public Class Main
                 ' fraction dropped by "n0".
                 totalfuel = totalfuel + (TextBox59.Text * 90 * 0.4536)
                 TextBox37.Text = (((TextBox59.Text * 90 * 0.4536))).ToString("n0")
+            Else
+                TextBox37.Text = 0
             End If
             ' Extra fuel is added without the 0.4536 factor, so it must already be in the same
             ' unit as totalfuel. The sum is numeric rather than a concatenation because totalfuel
@@ -247,8 +253,8 @@ Partial Public Class Main
                     lblTaxiW.Text = ((totalfuel / 0.4536) + lblZFW.Text).ToString("n0")
                 End If
                 If RadioButton14.Checked = True Then
-                    ' Take-off weight is taxi weight minus taxi fuel. TextBox37 must hold a number
-                    ' here; an empty box cannot be converted and raises InvalidCastException.
+                    ' Take-off weight is taxi weight minus taxi fuel. TextBox37 holds 0 when no taxi
+                    ' time is given.
                     lblTOW.Text = (totalfuel - TextBox37.Text + lblZFW.Text).ToString("n0")
                 End If
                 If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
@@ -260,7 +266,7 @@ Partial Public Class Main
                     ' The leading 0 makes the first + numeric. Without it, the text of lblZFW and
                     ' TextBox54 would be concatenated rather than added. Landing weight is
                     ' zero-fuel weight plus extra, holding and alternate fuel; an empty extra-fuel
-                    ' box counts as 0, the other two must hold numbers.
+                    ' box counts as 0, and the other two hold 0 when their inputs are empty.
                     lblLW.Text = (0 + lblZFW.Text + If(TextBox54.Text = "", 0, CDbl(TextBox54.Text)) + TextBox41.Text + TextBox48.Text).ToString("n0")
                 End If
                 If RadioButton15.Checked = True Or RadioButton16.Checked = True Then
@@ -710,16 +716,22 @@ Partial Public Class Main
                         TextBox48.Text = (0.0001623 * (TextBox57.Text ^ 2) + 4.4268958 * TextBox57.Text + 652.7895652).ToString("n0")
                     End If
                 End If
+            Else
+                TextBox48.Text = 0
             End If
             ' Holding, taxi and extra fuel use the same rates and conversions as in the other
             ' variant blocks.
             If (TextBox56.Text <> "") Then
                 totalfuel = totalfuel + ((TextBox56.Text / 60) * 5000 * 0.4536)
                 TextBox41.Text = (((TextBox56.Text / 60) * 5000 * 0.4536)).ToString("n0")
+            Else
+                TextBox41.Text = 0
             End If
             If (TextBox59.Text <> "") Then
                 totalfuel = totalfuel + (TextBox59.Text * 90 * 0.4536)
                 TextBox37.Text = (((TextBox59.Text * 90 * 0.4536))).ToString("n0")
+            Else
+                TextBox37.Text = 0
             End If
             If (TextBox54.Text <> "") Then
                 totalfuel = totalfuel + (TextBox54.Text)
@@ -1145,16 +1157,22 @@ Partial Public Class Main
                         TextBox48.Text = (0.0001517 * (TextBox57.Text ^ 2) + 4.5720049 * TextBox57.Text + 578.1383004).ToString("n0")
                     End If
                 End If
+            Else
+                TextBox48.Text = 0
             End If
             ' Holding, taxi and extra fuel use the same rates and conversions as in the other
             ' variant blocks.
             If (TextBox56.Text <> "") Then
                 totalfuel = totalfuel + ((TextBox56.Text / 60) * 5000 * 0.4536)
                 TextBox41.Text = (((TextBox56.Text / 60) * 5000 * 0.4536)).ToString("n0")
+            Else
+                TextBox41.Text = 0
             End If
             If (TextBox59.Text <> "") Then
                 totalfuel = totalfuel + (TextBox59.Text * 90 * 0.4536)
                 TextBox37.Text = (((TextBox59.Text * 90 * 0.4536))).ToString("n0")
+            Else
+                TextBox37.Text = 0
             End If
             If (TextBox54.Text <> "") Then
                 totalfuel = totalfuel + (TextBox54.Text)
@@ -1586,16 +1604,22 @@ Partial Public Class Main
                         TextBox48.Text = (0.0001882 * (TextBox57.Text ^ 2) + 5.1746612 * TextBox57.Text + 666.144).ToString("n0")
                     End If
                 End If
+            Else
+                TextBox48.Text = 0
             End If
             ' Holding, taxi and extra fuel use the same rates and conversions as in the other
             ' variant blocks.
             If (TextBox56.Text <> "") Then
                 totalfuel = totalfuel + ((TextBox56.Text / 60) * 5000 * 0.4536)
                 TextBox41.Text = (((TextBox56.Text / 60) * 5000 * 0.4536)).ToString("n0")
+            Else
+                TextBox41.Text = 0
             End If
             If (TextBox59.Text <> "") Then
                 totalfuel = totalfuel + (TextBox59.Text * 90 * 0.4536)
                 TextBox37.Text = (((TextBox59.Text * 90 * 0.4536))).ToString("n0")
+            Else
+                TextBox37.Text = 0
             End If
             If (TextBox54.Text <> "") Then
                 totalfuel = totalfuel + (TextBox54.Text)

@@ -93,20 +93,24 @@ Public Class FailureFuelTests
         SetSim(Of Byte)(&H32F8, 0)
     End Sub
 
-    <Fact>
-    Public Sub FuelLeakDrainsTheTankWhileFailuresRun()
+    ' The general leak, and the A320 leak with the tanks shown in pounds.
+    <Theory>
+    <InlineData("RadioButton14", "CheckBox117", "RadioButton7")>
+    <InlineData("RadioButton15", "CheckBox47", "RadioButton1")>
+    Public Sub FuelLeakDrainsTheTankWhileFailuresRun(unit As String, leak As String, type As String)
         Live()
-        Tanks("RadioButton14")
+        Tanks(unit)
         SetSim(Of Integer)(&HB7C, 8388608)
         Ui(Sub()
+               C(type).Checked = True
                C("RadioButton8").Checked = True
-               C("CheckBox117").Checked = True
+               C(leak).Checked = True
                C("chkFAIL").Checked = True
            End Sub)
         WaitFor(Function() Sim(Of Integer)(&HB7C) < 8388608)
         Ui(Sub()
                C("chkFAIL").Checked = False
-               C("CheckBox117").Checked = False
+               C(leak).Checked = False
            End Sub)
     End Sub
 
@@ -156,6 +160,26 @@ Public Class FailureFuelTests
         WaitFor(Function() Messages.Any(Function(m) m.Contains("Left Wing Inner") AndAlso m.Contains(" " & shown & ".")))
         Threading.Thread.Sleep(500)
         Assert.Equal(123, Sim(Of Integer)(&HB7C))
+    End Sub
+
+    ' A typo in one tank leaves that tank and loads the ones after it.
+    <Theory>
+    <InlineData("RadioButton14", "1360.8")>
+    <InlineData("RadioButton15", "3000")>
+    Public Sub ATankWithATypoIsSkipped(unit As String, half As String)
+        Live()
+        Tanks(unit)
+        SetSim(Of Integer)(&HB84, 123) : SetSim(Of Integer)(&HB7C, 0)
+        Ui(Sub()
+               For Each t In {"txtCTRinput", "txtINRinput", "txtOUTRinput"}
+                   C(t).Text = ""
+               Next
+               C("txtOUTLinput").Text = "10o0"
+               C("txtINLinput").Text = half
+               Press("Button40")
+           End Sub)
+        WaitFor(Function() Sim(Of Integer)(&HB7C) = 4194304)
+        Assert.Equal(123, Sim(Of Integer)(&HB84))
     End Sub
 
     <Theory>
@@ -223,6 +247,41 @@ Public Class FailureFuelTests
             base.Add(Ui(Function() C("txtBASEFuel").Text))
         Next
         Assert.Equal(4, base.Distinct().Count())
+    End Sub
+
+    ' Fuel parts whose inputs are cleared weigh nothing on the next click.
+    <Fact>
+    Public Sub PlannerWeightsCountOnlyTheFuelAsked()
+        Live()
+        Tanks("RadioButton14")
+        SetSim(Of Integer)(&H3BFC, 22574956)
+        WaitFor(Function() Ui(Function() C("lblZFW").Text = "40,000"))
+        Ui(Sub()
+               C("rd600").Checked = True
+               C("TextBox62").Text = "500" : C("TextBox61").Text = "350" : C("ComboBox3").Text = "H" : C("TextBox53").Text = "10"
+               C("TextBox37").Text = "" : C("TextBox54").Text = "" : C("TextBox59").Text = ""
+               C("TextBox57").Text = "10" : C("TextBox56").Text = "10"
+               Press("Button91")
+               C("TextBox57").Text = "" : C("TextBox56").Text = ""
+               Press("Button91")
+           End Sub)
+        Assert.Equal("40,000", Ui(Function() C("lblLW").Text))
+        Assert.Equal((CDbl(Ui(Function() C("Label186").Text)) + 40000).ToString("n0"), Ui(Function() C("lblTOW").Text))
+    End Sub
+
+    <Fact>
+    Public Sub AirbusPlannerRunsWithoutAnAltitude()
+        Live()
+        Ui(Sub()
+               For i = 1 To 10
+                   C("txtFUEL" & i).Text = If(i >= 4 And i <= 8, "0", "")
+               Next
+               C("cbxFUEL").Text = "" : C("txtTOTALFUEL").Text = ""
+               C("txtFUEL1").Text = "100"
+               C("radFUEL321").Checked = True
+               Press("Button41")
+           End Sub)
+        Assert.NotEqual("", Ui(Function() C("txtTOTALFUEL").Text))
     End Sub
 
     <Fact>
