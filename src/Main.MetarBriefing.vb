@@ -500,9 +500,9 @@ Partial Public Class Main
                         ' "M05/18" reads 4 and 5, giving "1 8". The five-character "25/18" reads 3
                         ' and 4, giving "1 8".
                         If adsplit(i).Contains("/") Then
-                            ' "M1/4SM" is six characters long, but it is sent to the short-token
-                            ' branch, where its leading M leaves dew unchanged.
-                            If adsplit(i).Length > 5 And adsplit(i) <> "M1/4SM" Then
+                            ' Six-character visibilities such as "M1/4SM", "1/16SM" and "11/2SM" go
+                            ' to the short-token branch; the temperature group later sets dew.
+                            If adsplit(i).Length > 5 And Not adsplit(i).EndsWith("SM") Then
                                 If adsplit(i).Substring(4, 1) = "M" Or adsplit(i).Substring(5, 1) = "M" Then
                                     If adsplit(i).Substring(4, 1) = "M" Then
                                         dew = "minus "

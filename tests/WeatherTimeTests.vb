@@ -78,6 +78,14 @@ Public Class WeatherTimeTests
     End Sub
 
     <Fact>
+    Public Sub BriefingReadsPastASixCharacterVisibility()
+        Live()
+        Ui(Sub() C("lblMETAR").Text = "KJFK 011251Z 31008KT 1/16SM FG VV002 M02/M04 A2992")
+        Press("Button178")
+        Assert.Contains("dew point: minus 0 4 celsius", T("txtVoiceText2"))
+    End Sub
+
+    <Fact>
     Public Sub J20_MetarDownloadSelectionAndBriefing()
         Live()
         Ui(Sub() C("TextBox88").Text = "LEBL LEPA")
