@@ -15,7 +15,7 @@ Partial Public Class Main
 
         ' Nothing is written unless TextBox124 and the inbound course in TextBox121 are filled.
         ' The other numeric boxes are not checked here. A bad value in any of them throws partway
-        ' through and ends in the Catch, and the file is then not opened.
+        ' through and ends in the Catch, which shows the error, and the file is then not opened.
         If TextBox124.Text <> "" And TextBox121.Text <> "" Then
             Dim Myfile As StreamWriter = Nothing
             Try
@@ -100,8 +100,8 @@ Partial Public Class Main
                     Dim WAASGS As Single
 
                     ' A zero IAS falls back to TextBox122 for both IAS and GS. An empty or
-                    ' non-numeric txtIAS throws instead, and the Catch below ends the run without
-                    ' a message.
+                    ' non-numeric txtIAS throws instead, and the Catch below ends the run with
+                    ' the error shown.
                     WAASIAS = CSng(txtIAS.Text)            ' knots
                     WAASGS = CSng(txtGS.Text)
                     If WAASIAS = 0 Then
@@ -467,6 +467,7 @@ Partial Public Class Main
                 End If
             Catch ex As Exception
                 If Myfile IsNot Nothing Then Myfile.Close()
+                MessageBox.Show(ex.Message, "Holding pattern export error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub

@@ -116,6 +116,10 @@ Public Class NavTests
         Assert.Contains("<name>PRA</name>", text)
         Assert.Contains("2.093200,41.283200,1524", text)
         Assert.Contains("inbound course 090, RIGHT hand turns", text)
+        Dim n = Messages.Count
+        SetTexts("TextBox123", "5000 ft")
+        PressOn("Button208")
+        Assert.True(Said("5000 ft", n))
     End Sub
 
     ' Right and left holds on inbound 090 from the three sectors; a compass pick overrides the course.
