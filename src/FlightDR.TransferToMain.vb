@@ -118,15 +118,14 @@ Partial Public Class FlightDR
                         End If
                         If fdrdatalog(i + pstart, 37) <> "" And fdrdatalog(i + pstart, 9) <> "" Then
                             ' The deviation is wrapped across north. Example: 37 = 10 and 9 = 350
-                            ' give 10 + 10 = 20, and 37 = 350 and 9 = 10 give 10 + 10 = 20. Both
-                            ' wrapped cases come out positive, while the unwrapped case keeps its
-                            ' sign, so 90 against 100 gives -10.
+                            ' give 10 + 10 = 20, and 37 = 350 and 9 = 10 give -(10 + 10) = -20,
+                            ' the same sign as the unwrapped case, where 90 against 100 gives -10.
                             If fdrdatalog(i + pstart, 37) - fdrdatalog(i + pstart, 9) < -90 Then
                                 'TheoreticalGPSbrg = TotalCMcorrection360 + (360 - GPScourse)
                                 datalog(i, 11) = fdrdatalog(i + pstart, 37) + (360 - fdrdatalog(i + pstart, 9))
                             ElseIf fdrdatalog(i + pstart, 37) - fdrdatalog(i + pstart, 9) > 90 Then
-                                'TheoreticalGPSbrg = (360 - TotalCMcorrection360) + GPScourse
-                                datalog(i, 11) = (360 - fdrdatalog(i + pstart, 37)) + fdrdatalog(i + pstart, 9)
+                                'TheoreticalGPSbrg = -((360 - TotalCMcorrection360) + GPScourse)
+                                datalog(i, 11) = -((360 - fdrdatalog(i + pstart, 37)) + fdrdatalog(i + pstart, 9))
                             Else
                                 'TheoreticalGPSbrg = TotalCMcorrection360 - GPScourse
                                 datalog(i, 11) = fdrdatalog(i + pstart, 37) - fdrdatalog(i + pstart, 9)
@@ -140,69 +139,69 @@ Partial Public Class FlightDR
                         Dim cons = False
                         'Start with pitch angle
                         For i = 0 To pend - pstart Step 1
-                            ' This is the same zero-run fill as the full-data branch, but every
-                            ' read and write is offset by pstart.
-                            If datalog(i + pstart, 3) = 0 Then
+                            ' This is the same zero-run fill as the full-data branch, on the
+                            ' segment's rows, which start at row 0.
+                            If datalog(i, 3) = 0 Then
                                 c += 1
                                 cons = True
                             Else
                                 cons = False
                             End If
                             If cons = False Then
-                                If c <= 9 Then
+                                If c <= 9 And c < i Then
                                     Select Case c
                                         Case 9
-                                            datalog(i + pstart - 9, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 8, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 7, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 6, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 5, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 4, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 10, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 10, 3)
+                                            datalog(i - 9, 3) = datalog(i - 10, 3)
+                                            datalog(i - 8, 3) = datalog(i - 10, 3)
+                                            datalog(i - 7, 3) = datalog(i - 10, 3)
+                                            datalog(i - 6, 3) = datalog(i - 10, 3)
+                                            datalog(i - 5, 3) = datalog(i - 10, 3)
+                                            datalog(i - 4, 3) = datalog(i - 10, 3)
+                                            datalog(i - 3, 3) = datalog(i - 10, 3)
+                                            datalog(i - 2, 3) = datalog(i - 10, 3)
+                                            datalog(i - 1, 3) = datalog(i - 10, 3)
                                         Case 8
-                                            datalog(i + pstart - 8, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 7, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 6, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 5, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 4, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 9, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 9, 3)
+                                            datalog(i - 8, 3) = datalog(i - 9, 3)
+                                            datalog(i - 7, 3) = datalog(i - 9, 3)
+                                            datalog(i - 6, 3) = datalog(i - 9, 3)
+                                            datalog(i - 5, 3) = datalog(i - 9, 3)
+                                            datalog(i - 4, 3) = datalog(i - 9, 3)
+                                            datalog(i - 3, 3) = datalog(i - 9, 3)
+                                            datalog(i - 2, 3) = datalog(i - 9, 3)
+                                            datalog(i - 1, 3) = datalog(i - 9, 3)
                                         Case 7
-                                            datalog(i + pstart - 7, 3) = datalog(i + pstart - 8, 3)
-                                            datalog(i + pstart - 6, 3) = datalog(i + pstart - 8, 3)
-                                            datalog(i + pstart - 5, 3) = datalog(i + pstart - 8, 3)
-                                            datalog(i + pstart - 4, 3) = datalog(i + pstart - 8, 3)
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 8, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 8, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 8, 3)
+                                            datalog(i - 7, 3) = datalog(i - 8, 3)
+                                            datalog(i - 6, 3) = datalog(i - 8, 3)
+                                            datalog(i - 5, 3) = datalog(i - 8, 3)
+                                            datalog(i - 4, 3) = datalog(i - 8, 3)
+                                            datalog(i - 3, 3) = datalog(i - 8, 3)
+                                            datalog(i - 2, 3) = datalog(i - 8, 3)
+                                            datalog(i - 1, 3) = datalog(i - 8, 3)
                                         Case 6
-                                            datalog(i + pstart - 6, 3) = datalog(i + pstart - 7, 3)
-                                            datalog(i + pstart - 5, 3) = datalog(i + pstart - 7, 3)
-                                            datalog(i + pstart - 4, 3) = datalog(i + pstart - 7, 3)
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 7, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 7, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 7, 3)
+                                            datalog(i - 6, 3) = datalog(i - 7, 3)
+                                            datalog(i - 5, 3) = datalog(i - 7, 3)
+                                            datalog(i - 4, 3) = datalog(i - 7, 3)
+                                            datalog(i - 3, 3) = datalog(i - 7, 3)
+                                            datalog(i - 2, 3) = datalog(i - 7, 3)
+                                            datalog(i - 1, 3) = datalog(i - 7, 3)
                                         Case 5
-                                            datalog(i + pstart - 5, 3) = datalog(i + pstart - 6, 3)
-                                            datalog(i + pstart - 4, 3) = datalog(i + pstart - 6, 3)
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 6, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 6, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 6, 3)
+                                            datalog(i - 5, 3) = datalog(i - 6, 3)
+                                            datalog(i - 4, 3) = datalog(i - 6, 3)
+                                            datalog(i - 3, 3) = datalog(i - 6, 3)
+                                            datalog(i - 2, 3) = datalog(i - 6, 3)
+                                            datalog(i - 1, 3) = datalog(i - 6, 3)
                                         Case 4
-                                            datalog(i + pstart - 4, 3) = datalog(i + pstart - 5, 3)
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 5, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 5, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 5, 3)
+                                            datalog(i - 4, 3) = datalog(i - 5, 3)
+                                            datalog(i - 3, 3) = datalog(i - 5, 3)
+                                            datalog(i - 2, 3) = datalog(i - 5, 3)
+                                            datalog(i - 1, 3) = datalog(i - 5, 3)
                                         Case 3
-                                            datalog(i + pstart - 3, 3) = datalog(i + pstart - 4, 3)
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 4, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 4, 3)
+                                            datalog(i - 3, 3) = datalog(i - 4, 3)
+                                            datalog(i - 2, 3) = datalog(i - 4, 3)
+                                            datalog(i - 1, 3) = datalog(i - 4, 3)
                                         Case 2
-                                            datalog(i + pstart - 2, 3) = datalog(i + pstart - 3, 3)
-                                            datalog(i + pstart - 1, 3) = datalog(i + pstart - 3, 3)
+                                            datalog(i - 2, 3) = datalog(i - 3, 3)
+                                            datalog(i - 1, 3) = datalog(i - 3, 3)
                                     End Select
                                     c = 0
                                 Else
@@ -214,7 +213,7 @@ Partial Public Class FlightDR
                         ' repaired pitch.
                         If chkGS.Checked = True Then
                             For i = 0 To pend - pstart Step 1
-                                datalog(i + pstart, 1) = datalog(i + pstart, 3)
+                                datalog(i, 1) = datalog(i, 3)
                             Next
                         End If
                     End If
@@ -324,8 +323,8 @@ Partial Public Class FlightDR
                                 'TheoreticalGPSbrg = TotalCMcorrection360 + (360 - GPScourse)
                                 datalog(i, 11) = fdrdatalog(i, 37) + (360 - fdrdatalog(i, 9))
                             ElseIf fdrdatalog(i, 37) - fdrdatalog(i, 9) > 90 Then
-                                'TheoreticalGPSbrg = (360 - TotalCMcorrection360) + GPScourse
-                                datalog(i, 11) = (360 - fdrdatalog(i, 37)) + fdrdatalog(i, 9)
+                                'TheoreticalGPSbrg = -((360 - TotalCMcorrection360) + GPScourse)
+                                datalog(i, 11) = -((360 - fdrdatalog(i, 37)) + fdrdatalog(i, 9))
                             Else
                                 'TheoreticalGPSbrg = TotalCMcorrection360 - GPScourse
                                 datalog(i, 11) = fdrdatalog(i, 37) - fdrdatalog(i, 9)
@@ -344,8 +343,7 @@ Partial Public Class FlightDR
                             ' A single zero, a run of 10 or more, and a run still open at the last
                             ' row are left as they are. Example: rows 5 and 6 are zero and row 7
                             ' is not, so at i = 7 c is 2 and rows 5 and 6 take the value of row 4.
-                            ' A run that starts at row 0 reads row -1, which throws and ends in
-                            ' the outer error message.
+                            ' A run that starts at row 0 has no value before it and is left as it is.
                             If datalog(i, 3) = 0 Then
                                 c += 1
                                 cons = True
@@ -353,7 +351,7 @@ Partial Public Class FlightDR
                                 cons = False
                             End If
                             If cons = False Then
-                                If c <= 9 Then
+                                If c <= 9 And c < i Then
                                     Select Case c
                                         Case 9
                                             datalog(i - 9, 3) = datalog(i - 10, 3)

@@ -79,4 +79,39 @@ Public Class PlotFdrTests
         Ui(Sub() Member(fdr, "Button3").PerformClick())
         Assert.True(Said("There is no CSV data file currently loaded."))
     End Sub
+
+    ' Pitch gaps are filled from the sample before them, in the whole recording and in a marked
+    ' segment; a course just left of north deviates with the same sign as one off any other course.
+    <Fact>
+    Public Sub TransferFillsPitchGapsAndSignsTheCourseDeviation()
+        Start()
+        Dim csv = TempDir() & "/fdr_1435_07.csv"
+        Dim lines As New List(Of String) From {"titles", "units", "Started: 14:35 ZULU 05/01/2020", "0", "Gaps", "headers"}
+        For i = 0 To 14
+            Dim f = Enumerable.Repeat("1", 38).ToList()
+            f(0) = (i * 0.4).ToString() : f(3) = If(i < 2 Or i = 6 Or i = 7, "0", If(i < 6, "2", "5"))
+            f(9) = "10" : f(37) = "350" : f(15) = "41.29" : f(16) = "2.07"
+            lines.Add(String.Join(",", f))
+        Next
+        lines.Add("E")
+        IO.File.WriteAllLines(csv, lines)
+        Press("Button171")
+        Dim fdr = WaitFor(Function() Ui(Function() OpenForm("FlightDR")))
+        Pick(Ui(Function() CType(Member(fdr, "OpenFileDialog1"), FileDialog)), csv)
+        Ui(Sub()
+               Member(fdr, "Button29").PerformClick()
+               Member(fdr, "CheckBox7").Checked = True
+               Member(fdr, "chkGS").Checked = True
+               Member(fdr, "Button3").PerformClick()
+           End Sub)
+        Assert.Equal({"0", "0", "2", "2", "-20"}, {Dl(0, 3), Dl(1, 3), Dl(6, 3), Dl(7, 3), Dl(0, 11)})
+        Press("FLIGHTDATARECORDERToolStripMenuItem")
+        Ui(Sub()
+               SetMember(fdr, "x", 4) : Member(fdr, "Button144").PerformClick()
+               SetMember(fdr, "x", 12) : Member(fdr, "Button143").PerformClick()
+               Member(fdr, "CheckBox2").Checked = True
+               Member(fdr, "Button3").PerformClick()
+           End Sub)
+        Assert.Equal({"2", "2", "2"}, {Dl(2, 3), Dl(3, 3), Dl(3, 1)})
+    End Sub
 End Class
