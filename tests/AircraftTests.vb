@@ -98,19 +98,21 @@ Public Class AircraftTests
         Assert.Equal(altValue, Sim(Of Integer)(alt))
     End Sub
 
+    ' An untyped heading is left as it was; a non-numeric speed is skipped and the altitude still set.
     <Theory>
-    <InlineData("RadioButton2", "Button14")>
-    <InlineData("RadioButton1", "Button81")>
-    Public Sub FcuSpeedLeavesAnUntypedHeading(type As String, button As String)
+    <InlineData("RadioButton2", "Button14", "140", 140)>
+    <InlineData("RadioButton1", "Button81", "140", 140)>
+    <InlineData("RadioButton2", "Button14", "1a0", 0)>
+    Public Sub FcuSpeedLeavesAnUntypedHeading(type As String, button As String, speed As String, sent As Short)
         Live()
-        SetSim(Of Short)(&H5406, 0S) : SetSim(Of Short)(&H5408, 123S)
+        SetSim(Of Short)(&H5406, 0S) : SetSim(Of Short)(&H5408, 123S) : SetSim(Of Integer)(&H540A, 0)
         Ui(Sub()
                C(type).Checked = True
-               C("txtIASIN").Text = "140" : C("txtHDGin").Text = "" : C("txtALTIN").Text = ""
+               C("txtIASIN").Text = speed : C("txtHDGin").Text = "" : C("txtALTIN").Text = "4000"
            End Sub)
         Press(button)
-        WaitFor(Function() Sim(Of Short)(&H5406) = 140)
-        Assert.Equal(123S, Sim(Of Short)(&H5408))
+        WaitFor(Function() Sim(Of Integer)(&H540A) = 40)
+        Assert.Equal({sent, 123S}, {Sim(Of Short)(&H5406), Sim(Of Short)(&H5408)})
     End Sub
 
     <Theory>
@@ -129,21 +131,6 @@ Public Class AircraftTests
            End Sub)
         Press(button)
         WaitFor(Function() Sim(Of Short)(address) = expected)
-    End Sub
-
-    ' A non-numeric speed is skipped and the altitude after it is still set.
-    <Theory>
-    <InlineData("RadioButton2", "Button14")>
-    <InlineData("RadioButton1", "Button81")>
-    Public Sub FcuSkipsANonNumericSpeed(type As String, button As String)
-        Live()
-        SetSim(Of Integer)(&H540A, 0)
-        Ui(Sub()
-               C(type).Checked = True
-               C("txtIASIN").Text = "1a0" : C("txtHDGin").Text = "" : C("txtALTIN").Text = "4000"
-           End Sub)
-        Press(button)
-        WaitFor(Function() Sim(Of Integer)(&H540A) = 40)
     End Sub
 
     Private Sub SetMagvar(raw As Integer)

@@ -9,6 +9,24 @@ Public Class PlotFdrTests
         Ui(Sub() OpenForm(form).Close())
     End Sub
 
+    ''' <summary>Writes a recording of 15 rows 0.4 s apart, each filled by fill, and loads it in the recorder window.</summary>
+    Private Shared Function LoadRecording(csv As String, name As String, fill As Action(Of Integer, List(Of String))) As Form
+        Dim lines As New List(Of String) From {"titles", "units", "Started: 14:35 ZULU 05/01/2020", "0", name, "headers"}
+        For i = 0 To 14
+            Dim f = Enumerable.Repeat("1", 38).ToList()
+            f(0) = (i * 0.4).ToString()
+            fill(i, f)
+            lines.Add(String.Join(",", f))
+        Next
+        lines.Add("E")
+        IO.File.WriteAllLines(csv, lines)
+        Press("Button171")
+        Dim fdr = WaitFor(Function() Ui(Function() OpenForm("FlightDR")))
+        Pick(Ui(Function() CType(Member(fdr, "OpenFileDialog1"), FileDialog)), csv)
+        Ui(Sub() Member(fdr, "Button29").PerformClick())
+        Return fdr
+    End Function
+
     <Fact>
     Public Sub J31_PlotsShowTheTickedVariables()
         Record(3)
@@ -45,19 +63,10 @@ Public Class PlotFdrTests
     Public Sub J32_FlightDataRecorderLoadsPlaysAndImports()
         Start()
         Dim csv = IO.Directory.CreateDirectory(TempDir() & "/flight_logs").FullName & "/fdr_1435_07.csv"
-        Dim lines As New List(Of String) From {"titles", "units", "Started: 14:35 ZULU 05/01/2020", "0", "Test flight", "headers"}
-        For i = 0 To 14
-            Dim f = Enumerable.Repeat("1", 38).ToList()
-            f(0) = (i * 0.4).ToString() : f(5) = (1000 + i * 10).ToString() : f(15) = (41.29 + i * 0.001).ToString() : f(16) = "2.07" : f(27) = (i * 0.1).ToString()
-            If i = 2 Then f.Add("Flaps 5")
-            lines.Add(String.Join(",", f))
-        Next
-        lines.Add("E")
-        IO.File.WriteAllLines(csv, lines)
-        Press("Button171")
-        Dim fdr = WaitFor(Function() Ui(Function() OpenForm("FlightDR")))
-        Pick(Ui(Function() CType(Member(fdr, "OpenFileDialog1"), FileDialog)), csv)
-        Ui(Sub() Member(fdr, "Button29").PerformClick())
+        Dim fdr = LoadRecording(csv, "Test flight", Sub(i, f)
+                                                        f(5) = (1000 + i * 10).ToString() : f(15) = (41.29 + i * 0.001).ToString() : f(16) = "2.07" : f(27) = (i * 0.1).ToString()
+                                                        If i = 2 Then f.Add("Flaps 5")
+                                                    End Sub)
         Assert.Equal({"Data available.", "Test flight"}, Ui(Function() {Member(fdr, "lblSTATUS").Text, Member(fdr, "txtDATANAME").Text}))
         Assert.Contains("0.8 s: Flaps 5", Ui(Function() CType(Member(fdr, "lbWARNINGS").Items, Collections.IEnumerable).Cast(Of Object).Select(Function(o) CStr(o)).ToList()))
         Assert.True(Ui(Function() CType(Member(fdr, "GeWebBrowser1").Controls(0), ListBox).Items.Count > 1))
@@ -85,21 +94,11 @@ Public Class PlotFdrTests
     <Fact>
     Public Sub TransferFillsPitchGapsAndSignsTheCourseDeviation()
         Start()
-        Dim csv = TempDir() & "/fdr_1435_07.csv"
-        Dim lines As New List(Of String) From {"titles", "units", "Started: 14:35 ZULU 05/01/2020", "0", "Gaps", "headers"}
-        For i = 0 To 14
-            Dim f = Enumerable.Repeat("1", 38).ToList()
-            f(0) = (i * 0.4).ToString() : f(3) = If(i < 2 Or i = 6 Or i = 7, "0", If(i < 6, "2", "5"))
-            f(9) = "10" : f(37) = "350" : f(15) = "41.29" : f(16) = "2.07"
-            lines.Add(String.Join(",", f))
-        Next
-        lines.Add("E")
-        IO.File.WriteAllLines(csv, lines)
-        Press("Button171")
-        Dim fdr = WaitFor(Function() Ui(Function() OpenForm("FlightDR")))
-        Pick(Ui(Function() CType(Member(fdr, "OpenFileDialog1"), FileDialog)), csv)
+        Dim fdr = LoadRecording(TempDir() & "/fdr_1435_07.csv", "Gaps", Sub(i, f)
+                                                                           f(3) = If(i < 2 Or i = 6 Or i = 7, "0", If(i < 6, "2", "5"))
+                                                                           f(9) = "10" : f(37) = "350" : f(15) = "41.29" : f(16) = "2.07"
+                                                                       End Sub)
         Ui(Sub()
-               Member(fdr, "Button29").PerformClick()
                Member(fdr, "CheckBox7").Checked = True
                Member(fdr, "chkGS").Checked = True
                Member(fdr, "Button3").PerformClick()
